@@ -1,0 +1,38 @@
+using System;
+using System.IO;
+using System.Reflection;
+using System.Windows.Controls;
+using System.Windows.Media.Imaging;
+
+namespace QuasaTo
+{
+	/// <summary>
+	/// Interaction logic for FinishPageView.xaml
+	/// </summary>
+	public partial class FinishPageView : UserControl
+	{
+		public FinishPageView()
+		{
+			this.InitializeComponent();
+			this.Loaded += new System.Windows.RoutedEventHandler(this.OnLoaded);
+		}
+
+		/// <summary>
+		/// The side logo is a different resource from the top logo used on the other pages.
+		/// </summary>
+		private void OnLoaded(Object s, System.Windows.RoutedEventArgs e)
+		{
+		    // Load the logo
+		    using (Stream stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.LogoSide.png"))
+		    {
+		        var temp = new BitmapImage();
+		        temp.BeginInit();
+		        temp.StreamSource = stream;
+		        // Set to OnLoad so that we can close the stream below
+		        temp.CacheOption = BitmapCacheOption.OnLoad;
+		        temp.EndInit();
+		        this.LogoSide.Source = temp;
+		    }
+		}
+	}
+}

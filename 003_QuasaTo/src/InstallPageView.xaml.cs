@@ -1,0 +1,39 @@
+using System;
+using System.IO;
+using System.Reflection;
+using System.Windows.Controls;
+using System.Windows.Media.Imaging;
+
+namespace QuasaTo
+{
+	/// <summary>
+	/// Interaction logic for InstallPageView.xaml
+	/// </summary>
+	public partial class InstallPageView : UserControl
+	{
+		public InstallPageView()
+		{
+			this.InitializeComponent();
+			this.Loaded += new System.Windows.RoutedEventHandler(this.OnLoaded);
+		}
+
+		/// <summary>
+		/// The resource name must match the assembly's default namespace plus the folder path, or
+		/// the stream comes back null.
+		/// </summary>
+		private void OnLoaded(Object s, System.Windows.RoutedEventArgs e)
+		{
+		    // Load the logo
+		    using (Stream stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.Logo.png"))
+		    {
+		        var temp = new BitmapImage();
+		        temp.BeginInit();
+		        temp.StreamSource = stream;
+		        // Set to OnLoad so that we can close the stream below
+		        temp.CacheOption = BitmapCacheOption.OnLoad;
+		        temp.EndInit();
+		        this.Logo.Source = temp;
+		    }
+		}
+	}
+}

@@ -1,0 +1,39 @@
+using System;
+using System.IO;
+using System.Reflection;
+using System.Windows.Controls;
+using System.Windows.Media.Imaging;
+
+namespace QuasaTo
+{
+	/// <summary>
+	/// Interaction logic for LicensePageView.xaml
+	/// </summary>
+	public partial class LicensePageView : UserControl
+	{
+		public LicensePageView()
+		{
+			this.InitializeComponent();
+			this.Loaded += new System.Windows.RoutedEventHandler(this.OnLoaded);
+		}
+
+		/// <summary>
+		/// OnLoad caching reads the whole image before the using block disposes the stream.
+		/// </summary>
+		private void OnLoaded(Object s, System.Windows.RoutedEventArgs e)
+		{
+		    // Load the logo
+		    using (Stream stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.Logo.png"))
+		    {
+		        var temp = new BitmapImage();
+		        temp.BeginInit();
+		        temp.StreamSource = stream;
+		        // Set to OnLoad so that we can close the stream below
+		        temp.CacheOption = BitmapCacheOption.OnLoad;
+		        temp.EndInit();
+		        this.Logo.Source = temp;
+		    }
+		}
+
+	}
+}

@@ -1,0 +1,38 @@
+using System;
+using System.IO;
+using System.Reflection;
+using System.Windows.Controls;
+using System.Windows.Media.Imaging;
+
+namespace QuasaTo
+{
+	/// <summary>
+	/// Interaction logic for PersonalTrainerPageView.xaml
+	/// </summary>
+	public partial class PersonalTrainerPageView : UserControl
+	{
+		public PersonalTrainerPageView()
+		{
+			this.InitializeComponent();
+			this.Loaded += new System.Windows.RoutedEventHandler(this.OnLoaded);
+		}
+
+		/// <summary>
+		/// Each page loads its own copy of the logo instead of sharing one bitmap.
+		/// </summary>
+		private void OnLoaded(Object s, System.Windows.RoutedEventArgs e)
+		{
+		    // Load the logo
+		    using (Stream stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.Logo.png"))
+		    {
+		        var temp = new BitmapImage();
+		        temp.BeginInit();
+		        temp.StreamSource = stream;
+		        // Set to OnLoad so that we can close the stream below
+		        temp.CacheOption = BitmapCacheOption.OnLoad;
+		        temp.EndInit();
+		        this.Logo.Source = temp;
+		    }
+		}
+	}
+}

@@ -1,0 +1,44 @@
+Public Class CFields
+    Public Value As Object
+    Public Count As Int16
+    Public Name As String
+    Public FieldType As Type
+    Public AllowDBNull As Boolean
+    Public MaxLength As Int64
+    ''' <summary>
+    ''' Returns the value as literal text for an SQL statement. DBNull becomes Null except for
+    ''' non-nullable text.
+    ''' </summary>
+    Function ValueType() As String
+        Select Case FieldType.ToString
+            Case "System.Double", "System.Int32", "System.Int16", "System.Boolean"
+                If IsDBNull(Value) Then
+                    Return "Null"
+                Else
+                    Return Value
+                End If
+            Case "System.DateTime"
+                If IsDBNull(Value) Then
+                    Return "Null"
+                Else
+                    Dim d As Date = Value
+                    ' Only the en-US month/day/year date goes between the # delimiters, so the
+                    ' time of day is dropped.
+                    Return "#" & d.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "#"
+                End If
+            Case Else
+                ' Non-nullable text that is null or empty is written as a single space.
+                If IsDBNull(Value) And Not AllowDBNull Then
+                    Return "' '"
+                ElseIf IsDBNull(Value) And AllowDBNull Then
+                    Return "Null"
+                ElseIf Len(Value) = 0 And Not AllowDBNull Then
+                    Return "' '"
+                Else
+                    Return "'" & DBQuote(Value) & "'"
+                End If
+        End Select
+
+    End Function
+
+End Class

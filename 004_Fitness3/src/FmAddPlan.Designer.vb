@@ -1,0 +1,53 @@
+Partial Class FmAddPlan
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Public WithEvents RBDish As System.Windows.Forms.RadioButton
+    Public WithEvents PBSelect As System.Windows.Forms.Button
+    Public WithEvents EnFood As System.Windows.Forms.TextBox
+    Public WithEvents PBSearch As System.Windows.Forms.Button
+    Public WithEvents LDate As System.Windows.Forms.Label
+    Public WithEvents EnPlan As System.Windows.Forms.TextBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GRPlan As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents TBDays As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl18 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl19 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl20 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Public WithEvents _Frame_13 As System.Windows.Forms.Panel
+    Public WithEvents RBPlanFood As System.Windows.Forms.RadioButton
+    Public WithEvents RBMeal As System.Windows.Forms.RadioButton
+    Public WithEvents RBDay As System.Windows.Forms.RadioButton
+    Public WithEvents RBPlan As System.Windows.Forms.RadioButton
+    Public WithEvents PBViewDetails As System.Windows.Forms.Button
+    Public WithEvents _Label_72 As System.Windows.Forms.Label
+    Public WithEvents _Label_73 As System.Windows.Forms.Label
+    Public WithEvents _Label_75 As System.Windows.Forms.Label
+    Public WithEvents _Label_76 As System.Windows.Forms.Label
+    Public WithEvents _Label_85 As System.Windows.Forms.Label
+    Public WithEvents _Label_86 As System.Windows.Forms.Label
+    Public WithEvents _Label_87 As System.Windows.Forms.Label
+    Public WithEvents LChol As System.Windows.Forms.Label
+    Public WithEvents LFiber As System.Windows.Forms.Label
+    Public WithEvents LCal As System.Windows.Forms.Label
+    Public WithEvents LFat As System.Windows.Forms.Label
+    Public WithEvents LCarb As System.Windows.Forms.Label
+    Public WithEvents LProtein As System.Windows.Forms.Label
+    Public WithEvents LSatFat As System.Windows.Forms.Label
+    Public WithEvents LSodium As System.Windows.Forms.Label
+    Public WithEvents _Label_42 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents LSearch As System.Windows.Forms.Label
+    Public WithEvents LDescription As System.Windows.Forms.Label
+    Friend WithEvents ABPopup As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ABViewEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ABCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABRemove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ABFavorite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents PBTemplate As System.Windows.Forms.Button
+End Class
