@@ -15,11 +15,18 @@ Public Class FmMain
         Return Answer
     End Function
 
-    Private Declare Function SHChangeNotify Lib "Shell32.dll" ( _
+    ' Mono gives "" for the all-users Start menu and desktop: the user's menu and desktop folders stand in.
+    Private ReadOnly CommonStartMenu As String = If(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) = "", Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/applications", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu))
+    Private ReadOnly CommonDesktop As String = If(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) = "", Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory))
+
+    ' shell32's SHChangeNotify tells the Windows shell to redraw its icons; there is no such shell here.
+    Private Function SHChangeNotify( _
     ByVal wEventID As Long, _
     ByVal uFlags As Long, _
     ByVal dwitem1 As Long, _
     ByVal deitem2 As Long) As Long
+        Return 0
+    End Function
 
     Private Function BinDec(ByRef BinStr As String) As ULong
         Dim Counter As Short
@@ -165,7 +172,7 @@ L0:
         Serial = Decrypt(GetSetting("Exercise Expert V6", "ExerciseExpert", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetExerciseDemo6(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Exercise Expert V6") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Exercise Expert V6") Then
                     ExerciseExpertV6 = True
                 End If
             End If
@@ -173,7 +180,7 @@ L0:
         Serial = Decrypt(GetSetting("Fitness Maker V3", "FitnessMaker", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetMaker3Demo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker V3") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Fitness Maker V3") Then
                     FitnessMakerV3 = True
                 End If
             End If
@@ -181,14 +188,15 @@ L0:
         Serial = Decrypt(GetSetting("Nutrition Maker V3", "FitnessMaker", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetMaker3Demo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker V3") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker V3") Then
+                    NutritionMakerV3 = True
                 End If
             End If
         End If
         Serial = Decrypt(GetSetting("Fitness Maker Professional V3", "FitnessMaker", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetMaker3Demo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker Professional V3") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Fitness Maker Professional V3") Then
                     FitnessMakerProV3 = True
                 End If
             End If
@@ -196,14 +204,15 @@ L0:
         Serial = Decrypt(GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetMaker3Demo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Focus V3") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Focus V3") Then
+                    NutritionMakerFocusV3 = True
                 End If
             End If
         End If
         Serial = Decrypt(GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "SerialNumber", ""))
         If Serial.Length > 0 Then
             If Not GetMaker3Demo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Plus V3") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Plus V3") Then
                     NutritionMakerPlusV3 = True
                 End If
             End If
@@ -212,7 +221,7 @@ L0:
 
         If Serial.Length > 0 Then
             If Not GetManageDemo(Serial) Then
-                If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\Management Maker") Then
+                If System.IO.Directory.Exists(CommonStartMenu + "\Programs\Management Maker") Then
                     ManagementMaker = True
                 End If
             End If
@@ -331,13 +340,13 @@ L0:
     Private Sub UpgradeExerciseExpertV6()
         Try
             'Delete Existing Shortcut and Add new one
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Exercise Expert V6.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Exercise Expert V6.lnk")
+            If File.Exists(CommonDesktop & "\Exercise Expert V6.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Exercise Expert V6.lnk")
             End If
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Exercise.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Exercise.lnk")
             objLink.TargetPath = GetSetting("Exercise Expert V6", "ExerciseExpert", "EXEPath", "") & "\expro6.exe"
             objLink.Arguments = "\TPTFEX"
             objLink.IconLocation = GetSetting("Exercise Expert V6", "ExerciseExpert", "EXEPath", "") & "\OBVETRAExercise.ico"
@@ -349,20 +358,20 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Exercise")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Exercise")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Exercise\OBVETRA Exercise.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Exercise\OBVETRA Exercise.lnk")
             objLink.TargetPath = GetSetting("Exercise Expert V6", "ExerciseExpert", "EXEPath", "") & "\expro6.exe"
             objLink.Arguments = "\TPTFEX"
             objLink.IconLocation = GetSetting("Exercise Expert V6", "ExerciseExpert", "EXEPath", "") & "\OBVETRAExercise.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Exercise Expert V6\Uninstall Exercise Expert V6.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Exercise\Uninstall OBVETRA Exercise.lnk")
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Exercise Expert V6") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Exercise Expert V6")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Exercise Expert V6\Uninstall Exercise Expert V6.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Exercise\Uninstall OBVETRA Exercise.lnk")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Exercise Expert V6") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Exercise Expert V6")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -374,23 +383,23 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Exercise V6", "OBVETRAExercise", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Exercise V6", "OBVETRAExercise", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Exercise V6", "OBVETRAExercise", "SerialNumber", GetExerciseSerial)
+        SaveSetting("Total PT Fitness Exercise V6", "OBVETRAExercise", "SerialNumber", GetExerciseSerial)
     End Sub
 
     Public Sub UpgradeFitnessMakerV3()
         Try
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Fitness Maker V3.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Fitness Maker V3.lnk")
+            If File.Exists(CommonDesktop & "\Fitness Maker V3.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Fitness Maker V3.lnk")
             End If
 
             'Delete Existing Shortcut and Add new one
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Assessment.lnk")
             objLink.TargetPath = GetSetting("Fitness Maker V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\ASSESSMENT"
             objLink.IconLocation = GetSetting("Fitness Maker V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Assessment 32.ico"
@@ -402,21 +411,21 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Assessment")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Assessment")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Assessment\OBVETRA Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Assessment\OBVETRA Assessment.lnk")
             objLink.TargetPath = GetSetting("Fitness Maker V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\ASSESSMENT"
             objLink.IconLocation = GetSetting("Fitness Maker V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Assessment 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Fitness Maker V3\Uninstall Fitness Maker V3.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Assessment\Uninstall OBVETRA Assessment.lnk")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Fitness Maker V3\Uninstall Fitness Maker V3.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Assessment\Uninstall OBVETRA Assessment.lnk")
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker V3") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker V3")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Fitness Maker V3") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Fitness Maker V3")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -429,21 +438,21 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Assessment V3", "FitnessMaker", "SerialNumber", GetFitnessSerial)
+        SaveSetting("Total PT Fitness Assessment V3", "FitnessMaker", "SerialNumber", GetFitnessSerial)
     End Sub
     Public Sub UpgradeNutritionMakerV3()
         Try
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker V3.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker V3.lnk")
+            If File.Exists(CommonDesktop & "\Nutrition Maker V3.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Nutrition Maker V3.lnk")
             End If
             'Delete Existing Shortcut and Add new one
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Nutrition.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Nutrition.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\TPTFNUTRITION"
             objLink.IconLocation = GetSetting("Nutrition Maker V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition 32.ico"
@@ -455,21 +464,21 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Nutrition")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\TPTFNUTRITION"
             objLink.IconLocation = GetSetting("Nutrition Maker V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Nutrition Maker V3\Uninstall Nutrition Maker V3.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Exercise\Uninstall OBVETRA Nutrition.lnk")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Nutrition Maker V3\Uninstall Nutrition Maker V3.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\Uninstall OBVETRA Nutrition.lnk")
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker V3") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker V3")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker V3") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker V3")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -482,22 +491,22 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Nutrition V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Nutrition V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Nutrition V3", "FitnessMaker", "SerialNumber", GetNutritionSerial(Decrypt(GetSetting("Nutrition Maker V3", "FitnessMaker", "SerialNumber", ""))))
+        SaveSetting("Total PT Fitness Nutrition V3", "FitnessMaker", "SerialNumber", GetNutritionSerial(Decrypt(GetSetting("Nutrition Maker V3", "FitnessMaker", "SerialNumber", ""))))
     End Sub
     Public Sub UpgradeFitnessMakerProV3()
 
         Try
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Fitness Maker Professional V3.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Fitness Maker Professional V3.lnk")
+            If File.Exists(CommonDesktop & "\Fitness Maker Professional V3.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Fitness Maker Professional V3.lnk")
             End If
             'Delete Existing Shortcut and Add new one
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Nutrition Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Nutrition Assessment.lnk")
             objLink.TargetPath = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\BOTH"
             objLink.IconLocation = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
@@ -509,21 +518,21 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Nutrition Assessment")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition Assessment")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition Assessment\OBVETRA Nutrition Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition Assessment\OBVETRA Nutrition Assessment.lnk")
             objLink.TargetPath = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\BOTH"
             objLink.IconLocation = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Fitness Maker Professional V3\Uninstall Fitness Maker Professional V3.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition Assessment\Uninstall OBVETRA Nutrition Assessment.lnk")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Fitness Maker Professional V3\Uninstall Fitness Maker Professional V3.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition Assessment\Uninstall OBVETRA Nutrition Assessment.lnk")
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker Professional V3") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Fitness Maker Professional V3")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Fitness Maker Professional V3") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Fitness Maker Professional V3")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -536,22 +545,22 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Nutrition/Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Nutrition/Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Nutrition/Assessment V3", "FitnessMaker", "SerialNumber", GetBothSerial(Decrypt(GetSetting("Fitness Maker Professional V3", "FitnessMaker", "SerialNumber", ""))))
+        SaveSetting("Total PT Fitness Nutrition/Assessment V3", "FitnessMaker", "SerialNumber", GetBothSerial(Decrypt(GetSetting("Fitness Maker Professional V3", "FitnessMaker", "SerialNumber", ""))))
     End Sub
     Public Sub UpgradeNutritionMakerFocusV3()
         Try
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker Focus V3.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker Focus V3.lnk")
+            If File.Exists(CommonDesktop & "\Nutrition Maker Focus V3.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Nutrition Maker Focus V3.lnk")
             End If
 
             'Delete Existing Shortcut and Add new one
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Nutrition.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Nutrition.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\TPTFNUTRITION"
             objLink.IconLocation = GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition 32.ico"
@@ -563,21 +572,21 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Nutrition")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\TPTFNUTRITION"
             objLink.IconLocation = GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Nutrition Maker Focus V3\Uninstall Nutrition Maker Focus V3.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Exercise\Uninstall OBVETRA Nutrition.lnk")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Nutrition Maker Focus V3\Uninstall Nutrition Maker Focus V3.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\Uninstall OBVETRA Nutrition.lnk")
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Focus V3") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Focus V3")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Focus V3") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Focus V3")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -590,26 +599,26 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Nutrition V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Nutrition V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Nutrition V3", "FitnessMaker", "SerialNumber", GetNutritionSerial(Decrypt(GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "SerialNumber", ""))))
+        SaveSetting("Total PT Fitness Nutrition V3", "FitnessMaker", "SerialNumber", GetNutritionSerial(Decrypt(GetSetting("Nutrition Maker Focus V3", "FitnessMaker", "SerialNumber", ""))))
     End Sub
     Public Sub UpgradeNutritionMakerPlusV3()
 
         Try
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker Plus V3.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Nutrition Maker Plus V3.lnk")
+            If File.Exists(CommonDesktop & "\Nutrition Maker Plus V3.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Nutrition Maker Plus V3.lnk")
             End If
 
             'Delete Existing Shortcut and Add new one
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Nutrition Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Nutrition Assessment.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\BOTH"
-            objLink.IconLocation = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
+            objLink.IconLocation = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
 
@@ -618,22 +627,22 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Nutrition")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition Assessment.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\BOTH"
-            objLink.IconLocation = GetSetting("Fitness Maker Professional V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
+            objLink.IconLocation = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
-            File.Move(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\Nutrition Maker Plus V3\Uninstall Nutrition Maker Plus V3.lnk", Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Nutrition Assessment\Uninstall OBVETRA Nutrition.lnk")
+            File.Move(CommonStartMenu & "\Programs\ElteTo\Nutrition Maker Plus V3\Uninstall Nutrition Maker Plus V3.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition Assessment\Uninstall OBVETRA Nutrition.lnk")
 
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Plus V3") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\Nutrition Maker Plus V3")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Plus V3") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\ElteTo\Nutrition Maker Plus V3")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -646,22 +655,22 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Nutrition/Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Nutrition/Assessment V3", "FitnessMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Nutrition/Assessment V3", "FitnessMaker", "SerialNumber", GetBothSerial(Decrypt(GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "SerialNumber", ""))))
+        SaveSetting("Total PT Fitness Nutrition/Assessment V3", "FitnessMaker", "SerialNumber", GetBothSerial(Decrypt(GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "SerialNumber", ""))))
     End Sub
 
     Private Sub UpgradeManagementMaker()
         Try
             'Delete Existing Shortcut and Add new one
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Management Maker.lnk") Then
-                System.IO.File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\Management Maker.lnk")
+            If File.Exists(CommonDesktop & "\Management Maker.lnk") Then
+                System.IO.File.Delete(CommonDesktop & "\Management Maker.lnk")
             End If
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "\OBVETRA Office.lnk")
+            objLink = objShell.CreateShortcut(CommonDesktop & "\OBVETRA Office.lnk")
             objLink.TargetPath = GetSetting("Management Maker", "ManagementMaker", "EXEPath", "") & "\manage.exe"
             objLink.Arguments = "\OBVETRA"
             objLink.IconLocation = GetSetting("Management Maker", "ManagementMaker", "EXEPath", "") & "\OBVETRA Office 32.ico"
@@ -673,21 +682,22 @@ L0:
 
         'Add new one
         Try
-            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\ElteTo\OBVETRA Office")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Office")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) & "\Programs\ElteTo\OBVETRA Office\OBVETRA Office.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Office\OBVETRA Office.lnk")
             objLink.TargetPath = GetSetting("Management Maker", "ManagementMaker", "EXEPath", "") & "\manage.exe"
             objLink.Arguments = "\OBVETRA"
             objLink.IconLocation = GetSetting("Management Maker", "ManagementMaker", "EXEPath", "") & "\OBVETRA Office 32.ico"
             objLink.WindowStyle = 1
             objLink.Save()
+            File.Move(CommonStartMenu & "\Programs\Management Maker\Uninstall Management Maker.lnk", CommonStartMenu & "\Programs\ElteTo\OBVETRA Office\Uninstall OBVETRA Office.lnk")
 
 
-            If System.IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\Management Maker") Then
-                Dim Dinfo As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.CommonStartMenu) + "\Programs\Management Maker")
+            If System.IO.Directory.Exists(CommonStartMenu + "\Programs\Management Maker") Then
+                Dim Dinfo As New DirectoryInfo(CommonStartMenu + "\Programs\Management Maker")
                 DeleteFolder(Dinfo)
             End If
         Catch ex As Exception
@@ -700,10 +710,10 @@ L0:
         Dim Sn() As String = RK.GetValueNames
         For I As Integer = 0 To Sn.Length - 1
             If Sn(I) <> "SerialNumber" Then
-                SaveSetting("SolriZa Office", "ManagementMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
+                SaveSetting("Total PT Fitness Office", "ManagementMaker", Sn(I), CStr(RK.GetValue(Sn(I))))
             End If
         Next
-        SaveSetting("SolriZa Office", "ManagementMaker", "SerialNumber", GetMangeSerial)
+        SaveSetting("Total PT Fitness Office", "ManagementMaker", "SerialNumber", GetMangeSerial)
     End Sub
 
     Private Sub FmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
