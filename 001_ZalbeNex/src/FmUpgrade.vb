@@ -36,6 +36,20 @@ Public Class FmUpgrade
     Dim DBSource As New OleDbConnection
     Dim DBTarget As New OleDbConnection
     Dim Trans As OleDbTransaction
+    ' Mono runs each of the suite's programs as process "mono": they are found by the assembly named
+    ' on the command line (/proc/<id>/cmdline) as well as by process name.
+    Private Function GetProcessesByName(ByVal Name As String) As Process()
+        Dim Found As New List(Of Process)(Process.GetProcessesByName(Name))
+        For Each P As Process In Process.GetProcesses()
+            Try
+                For Each A As String In IO.File.ReadAllText("/proc/" & P.Id & "/cmdline").Split(ChrW(0))
+                    If String.Compare(IO.Path.GetFileName(A), Name & ".exe", True) = 0 Then Found.Add(P)
+                Next
+            Catch
+            End Try
+        Next
+        Return Found.ToArray
+    End Function
     ''' <summary>
     ''' Returns True if any of the suite's processes is running. Any error while listing processes
     ''' is treated as none running.
@@ -44,32 +58,32 @@ Public Class FmUpgrade
         Try
             Dim P() As Process
 
-            P = Process.GetProcessesByName("Manage")
+            P = GetProcessesByName("Manage")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro4")
+            P = GetProcessesByName("Expro4")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Fitness")
+            P = GetProcessesByName("Fitness")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Fitness3")
+            P = GetProcessesByName("Fitness3")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro5")
+            P = GetProcessesByName("Expro5")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro6")
+            P = GetProcessesByName("Expro6")
             If P.Length > 0 Then
                 Return True
             End If
@@ -1266,10 +1280,13 @@ Merge:
                 ManageSection = "ManagementMaker"
             End If
         End If
-        ' Upper-cased so the path comparisons in Timer1_Elapsed and UpdateDB ignore case.
-        ManageDBPath = ManageDBPath.ToUpper
-        MakerDBPath = MakerDBPath.ToUpper
-        MakerDB3Path = MakerDB3Path.ToUpper
-        ExerciseDBPath = ExerciseDBPath.ToUpper
+        ' Upper-cased so the path comparisons in Timer1_Elapsed and UpdateDB ignore case, where the
+        ' file system does (Windows); elsewhere case tells folders apart and the paths stay as found.
+        If IO.Path.DirectorySeparatorChar = "\"c Then
+            ManageDBPath = ManageDBPath.ToUpper
+            MakerDBPath = MakerDBPath.ToUpper
+            MakerDB3Path = MakerDB3Path.ToUpper
+            ExerciseDBPath = ExerciseDBPath.ToUpper
+        End If
     End Sub
 End Class

@@ -4,7 +4,39 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Data.OleDb
 
 Module Module1
-    Public Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    ' kernel32's WritePrivateProfileStringA, which Mono can't call: sets lpKeyName=lpString in section
+    ' [lpApplicationName] of the INI file lpFileName, creating the file, section or key as needed.
+    ' Returns 0 when the file can't be written.
+    Public Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Dim Lines As New List(Of String)
+        Dim I As Integer, Sec As Integer = -1, Last As Integer = -1
+        Try
+            If IO.File.Exists(lpFileName) Then Lines.AddRange(IO.File.ReadAllLines(lpFileName))
+            For I = 0 To Lines.Count - 1
+                If Lines(I).Trim.StartsWith("[") Then
+                    If Sec >= 0 Then Exit For
+                    If String.Compare(Lines(I).Trim, "[" & lpApplicationName & "]", True) = 0 Then Sec = I : Last = I
+                ElseIf Sec >= 0 And Lines(I).Trim <> "" Then
+                    Last = I
+                    If String.Compare(Lines(I).Split("="c)(0).Trim, lpKeyName, True) = 0 Then
+                        Lines(I) = lpKeyName & "=" & lpString
+                        Last = -1
+                        Exit For
+                    End If
+                End If
+            Next
+            If Sec < 0 Then
+                Lines.Add("[" & lpApplicationName & "]")
+                Lines.Add(lpKeyName & "=" & lpString)
+            ElseIf Last >= 0 Then
+                Lines.Insert(Last + 1, lpKeyName & "=" & lpString)
+            End If
+            IO.File.WriteAllLines(lpFileName, Lines.ToArray)
+            Return 1
+        Catch
+            Return 0
+        End Try
+    End Function
 
     Public Function Crypt(ByRef PlainText As String) As String
 
@@ -57,7 +89,9 @@ Module Module1
 
         Temp = Decrypt(HexBin(S))
 
-        If Temp.Length < 6 Then
+        If Temp = "" Then
+            DecryptNetwork = 0
+        ElseIf Temp.Length < 6 Then
             DecryptNetwork = CInt(Temp)
         ElseIf Temp.Substring(0, SNumber.Trim.Length) <> SNumber Then
             DecryptNetwork = 0
