@@ -627,12 +627,12 @@ L0:
         End Try
         Try
             'Add new one
-            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition")
+            Directory.CreateDirectory(CommonStartMenu + "\Programs\ElteTo\OBVETRA Nutrition Assessment")
 
             Dim objShell
             Dim objLink
             objShell = CreateObject("WScript.Shell")
-            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition\OBVETRA Nutrition Assessment.lnk")
+            objLink = objShell.CreateShortcut(CommonStartMenu & "\Programs\ElteTo\OBVETRA Nutrition Assessment\OBVETRA Nutrition Assessment.lnk")
             objLink.TargetPath = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\fitness3.exe"
             objLink.Arguments = "\BOTH"
             objLink.IconLocation = GetSetting("Nutrition Maker Plus V3", "FitnessMaker", "EXEPath", "") & "\OBVETRA Nutrition Assessment 32.ico"
