@@ -24,12 +24,12 @@ namespace QuasaTo
         {
             using (var stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.Logo.png"))
             {
-                // The stream is disposed when the using block ends, so the bitmap must read it
-                // fully before then; with no CacheOption set, a lazily decoded image could find
-                // the stream already closed.
+                // The stream is disposed when the using block ends, so OnLoad caching reads it
+                // fully before then.
                 var source = new BitmapImage();
                 source.BeginInit();
                 source.StreamSource = stream;
+                source.CacheOption = BitmapCacheOption.OnLoad;
                 source.EndInit();
                 this.Logo.Source = source;
             }

@@ -29,6 +29,7 @@ namespace QuasaTo
                 var source = new BitmapImage();
                 source.BeginInit();
                 source.StreamSource = stream;
+                source.CacheOption = BitmapCacheOption.OnLoad;
                 source.EndInit();
                 this.Logo.Source = source;
             }

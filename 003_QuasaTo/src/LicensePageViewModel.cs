@@ -15,7 +15,7 @@ namespace QuasaTo
 
         public string LicenseView
         {
-            get { return "Test"; }
+            get { return Assets.Strings.LicenseTxt; }
         }
 
         public override string DisplayName

@@ -42,6 +42,12 @@ namespace QuasaTo
                 _wizardModel.MakerFMNetworkFolder = value;
                 _wizardModel.MakerNMNetworkFolder = value;
                 _wizardModel.ManageNetworkFolder = value;
+                _wizardModel.OBVETRAExerciseNetworkFolder = value;
+                _wizardModel.MakerDesktopNetworkFolder = value;
+                _wizardModel.OBVETRAAssessmentNetworkFolder = value;
+                _wizardModel.OBVETRANutritionNetworkFolder = value;
+                _wizardModel.OBVETRABothNetworkFolder = value;
+                _wizardModel.OBVETRAOfficeNetworkFolder = value;
                 //Default always assign to _networkFolder;  also to get last _networkFolder to show when going back and forth in wizard
                 _networkFolder = value;
                 OnPropertyChanged("NetworkFolder");

@@ -24,6 +24,7 @@ namespace QuasaTo
                 var logo = new BitmapImage();
                 logo.BeginInit();
                 logo.StreamSource = stream;
+                logo.CacheOption = BitmapCacheOption.OnLoad;
                 logo.EndInit();
                 Logo.Source = logo;
             }

@@ -33,12 +33,29 @@ namespace QuasaTo
             // Closed event handler needed to close UI thread after it has been opened.
             EventHandler closeHandler = delegate { BootstrapperDispatcher.InvokeShutdown(); };
             View.Closed += closeHandler;
-            View.Show();
+            // A silent or embedded run shows no window; ApplyComplete ends it.
+            if (Command.Display == Display.Full || Command.Display == Display.Passive)
+            {
+                View.Show();
+            }
+            viewModel.WizardModel.ViewWindowHandle = new WindowInteropHelper(View).Handle;
 
-            // This blocks until the Closed handler shuts the dispatcher down, and only then tells
-            // the engine to quit with exit code 0.
+            // This blocks until the dispatcher is shut down, then hands the engine the result:
+            // the failure of the plan or apply, else a user cancel before anything was applied.
             Dispatcher.Run();
-            Engine.Quit(0);
+            WizardModel result = viewModel.WizardModel;
+            if (!Hresult.Succeeded(result.Result))
+            {
+                Engine.Quit(result.Result);
+            }
+            else if (result.Canceled && result.State != InstallationState.Applied)
+            {
+                Engine.Quit((int)global::QuasaTo.Error.UserCancelled);
+            }
+            else
+            {
+                Engine.Quit(0);
+            }
 
         }
 

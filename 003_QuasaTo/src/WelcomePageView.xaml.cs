@@ -24,6 +24,7 @@ namespace QuasaTo
                 BitmapImage logo = new BitmapImage();
                 logo.BeginInit();
                 logo.StreamSource = stream;
+                logo.CacheOption = BitmapCacheOption.OnLoad;
                 logo.EndInit();
                 LogoSide.Source = logo;
             }

@@ -84,7 +84,8 @@ namespace QuasaTo
             this.Bootstrapper = bootstrapper;
             this.Bootstrapper.ApplyComplete += new EventHandler<ApplyCompleteEventArgs>(OnApplyComplete);
             this.Bootstrapper.DetectPackageComplete += new EventHandler<DetectPackageCompleteEventArgs>(OnDetectPackageComplete);
-            this.Bootstrapper.PlanComplete += new EventHandler<PlanCompleteEventArgs>(OnPlanComplete);
+            this.Bootstrapper.PlanComplete += new EventHandler<PlanCompleteEventArgs>(PlanComplete);
+            this.Bootstrapper.ApplyComplete += new EventHandler<ApplyCompleteEventArgs>(ApplyComplete);
             this.Bootstrapper.DetectBegin += new EventHandler<DetectBeginEventArgs>(DetectBegin);
             this.Bootstrapper.DetectRelatedBundle += new EventHandler<DetectRelatedBundleEventArgs>(DetectedRelatedBundle);
             this.Bootstrapper.DetectComplete += new EventHandler<DetectCompleteEventArgs>(DetectComplete);
@@ -139,6 +140,7 @@ namespace QuasaTo
             if (LaunchAction.Uninstall == _wizardModel.Command.Action)
             {
                 _wizardModel.Engine.Log(LogLevel.Verbose, "Invoking automatic plan for uninstall");
+                ShowProgress();
                 _wizardModel.Plan(LaunchAction.Uninstall);
             }
             else if (Hresult.Succeeded(e.Status))
@@ -152,11 +154,13 @@ namespace QuasaTo
 
                 if (LaunchAction.Layout == _wizardModel.Command.Action)
                 {
+                    ShowProgress();
                     PlanLayout();
                 }
                 else if (Display.Full != _wizardModel.Command.Display)
                 {
                     _wizardModel.Engine.Log(LogLevel.Verbose, "Invoking automatic plan for non-interactive mode.");
+                    ShowProgress();
                     Plan(_wizardModel.Command.Action);
                 }
             }
@@ -208,7 +212,31 @@ namespace QuasaTo
             else
             {
                 _wizardModel.State = InstallationState.Failed;
+                // Nothing will be applied, so this failure is the run's result: an unattended run
+                // ends here, the wizard shows it and lets the user go on to Finish.
+                _wizardModel.Result = e.Status;
+                this.Message = "Setup could not plan the install. Error: 0x" + e.Status.ToString("X8");
+                this.IsThinking = false;
+                if (Display.Full != _wizardModel.Command.Display)
+                {
+                    QuasaTo.BootstrapperDispatcher.InvokeShutdown();
+                }
+                else
+                {
+                    QuasaTo.BootstrapperDispatcher.BeginInvoke(new Action(CommandManager.InvalidateRequerySuggested));
+                }
             }
+        }
+
+        /// <summary>
+        /// A plan started without the Install page (command line uninstall, layout, unattended
+        /// runs) shows the Progress page, so ApplyComplete moves on to Finish from there.
+        /// </summary>
+        private void ShowProgress()
+        {
+            this.IsThinking = true;
+            this.CurrentPage = Pages[(int)PageScreens.Progress];
+            QuasaTo.BootstrapperDispatcher.BeginInvoke(new Action(CommandManager.InvalidateRequerySuggested));
         }
 
         private void ApplyBegin(object sender, ApplyBeginEventArgs e)
@@ -338,8 +366,7 @@ namespace QuasaTo
         }
 
         /// <summary>
-        /// This handler is never subscribed; the constructor wires OnApplyComplete to
-        /// ApplyComplete.
+        /// Runs after OnApplyComplete: it ends unattended runs and records the final State.
         /// </summary>
         private void ApplyComplete(object sender, ApplyCompleteEventArgs e)
         {
@@ -427,8 +454,8 @@ namespace QuasaTo
         }
 
         /// <summary>
-        /// This is the handler actually subscribed to ApplyComplete. It turns off both command
-        /// buttons and moves the wizard from the progress page on to the next page.
+        /// The first handler subscribed to ApplyComplete. It turns off both command buttons and
+        /// moves the wizard from the progress page on to the next page.
         /// </summary>
         private void OnApplyComplete(object sender, ApplyCompleteEventArgs e)
         {
@@ -441,6 +468,8 @@ namespace QuasaTo
 
             this.MoveToNextPage();
             this.OnPropertyChanged("Canceled");
+            // Engine callbacks run off the UI thread: have WPF re-ask the commands (Finish enabled).
+            QuasaTo.BootstrapperDispatcher.BeginInvoke(new Action(CommandManager.InvalidateRequerySuggested));
         }
 
         private void OnDetectPackageComplete(object sender, Microsoft.Tools.WindowsInstallerXml.Bootstrapper.DetectPackageCompleteEventArgs e)
@@ -460,6 +489,9 @@ namespace QuasaTo
             }
         }
 
+        /// <summary>
+        /// Not subscribed: PlanComplete applies (with the window handle) and records the state.
+        /// </summary>
         private void OnPlanComplete(object sender, PlanCompleteEventArgs e)
         {
             // A non-negative HRESULT means success. Apply runs with no owner window handle.
