@@ -36,6 +36,9 @@ Public Class FmUpgrade
     Dim DBSource As New OleDbConnection
     Dim DBTarget As New OleDbConnection
     Dim Trans As OleDbTransaction
+    ' The first ClientId appended by the current UpdateDB: the practitioner remap touches only the
+    ' clients appended from the source, not the target's own.
+    Dim NewClients As Int32
     ' Mono runs each of the suite's programs as process "mono": they are found by the assembly named
     ' on the command line (/proc/<id>/cmdline) as well as by process name.
     Private Function GetProcessesByName(ByVal Name As String) As Process()
@@ -237,6 +240,7 @@ Public Class FmUpgrade
             ' New keys start one above the target's current maximum, so appended rows never reuse
             ' a target key.
             NewKey = RS.Fields(0).Value + 1
+            If T.ToUpper = "CLIENT" Then NewClients = NewKey
             RS.Close()
         Catch ex As Exception
             MsgBox("Unable to get max key for " & T & " Error: " & ex.Message)
@@ -370,9 +374,9 @@ Public Class FmUpgrade
                 End Try
             ElseIf T.ToUpper = "PRACTITIONER" Then
                 Try
-                    ' Client rows that point at the source practitioner code are moved to the
-                    ' negated new code. This is the same negate-then-flip scheme used for clients.
-                    TCmd = "Update Client Set Practitioner_Code = " & (NewKey - 1) * -1 & " where Practitioner_Code = "
+                    ' Appended client rows that point at the source practitioner code are moved to
+                    ' the negated new code. This is the same negate-then-flip scheme used for clients.
+                    TCmd = "Update Client Set Practitioner_Code = " & (NewKey - 1) * -1 & " where ClientId >= " & NewClients & " and Practitioner_Code = "
                     TCmd = TCmd & RS.Fields("Practitioner_Code").Value.ToString()
                     DBCmd.Execute(TCmd, Trans)
                     If V3 Then
@@ -549,6 +553,7 @@ Merge:
     ''' program before the commit.
     ''' </summary>
     Private Sub UpdateDB(ByVal S As String, ByVal T As String, ByVal ConvertVal As String)
+        NewClients = Int32.MaxValue
 
         Try
             DBSource.Close()
