@@ -3,7 +3,8 @@
 ' 002's jobs, run through FmMain as the program opens it, on a fresh HOME holding old installs.
 Public Class FmMainTests
     Implements IDisposable
-    Private ReadOnly Home As String = NewHome()
+    Private ReadOnly Env As New TestEnv
+    Private ReadOnly Home As String = Env.Home
     Private ReadOnly Menu As String = IO.Path.Combine(Home, "menu")
     Private ReadOnly Programs As String = IO.Path.Combine(Menu, "Programs")
     Private ReadOnly Desk As String = IO.Path.Combine(Home, "Desktop")
@@ -30,7 +31,7 @@ Public Class FmMainTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        IO.Directory.Delete(Home, True)
+        Env.Dispose()
     End Sub
 
     Private Shared Function Ctl(ByVal F As Form, ByVal Name As String) As Control

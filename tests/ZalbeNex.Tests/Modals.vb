@@ -13,15 +13,22 @@ Friend Class Modals
         Const Inst As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray
             If Not F.Modal OrElse Not F.Visible OrElse Not Seen.Add(F) Then Continue For
+            Dim Act As Action(Of Form)
             If F.GetType.Name = "MessageBoxForm" Then
                 Said.Add(CStr(F.GetType.GetField("msgbox_text", Inst).GetValue(F)))
-                CType(F.GetType.GetField("buttons", Inst).GetValue(F), Button())(0).PerformClick()
+                Act = Sub(B) CType(B.GetType.GetField("buttons", Inst).GetValue(B), Button())(0).PerformClick()
             ElseIf F.GetType Is GetType(Form) Then
-                F.Controls.OfType(Of TextBox).First.Text = Typed.Dequeue
-                F.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                Dim Text As String = Typed.Dequeue
+                Act = Sub(B)
+                          B.Controls.OfType(Of TextBox).First.Text = Text
+                          B.Controls.OfType(Of Button).First(Function(O) O.Text = "OK").PerformClick()
+                      End Sub
             Else
-                Drive.Dequeue()(F)
+                Act = Drive.Dequeue()
             End If
+            ' Run after this tick: the timer doesn't tick again while its handler runs, and the
+            ' action may open the next modal window.
+            F.BeginInvoke(Act, F)
         Next
     End Sub
 
