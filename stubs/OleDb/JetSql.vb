@@ -43,7 +43,7 @@ Namespace Global.System.Data.OleDb
 
         ' The statement as SQLite reads it, and what the command must do around it.
         Public Toks As List(Of Tok)
-        Public Attach As New List(Of String)            ' files to attach as src1, src2, ...
+        Public Attach As New List(Of String)            ' schema names of the other files named
         Public ParamCount As Integer
         Public InsertTable As String                    ' INSERT INTO T SELECT * FROM S
         Public IntoTable As String                      ' SELECT * INTO T FROM S
@@ -53,6 +53,7 @@ Namespace Global.System.Data.OleDb
         Public ValuesTable As String
         Public IsDdl As Boolean
         Private Orig As List(Of Tok)
+        Private AttachFile As Func(Of String, String)
 
         Public Function Sql() As String
             Dim sb As New StringBuilder
@@ -145,8 +146,10 @@ Namespace Global.System.Data.OleDb
             Return False
         End Function
 
-        Friend Shared Function Translate(ByVal sql As String) As JetSql
+        ' attach gives the schema name under which another file is open on the connection.
+        Friend Shared Function Translate(ByVal sql As String, ByVal attach As Func(Of String, String)) As JetSql
             Dim r As New JetSql
+            r.AttachFile = attach
             r.Orig = Tokenize(sql)
             r.Run()
             Return r
@@ -169,8 +172,8 @@ Namespace Global.System.Data.OleDb
                             Dim p = u.IndexOf("DATABASE=")
                             Dim path = t.Text.Substring(p + 9).TrimEnd("]"c).TrimEnd(";"c)
                             If path.IndexOf(";"c) >= 0 Then path = path.Substring(0, path.IndexOf(";"c))
-                            Attach.Add(OleDbConnection.MapPath(path))
-                            o = "src" & Attach.Count
+                            o = AttachFile(OleDbConnection.MapPath(path))
+                            Attach.Add(o)
                         ElseIf t.Text.IndexOf("."c) > 0 Then
                             o = t.Text.Replace(".", "].[")
                         End If
@@ -274,7 +277,7 @@ Namespace Global.System.Data.OleDb
             If n = sig.Count - 1 Then
                 SourceTable = Unbracket(Orig(sig(n)).Text)
             ElseIf n + 2 = sig.Count - 1 AndAlso Orig(sig(n + 1)).Text = "." AndAlso Attach.Count = 1 Then
-                SourceSchema = "src1"
+                SourceSchema = Attach(0)
                 SourceTable = Unbracket(Orig(sig(n + 2)).Text)
             End If
         End Sub

@@ -136,14 +136,9 @@ Namespace Global.System.Data.OleDb
         Private Function Run(Of T)(ByVal work As Func(Of SqliteCommand, JetSql, T)) As T
             If Conn Is Nothing OrElse Conn.Inner Is Nothing Then Throw New InvalidOperationException("The command requires an open and available Connection. The connection's current state is closed.")
             SyncLock Conn
-                Dim j = JetSql.Translate(Text)
-                Dim attached = 0
+                Dim j As JetSql = Nothing
                 Try
-                    For Each f In j.Attach
-                        If Not IO.File.Exists(f) Then Throw New OleDbException("Could not find file '" & f & "'.", OleDbException.EFail)
-                        Exec("ATTACH DATABASE '" & f.Replace("'", "''") & "' AS src" & (attached + 1))
-                        attached += 1
-                    Next
+                    j = JetSql.Translate(Text, AddressOf Conn.Attach)
                     Dim sql = Statement(j)
                     Using c = Conn.Inner.CreateCommand()
                         c.CommandText = sql
@@ -157,13 +152,7 @@ Namespace Global.System.Data.OleDb
                 Catch e As SqliteException
                     Throw OleDbException.From(e)
                 Finally
-                    If j.IsDdl Then Conn.Columns.Clear()
-                    For n = attached To 1 Step -1
-                        Try
-                            Exec("DETACH DATABASE src" & n)
-                        Catch e As SqliteException
-                        End Try
-                    Next
+                    If j Is Nothing OrElse j.IsDdl Then Conn.Columns.Clear()
                 End Try
             End SyncLock
         End Function
@@ -209,19 +198,12 @@ Namespace Global.System.Data.OleDb
                         n += 1
                     End While
                     t(n - 1).Text = "[" & j.IntoTable & "]"
-                    Exec(String.Concat(t.Select(Function(x) x.Text)))
+                    Conn.Exec(String.Concat(t.Select(Function(x) x.Text)))
                     Return "INSERT INTO [" & j.IntoTable & "] SELECT * FROM " & src
                 End If
             End If
             Return j.Sql()
         End Function
-
-        Private Sub Exec(ByVal sql As String)
-            Using c = Conn.Inner.CreateCommand()
-                c.CommandText = sql
-                c.ExecuteNonQuery()
-            End Using
-        End Sub
 
         ' Column name to declared type (upper case), in table order; the main file's are kept.
         Private Function TableColumns(ByVal schema As String, ByVal table As String) As Dictionary(Of String, String)

@@ -15,6 +15,9 @@ Namespace Global.System.Data.OleDb
         Friend Inner As SqliteConnection
         ' Declared column types per table, read when a statement writes quoted values.
         Friend ReadOnly Columns As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
+        ' Other files a statement named ([MS Access;DATABASE=...]), attached once as src1, src2, ...:
+        ' SQLite keeps a file read in a transaction until it ends.
+        Private ReadOnly Attached As New Dictionary(Of String, String)
 
         Shared Sub New()
             JetFunctions.Register()
@@ -80,12 +83,30 @@ Namespace Global.System.Data.OleDb
             End Try
             Inner = c
             Columns.Clear()
+            Attached.Clear()
         End Sub
 
         Public Overrides Sub Close()
             If Inner Is Nothing Then Return
             Inner.Dispose()
             Inner = Nothing
+        End Sub
+
+        Friend Function Attach(ByVal file As String) As String
+            Dim name As String = Nothing
+            If Attached.TryGetValue(file, name) Then Return name
+            If Not IO.File.Exists(file) Then Throw New OleDbException("Could not find file '" & file & "'.", OleDbException.EFail)
+            name = "src" & (Attached.Count + 1)
+            Exec("ATTACH DATABASE '" & file.Replace("'", "''") & "' AS " & name)
+            Attached(file) = name
+            Return name
+        End Function
+
+        Friend Sub Exec(ByVal sql As String)
+            Using c = Inner.CreateCommand()
+                c.CommandText = sql
+                c.ExecuteNonQuery()
+            End Using
         End Sub
 
         Public Shadows Function BeginTransaction() As OleDbTransaction
