@@ -49,7 +49,7 @@ Namespace Global.System.Data.OleDb
         Public IntoTable As String                      ' SELECT * INTO T FROM S
         Public SourceSchema As String = "main"
         Public SourceTable As String
-        Public DateValues As New List(Of KeyValuePair(Of String, Integer)) ' column, token of a quoted value
+        Public DateValues As New List(Of KeyValuePair(Of String, Integer)) ' column, token of a quoted value or "?"
         Public ValuesTable As String
         Public IsDdl As Boolean
         Private Orig As List(Of Tok)
@@ -247,7 +247,7 @@ Namespace Global.System.Data.OleDb
                     If w(n + 1) <> "VALUES" OrElse w(n + 2) <> "(" Then Return
                     n += 3
                     For Each c In cols
-                        If n + 1 < sig.Count AndAlso Orig(sig(n)).Kind = K.Str AndAlso (w(n + 1) = "," OrElse w(n + 1) = ")") Then
+                        If n + 1 < sig.Count AndAlso IsValue(sig(n)) AndAlso (w(n + 1) = "," OrElse w(n + 1) = ")") Then
                             DateValues.Add(New KeyValuePair(Of String, Integer)(c, sig(n)))
                         End If
                         Dim depth = 0
@@ -262,7 +262,7 @@ Namespace Global.System.Data.OleDb
             ElseIf first = "UPDATE" AndAlso w(2) = "SET" Then
                 ValuesTable = Unbracket(Orig(sig(1)).Text)
                 For n = 3 To sig.Count - 3
-                    If w(n + 1) = "=" AndAlso (w(n - 1) = "SET" OrElse w(n - 1) = ",") AndAlso Orig(sig(n + 2)).Kind = K.Str Then
+                    If w(n + 1) = "=" AndAlso (w(n - 1) = "SET" OrElse w(n - 1) = ",") AndAlso IsValue(sig(n + 2)) Then
                         If n + 3 >= sig.Count OrElse w(n + 3) = "," OrElse w(n + 3) = "WHERE" Then
                             DateValues.Add(New KeyValuePair(Of String, Integer)(Unbracket(Orig(sig(n)).Text), sig(n + 2)))
                         End If
@@ -271,6 +271,10 @@ Namespace Global.System.Data.OleDb
                 Next
             End If
         End Sub
+
+        Private Function IsValue(ByVal i As Integer) As Boolean
+            Return Orig(i).Kind = K.Str OrElse Orig(i).Kind = K.Param
+        End Function
 
         ' A lone table after FROM: [MS Access;...].[T] (attached as srcN) or T.
         Private Sub SourceFrom(ByVal sig As List(Of Integer), ByVal n As Integer)

@@ -139,13 +139,17 @@ Namespace Global.System.Data.OleDb
                 Dim j As JetSql = Nothing
                 Try
                     j = JetSql.Translate(Text, AddressOf Conn.Attach)
-                    Dim sql = Statement(j)
+                    Dim dates As New HashSet(Of String)
+                    Dim sql = Statement(j, dates)
                     Using c = Conn.Inner.CreateCommand()
                         c.CommandText = sql
                         c.CommandTimeout = CommandTimeout
                         For i = 0 To j.ParamCount - 1
                             If i >= Params.Count Then Throw New OleDbException("No value given for one or more required parameters.", -2147217904)
-                            c.Parameters.Add(New SqliteParameter("@p" & i, Params(i).SqlValue()))
+                            Dim v = Params(i).SqlValue()
+                            Dim d As DateTime
+                            If dates.Contains("@p" & i) AndAlso TypeOf v Is String AndAlso JetSql.ParseDate(CStr(v), d) Then v = JetSql.IsoDate(d)
+                            c.Parameters.Add(New SqliteParameter("@p" & i, v))
                         Next
                         Return work(c, j)
                     End Using
@@ -157,10 +161,11 @@ Namespace Global.System.Data.OleDb
             End SyncLock
         End Function
 
-        ' The statement to run: quoted dates written to date columns become ISO text;
+        ' The statement to run: quoted dates written to date columns become ISO text (dates lists
+        ' the "?" that write to them);
         ' INSERT INTO T SELECT * matches columns by name; SELECT * INTO copies the source's
         ' definition (types and keys) before its rows.
-        Private Function Statement(ByVal j As JetSql) As String
+        Private Function Statement(ByVal j As JetSql, ByVal dates As HashSet(Of String)) As String
             If j.DateValues.Count > 0 Then
                 Dim cols = TableColumns("main", j.ValuesTable)
                 For Each v In j.DateValues
@@ -168,7 +173,11 @@ Namespace Global.System.Data.OleDb
                     Dim d As DateTime
                     If cols.TryGetValue(v.Key, type) AndAlso type.StartsWith("DATE") Then
                         Dim tok = j.Toks(v.Value)
-                        If JetSql.ParseDate(tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'"), d) Then tok.Text = "'" & JetSql.IsoDate(d) & "'"
+                        If tok.Kind = JetSql.K.Param Then
+                            dates.Add(tok.Text)
+                        ElseIf JetSql.ParseDate(tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'"), d) Then
+                            tok.Text = "'" & JetSql.IsoDate(d) & "'"
+                        End If
                     End If
                 Next
             End If
