@@ -200,7 +200,12 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            If disposing AndAlso Conn IsNot Nothing AndAlso Conn.Inner IsNot Nothing Then Rollback()
+            If disposing AndAlso Conn IsNot Nothing AndAlso Conn.Inner IsNot Nothing Then
+                Try
+                    Rollback()
+                Catch e As Exception When TypeOf e Is OleDbException OrElse TypeOf e Is InvalidOperationException
+                End Try
+            End If
             MyBase.Dispose(disposing)
         End Sub
 

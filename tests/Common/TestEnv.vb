@@ -16,15 +16,23 @@ Public NotInheritable Class TestEnv
         Home = Folder & "home"
         Directory.CreateDirectory(Home)
         Environment.SetEnvironmentVariable("HOME", Home)
-        ' Mono reads HOME once per process: point its registry store here and drop the open keys.
-        Dim kh = GetType(Object).Assembly.GetType("Microsoft.Win32.KeyHandler")
-        If kh IsNot Nothing Then
-            Dim f = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic
-            kh.GetField("user_store", f).SetValue(Nothing, Path.Combine(Home, ".mono/registry"))
-            CType(kh.GetField("key_to_handler", f).GetValue(Nothing), Hashtable).Clear()
-            CType(kh.GetField("dir_to_handler", f).GetValue(Nothing), Hashtable).Clear()
-        End If
+        Registry(Path.Combine(Home, ".mono/registry"))
         MakeDatabase(Folder)
+    End Sub
+
+    ' Mono reads HOME once per process: its registry store is pointed here, after the keys still
+    ' open are written out and dropped.
+    Private Shared Sub Registry(ByVal store As String)
+        Dim kh = GetType(Object).Assembly.GetType("Microsoft.Win32.KeyHandler")
+        If kh Is Nothing Then Return
+        Dim f = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic
+        Dim dirs = CType(kh.GetField("dir_to_handler", f).GetValue(Nothing), Hashtable)
+        For Each h In dirs.Values
+            kh.GetMethod("Flush", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(h, Nothing)
+        Next
+        dirs.Clear()
+        CType(kh.GetField("key_to_handler", f).GetValue(Nothing), Hashtable).Clear()
+        kh.GetField("user_store", f).SetValue(Nothing, store)
     End Sub
 
     ''' <summary>Makes a fresh expro4.mdb in folder (created if missing) the way the README says:
@@ -60,6 +68,7 @@ Public NotInheritable Class TestEnv
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Registry(Nothing)
         Try
             Directory.Delete(Folder, True)
         Catch ex As IOException
