@@ -184,7 +184,7 @@ Namespace Global.System.Data.OleDb
                             o = Functions(u)
                         ElseIf u = "DEFAULT" OrElse u = "PRIMARY" OrElse (u = "SET" AndAlso (pv = "." OrElse Comparisons.Contains(nx))) Then
                             o = "[" & t.Text & "]"
-                        ElseIf pv = "." Then
+                        ElseIf pv = "." Then            ' a column after its table keeps its name
                         ElseIf u = "TRUE" Then
                             o = "-1"
                         ElseIf u = "FALSE" Then
