@@ -271,7 +271,7 @@ Namespace DataDynamics.ActiveReports
                     End If
                 Next
             Next
-            For Each w In area.WallRanges
+            For Each w In area.WallRanges.Where(Function(x) x.Visible)
                 lo = Math.Min(lo, Math.Min(w.StartValue, w.EndValue)) : hi = Math.Max(hi, Math.Max(w.StartValue, w.EndValue))
             Next
             If shown.Any(Function(s) Not IsLine(s.Type)) Then lo = Math.Min(lo, 0) : hi = Math.Max(hi, 0)
@@ -339,7 +339,7 @@ Namespace DataDynamics.ActiveReports
                 End Function
             Dim cw = clen / cats.Count
             ' Walls, grid, value labels.
-            For Each w In area.WallRanges
+            For Each w In area.WallRanges.Where(Function(x) x.Visible)
                 Dim rr = Box(ValPos(w.StartValue), ValPos(w.EndValue), 0, clen)
                 If Math.Abs(w.EndValue - w.StartValue) > 0.000001 AndAlso w.Backdrop IsNot Nothing Then
                     Using b As New SolidBrush(Color.FromArgb(Math.Min(CInt(Solid(w.Backdrop, Color.LightGray).A), 90), Solid(w.Backdrop, Color.LightGray))) : g.FillRectangle(b, rr) : End Using

@@ -197,6 +197,7 @@ Namespace DataDynamics.ActiveReports.Chart
         Box = 0
         Line = 1
         Circle = 2
+        Bar = 3
     End Enum
 
     Public Enum DockType
@@ -434,6 +435,8 @@ Namespace DataDynamics.ActiveReports.Chart
         Public Property EndValue As Double
         Public Property Border As Border = New Border
         Public Property Backdrop As Graphics.Backdrop = New Graphics.Backdrop(Color.LightGray)
+        Public Property Visible As Boolean = True
+        Public Property DrawOnTopOfGridLines As Boolean
     End Class
 
     Public Class WallRangeCollection
