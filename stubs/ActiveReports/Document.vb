@@ -74,6 +74,8 @@ Namespace DataDynamics.ActiveReports.Document
         Friend Sub Run(ByVal doc As Document, ByVal first As Integer, ByVal last As Integer)
             _doc = doc : _next = first : _last = last
             DocumentName = doc.Name
+            Dim p = doc.Pages(first)
+            DefaultPageSettings.PaperSize = New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
             PrintController = New StandardPrintController
             Print()
         End Sub
@@ -81,7 +83,10 @@ Namespace DataDynamics.ActiveReports.Document
         Protected Overrides Sub OnQueryPageSettings(ByVal e As QueryPageSettingsEventArgs)
             MyBase.OnQueryPageSettings(e)
             If _doc IsNot Nothing AndAlso _next <= _last Then
-                e.PageSettings.Landscape = (_doc.Pages(_next).Orientation = PageOrientation.Landscape)
+                Dim p = _doc.Pages(_next)
+                e.PageSettings.Landscape = (p.Orientation = PageOrientation.Landscape)
+                ' Paper of the page's own size (hundredths of an inch, as for portrait).
+                e.PageSettings.PaperSize = New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
             End If
         End Sub
 
@@ -91,7 +96,8 @@ Namespace DataDynamics.ActiveReports.Document
             Dim g = e.Graphics
             g.PageUnit = GraphicsUnit.Display
             g.TranslateTransform(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
-            _doc.Pages(_next).Draw(New GdiCanvas(g, 100))
+            ' Mono's printing surface places and sizes text as if its units were points.
+            _doc.Pages(_next).Draw(New GdiCanvas(g, 100) With {.TextScale = If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.72F)})
             _next += 1
             e.HasMorePages = _next <= _last
         End Sub
@@ -231,6 +237,7 @@ Namespace DataDynamics.ActiveReports.Document
     Friend Class GdiCanvas
         Implements ICanvas
         Private ReadOnly G As Graphics, S As Single
+        Friend TextScale As Single = 1
 
         Friend Sub New(ByVal g As Graphics, ByVal scale As Single)
             Me.G = g : S = scale
@@ -240,21 +247,27 @@ Namespace DataDynamics.ActiveReports.Document
             Return New Pen(c, Math.Max(weight / 72.0F * S, 1)) With {.DashStyle = dash}
         End Function
 
+        ' Fonts are sized in the surface's own units (points to inches to units), so that text keeps its
+        ' size on screens, bitmaps and printers alike.
         Public Sub DrawText(ByVal t As TextItem) Implements ICanvas.DrawText
-            Using br As New SolidBrush(t.Color), sf As New StringFormat(StringFormat.GenericTypographic)
+            Dim saved = G.Save()
+            If TextScale <> 1 Then G.ScaleTransform(TextScale, TextScale)
+            Using br As New SolidBrush(t.Color), sf As New StringFormat(StringFormat.GenericTypographic),
+                  f As New Font(t.Font.FontFamily, t.Font.SizeInPoints / 72.0F * S, t.Font.Style, GraphicsUnit.World)
                 sf.Alignment = t.Align
                 sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
                 If t.Angle = 0 Then
-                    G.DrawString(t.Text, t.Font, br, New RectangleF(t.X * S, t.Y * S, t.W * S, t.H * S), sf)
+                    G.DrawString(t.Text, f, br, New RectangleF(t.X * S, t.Y * S, t.W * S, t.H * S), sf)
                 Else
                     Dim st = G.Save()
                     G.TranslateTransform((t.X + t.W / 2) * S, (t.Y + t.H / 2) * S)
                     G.RotateTransform(-t.Angle)
-                    Dim sz = G.MeasureString(t.Text, t.Font, PointF.Empty, sf)
-                    G.DrawString(t.Text, t.Font, br, -sz.Width / 2, -sz.Height / 2, sf)
+                    Dim sz = G.MeasureString(t.Text, f, PointF.Empty, sf)
+                    G.DrawString(t.Text, f, br, -sz.Width / 2, -sz.Height / 2, sf)
                     G.Restore(st)
                 End If
             End Using
+            G.Restore(saved)
         End Sub
 
         Public Sub DrawLine(ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single, ByVal c As Color, ByVal weight As Single, ByVal dash As DashStyle) Implements ICanvas.DrawLine

@@ -172,7 +172,7 @@ Namespace DataDynamics.ActiveReports
                     Dim bmp As New Bitmap(1, 1)
                     bmp.SetResolution(96, 96)
                     _g = Graphics.FromImage(bmp)
-                    _g.PageUnit = GraphicsUnit.Inch
+                    _g.PageUnit = GraphicsUnit.Pixel
                 End If
                 Return _g
             End Get
@@ -181,13 +181,13 @@ Namespace DataDynamics.ActiveReports
         ' Width of a line of text in inches.
         Friend Shared Function Measure(ByVal s As String, ByVal f As Font) As Single
             SyncLock Lock
-                Return G.MeasureString(s, f, PointF.Empty, StringFormat.GenericTypographic).Width
+                Return G.MeasureString(s, f, PointF.Empty, StringFormat.GenericTypographic).Width / G.DpiX
             End SyncLock
         End Function
 
         Friend Shared Function LineHeight(ByVal f As Font) As Single
             SyncLock Lock
-                Return f.GetHeight(G)
+                Return f.GetHeight(G) / G.DpiY
             End SyncLock
         End Function
 
