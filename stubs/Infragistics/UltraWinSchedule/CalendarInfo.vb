@@ -533,6 +533,7 @@ Namespace Infragistics.Win.UltraWinSchedule
     ' ---- days -----------------------------------------------------------------------------------
 
     Public Class Day
+        Implements Infragistics.Shared.ISelectableItem
         Private ReadOnly _info As UltraCalendarInfo
         Private ReadOnly _date As Date
         Private _selected As Boolean
@@ -557,6 +558,12 @@ Namespace Infragistics.Win.UltraWinSchedule
                 _selected = value
                 _info.OnRedraw()
             End Set
+        End Property
+
+        Private ReadOnly Property IsSelected As Boolean Implements Infragistics.Shared.ISelectableItem.IsSelected
+            Get
+                Return _selected
+            End Get
         End Property
 
         ''' <summary>Setting it makes this the calendar's active day.</summary>
