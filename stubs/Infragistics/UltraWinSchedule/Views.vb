@@ -918,7 +918,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             Dim weeks As Integer = Math.Max(1, (dates.Count + 6) \ 7)
             Dim headH As Integer = 18
             Dim cw As Double = r.Width / 7.0, rh As Double = (r.Height - headH) / weeks
-            Dim month As Integer = ActiveDate().Month
+            Dim month As Integer = dates(Math.Min(dates.Count - 1, 10)).Month
             For c As Integer = 0 To 6
                 Dim h As New ScheduleUIElement(root)
                 h.Rect = New Rectangle(r.X + CInt(c * cw), r.Y, CInt((c + 1) * cw) - CInt(c * cw), headH)
