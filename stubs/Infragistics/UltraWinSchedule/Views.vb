@@ -148,9 +148,23 @@ Namespace Infragistics.Win.UltraWinSchedule
         Friend Function AddText(ByVal text As String, ByVal r As Rectangle) As TextUIElement
             Dim t As New TextUIElement(Me, text)
             t.Rect = r
-            ChildElements.Add(t)
+            Add(t)
             Return t
         End Function
+
+        ' The children are made with the element; they are put back each time the tree is rebuilt.
+        Private ReadOnly _kids As New List(Of UIElement)()
+
+        Friend Sub Add(ByVal child As UIElement)
+            _kids.Add(child)
+            ChildElements.Add(child)
+        End Sub
+
+        Protected Overrides Sub PositionChildElements()
+            For Each k As UIElement In _kids
+                ChildElements.Add(k)
+            Next
+        End Sub
     End Class
 
     ''' <summary>An appointment drawn in a view; its context is the appointment.</summary>
@@ -656,7 +670,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             root.ChildElements.Add(head)
             Dim caption As String = LongDate(dates(0))
             If dates.Count > 1 Then caption &= " - " & LongDate(dates(dates.Count - 1))
-            head.ChildElements.Add(New CenterText(head, caption, New Rectangle(r.X + 90, r.Y, Math.Max(0, r.Width - 180), HeadHeight), True))
+            head.Add(New CenterText(head, caption, New Rectangle(r.X + 90, r.Y, Math.Max(0, r.Width - 180), HeadHeight), True))
 
             Dim cols As List(Of KeyValuePair(Of Date, Owner)) = Columns()
             Dim gridTop As Integer = r.Y + HeadHeight + OwnerHeight
@@ -673,7 +687,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If s.StartTime.Minute = 0 OrElse slotH >= 14 Then
                     Dim t As New TextUIElement(ruler, s.StartTime.ToString(If(s.StartTime.Minute = 0, "h tt", "h:mm")))
                     t.Rect = New Rectangle(r.X + 2, gridTop + i * slotH, RulerWidth - 4, slotH)
-                    ruler.ChildElements.Add(t)
+                    ruler.Add(t)
                 End If
             Next
 
@@ -687,7 +701,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                 root.ChildElements.Add(oh)
                 Dim label As String = If(o Is Nothing, "", o.Name)
                 If dates.Count > 1 Then label = d.ToString("ddd d") & If(label = "", "", " - " & label)
-                oh.ChildElements.Add(New CenterText(oh, label, oh.Rect, False))
+                oh.Add(New CenterText(oh, label, oh.Rect, False))
 
                 Dim col As New ScheduleUIElement(root, d, o, CalendarInfoDay(d))
                 col.Rect = New Rectangle(x, gridTop, w, r.Bottom - gridTop)
@@ -707,7 +721,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                         el.Back = If(o IsNot Nothing AndAlso Not o.NonWorkingHourTimeSlotAppearance.BackColor.IsEmpty, o.NonWorkingHourTimeSlotAppearance.BackColor, Color.FromArgb(255, 244, 188))
                     End If
                     el.Border = Color.FromArgb(200, 200, 200)
-                    col.ChildElements.Add(el)
+                    col.Add(el)
                 Next
 
                 ' the appointments of the column, side by side where they overlap
@@ -729,7 +743,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                     Dim lw As Integer = Math.Max(8, (w - 10) \ laneCount)
                     Dim ae As New DayView.AppointmentUIElement(col, a)
                     ae.Rect = New Rectangle(x + 2 + laneOf(k) * lw, Math.Max(gridTop, y1), lw - 2, Math.Max(6, Math.Min(r.Bottom, y2) - Math.Max(gridTop, y1)))
-                    col.ChildElements.Add(ae)
+                    col.Add(ae)
                     ae.Build(a.Subject)
                 Next
             Next
@@ -876,14 +890,14 @@ Namespace Infragistics.Win.UltraWinSchedule
                 num.Rect = New Rectangle(cell.X, cell.Y, cell.Width, 18)
                 num.Back = Color.FromArgb(221, 231, 245)
                 num.Border = Color.Gray
-                de.ChildElements.Add(num)
-                num.ChildElements.Add(New CenterText(num, d.ToString("dddd, MMMM dd"), num.Rect, False, ContentAlignment.MiddleRight))
+                de.Add(num)
+                num.Add(New CenterText(num, d.ToString("dddd, MMMM dd"), num.Rect, False, ContentAlignment.MiddleRight))
                 Dim y As Integer = cell.Y + 20
                 For Each a As Appointment In AppointmentsIn(d, d.AddDays(1).AddTicks(-1), Nothing)
                     If y + 16 > cell.Bottom Then Exit For
                     Dim ae As New WeekView.AppointmentUIElement(de, a)
                     ae.Rect = New Rectangle(cell.X + 2, y, cell.Width - 4, 16)
-                    de.ChildElements.Add(ae)
+                    de.Add(ae)
                     ae.Build(a.StartDateTime.ToShortTimeString() & " " & a.Subject)
                     y += 17
                 Next
@@ -925,7 +939,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                 h.Back = Color.FromArgb(221, 231, 245)
                 h.Border = Color.Gray
                 root.ChildElements.Add(h)
-                h.ChildElements.Add(New CenterText(h, dates(c).ToString("dddd"), h.Rect, True))
+                h.Add(New CenterText(h, dates(c).ToString("dddd"), h.Rect, True))
             Next
             For i As Integer = 0 To dates.Count - 1
                 Dim d As Date = dates(i)
@@ -938,14 +952,14 @@ Namespace Infragistics.Win.UltraWinSchedule
                 root.ChildElements.Add(de)
                 Dim num As New MonthViewSingle.DayNumberUIElement(de)
                 num.Rect = New Rectangle(cell.X + 1, cell.Y + 1, cell.Width - 2, 16)
-                de.ChildElements.Add(num)
-                num.ChildElements.Add(New CenterText(num, If(d.Day = 1 OrElse i = 0, d.ToString("MMM d"), d.Day.ToString()), num.Rect, d = Date.Today, ContentAlignment.MiddleRight))
+                de.Add(num)
+                num.Add(New CenterText(num, If(d.Day = 1 OrElse i = 0, d.ToString("MMM d"), d.Day.ToString()), num.Rect, d = Date.Today, ContentAlignment.MiddleRight))
                 Dim y As Integer = cell.Y + 18
                 For Each a As Appointment In AppointmentsIn(d, d.AddDays(1).AddTicks(-1), Nothing)
                     If y + 15 > cell.Bottom Then Exit For
                     Dim ae As New MonthViewSingle.SingleDayAppointmentUIElement(de, a)
                     ae.Rect = New Rectangle(cell.X + 2, y, cell.Width - 4, 15)
-                    de.ChildElements.Add(ae)
+                    de.Add(ae)
                     ae.Build(a.StartDateTime.ToShortTimeString() & " " & a.Subject)
                     y += 16
                 Next
@@ -998,16 +1012,16 @@ Namespace Infragistics.Win.UltraWinSchedule
                 title.Rect = New Rectangle(box.X, box.Y, box.Width, 18)
                 title.Back = Color.FromArgb(221, 231, 245)
                 root.ChildElements.Add(title)
-                title.ChildElements.Add(New CenterText(title, m.ToString("MMMM yyyy"), title.Rect, True))
+                title.Add(New CenterText(title, m.ToString("MMMM yyyy"), title.Rect, True))
                 If k = 0 Then
                     Dim prev As New MonthStepButton(title, Me, -1)
                     prev.Rect = New Rectangle(box.X + 2, box.Y + 1, 16, 16)
-                    title.ChildElements.Add(prev)
+                    title.Add(prev)
                 End If
                 If k = cols * rows - 1 Then
                     Dim nxt As New MonthStepButton(title, Me, 1)
                     nxt.Rect = New Rectangle(box.Right - 18, box.Y + 1, 16, 16)
-                    title.ChildElements.Add(nxt)
+                    title.Add(nxt)
                 End If
                 Dim cw As Integer = box.Width \ 7, ch As Integer = Math.Max(10, (box.Height - 36) \ 6)
                 Dim first As Date = m.AddDays(-CInt(m.DayOfWeek))
@@ -1023,7 +1037,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                     If CalendarInfo.GetDay(d, True).Selected OrElse d = ActiveDate() Then de.Back = SystemColors.Highlight : de.Fore = SystemColors.HighlightText
                     root.ChildElements.Add(de)
                     Dim bold As Boolean = AppointmentsIn(d, d.AddDays(1).AddTicks(-1), Nothing).Count > 0
-                    de.ChildElements.Add(New CenterText(de, d.Day.ToString(), de.Rect, bold))
+                    de.Add(New CenterText(de, d.Day.ToString(), de.Rect, bold))
                 Next
             Next
         End Sub
