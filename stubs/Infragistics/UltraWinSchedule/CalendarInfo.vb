@@ -586,6 +586,11 @@ Namespace Infragistics.Win.UltraWinSchedule
     Public Class DayOfWeek
         Private ReadOnly _day As System.DayOfWeek
 
+        ' Files that import this namespace write DayOfWeek.Sunday / DayOfWeek.Monday for the
+        ' System values; the file import makes the name mean this class, so it carries them.
+        Public Const Sunday As System.DayOfWeek = System.DayOfWeek.Sunday
+        Public Const Monday As System.DayOfWeek = System.DayOfWeek.Monday
+
         Friend Sub New(ByVal day As System.DayOfWeek)
             _day = day
         End Sub
