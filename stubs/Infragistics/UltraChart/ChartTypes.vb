@@ -16,8 +16,6 @@ Namespace Infragistics.UltraChart.Shared.Styles
 
     Public Enum ColorModels
         CustomLinear = 0
-        CustomRandom = 1
-        PureRandom = 2
     End Enum
 
     Public Enum AxisRangeType
@@ -40,12 +38,10 @@ Namespace Infragistics.UltraChart.Shared.Styles
     Public Enum PaintElementType
         None = 0
         SolidFill = 1
-        Gradient = 2
     End Enum
 
     Public Enum LineDrawStyle
         Solid = 0
-        Dash = 1
         Dot = 2
     End Enum
 
@@ -57,19 +53,15 @@ Namespace Infragistics.UltraChart.Shared.Styles
     Public Enum TextOrientation
         Horizontal = 0
         VerticalLeftFacing = 1
-        VerticalRightFacing = 2
     End Enum
 
     Public Enum AxisTickStyle
         Smart = 0
         DataInterval = 1
-        Percentage = 2
     End Enum
 
     Public Enum ChartTypeData
         Series = 0
-        Rows = 1
-        Columns = 2
     End Enum
 
 End Namespace

@@ -478,7 +478,7 @@ Namespace Infragistics.Win.UltraWinChart
                 Else
                     Dim state As GraphicsState = g.Save()
                     g.TranslateTransform(r.X + r.Width / 2.0F, r.Y + r.Height / 2.0F)
-                    g.RotateTransform(If(orientation = TextOrientation.VerticalRightFacing, 90, -90))
+                    g.RotateTransform(-90)
                     g.DrawString(text, f, br, New RectangleF(-r.Height / 2.0F, -r.Width / 2.0F, r.Height, r.Width), sf)
                     g.Restore(state)
                 End If

@@ -59,8 +59,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
     Public Enum RecurrenceDialogResult
         Cancel = 0
-        Save = 1
-        Remove = 2
     End Enum
 
     ''' <summary>Ids of the appointment properties a CalendarInfoChanged reports (FmMain saves on 7, 29, 8, 253, 240).</summary>
@@ -98,20 +96,16 @@ Namespace Infragistics.Win.UltraWinSchedule
     End Enum
 
     Public Enum WeekendDisplayStyleEnum
-        Compressed = 0
         Full = 1
-        None = 2
     End Enum
 
     Public Enum ViewStyle
-        [Default] = 0
         Standard = 1
         Office2003 = 2
         Office2007 = 3
     End Enum
 
     Public Enum SchedulePrintRange
-        AllPages = 0
         CurrentPage = 1
         Days = 2
         SpecifiedDateRange = 3
@@ -120,7 +114,6 @@ Namespace Infragistics.Win.UltraWinSchedule
     Public Enum SchedulePrintStyle
         Daily = 0
         Weekly = 1
-        Monthly = 2
         Calendar = 3
     End Enum
 
@@ -133,11 +126,7 @@ End Namespace
 
 Namespace Infragistics.Win.UltraWinSchedule.MonthViewMulti
     Public Enum MonthViewMultiAction
-        PreviousDay = 0
-        NextDay = 1
         PreviousWeek = 2
         NextWeek = 3
-        PreviousMonth = 4
-        NextMonth = 5
     End Enum
 End Namespace
