@@ -157,7 +157,6 @@ Namespace Infragistics.Win
         Public Overridable Function GetContext(type As Type, checkParentElementContexts As Boolean) As Object
             Dim el As UIElement = Me
             While el IsNot Nothing
-                If type.IsInstanceOfType(el) Then Return el
                 For Each c As Object In el.mContexts
                     If type.IsInstanceOfType(c) Then Return c
                 Next
