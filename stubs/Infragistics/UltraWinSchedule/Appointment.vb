@@ -409,9 +409,14 @@ Namespace Infragistics.Win.UltraWinSchedule
             If id <> "" Then _recurrenceId = New Guid(id) Else _recurrenceId = Guid.Empty
             _originalStart = b.DateOf(row, b.OriginalStartDateTimeMember, _start)
             Dim rec As String = b.Blob(row, b.RecurrenceMember)
-            If rec <> "" Then
+            If rec = "" Then
+                If Root Is Nothing Then _recurrence = Nothing
+            ElseIf _recurrence Is Nothing Then
                 _recurrence = AppointmentRecurrence.Parse(rec)
                 _recurrence.Root = Me
+            Else
+                ' the same series read again (its row was saved): keep the object and its variances
+                _recurrence.CopyFrom(AppointmentRecurrence.Parse(rec))
             End If
             For Each pair As KeyValuePair(Of String, String) In PropertyText.Split(b.Blob(row, b.AllPropertiesMember))
                 Select Case pair.Key
@@ -644,6 +649,12 @@ Namespace Infragistics.Win.UltraWinSchedule
         ''' <summary>Copies the pattern and range of another recurrence (and its variances when asked).</summary>
         Public Sub InitializeFrom(ByVal source As AppointmentRecurrence, ByVal copyVariances As Boolean)
             If source Is Nothing Then Return
+            CopyFrom(source)
+            Tag = source.Tag
+            Changed()
+        End Sub
+
+        Friend Sub CopyFrom(ByVal source As AppointmentRecurrence)
             _frequency = source._frequency
             _daysOfWeek = source._daysOfWeek
             _type = source._type
@@ -657,8 +668,6 @@ Namespace Infragistics.Win.UltraWinSchedule
             _maxOccurrences = source._maxOccurrences
             _occurrenceStart = source._occurrenceStart
             _duration = source._duration
-            Tag = source.Tag
-            Changed()
         End Sub
 
         Friend Function Clone() As AppointmentRecurrence
