@@ -43,16 +43,17 @@ Namespace Global.System.Data.OleDb
 
         ' The statement as SQLite reads it, and what the command must do around it.
         Public Toks As List(Of Tok)
-        Public Attach As New List(Of String)            ' files to attach as src1, src2, ...
+        Public Attach As New List(Of String)            ' schema names of the other files named
         Public ParamCount As Integer
         Public InsertTable As String                    ' INSERT INTO T SELECT * FROM S
         Public IntoTable As String                      ' SELECT * INTO T FROM S
         Public SourceSchema As String = "main"
         Public SourceTable As String
-        Public DateValues As New List(Of KeyValuePair(Of String, Integer)) ' column, token of a quoted value
+        Public DateValues As New List(Of KeyValuePair(Of String, Integer)) ' column, token of a quoted value or "?"
         Public ValuesTable As String
         Public IsDdl As Boolean
         Private Orig As List(Of Tok)
+        Private AttachFile As Func(Of String, String)
 
         Public Function Sql() As String
             Dim sb As New StringBuilder
@@ -145,8 +146,10 @@ Namespace Global.System.Data.OleDb
             Return False
         End Function
 
-        Friend Shared Function Translate(ByVal sql As String) As JetSql
+        ' attach gives the schema name under which another file is open on the connection.
+        Friend Shared Function Translate(ByVal sql As String, ByVal attach As Func(Of String, String)) As JetSql
             Dim r As New JetSql
+            r.AttachFile = attach
             r.Orig = Tokenize(sql)
             r.Run()
             Return r
@@ -169,8 +172,8 @@ Namespace Global.System.Data.OleDb
                             Dim p = u.IndexOf("DATABASE=")
                             Dim path = t.Text.Substring(p + 9).TrimEnd("]"c).TrimEnd(";"c)
                             If path.IndexOf(";"c) >= 0 Then path = path.Substring(0, path.IndexOf(";"c))
-                            Attach.Add(OleDbConnection.MapPath(path))
-                            o = "src" & Attach.Count
+                            o = AttachFile(OleDbConnection.MapPath(path))
+                            Attach.Add(o)
                         ElseIf t.Text.IndexOf("."c) > 0 Then
                             o = t.Text.Replace(".", "].[")
                         End If
@@ -181,7 +184,7 @@ Namespace Global.System.Data.OleDb
                             o = Functions(u)
                         ElseIf u = "DEFAULT" OrElse u = "PRIMARY" OrElse (u = "SET" AndAlso (pv = "." OrElse Comparisons.Contains(nx))) Then
                             o = "[" & t.Text & "]"
-                        ElseIf pv = "." Then
+                        ElseIf pv = "." Then            ' a column after its table keeps its name
                         ElseIf u = "TRUE" Then
                             o = "-1"
                         ElseIf u = "FALSE" Then
@@ -244,7 +247,7 @@ Namespace Global.System.Data.OleDb
                     If w(n + 1) <> "VALUES" OrElse w(n + 2) <> "(" Then Return
                     n += 3
                     For Each c In cols
-                        If n + 1 < sig.Count AndAlso Orig(sig(n)).Kind = K.Str AndAlso (w(n + 1) = "," OrElse w(n + 1) = ")") Then
+                        If n + 1 < sig.Count AndAlso IsValue(sig(n)) AndAlso (w(n + 1) = "," OrElse w(n + 1) = ")") Then
                             DateValues.Add(New KeyValuePair(Of String, Integer)(c, sig(n)))
                         End If
                         Dim depth = 0
@@ -259,7 +262,7 @@ Namespace Global.System.Data.OleDb
             ElseIf first = "UPDATE" AndAlso w(2) = "SET" Then
                 ValuesTable = Unbracket(Orig(sig(1)).Text)
                 For n = 3 To sig.Count - 3
-                    If w(n + 1) = "=" AndAlso (w(n - 1) = "SET" OrElse w(n - 1) = ",") AndAlso Orig(sig(n + 2)).Kind = K.Str Then
+                    If w(n + 1) = "=" AndAlso (w(n - 1) = "SET" OrElse w(n - 1) = ",") AndAlso IsValue(sig(n + 2)) Then
                         If n + 3 >= sig.Count OrElse w(n + 3) = "," OrElse w(n + 3) = "WHERE" Then
                             DateValues.Add(New KeyValuePair(Of String, Integer)(Unbracket(Orig(sig(n)).Text), sig(n + 2)))
                         End If
@@ -269,12 +272,16 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        Private Function IsValue(ByVal i As Integer) As Boolean
+            Return Orig(i).Kind = K.Str OrElse Orig(i).Kind = K.Param
+        End Function
+
         ' A lone table after FROM: [MS Access;...].[T] (attached as srcN) or T.
         Private Sub SourceFrom(ByVal sig As List(Of Integer), ByVal n As Integer)
             If n = sig.Count - 1 Then
                 SourceTable = Unbracket(Orig(sig(n)).Text)
             ElseIf n + 2 = sig.Count - 1 AndAlso Orig(sig(n + 1)).Text = "." AndAlso Attach.Count = 1 Then
-                SourceSchema = "src1"
+                SourceSchema = Attach(0)
                 SourceTable = Unbracket(Orig(sig(n + 2)).Text)
             End If
         End Sub

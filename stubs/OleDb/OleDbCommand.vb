@@ -136,42 +136,36 @@ Namespace Global.System.Data.OleDb
         Private Function Run(Of T)(ByVal work As Func(Of SqliteCommand, JetSql, T)) As T
             If Conn Is Nothing OrElse Conn.Inner Is Nothing Then Throw New InvalidOperationException("The command requires an open and available Connection. The connection's current state is closed.")
             SyncLock Conn
-                Dim j = JetSql.Translate(Text)
-                Dim attached = 0
+                Dim j As JetSql = Nothing
                 Try
-                    For Each f In j.Attach
-                        If Not IO.File.Exists(f) Then Throw New OleDbException("Could not find file '" & f & "'.", OleDbException.EFail)
-                        Exec("ATTACH DATABASE '" & f.Replace("'", "''") & "' AS src" & (attached + 1))
-                        attached += 1
-                    Next
-                    Dim sql = Statement(j)
+                    j = JetSql.Translate(Text, AddressOf Conn.Attach)
+                    Dim dates As New HashSet(Of String)
+                    Dim sql = Statement(j, dates)
                     Using c = Conn.Inner.CreateCommand()
                         c.CommandText = sql
                         c.CommandTimeout = CommandTimeout
                         For i = 0 To j.ParamCount - 1
                             If i >= Params.Count Then Throw New OleDbException("No value given for one or more required parameters.", -2147217904)
-                            c.Parameters.Add(New SqliteParameter("@p" & i, Params(i).SqlValue()))
+                            Dim v = Params(i).SqlValue()
+                            Dim d As DateTime
+                            If dates.Contains("@p" & i) AndAlso TypeOf v Is String AndAlso JetSql.ParseDate(CStr(v), d) Then v = JetSql.IsoDate(d)
+                            c.Parameters.Add(New SqliteParameter("@p" & i, v))
                         Next
                         Return work(c, j)
                     End Using
                 Catch e As SqliteException
                     Throw OleDbException.From(e)
                 Finally
-                    If j.IsDdl Then Conn.Columns.Clear()
-                    For n = attached To 1 Step -1
-                        Try
-                            Exec("DETACH DATABASE src" & n)
-                        Catch e As SqliteException
-                        End Try
-                    Next
+                    If j Is Nothing OrElse j.IsDdl Then Conn.Columns.Clear()
                 End Try
             End SyncLock
         End Function
 
-        ' The statement to run: quoted dates written to date columns become ISO text;
+        ' The statement to run: quoted dates written to date columns become ISO text (dates lists
+        ' the "?" that write to them);
         ' INSERT INTO T SELECT * matches columns by name; SELECT * INTO copies the source's
         ' definition (types and keys) before its rows.
-        Private Function Statement(ByVal j As JetSql) As String
+        Private Function Statement(ByVal j As JetSql, ByVal dates As HashSet(Of String)) As String
             If j.DateValues.Count > 0 Then
                 Dim cols = TableColumns("main", j.ValuesTable)
                 For Each v In j.DateValues
@@ -179,7 +173,11 @@ Namespace Global.System.Data.OleDb
                     Dim d As DateTime
                     If cols.TryGetValue(v.Key, type) AndAlso type.StartsWith("DATE") Then
                         Dim tok = j.Toks(v.Value)
-                        If JetSql.ParseDate(tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'"), d) Then tok.Text = "'" & JetSql.IsoDate(d) & "'"
+                        If tok.Kind = JetSql.K.Param Then
+                            dates.Add(tok.Text)
+                        ElseIf JetSql.ParseDate(tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'"), d) Then
+                            tok.Text = "'" & JetSql.IsoDate(d) & "'"
+                        End If
                     End If
                 Next
             End If
@@ -209,19 +207,12 @@ Namespace Global.System.Data.OleDb
                         n += 1
                     End While
                     t(n - 1).Text = "[" & j.IntoTable & "]"
-                    Exec(String.Concat(t.Select(Function(x) x.Text)))
+                    Conn.Exec(String.Concat(t.Select(Function(x) x.Text)))
                     Return "INSERT INTO [" & j.IntoTable & "] SELECT * FROM " & src
                 End If
             End If
             Return j.Sql()
         End Function
-
-        Private Sub Exec(ByVal sql As String)
-            Using c = Conn.Inner.CreateCommand()
-                c.CommandText = sql
-                c.ExecuteNonQuery()
-            End Using
-        End Sub
 
         ' Column name to declared type (upper case), in table order; the main file's are kept.
         Private Function TableColumns(ByVal schema As String, ByVal table As String) As Dictionary(Of String, String)
