@@ -39,6 +39,16 @@ Public Class FmUpgrade
     ' The first ClientId appended by the current UpdateDB: the practitioner remap touches only the
     ' clients appended from the source, not the target's own.
     Dim NewClients As Int32
+    ' The Manage tables whose rows name a client.
+    ReadOnly ManageClientTables() As String = {"AppointmentClients", "AppointmentStatus", "Invoices", "Payments", "Purchases"}
+
+    ' Points the target rows of T whose column C holds Old at NewValue, inside Trans.
+    Private Sub Repoint(ByVal T As String, ByVal C As String, ByVal NewValue As Object, ByVal Old As Object)
+        Dim Cmd As New OleDbCommand("Update " & T & " Set " & C & " = ? where " & C & " = ?", DBTarget, Trans)
+        Cmd.Parameters.AddWithValue(C, NewValue)
+        Cmd.Parameters.AddWithValue("Old", Old)
+        Cmd.ExecuteNonQuery()
+    End Sub
     ' Mono runs each of the suite's programs as process "mono": they are found by the assembly named
     ' on the command line (/proc/<id>/cmdline) as well as by process name.
     Private Function GetProcessesByName(ByVal Name As String) As Process()
@@ -222,8 +232,8 @@ Public Class FmUpgrade
     ''' <summary>
     ''' Appends the source rows of T to the target with fresh keys in Key1, then points the child
     ''' rows at the new keys. V3 True applies the rules for merging Manage into a V3 Maker database:
-    ''' the duplicate-client check and ClientLists copy for clients, and the AppointmentStaff and
-    ''' PractitionerHours updates for practitioners.
+    ''' the duplicate-client check, ClientLists copy and Manage client-table updates for clients, and
+    ''' the AppointmentStaff, PractitionerHours and Appointments owner updates for practitioners.
     ''' </summary>
     Private Sub AppendTable(ByVal T As String, ByVal Key1 As String, Optional ByVal Key2 As String = "", Optional ByVal Key3 As String = "", Optional ByVal V3 As Boolean = False)
         Dim NewKey As Int32
@@ -303,7 +313,7 @@ Public Class FmUpgrade
 
             If T.ToUpper = "CLIENT" And V3 Then
 
-                ' In this path, ClientLists is the only child table carried over.
+                ' ClientLists rows come from the source with their client.
                 TCmd = "Select * from ClientLists where ClientId = " & RS.Fields("ClientId").Value.ToString()
                 RSDup.Open(TCmd, DBSource)
                 While Not RSDup.EOF
@@ -333,6 +343,16 @@ Public Class FmUpgrade
                     RSDup.MoveNext()
                 End While
                 RSDup.Close()
+                ' The Manage rows ReplaceTable copied still carry the source's ClientId: they follow
+                ' their client to its new key, negated until the loop ends as below.
+                Try
+                    For Each C As String In ManageClientTables
+                        Repoint(C, "ClientId", (NewKey - 1) * -1, RS.Fields("ClientId").Value)
+                    Next
+                Catch ex As Exception
+                    MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
+                    End
+                End Try
             ElseIf T.ToUpper = "CLIENT" Then
                 Try
                     ' The moved client's child rows were copied into the target by ReplaceTable
@@ -386,6 +406,7 @@ Public Class FmUpgrade
                         TCmd = "Update PractitionerHours Set PractitionerCode = " & (NewKey - 1) * -1 & " where PractitionerCode = "
                         TCmd = TCmd & RS.Fields("Practitioner_Code").Value.ToString()
                         DBCmd.Execute(TCmd, Trans)
+                        Repoint("Appointments", "OwnerKey", CStr((NewKey - 1) * -1), RS.Fields("Practitioner_Code").Value.ToString())
                     End If
                 Catch ex As Exception
                     MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
@@ -421,6 +442,10 @@ MoveNext:
                 MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
                 End
             End Try
+        ElseIf T.ToUpper = "CLIENT" Then
+            For Each C As String In ManageClientTables
+                DBCmd.Execute("Update " & C & " Set ClientId = ClientId * -1 where ClientId < 0 ", Trans)
+            Next
         ElseIf T.ToUpper = "PRACTITIONER" Then
             Try
                 ' Flips the negated codes back to positive. Values of exactly -1 are left out by
@@ -432,6 +457,7 @@ MoveNext:
                     DBCmd.Execute(TCmd, Trans)
                     TCmd = "Update PractitionerHours Set PractitionerCode = PractitionerCode * -1 where PractitionerCode < -1"
                     DBCmd.Execute(TCmd, Trans)
+                    DBCmd.Execute("Update Appointments Set OwnerKey = Mid(OwnerKey, 2) where OwnerKey Like '-%' and OwnerKey <> '-1'", Trans)
                 End If
             Catch ex As Exception
                 MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
