@@ -555,7 +555,7 @@ Merge:
         ' RS is short of EOF only when the loop left through Exit While after a merge.
         If Not RS.EOF Then GoTo Merge
         TCmd = "Select Practitioner_Code from Practitioner where Practitioner_Code > 1 "
-        TCmd = TCmd & "and DeleteFlag = False and not PractitionerType is Null "
+        TCmd = TCmd & "and DeleteFlag = False and not PractitionerType is Null and FrontOfficeFlag = False "
         RS.Open(TCmd, DBTarget)
 
         ' There are more active practitioners than licences. FmUsers is given the target

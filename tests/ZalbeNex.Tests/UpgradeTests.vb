@@ -90,8 +90,10 @@ Public Class UpgradeTests
 
     <Fact>
     Public Sub MergesTheOfficeDatabaseIntoTheAssessmentOneAndPointsTheOfficeAtIt()
-        ' Bob has left: after the merge one user is active, within the licence.
+        ' Bob has left: after the merge one user is active, within the licence (front-office staff
+        ' take no user licence).
         Exec(Office, "Update Practitioner Set DeleteFlag = True where Practitioner_Code = 2",
+             "Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, DeleteFlag, FrontOfficeFlag) Values (4, 'Fran Desk', 'U', 'FRAN', False, True)",
              "Insert into Appointments (Subject, OwnerKey) Values ('Bob with Eve', '2')",
              "Insert into Appointments (Subject, OwnerKey) Values ('Alice with Frank', '3')",
              "Insert into AppointmentClients (DataKey, ClientId) Values ('1', 2)",
@@ -112,11 +114,12 @@ Public Class UpgradeTests
             End While
             If Z.HasExited Then Assert.Fail("ended early: " & Z.StandardError.ReadToEnd)
             Z.Kill()
+            Assert.True(Now < Until, "not done within a minute")
         End Using
         ' The Office clients, their appointments and payments follow them into the hub, the trainers'
         ' too; the hub's own clients keep theirs; the two Alice logins became one.
         Assert.Equal("2|Carol|2;3|Dan|3;4|Eve|4;5|Frank|2", Rows(Maker, "Select ClientId, Name, Practitioner_Code from Client where ClientId > 1 order by ClientId"))
-        Assert.Equal("2|Alice Smith;3|Old Trainer;4|Bob Jones", Rows(Maker, "Select Practitioner_Code, Practitioner_Name from Practitioner where Practitioner_Code > 1 order by Practitioner_Code"))
+        Assert.Equal("2|Alice Smith;3|Old Trainer;4|Bob Jones;6|Fran Desk", Rows(Maker, "Select Practitioner_Code, Practitioner_Name from Practitioner where Practitioner_Code > 1 order by Practitioner_Code"))
         Assert.Equal("4|555-0102", Rows(Maker, "Select ClientId, Value1 from ClientLists"))
         Assert.Equal("2|Alice with Frank;4|Bob with Eve", Rows(Maker, "Select OwnerKey, Subject from Appointments order by Subject"))
         Assert.Equal("1|4;2|5", Rows(Maker, "Select DataKey, ClientId from AppointmentClients order by DataKey"))
