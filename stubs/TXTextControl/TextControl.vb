@@ -153,10 +153,30 @@ Namespace TXTextControl
             ElseIf (streamType And StreamType.HTMLFormat) <> 0 Then
                 Data = "<html><body>" & String.Concat(Me.Text.Split(ChrW(10)).Select(Function(P) "<p>" & Net.WebUtility.HtmlEncode(P.TrimEnd(ChrW(13))) & "</p>" & vbCrLf)) & "</body></html>"
             Else
-                Data = Rtf
+                Data = RtfWithAlignment()
             End If
             IO.File.WriteAllText(path, Data, New System.Text.UTF8Encoding(False))
         End Sub
+
+        ''' <summary>Mono's RichTextBox writes no paragraph alignment: each paragraph start gets its \ql, \qc or \qr.</summary>
+        Private Function RtfWithAlignment() As String
+            Dim Words As New List(Of String)
+            Dim KeepStart As Integer = SelectionStart, KeepLength As Integer = SelectionLength
+            Dim S As String = Me.Text
+            Dim P As Integer = 0
+            Do
+                MyBase.Select(P, 0)
+                Words.Add(If(SelectionAlignment = HorizontalAlignment.Center, "\qc ", If(SelectionAlignment = HorizontalAlignment.Right, "\qr ", "\ql ")))
+                P = S.IndexOf(ChrW(10), P) + 1
+            Loop While P > 0
+            MyBase.Select(KeepStart, KeepLength)
+            Dim N As Integer = 0
+            Return System.Text.RegularExpressions.Regex.Replace(Rtf, "\\pard?(?![a-z])",
+                Function(M)
+                    N += 1
+                    Return M.Value & If(N <= Words.Count, Words(N - 1), "")
+                End Function)
+        End Function
 
         Private Shared Function HtmlToText(ByVal Html As String) As String
             Dim S As String = System.Text.RegularExpressions.Regex.Replace(Html, "(?is)<(head|script|style)[^>]*>.*?</\1>", "")
@@ -306,23 +326,32 @@ Namespace TXTextControl
             Return L
         End Function
 
+        ''' <summary>
+        ''' Lines are measured on a 100 dpi picture, so one unit is a hundredth of an inch as on a
+        ''' printer page, whatever the page's Graphics makes of its fonts.
+        ''' </summary>
+        Private Shared ReadOnly Measure As Graphics = MakeMeasure()
+        Private Shared ReadOnly Mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
+        Private Shared Function MakeMeasure() As Graphics
+            Dim B As New Bitmap(1, 1)
+            B.SetResolution(100, 100)
+            Dim G As Graphics = Graphics.FromImage(B)
+            G.PageUnit = GraphicsUnit.Pixel
+            Return G
+        End Function
+
         ''' <summary>The number of pages the text fills on the control's page size and margins.</summary>
         Public ReadOnly Property Pages As Integer
             Get
-                Using B As New Bitmap(1, 1)
-                    B.SetResolution(100, 100)
-                    Using G As Graphics = Graphics.FromImage(B)
-                        G.PageUnit = GraphicsUnit.Pixel
-                        Dim Lines As List(Of Line) = Layout(G, CSng(PageSize.Width - PageMargins.Left - PageMargins.Right))
-                        Dim Room As Single = CSng(PageSize.Height - PageMargins.Top - PageMargins.Bottom)
-                        Dim N As Integer = 1, Y As Single = 0
-                        For Each L As Line In Lines
-                            If Y + L.Height > Room AndAlso Y > 0 Then N += 1 : Y = 0
-                            Y += L.Height
-                        Next
-                        Return N
-                    End Using
-                End Using
+                Dim Lines As List(Of Line) = Layout(Measure, CSng(PageSize.Width - PageMargins.Left - PageMargins.Right))
+                Dim Room As Single = CSng(PageSize.Height - PageMargins.Top - PageMargins.Bottom)
+                Dim N As Integer = 1, Y As Single = 0
+                For Each L As Line In Lines
+                    If Y + L.Height > Room AndAlso Y > 0 Then N += 1 : Y = 0
+                    Y += L.Height
+                Next
+                Return N
             End Get
         End Property
 
@@ -330,8 +359,8 @@ Namespace TXTextControl
         ''' Prints the text through the document: each page gets as many lines as fit in its margins,
         ''' after the document's own PrintPage handlers have drawn. The document keeps the handler, so
         ''' printing it again (an export) prints the text again. Where the page's event data offer a
-        ''' text sink (IServiceProvider giving an Action(Of String, Font, Color, PointF)), the words
-        ''' go there instead of onto the Graphics.
+        ''' text sink (IServiceProvider giving an Action(Of String, Font, Color, RectangleF)), the
+        ''' words go there, with the box they take, instead of onto the Graphics.
         ''' </summary>
         Public Sub Print(ByVal document As PrintDocument)
             If Not Jobs.ContainsKey(document) Then
@@ -345,8 +374,11 @@ Namespace TXTextControl
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             Dim Job As PrintJob = Jobs(CType(sender, PrintDocument))
             Dim Area As Rectangle = e.MarginBounds
-            If Job.Lines Is Nothing Then Job.Lines = Layout(e.Graphics, Area.Width)
-            Dim Sink = TryCast(TryCast(e, IServiceProvider)?.GetService(GetType(Action(Of String, Font, Color, PointF))), Action(Of String, Font, Color, PointF))
+            If Job.Lines Is Nothing Then Job.Lines = Layout(Measure, Area.Width)
+            Dim Sink = TryCast(TryCast(e, IServiceProvider)?.GetService(GetType(Action(Of String, Font, Color, RectangleF))), Action(Of String, Font, Color, RectangleF))
+            ' Mono's printer (not preview) Graphics places and sizes strings at 100/72 of what is
+            ' asked, ignoring the transform: such strings are asked for at 72/100.
+            Dim Scaled As Boolean = Mono AndAlso Not TypeOf CType(sender, PrintDocument).PrintController Is PreviewPrintController
             Dim Y As Single = Area.Top
             Do While Job.Index < Job.Lines.Count
                 Dim L As Line = Job.Lines(Job.Index)
@@ -355,7 +387,11 @@ Namespace TXTextControl
                     Dim P As Piece = L.Pieces(I)
                     Dim At As New PointF(Area.Left + L.X(I), Y + L.Ascent - P.Ascent)
                     If Sink IsNot Nothing Then
-                        If P.Text.Trim() <> "" Then Sink(P.Text.TrimEnd(), P.Font, P.Color, At)
+                        If P.Text.Trim() <> "" Then Sink(P.Text, P.Font, P.Color, New RectangleF(At, New SizeF(P.Width, L.Height)))
+                    ElseIf Scaled Then
+                        Using F As New Font(P.Font.FontFamily, P.Font.SizeInPoints * 0.72F, P.Font.Style), B As New SolidBrush(P.Color)
+                            e.Graphics.DrawString(P.Text, F, B, At.X * 0.72F, At.Y * 0.72F, Fmt)
+                        End Using
                     Else
                         Using B As New SolidBrush(P.Color)
                             e.Graphics.DrawString(P.Text, P.Font, B, At, Fmt)

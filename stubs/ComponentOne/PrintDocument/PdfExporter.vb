@@ -1,7 +1,8 @@
 ' Stand-in for ComponentOne's PDF exporter (C1.C1PrintDocument.Export.PdfExporter), writing with
-' PDFsharp. It prints the document's pages itself: each page's drawing goes into a 150 dpi picture
+' PDFsharp. It prints the document's pages itself: each page's drawing goes into a 200 dpi picture
 ' laid on the PDF page, and text that the page's printer hands to the text sink (see
-' PageEventArgs; the TX TextControl stand-in does) is written as real PDF text on top.
+' PageEventArgs; the TX TextControl stand-in does) is written as real PDF text on top, in the
+' TrueType font fontconfig gives for the family, fitted to the width the printer measured.
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Reflection
@@ -12,27 +13,27 @@ Imports PdfSharp.Pdf
 Namespace C1.C1PrintDocument.Export
 
     Public Class PdfExporter
-        Private Const Dpi As Integer = 150
+        Private Const Scale As Integer = 2
 
         Public Property Document As PrintDocument
         Public Property OutputFileName As String
         ''' <summary>The original asks for export options first; there are none to ask here.</summary>
         Public Property ShowOptions As Boolean
 
-        ''' <summary>Page event data that also offer a sink for text (hundredths of an inch, top left).</summary>
+        ''' <summary>Page event data that also offer a sink for text: string, font, colour and its box in hundredths of an inch.</summary>
         Private Class PageEventArgs
             Inherits PrintPageEventArgs
             Implements IServiceProvider
 
-            Public ReadOnly Texts As New List(Of Tuple(Of String, Font, Color, PointF))
+            Public ReadOnly Texts As New List(Of Tuple(Of String, Font, Color, RectangleF))
 
             Public Sub New(ByVal G As Graphics, ByVal Margins As Rectangle, ByVal Bounds As Rectangle, ByVal Settings As PageSettings)
                 MyBase.New(G, Margins, Bounds, Settings)
             End Sub
 
             Public Function GetService(ByVal serviceType As Type) As Object Implements IServiceProvider.GetService
-                If serviceType Is GetType(Action(Of String, Font, Color, PointF)) Then
-                    Return New Action(Of String, Font, Color, PointF)(Sub(T, F, C, P) Texts.Add(Tuple.Create(T, F, C, P)))
+                If serviceType Is GetType(Action(Of String, Font, Color, RectangleF)) Then
+                    Return New Action(Of String, Font, Color, RectangleF)(Sub(T, F, C, R) Texts.Add(Tuple.Create(T, F, C, R)))
                 End If
                 Return Nothing
             End Function
@@ -50,17 +51,20 @@ Namespace C1.C1PrintDocument.Export
             Do While More
                 Dim Ps As PageSettings = CType(Document.DefaultPageSettings.Clone(), PageSettings)
                 Raise("OnQueryPageSettings", New QueryPageSettingsEventArgs(Ps))
-                Dim Bounds As Rectangle = Ps.Bounds
-                Dim Margins As New Rectangle(Bounds.Left + Ps.Margins.Left, Bounds.Top + Ps.Margins.Top,
+                ' Mono's PageSettings.Bounds leaves the margins out: the page is taken from the paper.
+                Dim Paper As PaperSize = Ps.PaperSize
+                Dim Bounds As New Rectangle(0, 0, If(Ps.Landscape, Paper.Height, Paper.Width), If(Ps.Landscape, Paper.Width, Paper.Height))
+                Dim Margins As New Rectangle(Ps.Margins.Left, Ps.Margins.Top,
                     Bounds.Width - Ps.Margins.Left - Ps.Margins.Right, Bounds.Height - Ps.Margins.Top - Ps.Margins.Bottom)
-                Using Bmp As New Bitmap(Bounds.Width * Dpi \ 100, Bounds.Height * Dpi \ 100)
-                    Bmp.SetResolution(Dpi, Dpi)
+                ' Drawn in hundredths of an inch, as on a printer: 100 "dpi" for the font sizes,
+                ' scaled up for the picture's sharpness.
+                Using Bmp As New Bitmap(Bounds.Width * Scale, Bounds.Height * Scale)
+                    Bmp.SetResolution(100, 100)
                     Dim E As PageEventArgs
                     Using G As Graphics = Graphics.FromImage(Bmp)
                         G.Clear(Color.White)
-                        ' A printer's page unit: hundredths of an inch (Document is 1/300).
-                        G.PageUnit = GraphicsUnit.Document
-                        G.PageScale = 3
+                        G.PageUnit = GraphicsUnit.Pixel
+                        G.ScaleTransform(Scale, Scale)
                         E = New PageEventArgs(G, Margins, Bounds, Ps)
                         Raise("OnPrintPage", E)
                     End Using
@@ -77,7 +81,17 @@ Namespace C1.C1PrintDocument.Export
                             Dim Style As XFontStyleEx = If(T.Item2.Bold, XFontStyleEx.Bold, XFontStyleEx.Regular) Or If(T.Item2.Italic, XFontStyleEx.Italic, XFontStyleEx.Regular) Or
                                 If(T.Item2.Underline, XFontStyleEx.Underline, XFontStyleEx.Regular)
                             Dim F As New XFont(T.Item2.FontFamily.Name, T.Item2.SizeInPoints, Style)
-                            X.DrawString(T.Item1, F, New XSolidBrush(XColor.FromArgb(T.Item3.ToArgb())), T.Item4.X * 0.72, T.Item4.Y * 0.72, XStringFormats.TopLeft)
+                            ' On the baseline, so words of one line in different sizes stay one line,
+                            ' and squeezed or stretched to the width the page's printer measured.
+                            Dim Fam As FontFamily = T.Item2.FontFamily
+                            Dim R As RectangleF = T.Item4
+                            Dim Base As Double = R.Y + T.Item2.SizeInPoints / 72 * 100 * Fam.GetCellAscent(T.Item2.Style) / Fam.GetEmHeight(T.Item2.Style)
+                            Dim Natural As Double = X.MeasureString(T.Item1, F).Width
+                            Dim State As XGraphicsState = X.Save()
+                            X.TranslateTransform(R.X * 0.72, Base * 0.72)
+                            If Natural > 0 AndAlso R.Width > 0 Then X.ScaleTransform(R.Width * 0.72 / Natural, 1)
+                            X.DrawString(T.Item1, F, New XSolidBrush(XColor.FromArgb(T.Item3.ToArgb())), 0, 0, XStringFormats.BaseLineLeft)
+                            X.Restore(State)
                         Next
                     End Using
                     More = E.HasMorePages AndAlso Not E.Cancel
@@ -109,7 +123,7 @@ Namespace C1.C1PrintDocument.Export
             Dim Key As String = familyName & "|" & bold & "|" & italic
             SyncLock Found
                 If Not Found.ContainsKey(Key) Then
-                    Dim Pattern As String = familyName & If(bold, ":weight=bold", "") & If(italic, ":slant=italic", "") & ":fontformat=TrueType"
+                    Dim Pattern As String = familyName & If(bold, ":weight=bold", "") & If(italic, ":slant=italic", "") & ":fontformat=TrueType" 
                     Dim Answer As String = ""
                     Try
                         Using P As Process = Process.Start(New ProcessStartInfo("fc-match", "-f ""%{file}|%{style}"" """ & Pattern & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
