@@ -100,13 +100,22 @@ Namespace TXTextControl
             RaiseEvent Changed(Me, e)
         End Sub
 
-        ' Mono's RichTextBox paints without raising Paint; raising it afterwards lets others draw
-        ' over the text (the spelling marks do).
+        ' Mono's RichTextBox shows text put in before its window was made without its formatting;
+        ' the formatted text is put back once the window is there.
+        Protected Overrides Sub CreateHandle()
+            Dim Kept As String = If(TextLength > 0, RtfWithAlignment(), Nothing)
+            MyBase.CreateHandle()
+            If Kept IsNot Nothing Then Rtf = Kept
+        End Sub
+
+        ''' <summary>Raised after the text is painted, so others can draw over it (the spelling marks do).</summary>
+        Public Shadows Event Paint As PaintEventHandler
+
         Protected Overrides Sub WndProc(ByRef m As Message)
             MyBase.WndProc(m)
             If m.Msg = &HF AndAlso IsHandleCreated Then
                 Using G As Graphics = CreateGraphics()
-                    OnPaint(New PaintEventArgs(G, ClientRectangle))
+                    RaiseEvent Paint(Me, New PaintEventArgs(G, ClientRectangle))
                 End Using
             End If
         End Sub
