@@ -512,7 +512,9 @@ Namespace C1.Win.C1TrueDBGrid
             End Get
             Set(ByVal value As Integer)
                 If value < 0 OrElse value >= Rows.Count Then Return
-                Dim C As DataGridViewColumn = MyBase.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                ' The current column stays; else the first one shown.
+                Dim C As DataGridViewColumn = If(CurrentCell IsNot Nothing, MyBase.Columns(CurrentCell.ColumnIndex),
+                    MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(X) X.Visible).OrderBy(Function(X) X.DisplayIndex).FirstOrDefault())
                 If C Is Nothing Then Return
                 Quiet = True
                 Try
@@ -647,7 +649,8 @@ Namespace C1.Win.C1TrueDBGrid
                 Return RowTemplate.Height
             End Get
             Set(ByVal value As Integer)
-                RowTemplate.Height = value
+                ' Mono's cells draw no text that doesn't fit their height.
+                RowTemplate.Height = Math.Max(value, Font.Height + 5)
             End Set
         End Property
 
