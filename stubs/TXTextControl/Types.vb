@@ -138,10 +138,34 @@ Namespace TXTextControl
         End Sub
     End Class
 
-    ''' <summary>A picture in the text; FileName is where it is read from (or referred to).</summary>
+    ''' <summary>
+    ''' A picture in the text; FileName is where it is read from (or referred to). It converts to
+    ''' and from a GDI+ image, as files that import this namespace use the bare name Image for one.
+    ''' </summary>
     Public Class Image
         Public Property FileName As String = ""
         Public Property SaveMode As ImageSaveMode
+        Private Picture As System.Drawing.Image
+
+        Public ReadOnly Property Width As Integer
+            Get
+                Return Picture.Width
+            End Get
+        End Property
+
+        Public ReadOnly Property Height As Integer
+            Get
+                Return Picture.Height
+            End Get
+        End Property
+
+        Public Shared Widening Operator CType(ByVal picture As System.Drawing.Image) As Image
+            Return If(picture Is Nothing, Nothing, New Image With {.Picture = picture})
+        End Operator
+
+        Public Shared Widening Operator CType(ByVal image As Image) As System.Drawing.Image
+            Return image?.Picture
+        End Operator
     End Class
 
     Public Class ImageEventArgs
