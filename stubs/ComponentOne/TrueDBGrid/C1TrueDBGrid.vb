@@ -476,14 +476,8 @@ Namespace C1.Win.C1TrueDBGrid
 
         Friend Function FormatValue(ByVal C As C1DataColumn, ByVal Value As Object) As String
             If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
-            If C.NumberFormat <> "" Then
-                ' Text columns holding numbers or dates format as those.
-                If TypeOf Value Is String Then
-                    Dim D As Double, T As Date
-                    If Double.TryParse(CStr(Value), D) Then Value = D Else If Date.TryParse(CStr(Value), T) Then Value = T
-                End If
-                Return Strings.Format(Value, C.NumberFormat)
-            End If
+            ' VB's Format also formats text holding a number or date.
+            If C.NumberFormat <> "" Then Return Strings.Format(Value, C.NumberFormat)
             Return CStr(Value)
         End Function
 
