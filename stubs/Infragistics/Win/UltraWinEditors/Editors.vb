@@ -1,0 +1,561 @@
+' Stand-in for Infragistics.Win.UltraWinEditors and UltraWinMaskedEdit (Infragistics.Win assembly):
+' each editor is the WinForms control it resembles (text box, check box, combo box, radio group,
+' date picker) with the Value the code reads and writes.
+Imports System.ComponentModel
+Imports System.Globalization
+
+Namespace Infragistics.Win.UltraWinMaskedEdit
+    Public Enum MaskMode
+        Raw = 0
+        IncludePromptChars = 1
+        IncludeLiterals = 2
+        IncludeBoth = 3
+        IncludeLiteralsWithPadding = 4
+    End Enum
+End Namespace
+
+Namespace Infragistics.Win.UltraWinEditors
+
+    Public Enum SpinButtonItem
+        First = 0
+        Last = 1
+        NextItem = 2
+        [Next] = 2
+        PreviousItem = 3
+        Previous = 3
+        NextPage = 4
+        PreviousPage = 5
+    End Enum
+
+    Public Class SpinButtonClickEventArgs
+        Inherits EventArgs
+        Private ReadOnly mType As SpinButtonItem
+        Public Sub New(buttonType As SpinButtonItem)
+            mType = buttonType
+        End Sub
+        Public ReadOnly Property ButtonType As SpinButtonItem
+            Get
+                Return mType
+            End Get
+        End Property
+    End Class
+    Public Delegate Sub SpinButtonClickEventHandler(sender As Object, e As SpinButtonClickEventArgs)
+
+    Public MustInherit Class EditorButtonBase
+        Public Property Key As String
+    End Class
+    ''' <summary>An up/down button pair beside an editor.</summary>
+    Public Class SpinEditorButton
+        Inherits EditorButtonBase
+    End Class
+    Public Class EditorButtonsCollection
+        Inherits CollectionBase
+        Friend Event Added As EventHandler
+        Public Function Add(button As EditorButtonBase) As Integer
+            Dim i As Integer = List.Add(button)
+            RaiseEvent Added(Me, EventArgs.Empty)
+            Return i
+        End Function
+        Default Public ReadOnly Property Item(index As Integer) As EditorButtonBase
+            Get
+                Return CType(List(index), EditorButtonBase)
+            End Get
+        End Property
+    End Class
+
+    Public Class UltraTextEditor
+        Inherits TextBox
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public Property Value As Object
+            Get
+                Return Text
+            End Get
+            Set(value As Object)
+                Text = If(value Is Nothing OrElse IsDBNull(value), "", Convert.ToString(value))
+            End Set
+        End Property
+        Public Property Appearance As Appearance = New Appearance
+        Public Property UseOsThemes As DefaultableBoolean
+    End Class
+
+    Public Class UltraCheckEditor
+        Inherits CheckBox
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    <TypeConverter(GetType(ExpandableObjectConverter))>
+    Public Class CheckedListSettings
+        Public Property CheckBoxStyle As CheckStyle
+        Public Property EditorValueSource As EditorWithComboValueSource
+        Public Property ListSeparator As String = ", "
+    End Class
+
+    ''' <summary>A combo box of ValueListItems (data value + text); with check boxes it drops a checked list.</summary>
+    Public Class UltraComboEditor
+        Inherits ComboBox
+        Implements ISupportInitialize
+        Public Event ValueChanged As EventHandler
+        Private ReadOnly mItems As New ValueListItemsCollection
+        Private ReadOnly mChecked As New CheckedListSettings
+        Private mStyle As Infragistics.Win.DropDownStyle = Infragistics.Win.DropDownStyle.DropDown
+        Private mSyncing As Boolean
+
+        Public Sub New()
+            AddHandler mItems.Changed, Sub(s, e) SyncItems()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public Shadows ReadOnly Property Items As ValueListItemsCollection
+            Get
+                Return mItems
+            End Get
+        End Property
+        Public ReadOnly Property CheckedListSettings As CheckedListSettings
+            Get
+                Return mChecked
+            End Get
+        End Property
+        Private ReadOnly Property IsChecked As Boolean
+            Get
+                Return mChecked.CheckBoxStyle = CheckStyle.CheckBox OrElse mChecked.CheckBoxStyle = CheckStyle.CheckBoxWithDefault
+            End Get
+        End Property
+        Public ReadOnly Property CheckedItems As List(Of ValueListItem)
+            Get
+                Return mItems.Cast(Of ValueListItem).Where(Function(i) i.CheckState = CheckState.Checked).ToList()
+            End Get
+        End Property
+        Public Shadows Property DropDownStyle As Infragistics.Win.DropDownStyle
+            Get
+                Return mStyle
+            End Get
+            Set(value As Infragistics.Win.DropDownStyle)
+                mStyle = value
+                MyBase.DropDownStyle = If(value = Infragistics.Win.DropDownStyle.DropDownList OrElse IsChecked, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
+            End Set
+        End Property
+        Public Property UseOsThemes As DefaultableBoolean
+        Public Property UseFlatMode As DefaultableBoolean
+        Public Property Appearance As Appearance = New Appearance
+
+        Private Sub SyncItems()
+            mSyncing = True
+            Try
+                MyBase.Items.Clear()
+                If IsChecked Then
+                    MyBase.DropDownStyle = ComboBoxStyle.DropDownList
+                    MyBase.Items.Add(CheckedText())
+                    MyBase.SelectedIndex = 0
+                Else
+                    For Each i As ValueListItem In mItems
+                        MyBase.Items.Add(i)
+                    Next
+                End If
+            Finally
+                mSyncing = False
+            End Try
+        End Sub
+        Private Function CheckedText() As String
+            Return String.Join(mChecked.ListSeparator, CheckedItems.Select(Function(i) i.DisplayText))
+        End Function
+
+        Public Shadows Property SelectedItem As ValueListItem
+            Get
+                If IsChecked OrElse MyBase.SelectedIndex < 0 Then Return Nothing
+                Return mItems(MyBase.SelectedIndex)
+            End Get
+            Set(value As ValueListItem)
+                SelectedIndex = If(value Is Nothing, -1, mItems.IndexOf(value))
+            End Set
+        End Property
+
+        ''' <summary>The selected item's data value (or the typed text); setting it selects the item holding it.</summary>
+        Public Property Value As Object
+            Get
+                If IsChecked Then Return CheckedItems.Select(Function(i) i.DataValue).ToList()
+                If MyBase.SelectedIndex >= 0 AndAlso MyBase.SelectedIndex < mItems.Count Then Return mItems(MyBase.SelectedIndex).DataValue
+                If mStyle = Infragistics.Win.DropDownStyle.DropDownList OrElse Text = "" Then Return Nothing
+                Return Text
+            End Get
+            Set(value As Object)
+                For i As Integer = 0 To mItems.Count - 1
+                    Dim dv As Object = mItems(i).DataValue
+                    If Object.Equals(dv, value) OrElse (dv IsNot Nothing AndAlso value IsNot Nothing AndAlso dv.ToString() = value.ToString()) Then
+                        SelectedIndex = i
+                        Return
+                    End If
+                Next
+                SelectedIndex = -1
+                If MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then Text = If(value Is Nothing OrElse IsDBNull(value), "", value.ToString())
+            End Set
+        End Property
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If Not mSyncing Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>With check boxes, a checked list drops down instead of the plain list.</summary>
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            MyBase.OnDropDown(e)
+            If Not IsChecked Then Return
+            BeginInvoke(New MethodInvoker(Sub()
+                                              DroppedDown = False
+                                              Dim list As New CheckedListBox With {.CheckOnClick = True, .BorderStyle = BorderStyle.None, .IntegralHeight = False}
+                                              For Each i As ValueListItem In mItems
+                                                  list.Items.Add(i.DisplayText, i.CheckState = CheckState.Checked)
+                                              Next
+                                              list.Size = New Size(Width, Math.Min(MaxDropDownItems, Math.Max(1, mItems.Count)) * list.ItemHeight + 6)
+                                              AddHandler list.ItemCheck, Sub(s, ev)
+                                                                             mItems(ev.Index).CheckState = ev.NewValue
+                                                                             BeginInvoke(New MethodInvoker(Sub()
+                                                                                                               SyncItems()
+                                                                                                               RaiseEvent ValueChanged(Me, EventArgs.Empty)
+                                                                                                           End Sub))
+                                                                         End Sub
+                                              Dim host As New ToolStripControlHost(list) With {.AutoSize = False, .Size = list.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
+                                              Dim dd As New ToolStripDropDown With {.Padding = Padding.Empty}
+                                              dd.Items.Add(host)
+                                              dd.Show(Me, New Point(0, Height))
+                                          End Sub))
+        End Sub
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If IsChecked Then SyncItems()
+        End Sub
+    End Class
+
+    ''' <summary>A money amount in a text box: shown formatted, typed as a number.</summary>
+    Public Class UltraCurrencyEditor
+        Inherits TextBox
+        Implements ISupportInitialize
+        Public Event ValueChanged As EventHandler
+        Private mValue As Decimal
+        Private mSetting As Boolean
+
+        Public Sub New()
+            TextAlign = HorizontalAlignment.Right
+            ShowValue()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public Property MaskInput As String
+        Public Property PromptChar As Char = "_"c
+        Public Property MaskDisplayMode As UltraWinMaskedEdit.MaskMode
+        Public Property SpinButtonDisplayStyle As ButtonDisplayStyle
+        Public Property MinValue As Object
+        Public Property MaxValue As Object
+        Public Property Appearance As Appearance = New Appearance
+
+        Public Property Value As Decimal
+            Get
+                Return mValue
+            End Get
+            Set(value As Decimal)
+                If MinValue IsNot Nothing AndAlso value < Convert.ToDecimal(MinValue) Then value = Convert.ToDecimal(MinValue)
+                If MaxValue IsNot Nothing AndAlso value > Convert.ToDecimal(MaxValue) Then value = Convert.ToDecimal(MaxValue)
+                Dim changed As Boolean = value <> mValue
+                mValue = value
+                If Not Focused Then ShowValue()
+                If changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Private Sub ShowValue()
+            mSetting = True
+            Text = mValue.ToString("C2", CultureInfo.CurrentCulture)
+            mSetting = False
+        End Sub
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If mSetting Then Return
+            Dim d As Decimal
+            Dim s As String = Text.Replace(CultureInfo.CurrentCulture.NumberFormat.CurrencySymbol, "").Replace(CStr(PromptChar), "").Trim()
+            If s = "" Then s = "0"
+            If Decimal.TryParse(s, NumberStyles.Currency Or NumberStyles.Number, CultureInfo.CurrentCulture, d) AndAlso d <> mValue Then
+                mValue = d
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End If
+        End Sub
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            MyBase.OnEnter(e)
+            mSetting = True
+            Text = mValue.ToString("0.00", CultureInfo.CurrentCulture)
+            mSetting = False
+            SelectAll()
+        End Sub
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            ShowValue()
+            MyBase.OnLeave(e)
+        End Sub
+    End Class
+
+    ''' <summary>A date/time editor (a DateTimePicker) with optional spin buttons that raise EditorSpinButtonClick.</summary>
+    Public Class UltraDateTimeEditor
+        Inherits UserControl
+        Implements ISupportInitialize
+        Public Event ValueChanged As EventHandler
+        Public Event EditorSpinButtonClick As SpinButtonClickEventHandler
+        Private ReadOnly mPicker As New DateTimePicker With {.Dock = DockStyle.Fill}
+        Private ReadOnly mButtons As New EditorButtonsCollection
+        Private mSpin As Panel
+        Private mMask As String
+        Private mNull As Boolean
+
+        Public Sub New()
+            Controls.Add(mPicker)
+            Height = mPicker.PreferredHeight
+            mPicker.Format = DateTimePickerFormat.Short
+            AddHandler mPicker.ValueChanged, Sub(s, e)
+                                                 mNull = False
+                                                 RaiseEvent ValueChanged(Me, EventArgs.Empty)
+                                             End Sub
+            AddHandler mButtons.Added, Sub(s, e) AddSpin()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public ReadOnly Property ButtonsRight As EditorButtonsCollection
+            Get
+                Return mButtons
+            End Get
+        End Property
+        Public Property DropDownButtonDisplayStyle As ButtonDisplayStyle
+        Public Property SpinWrap As Boolean
+        Public Property Nullable As Boolean = True
+        Public Property Appearance As Appearance = New Appearance
+        ''' <summary>"{time}" (or a mask with hours) edits a time, otherwise a date.</summary>
+        Public Property MaskInput As String
+            Get
+                Return mMask
+            End Get
+            Set(value As String)
+                mMask = value
+                Dim m As String = If(value, "").ToLowerInvariant()
+                If m.Contains("{time}") OrElse (m.Contains("hh") AndAlso Not m.Contains("{date}")) Then
+                    mPicker.Format = DateTimePickerFormat.Custom
+                    mPicker.CustomFormat = If(m.Contains("{date}") OrElse m.Contains("mm/dd"), "g", CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern)
+                Else
+                    mPicker.Format = DateTimePickerFormat.Short
+                End If
+            End Set
+        End Property
+        Public Property DateTime As Date
+            Get
+                Return mPicker.Value
+            End Get
+            Set(value As Date)
+                Me.Value = value
+            End Set
+        End Property
+        ''' <summary>The date (Nothing when empty).</summary>
+        Public Property Value As Object
+            Get
+                If mNull Then Return Nothing
+                Return mPicker.Value
+            End Get
+            Set(value As Object)
+                If value Is Nothing OrElse IsDBNull(value) OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
+                    mNull = True
+                    Return
+                End If
+                Dim d As Date = Convert.ToDateTime(value, CultureInfo.CurrentCulture)
+                If d < mPicker.MinDate Then d = mPicker.MinDate
+                If d > mPicker.MaxDate Then d = mPicker.MaxDate
+                mPicker.Value = d
+                mNull = False
+            End Set
+        End Property
+        Public Overrides Property Text As String
+            Get
+                Return If(mNull, "", mPicker.Text)
+            End Get
+            Set(value As String)
+                Me.Value = value
+            End Set
+        End Property
+        Private Sub AddSpin()
+            If mSpin IsNot Nothing Then Return
+            mSpin = New Panel With {.Dock = DockStyle.Right, .Width = 16}
+            Dim up As New Button With {.Text = "▲", .Dock = DockStyle.Top, .FlatStyle = FlatStyle.Flat, .Font = New Font(Font.FontFamily, 5)}
+            Dim dn As New Button With {.Text = "▼", .Dock = DockStyle.Fill, .FlatStyle = FlatStyle.Flat, .Font = New Font(Font.FontFamily, 5)}
+            up.Height = Math.Max(8, Height \ 2)
+            AddHandler up.Click, Sub(s, e) RaiseEvent EditorSpinButtonClick(Me, New SpinButtonClickEventArgs(SpinButtonItem.NextItem))
+            AddHandler dn.Click, Sub(s, e) RaiseEvent EditorSpinButtonClick(Me, New SpinButtonClickEventArgs(SpinButtonItem.PreviousItem))
+            mSpin.Controls.Add(dn)
+            mSpin.Controls.Add(up)
+            Controls.Add(mSpin)
+            mSpin.BringToFront()
+            mPicker.BringToFront()
+        End Sub
+    End Class
+
+    ''' <summary>A group of radio buttons, one per ValueListItem; Value is the checked item's data value.</summary>
+    Public Class UltraOptionSet
+        Inherits Panel
+        Implements ISupportInitialize
+        Public Event ValueChanged As EventHandler
+        Private ReadOnly mItems As New ValueListItemsCollection
+        Private mChecked As Integer = -1
+        Private mSpacing As Integer
+
+        Public Sub New()
+            AddHandler mItems.Changed, Sub(s, e) Rebuild()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public ReadOnly Property Items As ValueListItemsCollection
+            Get
+                Return mItems
+            End Get
+        End Property
+        Public Property ItemAppearance As Appearance = New Appearance
+        Public Property Appearance As Appearance = New Appearance
+        Public Shadows Property BorderStyle As UIElementBorderStyle
+        Public Property ItemSpacingVertical As Integer
+            Get
+                Return mSpacing
+            End Get
+            Set(value As Integer)
+                mSpacing = value
+                Rebuild()
+            End Set
+        End Property
+        Public Property CheckedIndex As Integer
+            Get
+                Return mChecked
+            End Get
+            Set(value As Integer)
+                If value = mChecked Then Return
+                mChecked = value
+                For i As Integer = 0 To Controls.Count - 1
+                    CType(Controls(i), RadioButton).Checked = (i = value)
+                Next
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property CheckedItem As ValueListItem
+            Get
+                Return If(mChecked >= 0 AndAlso mChecked < mItems.Count, mItems(mChecked), Nothing)
+            End Get
+            Set(value As ValueListItem)
+                CheckedIndex = mItems.IndexOf(value)
+            End Set
+        End Property
+        Public Property Value As Object
+            Get
+                Return If(CheckedItem Is Nothing, Nothing, CheckedItem.DataValue)
+            End Get
+            Set(value As Object)
+                For i As Integer = 0 To mItems.Count - 1
+                    Dim dv As Object = mItems(i).DataValue
+                    If Object.Equals(dv, value) OrElse (dv IsNot Nothing AndAlso value IsNot Nothing AndAlso dv.ToString() = value.ToString()) Then
+                        CheckedIndex = i
+                        Return
+                    End If
+                Next
+                CheckedIndex = -1
+            End Set
+        End Property
+        Private Sub Rebuild()
+            SuspendLayout()
+            Controls.Clear()
+            Dim y As Integer = 2
+            For i As Integer = 0 To mItems.Count - 1
+                Dim idx As Integer = i
+                Dim rb As New RadioButton With {.Text = mItems(i).DisplayText, .AutoSize = True, .Location = New Point(2, y), .Checked = (i = mChecked)}
+                AddHandler rb.CheckedChanged, Sub(s, e)
+                                                  If rb.Checked Then CheckedIndex = idx
+                                              End Sub
+                Controls.Add(rb)
+                y += rb.PreferredSize.Height + mSpacing
+            Next
+            ResumeLayout()
+        End Sub
+    End Class
+
+    ''' <summary>A colour box; a click opens the colour dialog.</summary>
+    Public Class UltraColorPicker
+        Inherits Control
+        Implements ISupportInitialize
+        Public Event ValueChanged As EventHandler
+        Private mColor As Color = Color.Empty
+        Public Sub New()
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint, True)
+            Size = New Size(100, 21)
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+        Public Property DefaultColor As Color = Color.Empty
+        Public Property Color As Color
+            Get
+                Return If(mColor.IsEmpty, DefaultColor, mColor)
+            End Get
+            Set(value As Color)
+                If value = mColor Then Return
+                mColor = value
+                Invalidate()
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Value As Object
+            Get
+                Return Color
+            End Get
+            Set(value As Object)
+                If TypeOf value Is Color Then
+                    Color = CType(value, Color)
+                ElseIf value Is Nothing OrElse IsDBNull(value) Then
+                    Color = Color.Empty
+                ElseIf TypeOf value Is String Then
+                    Color = ColorTranslator.FromHtml(CStr(value))
+                Else
+                    Color = Color.FromArgb(Convert.ToInt32(value))
+                End If
+            End Set
+        End Property
+        Public Overrides Property Text As String
+            Get
+                Dim c As Color = Color
+                Return If(c.IsEmpty, "", If(c.IsNamedColor, c.Name, c.R & ", " & c.G & ", " & c.B))
+            End Get
+            Set(value As String)
+            End Set
+        End Property
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            e.Graphics.Clear(If(Enabled, SystemColors.Window, SystemColors.Control))
+            Dim sw As New Rectangle(3, 3, Math.Max(4, Height - 6) * 2, Height - 7)
+            If Not Color.IsEmpty Then
+                Using b As New SolidBrush(Color)
+                    e.Graphics.FillRectangle(b, sw)
+                End Using
+            End If
+            e.Graphics.DrawRectangle(Pens.Black, sw)
+            TextRenderer.DrawText(e.Graphics, Text, Font, New Rectangle(sw.Right + 4, 0, Width - sw.Right - 4, Height), ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+            ControlPaint.DrawBorder3D(e.Graphics, ClientRectangle, Border3DStyle.Sunken)
+        End Sub
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            Using d As New ColorDialog With {.Color = If(Color.IsEmpty, Color.White, Color), .FullOpen = True}
+                If d.ShowDialog(FindForm()) = DialogResult.OK Then Color = d.Color
+            End Using
+        End Sub
+    End Class
+
+End Namespace
