@@ -357,3 +357,51 @@ Namespace Infragistics.Win
     End Class
 
 End Namespace
+
+Namespace Infragistics.Shared
+    ''' <summary>
+    ''' One link of a change notification: Source's property PropId changed, because of Trigger (the
+    ''' change of a sub-object), down to the property that first changed.
+    ''' </summary>
+    Public Class PropChangeInfo
+        Private ReadOnly mSource As Object
+        Private ReadOnly mPropId As Object
+        Private ReadOnly mTrigger As PropChangeInfo
+        Public Sub New(source As Object, propId As Object, trigger As PropChangeInfo)
+            mSource = source : mPropId = propId : mTrigger = trigger
+        End Sub
+        Public ReadOnly Property Source As Object
+            Get
+                Return mSource
+            End Get
+        End Property
+        Public ReadOnly Property PropId As Object
+            Get
+                Return mPropId
+            End Get
+        End Property
+        Public ReadOnly Property Trigger As PropChangeInfo
+            Get
+                Return mTrigger
+            End Get
+        End Property
+        ''' <summary>The first source of the type along the chain.</summary>
+        Public Function FindSource(type As Type) As Object
+            Dim p As PropChangeInfo = Me
+            While p IsNot Nothing
+                If p.mSource IsNot Nothing AndAlso type.IsInstanceOfType(p.mSource) Then Return p.mSource
+                p = p.mTrigger
+            End While
+            Return Nothing
+        End Function
+        ''' <summary>The link of the chain whose source is the object (its PropId is what changed there).</summary>
+        Public Function FindTrigger(source As Object) As PropChangeInfo
+            Dim p As PropChangeInfo = Me
+            While p IsNot Nothing
+                If p.mSource Is source Then Return p
+                p = p.mTrigger
+            End While
+            Return Nothing
+        End Function
+    End Class
+End Namespace

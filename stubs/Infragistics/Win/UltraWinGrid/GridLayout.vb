@@ -180,6 +180,30 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Prompt As String
     End Class
 
+    ''' <summary>A column scroll region (one region is all the grid shows).</summary>
+    Public Class ColScrollRegion
+        Public Sub New(position As Integer)
+            Me.Position = position
+        End Sub
+        Public Property Position As Integer
+    End Class
+    Public Class ColScrollRegionsCollection
+        Inherits CollectionBase
+        Public Function Add(region As ColScrollRegion) As Integer
+            Return List.Add(region)
+        End Function
+    End Class
+
+    <TypeConverter(GetType(ExpandableObjectConverter))>
+    Public Class CardSettings
+        Public Property AutoFit As Boolean
+    End Class
+    <TypeConverter(GetType(ExpandableObjectConverter))>
+    Public Class RowLayoutColumnInfo
+        Public Property PreferredCellSize As Size
+        Public Property PreferredLabelSize As Size
+    End Class
+
     ''' <summary>The designer's bands, handed to the layout before any data is bound.</summary>
     Public Class BandsSerializer
         Private ReadOnly mLayout As UltraGridLayout
@@ -254,6 +278,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return mGroupByBox
             End Get
         End Property
+        Public ReadOnly Property ColScrollRegions As New ColScrollRegionsCollection
+        Public Property CaptionAppearance As Appearance = New Appearance
         Public ReadOnly Property Rows As RowsCollection
             Get
                 Return mGrid.Rows
@@ -434,6 +460,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Indentation As Integer = -1
         Public Property Expandable As Boolean = True
         Public Property RowLayoutStyle As RowLayoutStyle
+        Public ReadOnly Property CardSettings As New CardSettings
 
         ''' <summary>Drops the band's columns and settings (the next binding makes the bound columns again).</summary>
         Public Sub Reset()
@@ -724,6 +751,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property AutoEdit As Boolean = True
         Public Property MaxLength As Integer
         Public Property CellMultiLine As DefaultableBoolean
+        Public ReadOnly Property RowLayoutColumnInfo As New RowLayoutColumnInfo
+        ''' <summary>A calculation formula (no calc manager is on the forms, so it is only kept).</summary>
+        Public Property Formula As String
         Private mSortIndicator As SortIndicator
         Public Property SortIndicator As SortIndicator
             Get
