@@ -309,16 +309,20 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Event EditorSpinButtonClick As SpinButtonClickEventHandler
         Private ReadOnly mPicker As New DateTimePicker With {.Dock = DockStyle.Fill}
         Private ReadOnly mButtons As New EditorButtonsCollection
-        Private mSpin As Panel
+        Private mSpin As SpinBox
         Private mMask As String
-        Private mNull As Boolean
+        Private mValue As Object = Date.Today
+        Private mTimeOnly As Boolean
+        Private mShowing As Boolean
 
         Public Sub New()
             Controls.Add(mPicker)
             Height = mPicker.PreferredHeight
             mPicker.Format = DateTimePickerFormat.Short
             AddHandler mPicker.ValueChanged, Sub(s, e)
-                                                 mNull = False
+                                                 If mShowing Then Return
+                                                 Dim old As Date = If(TypeOf mValue Is Date, CDate(mValue), Date.Today)
+                                                 mValue = If(mTimeOnly, old.Date.Add(mPicker.Value.TimeOfDay), mPicker.Value)
                                                  RaiseEvent ValueChanged(Me, EventArgs.Empty)
                                              End Sub
             AddHandler mButtons.Added, Sub(s, e) AddSpin()
@@ -336,7 +340,7 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Property SpinWrap As Boolean
         Public Property Nullable As Boolean = True
         Public Property Appearance As Appearance = New Appearance
-        ''' <summary>"{time}" (or a mask with hours) edits a time, otherwise a date.</summary>
+        ''' <summary>"{time}" (or a mask with hours only) edits the time of the value, otherwise its date.</summary>
         Public Property MaskInput As String
             Get
                 Return mMask
@@ -344,43 +348,51 @@ Namespace Infragistics.Win.UltraWinEditors
             Set(value As String)
                 mMask = value
                 Dim m As String = If(value, "").ToLowerInvariant()
-                If m.Contains("{time}") OrElse (m.Contains("hh") AndAlso Not m.Contains("{date}")) Then
+                mTimeOnly = m.Contains("{time}") OrElse (m.Contains("hh") AndAlso Not m.Contains("{date}") AndAlso Not m.Contains("mm/dd"))
+                If mTimeOnly Then
                     mPicker.Format = DateTimePickerFormat.Custom
-                    mPicker.CustomFormat = If(m.Contains("{date}") OrElse m.Contains("mm/dd"), "g", CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern)
+                    mPicker.CustomFormat = "h:mm tt"
                 Else
                     mPicker.Format = DateTimePickerFormat.Short
                 End If
+                Show()
             End Set
         End Property
         Public Property DateTime As Date
             Get
-                Return mPicker.Value
+                Return If(TypeOf mValue Is Date, CDate(mValue), mPicker.Value)
             End Get
             Set(value As Date)
                 Me.Value = value
             End Set
         End Property
-        ''' <summary>The date (Nothing when empty).</summary>
+        ''' <summary>The date and time (Nothing when empty).</summary>
         Public Property Value As Object
             Get
-                If mNull Then Return Nothing
-                Return mPicker.Value
+                Return mValue
             End Get
             Set(value As Object)
                 If value Is Nothing OrElse IsDBNull(value) OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
-                    mNull = True
-                    Return
+                    mValue = Nothing
+                Else
+                    mValue = Convert.ToDateTime(value, CultureInfo.CurrentCulture)
                 End If
-                Dim d As Date = Convert.ToDateTime(value, CultureInfo.CurrentCulture)
-                If d < mPicker.MinDate Then d = mPicker.MinDate
-                If d > mPicker.MaxDate Then d = mPicker.MaxDate
-                mPicker.Value = d
-                mNull = False
+                Show()
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
+        Private Shadows Sub Show()
+            If Not TypeOf mValue Is Date Then Return
+            Dim d As Date = CDate(mValue)
+            If d < mPicker.MinDate Then d = mPicker.MinDate.Date.Add(d.TimeOfDay)
+            If d > mPicker.MaxDate Then d = mPicker.MaxDate
+            mShowing = True
+            mPicker.Value = d
+            mShowing = False
+        End Sub
         Public Overrides Property Text As String
             Get
-                Return If(mNull, "", mPicker.Text)
+                Return If(mValue Is Nothing, "", mPicker.Text)
             End Get
             Set(value As String)
                 Me.Value = value
@@ -388,18 +400,26 @@ Namespace Infragistics.Win.UltraWinEditors
         End Property
         Private Sub AddSpin()
             If mSpin IsNot Nothing Then Return
-            mSpin = New Panel With {.Dock = DockStyle.Right, .Width = 16}
-            Dim up As New Button With {.Text = "▲", .Dock = DockStyle.Top, .FlatStyle = FlatStyle.Flat, .Font = New Font(Font.FontFamily, 5)}
-            Dim dn As New Button With {.Text = "▼", .Dock = DockStyle.Fill, .FlatStyle = FlatStyle.Flat, .Font = New Font(Font.FontFamily, 5)}
-            up.Height = Math.Max(8, Height \ 2)
-            AddHandler up.Click, Sub(s, e) RaiseEvent EditorSpinButtonClick(Me, New SpinButtonClickEventArgs(SpinButtonItem.NextItem))
-            AddHandler dn.Click, Sub(s, e) RaiseEvent EditorSpinButtonClick(Me, New SpinButtonClickEventArgs(SpinButtonItem.PreviousItem))
-            mSpin.Controls.Add(dn)
-            mSpin.Controls.Add(up)
+            mSpin = New SpinBox With {.Dock = DockStyle.Right, .Width = 16}
+            AddHandler mSpin.Spin, Sub(up) RaiseEvent EditorSpinButtonClick(Me, New SpinButtonClickEventArgs(If(up, SpinButtonItem.NextItem, SpinButtonItem.PreviousItem)))
             Controls.Add(mSpin)
-            mSpin.BringToFront()
             mPicker.BringToFront()
         End Sub
+
+        ''' <summary>An up and a down arrow; a click on either half raises Spin.</summary>
+        Private Class SpinBox
+            Inherits Control
+            Public Event Spin(up As Boolean)
+            Protected Overrides Sub OnPaint(e As PaintEventArgs)
+                Dim h As Integer = Height \ 2
+                ControlPaint.DrawScrollButton(e.Graphics, 0, 0, Width, h, ScrollButton.Up, ButtonState.Normal)
+                ControlPaint.DrawScrollButton(e.Graphics, 0, h, Width, Height - h, ScrollButton.Down, ButtonState.Normal)
+            End Sub
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                MyBase.OnMouseDown(e)
+                RaiseEvent Spin(e.Y < Height \ 2)
+            End Sub
+        End Class
     End Class
 
     ''' <summary>A group of radio buttons, one per ValueListItem; Value is the checked item's data value.</summary>

@@ -69,7 +69,7 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.MultiSelect = False
             MyBase.RowHeadersWidth = 24
             MyBase.BackgroundColor = SystemColors.Window
-            MyBase.EditMode = DataGridViewEditMode.EditOnEnter
+            MyBase.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             MyBase.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         End Sub
 
@@ -721,44 +721,50 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             If mBuilding OrElse e.RowIndex < 0 Then Return
-            Dim tag As Object = MyBase.Rows(e.RowIndex).Tag
-            If TypeOf tag Is AddLine Then
-                ' Typing in the add line makes a new object in the list; the line becomes its row.
-                Dim rc As RowsCollection = CType(tag, AddLine).Rows
-                Dim o As Object = Nothing
-                mAddingNew = True
-                Try
-                    o = CType(rc.List, IBindingList).AddNew()
-                    rc.Load(False)
-                Catch
-                Finally
-                    mAddingNew = False
-                End Try
-                Dim r As UltraGridRow = If(o Is Nothing, Nothing, rc.FindRow(o))
-                If r Is Nothing Then
-                    e.Cancel = True
-                    Return
-                End If
-                Dim vr As DataGridViewRow = MyBase.Rows(e.RowIndex)
-                vr.Tag = r
-                r.ViewRow = vr
-                r.DataChanged = True
-                FireInitializeRow(r, False)
-                mActiveRow = r
-                mActiveCell = CellAt(e.RowIndex, e.ColumnIndex)
-                Dim fresh As New DataGridViewRow With {.Tag = New AddLine(rc)}
-                For i As Integer = 0 To MyBase.Columns.Count - 1
-                    fresh.Cells.Add(New DataGridViewTextBoxCell)
-                Next
-                fresh.DefaultCellStyle = vr.DefaultCellStyle.Clone()
-                vr.DefaultCellStyle = New DataGridViewCellStyle
-                BeginInvoke(New MethodInvoker(Sub()
-                                                  If vr.Index >= 0 Then MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
-                                              End Sub))
-                Return
-            End If
+            If TypeOf MyBase.Rows(e.RowIndex).Tag Is AddLine Then Return
             Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If c Is Nothing OrElse Not IsEditable(c) Then e.Cancel = True
+        End Sub
+
+        ''' <summary>Something typed in the add line makes a new object in the list; the line becomes its row.</summary>
+        Private Function CreateAddRow(rowIndex As Integer) As UltraGridRow
+            Dim vr As DataGridViewRow = MyBase.Rows(rowIndex)
+            Dim rc As RowsCollection = CType(vr.Tag, AddLine).Rows
+            Dim o As Object = Nothing
+            mAddingNew = True
+            Try
+                o = CType(rc.List, IBindingList).AddNew()
+                rc.Load(False)
+            Catch
+            Finally
+                mAddingNew = False
+            End Try
+            Dim r As UltraGridRow = If(o Is Nothing, Nothing, rc.FindRow(o))
+            If r Is Nothing Then Return Nothing
+            vr.Tag = r
+            r.ViewRow = vr
+            r.DataChanged = True
+            FireInitializeRow(r, False)
+            mActiveRow = r
+            Dim fresh As New DataGridViewRow With {.Tag = New AddLine(rc)}
+            For i As Integer = 0 To MyBase.Columns.Count - 1
+                fresh.Cells.Add(New DataGridViewTextBoxCell)
+            Next
+            fresh.DefaultCellStyle = vr.DefaultCellStyle.Clone()
+            vr.DefaultCellStyle = New DataGridViewCellStyle
+            BeginInvoke(New MethodInvoker(Sub()
+                                              If vr.Index >= 0 Then MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
+                                          End Sub))
+            Return r
+        End Function
+
+        ''' <summary>A click on an editable cell starts editing it (CellClickAction Edit).</summary>
+        Protected Overrides Sub OnCellClick(e As DataGridViewCellEventArgs)
+            MyBase.OnCellClick(e)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse IsCurrentCellInEditMode Then Return
+            If mLayout.Override.CellClickAction = CellClickAction.RowSelect Then Return
+            Dim vc As DataGridViewCell = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)
+            If vc Is CurrentCell AndAlso Not vc.ReadOnly AndAlso Not TypeOf vc Is DataGridViewButtonCell Then BeginEdit(True)
         End Sub
 
         Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
@@ -816,6 +822,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
             MyBase.OnCellValidating(e)
             If mBuilding OrElse Not IsCurrentCellInEditMode OrElse e.RowIndex < 0 Then Return
+            If TypeOf MyBase.Rows(e.RowIndex).Tag Is AddLine Then
+                If Convert.ToString(e.FormattedValue) = "" OrElse CreateAddRow(e.RowIndex) Is Nothing Then Return
+            End If
             Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If c Is Nothing Then Return
             If EventsOn Then
@@ -846,6 +855,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If mBuilding Then Return
             Dim r As UltraGridRow = RowAt(e.RowIndex)
             If r IsNot Nothing AndAlso r IsNot mActiveRow Then
+                If mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged AndAlso Not mAddingNew Then UpdateRow(mActiveRow)
                 mActiveRow = r
                 mActiveCell = Nothing
                 If EventsOn Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
