@@ -75,18 +75,30 @@ Namespace DataDynamics.ActiveReports.Document
             _doc = doc : _next = first : _last = last
             DocumentName = doc.Name
             Dim p = doc.Pages(first)
-            DefaultPageSettings.PaperSize = New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
+            DefaultPageSettings.PaperSize = PaperFor(p)
             PrintController = New StandardPrintController
             Print()
         End Sub
+
+        ''' <summary>The paper the code asks for (e.g. an envelope); Custom: the page's own size.</summary>
+        Public Property PaperKind As PaperKind = PaperKind.Custom
+
+        Private Function PaperFor(ByVal p As Page) As PaperSize
+            If PaperKind <> PaperKind.Custom Then
+                For Each s As PaperSize In PrinterSettings.PaperSizes
+                    If s.Kind = PaperKind Then Return s
+                Next
+            End If
+            ' Paper of the page's own size (hundredths of an inch, as for portrait).
+            Return New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
+        End Function
 
         Protected Overrides Sub OnQueryPageSettings(ByVal e As QueryPageSettingsEventArgs)
             MyBase.OnQueryPageSettings(e)
             If _doc IsNot Nothing AndAlso _next <= _last Then
                 Dim p = _doc.Pages(_next)
                 e.PageSettings.Landscape = (p.Orientation = PageOrientation.Landscape)
-                ' Paper of the page's own size (hundredths of an inch, as for portrait).
-                e.PageSettings.PaperSize = New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
+                e.PageSettings.PaperSize = PaperFor(p)
             End If
         End Sub
 

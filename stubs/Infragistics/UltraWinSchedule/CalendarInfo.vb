@@ -142,7 +142,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Sub
 
         ''' <summary>Raises BeforeDisplayAppointmentDialog for a new appointment of the owner; the handler adds it.</summary>
-        Public Sub DisplayAppointmentDialog(ByVal startDateTime As Date, ByVal endDateTime As Date, ByVal allDayEvent As Boolean, ByVal owner As Owner)
+        Public Sub DisplayAppointmentDialog(ByVal startDateTime As Date, ByVal endDateTime As Date, ByVal allDayEvent As Boolean, Optional ByVal owner As Owner = Nothing)
             Dim a As New Appointment(startDateTime, endDateTime)
             a.AllDayEvent = allDayEvent AndAlso AllowAllDayEvents
             a.Owner = owner
@@ -412,6 +412,13 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property Key As String = ""
         Public Property Name As String = ""
         Public Property EmailAddress As String = ""
+
+        ''' <summary>The owner's position in the Owners collection.</summary>
+        Public ReadOnly Property Index As Integer
+            Get
+                Return Info.Owners.IndexOf(Me)
+            End Get
+        End Property
         Public Property Tag As Object
         Public ReadOnly Property DayAppearance As New Infragistics.Win.Appearance()
         Public ReadOnly Property WorkingHourTimeSlotAppearance As New Infragistics.Win.Appearance()
@@ -487,6 +494,10 @@ Namespace Infragistics.Win.UltraWinSchedule
                 Return o
             End Get
         End Property
+
+        Friend Function IndexOf(ByVal owner As Owner) As Integer
+            Return _list.IndexOf(owner)
+        End Function
 
         Friend Function Find(ByVal key As String) As Owner
             For Each o As Owner In _list
