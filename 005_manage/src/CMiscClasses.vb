@@ -121,9 +121,9 @@ Public Class CDocument
 
 
         Dim Us As MailBee.Mime.EmailAddressCollection
-        If GetReg("EmailServer") <> "" Then
+        If GetReg("MailServer") <> "" Then
             If GetReg("EmailPassword") <> "" Then
-                Mail.SmtpServers.Add(GetReg("MailServer"), GetReg("EmailUsername"), GetReg("EmailPassword"), MailBee.AuthenticationMethods.Auto)
+                Mail.SmtpServers.Add(GetReg("MailServer"), GetReg("EmailUserName"), GetReg("EmailPassword"), MailBee.AuthenticationMethods.Auto)
             Else
                 Mail.SmtpServers.Add(GetReg("MailServer"))
             End If
@@ -222,6 +222,7 @@ Public Class CFields
     Public Name As String
     Public FieldType As Type
     Public AllowDBNull As Boolean
+    Public MaxLength As Int64
     ''' <summary>
     ''' DBNull counts as length 0; any other Value must have a Length member.
     ''' </summary>

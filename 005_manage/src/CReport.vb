@@ -247,6 +247,7 @@ Public Class CReport
         Else
             L = DR.Fields("Description").Value
             Logo = L.Split("|")(1)
+            If Not Logo.Contains(".") Then Logo &= ".cmp"
         End If
         DR.Close()
     End Sub
@@ -263,7 +264,7 @@ Public Class CReport
             Logo = ""
         Else
             L = DR.Fields("Description").Value
-            ' Unlike the default logo, the stored file name gets ".cmp" appended here.
+            ' FmLogos stores the name without its extension and saves the picture as .cmp.
             Logo = L.Split("|")(1) & ".cmp"
         End If
         DR.Close()

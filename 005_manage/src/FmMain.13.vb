@@ -37,6 +37,8 @@ Partial Public Class FmMain
 			' position, which as a 0-based Substring start skips just past it. "Main|logo.png"
 			' gives 5 and "logo.png". With no bar, InStr returns 0 and the whole text is used.
 			Temp = Temp.Substring(InStr(Temp, "|"))
+			' FmLogos stores the name without its extension and saves the picture as .cmp.
+			If Not Temp.Contains(".") Then Temp &= ".cmp"
 			Try
 				ImLogo.Image = Image.FromFile(PicPath & Temp)
 			Catch

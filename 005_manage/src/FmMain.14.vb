@@ -373,6 +373,7 @@ Partial Public Class FmMain
 
         If (Not SavePage(Me.TBAdmin.SelectedTab.Text)) Then
             e.Cancel = True
+            Exit Sub
         End If
 
         If e.Tab.Index = 1 Then

@@ -486,9 +486,9 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRClientEmail_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GRClientEmail_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GRClientEmail.DoubleClick
         If GRClientEmail.Row = -1 Or GRClientEmail.Splits(0).Rows.Count = 0 Then Exit Sub
-        PBEditEmails_Click(Me, Nothing)
+        PBEditEmail_Click(Me, Nothing)
     End Sub
 
     Private Sub PBRemoveEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBRemoveEmail.Click

@@ -16,11 +16,13 @@ Partial Public Class FmMain
         If EnClientName.Enabled = False Then
             e.Cancel = True
             MsgBox("A client must be selected to view information. Search for client above.", , Security.Title)
+            Exit Sub
         End If
         ' The current page is saved before leaving it. If the save fails, the tab change is
         ' cancelled.
         If Not SavePage(TBClient.SelectedTab.Text) Then
             e.Cancel = True
+            Exit Sub
         End If
 
         ' e.Tab is the tab being switched to. Its data is loaded before it is shown, and the

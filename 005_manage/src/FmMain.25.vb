@@ -250,8 +250,8 @@ Partial Public Class FmMain
         ' start form. This form closes so it can open again under the new state.
         If Not Security.Demo Then
             LogoffFlag = True
-            FmStart.RefreshScreen()
-            FmStart.Show()
+            FStart.RefreshScreen()
+            FStart.Show()
             Me.Close()
         End If
     End Sub

@@ -358,15 +358,15 @@ Partial Public Class FmMain
 
                 ' The tab being left is saved first, and a failed save keeps the user on it. This
                 ' runs before the admin check, so the page is saved even when entry is refused.
-                If Not SavePage(TBAdmin.SelectedTab.Text) Then e.Cancel = True
+                If Not SavePage(TBAdmin.SelectedTab.Text) Then e.Cancel = True : Exit Sub
 
             Case "Clients"
 
-                If Not SavePage(TBClient.SelectedTab.Text) Then e.Cancel = True
+                If Not SavePage(TBClient.SelectedTab.Text) Then e.Cancel = True : Exit Sub
 
             Case "Cash Register"
 
-                If Not ChangeRegisterPage() Then e.Cancel = True
+                If Not ChangeRegisterPage() Then e.Cancel = True : Exit Sub
 
         End Select
 

@@ -60,7 +60,7 @@ Partial Public Class FmMain
     Dim GRPurchasesGridData As New DataTable
     Dim GRRegisterGridData As New DataTable
     Dim GRPaymentsGridData As New DataTable
-    Dim GRWorkHoursGridData As New DataTable
+    Friend GRWorkHoursGridData As New DataTable
     ''' <summary>
     ''' Like the grid tables above, this starts empty and is shared for the form's lifetime, so it
     ''' keeps its contents until code replaces or clears it.

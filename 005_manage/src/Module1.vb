@@ -27,6 +27,12 @@ Module Module1
     Public FMain As FmMain
     Public FStart As FmStart
     Public DsHours As CADORecordset
+    ' Query timing kept by the recordset (linked from 004) when DebugFlag is set.
+    Public DebugFlag As Boolean = False
+    Public DebugTotalTime As Double = 0
+    Public DebugQueryCount As Double = 0
+    Public DebugMaxTime As Double = 0
+    Public DebugMinTime As Double = 0
 
 
     Public Sub CheckForUpdate(Optional ByVal ShowMsg As Boolean = False)
@@ -358,11 +364,17 @@ L0:
         End If
         Exit Function
     End Function
+    ''' <summary>
+    ''' Help for the forms linked from 004_Fitness3 (FmLogos): the topic S of the help at HelpPath.
+    ''' </summary>
+    Public Sub AppHelp(ByRef ParentForm As System.Windows.Forms.Form, ByVal S As String, Optional ByVal F As String = "B")
+        Help.ShowHelp(ParentForm, HelpPath, S)
+    End Sub
     Public Function SetReg(ByVal Key As String, ByVal Val As String) As Boolean
         SaveSetting(Security.OldTitle, Security.Section, Key, Val)
         SetReg = True
     End Function
-    Public Function GetReg(ByRef Name As String, ByRef Def As String) As String
+    Public Function GetReg(ByRef Name As String, Optional ByRef Def As String = "") As String
         GetReg = GetSetting(Security.OldTitle, Security.Section, Name, Def)
     End Function
     Public Function IsNumber(ByVal Value As String) As Boolean

@@ -3,8 +3,63 @@ Module Pic
     Public Declare Auto Function CreateDC Lib "gdi32" (ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
     Public Declare Function DeleteDC Lib "gdi32.dll" (ByRef hDC As IntPtr) As Boolean
 
-    Private Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    ' kernel32's GetPrivateProfileStringA, which Mono can't call: copies the value of lpKeyName in
+    ' section [lpApplicationName] of the INI file lpFileName (or lpDefault) into lpReturnedString,
+    ' cut to nSize - 1 characters, and returns its length.
+    Private Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+        Dim Line As String, InSection As Boolean = False, Value As String = lpDefault
+        Try
+            If IO.File.Exists(lpFileName) Then
+                For Each Line In IO.File.ReadAllLines(lpFileName)
+                    Line = Line.Trim
+                    If Line.StartsWith("[") Then
+                        InSection = String.Compare(Line, "[" & lpApplicationName & "]", True) = 0
+                    ElseIf InSection And InStr(Line, "=") > 0 Then
+                        If String.Compare(Line.Substring(0, InStr(Line, "=") - 1).Trim, lpKeyName, True) = 0 Then
+                            Value = Line.Substring(InStr(Line, "=")).Trim
+                            Exit For
+                        End If
+                    End If
+                Next
+            End If
+        Catch
+        End Try
+        If Value.Length > nSize - 1 Then Value = Value.Substring(0, nSize - 1)
+        lpReturnedString.Length = 0
+        lpReturnedString.Append(Value)
+        Return Value.Length
+    End Function
+    ' kernel32's WritePrivateProfileStringA: sets lpKeyName=lpString in section [lpApplicationName]
+    ' of lpFileName, adding the file, section or key as needed. Returns 0 when it can't be written.
+    Private Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Dim Lines As New List(Of String), I As Integer, Sec As Integer = -1, Last As Integer = -1
+        Try
+            If IO.File.Exists(lpFileName) Then Lines.AddRange(IO.File.ReadAllLines(lpFileName))
+            For I = 0 To Lines.Count - 1
+                If Lines(I).Trim.StartsWith("[") Then
+                    If Sec >= 0 Then Exit For
+                    If String.Compare(Lines(I).Trim, "[" & lpApplicationName & "]", True) = 0 Then Sec = I : Last = I
+                ElseIf Sec >= 0 And Lines(I).Trim <> "" Then
+                    Last = I
+                    If String.Compare(Lines(I).Split("="c)(0).Trim, lpKeyName, True) = 0 Then
+                        Lines(I) = lpKeyName & "=" & lpString
+                        Last = -1
+                        Exit For
+                    End If
+                End If
+            Next
+            If Sec < 0 Then
+                Lines.Add("[" & lpApplicationName & "]")
+                Lines.Add(lpKeyName & "=" & lpString)
+            ElseIf Last >= 0 Then
+                Lines.Insert(Last + 1, lpKeyName & "=" & lpString)
+            End If
+            IO.File.WriteAllLines(lpFileName, Lines.ToArray)
+            Return 1
+        Catch
+            Return 0
+        End Try
+    End Function
     Private Const PHYSICALOFFSETX As Integer = 112
     Private Const PHYSICALOFFSETY As Integer = 113
     Private Const HORZRES As Integer = 8
@@ -13,8 +68,21 @@ Module Pic
     Private Const VERTSIZE As Integer = 6
     Public Const SW_SHOWNORMAL As Short = 1
 
-    Declare Function GetDesktopWindow Lib "user32" () As Integer
-    Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+    ' user32's GetDesktopWindow: there is no desktop window handle to give here.
+    Function GetDesktopWindow() As Integer
+        Return 0
+    End Function
+    ' shell32's ShellExecuteA: opens lpFile with the program the system associates with it.
+    ' Returns a value above 32 on success, 2 (file not found) or 31 (no association) otherwise.
+    Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+        If Not IO.File.Exists(lpFile) Then Return 2
+        Try
+            Process.Start(New ProcessStartInfo(lpFile, lpParameters) With {.UseShellExecute = True})
+            Return 42
+        Catch
+            Return 31
+        End Try
+    End Function
 
     Public Function GetIni(ByVal Section As String, ByVal Key As String, ByVal Filename As String) As String
         Dim rtn As Integer

@@ -65,6 +65,56 @@ Namespace My.Resources
             End Get
         End Property
 
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (a button of FmLogos, linked from 004_Fitness3).
+        '''</summary>
+        Friend ReadOnly Property add_A() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("add_A", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (a button of FmLogos, linked from 004_Fitness3).
+        '''</summary>
+        Friend ReadOnly Property delete_A() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("delete_A", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (a button of FmLogos, linked from 004_Fitness3).
+        '''</summary>
+        Friend ReadOnly Property done_A() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("done_A", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (a button of FmLogos, linked from 004_Fitness3).
+        '''</summary>
+        Friend ReadOnly Property help_A() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("help_A", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap (a button of FmLogos, linked from 004_Fitness3).
+        '''</summary>
+        Friend ReadOnly Property setdefault_63x35() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("setdefault_63x35", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
     End Module
 
 End Namespace
