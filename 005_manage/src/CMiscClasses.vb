@@ -223,6 +223,8 @@ Public Class CFields
     Public FieldType As Type
     Public AllowDBNull As Boolean
     Public MaxLength As Int64
+    ' Set by the linked recordset's Fields() (004_Fitness3's CADO.vb).
+    Friend Recordset As CADORecordset
     ''' <summary>
     ''' DBNull counts as length 0; any other Value must have a Length member.
     ''' </summary>
