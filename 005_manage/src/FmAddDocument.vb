@@ -1,0 +1,97 @@
+''' <summary>
+''' Adds or edits a client-communication document: DocType "E" an e-mail, kept as HTML (the body
+''' CDocument.EmailDocument sends), "P" a postcard, kept as RTF (the text the postcard reports
+''' print). The file lives in PicPath under FileName; its name and type are a Documents row.
+''' </summary>
+Public Class FmAddDocument
+
+    Public DocType As String = "E"
+    ''' <summary>The document's file in PicPath; empty for a new document.</summary>
+    Public FileName As String = ""
+    ''' <summary>A postcard's size: 3.5 x 5 inches when True, else 4 x 6.</summary>
+    Public Postcard35 As Boolean = True
+
+    Private Changed As Boolean
+
+    Private Function DocFormat() As TXTextControl.StreamType
+        If DocType = "E" Then Return TXTextControl.StreamType.HTMLFormat
+        Return TXTextControl.StreamType.RichTextFormat
+    End Function
+
+    Private Sub FmAddDocument_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim Cmd As OleDb.OleDbCommand
+
+        Me.Text = IIf(DocType = "E", "Email", "Postcard") & " - " & Security.Title
+        ' Page size in hundredths of an inch: CDocument.PrintDocument picks the 4 x 6 layout for a
+        ' width above 500.
+        If DocType = "P" Then TX.PageSize = IIf(Postcard35, New Size(500, 350), New Size(600, 400))
+
+        If FileName <> "" Then
+            Cmd = New OleDb.OleDbCommand("Select DocName from Documents where FileName = ?", DB)
+            Cmd.Parameters.AddWithValue("FileName", FileName)
+            EnName.Text = CStr(Cmd.ExecuteScalar() & "")
+            Try
+                TX.Load(PicPath & FileName, DocFormat())
+            Catch ex As Exception
+                MsgBox("Unable to open " & PicPath & FileName & ". " & ex.Message, , Security.Title)
+            End Try
+        End If
+        Changed = False
+    End Sub
+
+    Private Sub PBOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBOk.Click
+        Dim Cmd As OleDb.OleDbCommand
+        Dim DocId As Integer
+
+        If Len(Trim(EnName.Text)) = 0 Then
+            MsgBox("A Name must be entered.", , Security.Title)
+            Exit Sub
+        End If
+
+        If FileName = "" Then
+            Cmd = New OleDb.OleDbCommand("Select Max(DocId) from Documents", DB)
+            DocId = Val(Cmd.ExecuteScalar() & "") + 1
+            FileName = "Doc" & DocId & IIf(DocType = "E", ".htm", ".rtf")
+            Cmd = New OleDb.OleDbCommand("Insert into Documents (DocId, DocName, DocType, FileName) Values (?, ?, ?, ?)", DB)
+            Cmd.Parameters.AddWithValue("DocId", DocId)
+            Cmd.Parameters.AddWithValue("DocName", Trim(EnName.Text))
+            Cmd.Parameters.AddWithValue("DocType", DocType)
+            Cmd.Parameters.AddWithValue("FileName", FileName)
+        Else
+            Cmd = New OleDb.OleDbCommand("Update Documents Set DocName = ? where FileName = ?", DB)
+            Cmd.Parameters.AddWithValue("DocName", Trim(EnName.Text))
+            Cmd.Parameters.AddWithValue("FileName", FileName)
+        End If
+
+        Try
+            TX.Save(PicPath & FileName, DocFormat())
+        Catch ex As Exception
+            MsgBox("Unable to save " & PicPath & FileName & ". " & ex.Message, , Security.Title)
+            Exit Sub
+        End Try
+        Cmd.ExecuteNonQuery()
+        Changed = False
+        Me.Close()
+    End Sub
+
+    Private Sub PBCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Edited(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnName.TextChanged, TX.Changed
+        Changed = True
+    End Sub
+
+    Private Sub FmAddDocument_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If Changed Then
+            If MsgBox("Are you sure you want to exit without saving changes?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.No Then
+                e.Cancel = True
+            End If
+        End If
+    End Sub
+
+    Private Sub PBHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBHelp.Click
+        Help.ShowHelp(Me, HelpPath, "html\managementMakerhelp copy\admin_adminsetup_clientcomm.html")
+    End Sub
+
+End Class
