@@ -19,17 +19,13 @@ Public Class FmAddDocument
     End Function
 
     Private Sub FmAddDocument_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Cmd As OleDb.OleDbCommand
-
         Me.Text = IIf(DocType = "E", "Email", "Postcard") & " - " & Security.Title
         ' Page size in hundredths of an inch: CDocument.PrintDocument picks the 4 x 6 layout for a
         ' width above 500.
         If DocType = "P" Then TX.PageSize = IIf(Postcard35, New Size(500, 350), New Size(600, 400))
 
         If FileName <> "" Then
-            Cmd = New OleDb.OleDbCommand("Select DocName from Documents where FileName = ?", DB)
-            Cmd.Parameters.AddWithValue("FileName", FileName)
-            EnName.Text = CStr(Cmd.ExecuteScalar() & "")
+            EnName.Text = CStr(SQLCommand("Select DocName from Documents where FileName = ?", FileName).ExecuteScalar() & "")
             Try
                 TX.Load(PicPath & FileName, DocFormat())
             Catch ex As Exception
@@ -49,18 +45,11 @@ Public Class FmAddDocument
         End If
 
         If FileName = "" Then
-            Cmd = New OleDb.OleDbCommand("Select Max(DocId) from Documents", DB)
-            DocId = Val(Cmd.ExecuteScalar() & "") + 1
+            DocId = Val(SQLCommand("Select Max(DocId) from Documents").ExecuteScalar() & "") + 1
             FileName = "Doc" & DocId & IIf(DocType = "E", ".htm", ".rtf")
-            Cmd = New OleDb.OleDbCommand("Insert into Documents (DocId, DocName, DocType, FileName) Values (?, ?, ?, ?)", DB)
-            Cmd.Parameters.AddWithValue("DocId", DocId)
-            Cmd.Parameters.AddWithValue("DocName", Trim(EnName.Text))
-            Cmd.Parameters.AddWithValue("DocType", DocType)
-            Cmd.Parameters.AddWithValue("FileName", FileName)
+            Cmd = SQLCommand("Insert into Documents (DocId, DocName, DocType, FileName) Values (?, ?, ?, ?)", DocId, Trim(EnName.Text), DocType, FileName)
         Else
-            Cmd = New OleDb.OleDbCommand("Update Documents Set DocName = ? where FileName = ?", DB)
-            Cmd.Parameters.AddWithValue("DocName", Trim(EnName.Text))
-            Cmd.Parameters.AddWithValue("FileName", FileName)
+            Cmd = SQLCommand("Update Documents Set DocName = ? where FileName = ?", Trim(EnName.Text), FileName)
         End If
 
         Try

@@ -65,7 +65,7 @@ Public Class FmStart
         If GetReg("CheckUpdate", "True") = "True" Then CheckForUpdate()
 
         ' As after registering (FmSerial): a licensed copy needs an administrator to log in as.
-        If Not Security.Demo AndAlso Query("Select Count(*) from Practitioner where not PractitionerLogin is null and DeleteFlag = False and Practitioner_Code > 1").Rows(0).Item(0) = 0 Then
+        If Not Security.Demo AndAlso OpenTable("Select Count(*) from Practitioner where not PractitionerLogin is null and DeleteFlag = False and Practitioner_Code > 1").Rows(0).Item(0) = 0 Then
             Dim F As New FmAddStaff
             F.MustAdd = True
             F.ShowDialog()
@@ -85,23 +85,6 @@ Public Class FmStart
     End Function
 
     ''' <summary>
-    ''' Runs SQL whose ? marks take Values in order.
-    ''' </summary>
-    Private Function Command(ByVal SQL As String, ByVal Values() As Object) As OleDb.OleDbCommand
-        Command = New OleDb.OleDbCommand(SQL, DB)
-        For Each V As Object In Values
-            Command.Parameters.AddWithValue("P" & Command.Parameters.Count, V)
-        Next
-    End Function
-
-    Private Function Query(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim T As New DataTable
-        Dim DA As New OleDb.OleDbDataAdapter(Command(SQL, Values))
-        DA.Fill(T)
-        Return T
-    End Function
-
-    ''' <summary>
     ''' Checks the user id and password (kept in upper case) against the staff the program lists:
     ''' the sample trainer (code 1) in a demonstration copy, the others otherwise. Sets the
     ''' logged-in staff member's name, code and administrator flag.
@@ -113,7 +96,7 @@ Public Class FmStart
         SQL = "Select Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerPassword from Practitioner "
         SQL = SQL & "where PractitionerLogin = ? and DeleteFlag = False and Practitioner_Code "
         SQL = SQL & IIf(Security.Demo, "= 1", "> 1")
-        T = Query(SQL, UCase(Trim(UserId)))
+        T = OpenTable(SQL, UCase(Trim(UserId)))
         If T.Rows.Count = 0 Then Return False
         If UCase(Trim(Password)) <> UCase(Trim(IIf(IsDBNull(T.Rows(0).Item(3)), "", T.Rows(0).Item(3)))) Then Return False
 
@@ -163,12 +146,12 @@ Public Class FmStart
             Code = Guid.NewGuid.ToString
             SetReg("NetworkCode", Code)
         End If
-        Command("Delete from ManageNetwork where NetworkCode = ? and WSFlag = True", New Object() {Code}).ExecuteNonQuery()
-        If Query("Select Count(*) from ManageNetwork where WSFlag = True").Rows(0).Item(0) >= Security.GetNetworkCopies Then
+        SQLCommand("Delete from ManageNetwork where NetworkCode = ? and WSFlag = True", Code).ExecuteNonQuery()
+        If OpenTable("Select Count(*) from ManageNetwork where WSFlag = True").Rows(0).Item(0) >= Security.GetNetworkCopies Then
             MsgBox("All " & Security.GetNetworkCopies & " network copies of " & Security.Title & " are in use.", , Security.Title)
             Return False
         End If
-        Command("Insert into ManageNetwork (NetworkCode, WSFlag) Values (?, True)", New Object() {Code}).ExecuteNonQuery()
+        SQLCommand("Insert into ManageNetwork (NetworkCode, WSFlag) Values (?, True)", Code).ExecuteNonQuery()
         Return True
     End Function
 
@@ -202,7 +185,7 @@ Public Class FmStart
             MsgBox("Enter your User Id to see your password reminder.", , Security.Title)
             Exit Sub
         End If
-        T = Query("Select Question from Practitioner where PractitionerLogin = ? and DeleteFlag = False", UCase(Trim(EnUserId.Text)))
+        T = OpenTable("Select Question from Practitioner where PractitionerLogin = ? and DeleteFlag = False", UCase(Trim(EnUserId.Text)))
         If T.Rows.Count = 0 OrElse IsDBNull(T.Rows(0).Item(0)) Then
             MsgBox("No password reminder was found for this User Id.", , Security.Title)
         Else

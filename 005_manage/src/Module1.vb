@@ -370,6 +370,24 @@ L0:
     Public Sub AppHelp(ByRef ParentForm As System.Windows.Forms.Form, ByVal S As String, Optional ByVal F As String = "B")
         Help.ShowHelp(ParentForm, HelpPath, S)
     End Sub
+    ''' <summary>
+    ''' A command on DB whose ? marks take Values in order.
+    ''' </summary>
+    Public Function SQLCommand(ByVal SQL As String, ByVal ParamArray Values() As Object) As OleDb.OleDbCommand
+        SQLCommand = New OleDb.OleDbCommand(SQL, DB)
+        For Each V As Object In Values
+            SQLCommand.Parameters.AddWithValue("P" & SQLCommand.Parameters.Count, V)
+        Next
+    End Function
+    ''' <summary>
+    ''' The rows of a query on DB whose ? marks take Values in order.
+    ''' </summary>
+    Public Function OpenTable(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        Dim DA As New OleDb.OleDbDataAdapter(SQLCommand(SQL, Values))
+        DA.Fill(T)
+        Return T
+    End Function
     Public Function SetReg(ByVal Key As String, ByVal Val As String) As Boolean
         SaveSetting(Security.OldTitle, Security.Section, Key, Val)
         SetReg = True
