@@ -20,7 +20,7 @@ Public Class RPClientInfo
         Rows.Rows.Add("Address", Trim(C.Address1 & " " & C.Address2))
         Rows.Rows.Add("", Trim(C.City & " " & C.State & " " & C.Zip & " " & C.Country))
         Rows.Rows.Add("Date of Birth", IIf(C.DOB > #1/1/1900#, Format(C.DOB, "short date"), ""))
-        Rows.Rows.Add("Gender", Switch(C.Gender = "M", "Male", C.Gender = "F", "Female", True, ""))
+        Rows.Rows.Add("Gender", Microsoft.VisualBasic.Switch(C.Gender = "M", "Male", C.Gender = "F", "Female", True, ""))
         Rows.Rows.Add("Height", C.GetHeight())
         Rows.Rows.Add("Occupation", C.Occupation)
         Rows.Rows.Add("Emergency Contact", Trim(C.Contact & " " & C.ContactPhone))

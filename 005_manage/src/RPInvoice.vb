@@ -41,7 +41,7 @@ Public Class RPInvoice
     End Function
 
     Private Function Box(ByVal S As String, ByVal X As Single, ByVal Y As Single, ByVal W As Single, Optional ByVal Bold As Boolean = False, Optional ByVal Right As Boolean = False) As AR.Label
-        Return New AR.Label With {.Text = S, .Location = New PointF(X, Y), .Size = New SizeF(W, 0.19!), .Font = New Font("Arial", 9, IIf(Bold, FontStyle.Bold, FontStyle.Regular)), .Alignment = IIf(Right, AR.TextAlignment.Right, AR.TextAlignment.Left)}
+        Return New AR.Label With {.Text = S, .Location = New PointF(X, Y), .Size = New SizeF(W, 0.19!), .Font = New Font("Arial", 9, If(Bold, FontStyle.Bold, FontStyle.Regular)), .Alignment = IIf(Right, AR.TextAlignment.Right, AR.TextAlignment.Left)}
     End Function
 
     Protected Overrides Sub AddSections()
@@ -81,7 +81,7 @@ Public Class RPInvoice
                 S = "Amount Due: " & Format(Due, "currency")
         End Select
         If RptSettings.Paid Then
-            S = "Paid by " & Switch(RptSettings.PaymentCode = "C", "Cash", RptSettings.PaymentCode = "H", "Check # " & RptSettings.CheckNumber, _
+            S = "Paid by " & Microsoft.VisualBasic.Switch(RptSettings.PaymentCode = "C", "Cash", RptSettings.PaymentCode = "H", "Check # " & RptSettings.CheckNumber, _
                 RptSettings.PaymentCode = "A", "American Express", RptSettings.PaymentCode = "V", "Visa", RptSettings.PaymentCode = "M", "MasterCard", _
                 RptSettings.PaymentCode = "D", "Discover", True, "Other") & ". Thank you."
             If RptSettings.Tendered >= 0 Then

@@ -20,7 +20,7 @@ Public Class RPPriceList
         T.Columns.Add("Unit", GetType(Double))
         For Each R As DataRow In T.Rows
             ' ItemCode: S a session, C a class, I an item for sale.
-            R("Type") = Switch(R("ItemCode") & "" = "S", "Session", R("ItemCode") & "" = "C", "Class", True, "Item")
+            R("Type") = Microsoft.VisualBasic.Switch(R("ItemCode") & "" = "S", "Session", R("ItemCode") & "" = "C", "Class", True, "Item")
             If Not IsDBNull(R("Quantity")) AndAlso R("Quantity") > 0 AndAlso Not IsDBNull(R("Price")) Then R("Unit") = Math.Round(R("Price") / R("Quantity"), 2)
         Next
         Return T
