@@ -29,7 +29,16 @@ Public Class CCalSync
     Public Sub SpinUp()
         Dim O As New Threading.ThreadStart(AddressOf StartSync)
         T = New Threading.Thread(O)
+        T.IsBackground = True
         T.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Ends the polling thread, when the window it reports to closes.
+    ''' </summary>
+    Public Sub SpinDown()
+        TTimer.Stop()
+        If T IsNot Nothing Then T.Abort()
     End Sub
 
     Private Sub TTimer_Tick(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles TTimer.Elapsed

@@ -699,9 +699,9 @@ Public Class CClient
         SQL = SQL & ItemId.ToString
         SQL = SQL & " and not Purchases.Description like '"
         If Pic.GetIni("ElteTo", "SQLServer", Application.StartupPath & "\ElteTo.ini") = "True" Then
-            SQL = SQL & "Cancel Fee* "
+            SQL = SQL & "Cancel Fee*"
         Else
-            SQL = SQL & "Cancel Fee% "
+            SQL = SQL & "Cancel Fee%"
         End If
         SQL = SQL & "' group by [Name], Items.ItemId order by [Name] "
         rs.Open(SQL, DB)

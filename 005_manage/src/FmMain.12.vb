@@ -69,17 +69,18 @@ Partial Public Class FmMain
     Private Sub PrintStaffSchedule(ByVal Print As Boolean)
         Dim I As Integer
         Dim O As Owner = Nothing
+        Dim WasVisible As New List(Of Boolean)
         ' Hides every owner except the selected staff member, so the printed or previewed schedule
         ' shows one person. Keys are compared trimmed, against the id as a string.
         For Each O In DInfo.Owners
+            WasVisible.Add(O.Visible)
             If O.Key.Trim = CStr(CmStaff.SelectedItem.id) Then
             Else
                 O.Visible = False
             End If
         Next O
 
-        ' A job already in progress blocks a new one. Nothing is hidden-state reset here, because
-        ' the owner visibility loop above has already run.
+        ' A job already in progress blocks a new one.
         If INDoc.IsPrinting Then
             MsgBox("Printer error. Unable to print schedule. Please restart and make sure the printers are configured correctly.", MsgBoxStyle.OkOnly, Security.Title)
         Else
@@ -116,16 +117,16 @@ Partial Public Class FmMain
             Catch ex As Exception
                 MsgBox("Unable to print: " & ex.Message, MsgBoxStyle.OkOnly, Security.Title)
             End Try
-            ' Makes owners visible again after the job. Owners were hidden above only so the
-            ' printout shows one staff member.
-            For I = 1 To DInfo.Owners.Count - 1
-                DInfo.Owners(I).Visible = True
-            Next
             ' Reset returns the print document to its defaults. The calendar look is then assigned
             ' again so the next preview or print still uses it.
             INDoc.Reset()
             INDoc.CalendarLook = DLook
         End If
+        ' Owners were hidden above only so the printout shows one staff member; each gets back
+        ' the visibility it had.
+        For I = 0 To DInfo.Owners.Count - 1
+            DInfo.Owners(I).Visible = WasVisible(I)
+        Next
     End Sub
 
     Private Sub PBStaffPrintSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBStaffPrintSchedule.Click
@@ -409,9 +410,8 @@ Partial Public Class FmMain
             MsgBox("Select an item to edit.", MsgBoxStyle.OkOnly, Security.Title)
             Exit Sub
         End If
-        ' The grid row number is used as an index into Items, because PopulateItems adds rows in
-        ' list order.
-        Form.Item = Items.GetItemFromList(GRItems.Row)
+        ' The row's hidden ItemId finds the item, whatever order the grid is sorted in.
+        Form.Item = Items.GetItem(GRItems.Columns("ItemId").Value)
         Form.ShowDialog(Me)
         PopulateItems()
     End Sub
@@ -421,9 +421,13 @@ Partial Public Class FmMain
     End Sub
 
     Private Sub PBDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBDeleteItem.Click
+        If GRItems.Row = -1 Or GRItems.Splits(0).Rows.Count = 0 Then
+            MsgBox("Select an item to delete.", MsgBoxStyle.OkOnly, Security.Title)
+            Exit Sub
+        End If
         If MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.No Then Exit Sub
         Dim FItem As CItem
-        FItem = Items.GetItemFromList(GRItems.Row)
+        FItem = Items.GetItem(GRItems.Columns("ItemId").Value)
         ' Items that have been purchased or are on the schedule cannot be deleted.
         If FItem.IsInUse = True Then
             MsgBox("Unable to delete item. It has either been purchased and/or it is on the schedule.", MsgBoxStyle.OkOnly, Security.Title)

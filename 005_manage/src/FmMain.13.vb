@@ -250,8 +250,8 @@ Partial Public Class FmMain
 	''' rerun only touches what is still missing.
 	''' </summary>
 	Private Sub PBAdminFix_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAdminFix.Click
-		' Holds both item and client ids. CShort raises OverflowException for values above 32767.
-		Dim ItemId As Short
+		' Holds both item and client ids.
+		Dim ItemId As Integer
 		Dim RS1 As New CADORecordset
 		Dim RS2 As New CADORecordset
 		Dim RS3 As New CADORecordset
@@ -277,7 +277,7 @@ Partial Public Class FmMain
 				If fm.CancelFlag Then
 					ItemId = -1
 				Else
-					ItemId = CShort(fm.AnswerId)
+					ItemId = CInt(fm.AnswerId)
 				End If
 			Else
 				ItemId = RS2.Fields(0).Value
@@ -319,7 +319,7 @@ Partial Public Class FmMain
 						If fm.CancelFlag Then
 							ItemId = -1
 						Else
-							ItemId = CShort(fm.AnswerId)
+							ItemId = CInt(fm.AnswerId)
 						End If
 					Else
 						ItemId = RS3.Fields(0).Value

@@ -277,9 +277,11 @@ DONE:
         ' Columns 0 to 3 are read as DataKey, OwnerKey, start and end.
         Appoints = DInfo.GetAppointmentsInRange(GRClientSchedule.Columns(2).Value, GRClientSchedule.Columns(3).Value, DInfo.Owners(GRClientSchedule.Columns(1).Value))
 
-        Do Until Appoints.Item(I).DataKey = GRClientSchedule.Columns(0).Value
+        Do Until I = Appoints.Count OrElse Appoints.Item(I).DataKey = GRClientSchedule.Columns(0).Value
             I = I + 1
         Loop
+        ' The row's appointment is no longer on the schedule: there is nothing to open.
+        If I = Appoints.Count Then Exit Sub
 
         DInfo.DisplayAppointmentDialog(Appoints(I))
 

@@ -118,10 +118,9 @@ Partial Public Class FmMain
             RE.StartDate = CmClientStart.Value
             RE.EndDate = CmClientEnd.Value
             RE.rptSessionsByClient = True
+            PV.RptSettings = RE
+            PV.Show(Me)
         End If
-
-        PV.RptSettings = RE
-        PV.Show(Me)
     End Sub
 
     Private Sub PBClientSchPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBClientSchPrint.Click
@@ -135,12 +134,15 @@ Partial Public Class FmMain
             PrintClientSchedule(False)
         End If
 
-        If CBClientApptReport.Checked = True Then
-            RE.Client = Client
-            RE.StartDate = CmClientStart.Value
-            RE.EndDate = CmClientEnd.Value
-            RE.rptSessionsByClient = True
+        If CBClientApptReport.Checked = False Then Exit Sub
+        If Security.Demo Then
+            MsgBox("Unable to print in demonstration mode.  Please use Print Preview to see the report or purchase the program.", MsgBoxStyle.OkOnly, Security.Title)
+            Exit Sub
         End If
+        RE.Client = Client
+        RE.StartDate = CmClientStart.Value
+        RE.EndDate = CmClientEnd.Value
+        RE.rptSessionsByClient = True
 
         Dim report As DataDynamics.ActiveReports.ActiveReport3 = RE.GetReport()
         report.Document.Name = Security.Title
@@ -254,9 +256,9 @@ Partial Public Class FmMain
 
             ' A fee date before the membership began means no fee is due yet. Example: start on
             ' the 30th of one month, today the 15th of a 28-day month: the 28th is ahead, so the
-            ' date steps back to the 28th of the start month, which is before the start. Exit Sub
-            ' ends the whole routine here, not just this membership.
-            If MMembership < MDate.Date Then Exit Sub
+            ' date steps back to the 28th of the start month, which is before the start. The next
+            ' membership is looked at then.
+            If MMembership < MDate.Date Then MS.MoveNext() : Continue Do
 
             ' Fee purchases are marked by ItemId -2, with the membership in PriceId and the fee
             ' date in MembershipDate. A matching row means this period was already charged, so no

@@ -115,8 +115,8 @@ Partial Public Class FmMain
             GRClientPurchases.Columns(2).NumberFormat = "Currency"
             GRClientPurchases.Splits(0).DisplayColumns(2).FetchStyle = True
         Else
-            GRInvoices.Refresh()
-            GRInvoices.SelectedRows.Clear()
+            GRClientPurchases.Refresh()
+            GRClientPurchases.SelectedRows.Clear()
         End If
 
     End Sub
@@ -283,6 +283,8 @@ Partial Public Class FmMain
         Dim C As New CClient(GRClientPurchases.Columns(0).Value)
         Dim InvId As Long
         InvId = GenerateInvoice(C)
+        ' -1: the client had nothing left to invoice.
+        If InvId = -1 Then PopulateInvoices() : Exit Sub
         If CBInvoiceDoNotPrint.Checked = False Then
             PrintInvoice(InvId, False, -1)
         End If
@@ -374,8 +376,8 @@ Partial Public Class FmMain
             MsgBox("An invoice must be selected in order to export.", , Security.Title)
             Exit Sub
         End If
-        ' The fourth column passed is Amount Owed.
-        ExportInvoice(GRInvoices.Columns(1).Value, GRInvoices.Columns(3).Value, False, -1)
+        ' The client name (column 4) names the exported file.
+        ExportInvoice(GRInvoices.Columns(1).Value, GRInvoices.Columns(4).Value, False, -1)
     End Sub
 
 
@@ -394,11 +396,11 @@ Partial Public Class FmMain
             Exit Sub
         End If
         ' The payment form is filled from the selected row: ClientId from column 7, name from
-        ' column 4, amount from column 2.
+        ' column 4, amount owed from column 3.
         F.ClientId = GRInvoices.Columns(7).Value
         F.PaymentDate = Date.Now
         F.ClientName = GRInvoices.Columns(4).Value
-        F.Amount = GRInvoices.Columns(2).Value
+        F.Amount = GRInvoices.Columns(3).Value
         F.ShowDialog(Me)
         ' Invoices are recalculated and the grid reloaded only when the payment was not cancelled.
         If Not F.CancelFlag Then

@@ -205,7 +205,7 @@ Partial Public Class FmMain
             'Fix screen violations
             L = GetReg("X", "0")
             ' Positions off the primary screen are reset to 1. Width and height outside the screen
-            ' fall back to fixed sizes.
+            ' fall back to the screen's.
             If L < 0 Or L > Screen.PrimaryScreen.Bounds.Width Then L = 1
             Me.Left = L
 
@@ -214,7 +214,7 @@ Partial Public Class FmMain
             Me.Top = L
 
             L = GetReg("Width", "795")
-            If L < 1 Or L > Screen.PrimaryScreen.Bounds.Width Then L = 9540
+            If L < 1 Or L > Screen.PrimaryScreen.Bounds.Width Then L = Screen.PrimaryScreen.Bounds.Width
             Me.Width = L
 
             L = GetReg("Height", "566")
@@ -226,7 +226,8 @@ Partial Public Class FmMain
         If GetReg("AutoSync", "False") = "True" Then
             ' The sync object shares the table that the schedule binds to, and its changes arrive
             ' through RemoteModify.
-            CalSync = New CCalSync(DB, DsSchedule.Tables("Appointments"))
+            ' It polls on a connection of its own, beside the one the window uses.
+            CalSync = New CCalSync(New OleDbConnection(DB.ConnectionString), DsSchedule.Tables("Appointments"))
             CalSync.SpinUp()
         End If
 
@@ -251,6 +252,8 @@ Partial Public Class FmMain
             e.Cancel = True
             Exit Sub
         End If
+
+        If CalSync IsNot Nothing Then CalSync.SpinDown()
 
         Pnl = New FmProgressMsg
 
@@ -530,6 +533,12 @@ Partial Public Class FmMain
         Dim L As Integer
         Dim I As Integer
         Dim NewRow As DataRow
+
+        ' The sync thread raises this; the bound schedule table is changed on the window's thread.
+        If InvokeRequired Then
+            Invoke(New Action(Of DataRow, String)(AddressOf RemoteModify), R, Action)
+            Exit Sub
+        End If
 
         If Action = "A" Then
 

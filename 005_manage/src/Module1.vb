@@ -171,7 +171,7 @@ L0:
 
         If Code = "" Then
             GetExerciseDemo = True
-        ElseIf Code.Substring(0, 4) = "40A0" Then
+        ElseIf Code.Length < 4 OrElse Code.Substring(0, 4) = "40A0" Then
             GetExerciseDemo = True
         Else
             GetExerciseDemo = False
@@ -183,7 +183,7 @@ L0:
 
         If code = "" Then
             GetExerciseDemo5 = True
-        ElseIf code.Substring(0, 4) = "50A0" Then
+        ElseIf code.Length < 4 OrElse code.Substring(0, 4) = "50A0" Then
             GetExerciseDemo5 = True
         Else
             GetExerciseDemo5 = False
@@ -195,7 +195,7 @@ L0:
 
         If Code = "" Then
             GetMakerDemo = True
-        ElseIf Code.Substring(0, 4) = "AAAA" Then
+        ElseIf Code.Length < 4 OrElse Code.Substring(0, 4) = "AAAA" Then
             GetMakerDemo = True
         Else
             GetMakerDemo = False
