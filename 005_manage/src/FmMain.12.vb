@@ -327,6 +327,9 @@ Partial Public Class FmMain
         'Type this as a cstaff but actually pass in a custom control item which represents a staff type
         Gridpopulate = CmStaff.SelectedItem
         FForm.PractitionerCode = Gridpopulate.Id
+        ' A new entry; the dialog clears CancelFlag only when it saves.
+        FForm.HourId = -1
+        FForm.CancelFlag = True
         FForm.ShowDialog(Me)
         ' The grid is reloaded only when the dialog was not cancelled.
         If FForm.CancelFlag = False Then
@@ -348,6 +351,7 @@ Partial Public Class FmMain
         FForm.PractitionerCode = Gridpopulate.Id
         ' Column 0 of the work-hours grid holds the hour id the dialog edits.
         FForm.HourId = CLng(GRWorkHours.Columns(0).Value)
+        FForm.CancelFlag = True
         FForm.ShowDialog(Me)
         If FForm.CancelFlag = False Then
             Gridpopulate.PopulateWorkHours(GRWorkHours)
