@@ -37,7 +37,7 @@ Partial Public Class FmMain
         StartDate = CmClientStart.Value
         ' Moves the start back to the Monday of its week, so the printout begins on a full week.
         ' Sunday goes back 6 days; Wednesday (3) goes back 2; Monday stays.
-        If StartDate.DayOfWeek = System.DayOfWeek.Sunday Then
+        If StartDate.DayOfWeek = DayOfWeek.Sunday Then
             StartDate = StartDate.AddDays(-6)
         ElseIf StartDate.DayOfWeek > 0 Then
             StartDate = StartDate.AddDays((StartDate.DayOfWeek - 1) * -1)

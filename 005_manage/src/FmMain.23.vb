@@ -370,10 +370,10 @@ Partial Public Class FmMain
             dStart = CmReportStartDate.Value
             ' The start moves back to Monday. Sunday goes back 6 days; other days go back
             ' DayOfWeek minus 1, so Thursday (4) goes back 3. Monday stays.
-            If dStart.DayOfWeek = System.DayOfWeek.Sunday Then
+            If dStart.DayOfWeek = DayOfWeek.Sunday Then
                 dStart = dStart.AddDays(-6)
-            ElseIf dStart.DayOfWeek > System.DayOfWeek.Sunday Then
-                dStart = dStart.AddDays(((dStart.DayOfWeek - System.DayOfWeek.Monday) * -1))
+            ElseIf dStart.DayOfWeek > DayOfWeek.Sunday Then
+                dStart = dStart.AddDays(((dStart.DayOfWeek - DayOfWeek.Monday) * -1))
             End If
             INDoc.StartDate = dStart
 
@@ -381,7 +381,7 @@ Partial Public Class FmMain
             dEnd = CmReportEndDate.Value
             ' The end moves forward to Sunday by 7 minus DayOfWeek, so Wednesday (3) moves 4 days.
             ' Sunday stays.
-            If dEnd.DayOfWeek > System.DayOfWeek.Sunday Then
+            If dEnd.DayOfWeek > DayOfWeek.Sunday Then
                 dEnd = dEnd.AddDays(7 - dEnd.DayOfWeek)
             End If
 
