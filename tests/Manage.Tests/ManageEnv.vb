@@ -1,0 +1,105 @@
+' A fresh database and HOME (TestEnv) with the state the licence check (CSecurity.Init) leaves for
+' a licensed copy, the settings pointing at the test's folder, a staff member to log in as, and a
+' helper that answers the program's message boxes.
+Imports System.Data.Common
+Imports System.Reflection
+
+Public NotInheritable Class ManageEnv
+    Implements IDisposable
+
+    Public ReadOnly Env As New TestEnv
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answerer As New Timer With {.Interval = 50}
+    ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
+    Public Answer As String = "OK"
+
+    Public Sub New(Optional ByVal Demo As Boolean = False)
+        Security = New CSecurity With {.Section = "ManagementMaker", .Title = "Management Maker", .OldTitle = "Management Maker",
+                                       .SerialNumber = If(Demo, "AAAAA", "12345"), .Demo = Demo}
+        SetReg("DBMPath", Env.Folder)
+        SetReg("PicPath", Env.Folder)
+        SetReg("CheckUpdate", "False")
+        If DB.State = ConnectionState.Open Then DB.Close()
+        DB = CType(Activator.CreateInstance(DB.GetType()), Object)
+        Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, Visible, StartDate) Values (-1, 'Unassigned', -1, #01/01/2000#)")
+        Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, Question, Visible, CalendarColor, StartDate) " &
+             "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
+        AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
+        Answerer.Start()
+    End Sub
+
+    ''' <summary>Runs SQL on a connection of the program's own OleDb classes.</summary>
+    Public Sub Exec(ByVal SQL As String)
+        Using C As DbConnection = Env.Connect(GetType(FmStart))
+            Dim Cmd = C.CreateCommand()
+            Cmd.CommandText = SQL
+            Cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Function Value(ByVal SQL As String) As Object
+        Using C As DbConnection = Env.Connect(GetType(FmStart))
+            Dim Cmd = C.CreateCommand()
+            Cmd.CommandText = SQL
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>The start form behind the licence check: paths, database and login done.</summary>
+    Public Function LoggedIn(Optional ByVal UserId As String = "admin", Optional ByVal Password As String = "secret") As FmStart
+        Dim F As New FmStart
+        FStart = F
+        Assert(F.StartUp(), "start-up")
+        Assert(F.Login(UserId, Password), "login")
+        Return F
+    End Function
+
+    Private Shared Sub Assert(ByVal B As Boolean, ByVal What As String)
+        If Not B Then Throw New InvalidOperationException(What & " failed")
+    End Sub
+
+    ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
+    Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If F.GetType().Name = "MessageBoxForm" Then
+                Dim Text = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
+                Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
+                Messages.Add(If(Msg, Text))
+                For Each B As Button In F.Controls.OfType(Of Button)()
+                    If B.Text.Replace("&", "") = Answer Then B.PerformClick() : Return
+                Next
+                F.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>A Friend member of a form (a control or field) by name.</summary>
+    Public Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
+        Dim T = O.GetType()
+        Dim Flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+        Dim P = T.GetProperty(Name, Flags)
+        If P IsNot Nothing Then Return P.GetValue(O)
+        Return T.GetField(Name, Flags).GetValue(O)
+    End Function
+
+    ''' <summary>Calls a private handler or method of O.</summary>
+    Public Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return O.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(O, Args)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        Try
+            If FMain IsNot Nothing AndAlso Not FMain.IsDisposed Then
+                Member(FMain, "LogoffFlag")
+                FMain.GetType().GetField("LogoffFlag", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(FMain, True)
+                FMain.Close()
+            End If
+        Catch
+        End Try
+        FMain = Nothing
+        If DB.State = ConnectionState.Open Then DB.Close()
+        Env.Dispose()
+    End Sub
+
+End Class
