@@ -21,7 +21,6 @@ Public NotInheritable Class ManageEnv
         SetReg("CheckUpdate", "False")
         If DB.State = ConnectionState.Open Then DB.Close()
         DB = CType(Activator.CreateInstance(DB.GetType()), Object)
-        Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, Visible, StartDate) Values (-1, 'Unassigned', -1, #01/01/2000#)")
         Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, Question, Visible, CalendarColor, StartDate) " &
              "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
         AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
