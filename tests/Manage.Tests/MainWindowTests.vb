@@ -1,0 +1,85 @@
+Imports System.Reflection
+Imports Xunit
+
+' The main window as a user reaches it: behind the licence check, logged in as an administrator.
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly M As New ManageEnv
+    Private ReadOnly Start As FmStart
+
+    Public Sub New()
+        M.Exec("Insert into Client (ClientId, ClientPTId, Name, Status, CreateDate, StartDate, Practitioner_Code, HeightUnitsCode, DOB) " &
+               "Values (2, '2', 'Carl Client', 'A', #01/01/2020#, #01/01/2020#, 2, 2, #01/01/1980#)")
+        Start = M.LoggedIn()
+        Start.OpenMain()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        M.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MovesThroughEveryTabAndInnerTab()
+        Dim Main = FMain.PBAddMembership
+        Client.GetClient(2)
+        Client.PopulateClientScreen(FMain)
+        For I = 1 To Main.Tabs.Count - 1
+            Main.SelectedTab = Main.Tabs(I)
+            Assert.Same(Main.Tabs(I), Main.SelectedTab)
+            Dim Inner As Infragistics.Win.UltraWinTabControl.UltraTabControl = Nothing
+            If I = 1 Then Inner = FMain.TBClient
+            If I = 6 Then Inner = FMain.TBAdmin
+            If Inner IsNot Nothing Then
+                For J = 1 To Inner.Tabs.Count - 1
+                    Inner.SelectedTab = Inner.Tabs(J)
+                    Assert.Same(Inner.Tabs(J), Inner.SelectedTab)
+                Next
+                Inner.SelectedTab = Inner.Tabs(0)
+            End If
+        Next
+        Main.SelectedTab = Main.Tabs(0)
+        Assert.Empty(M.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub EveryMenuItemHasAHandler()
+        Dim Key = GetType(MenuItem).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Public).GetValue(Nothing)
+        Dim EventsOf = GetType(System.ComponentModel.Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim Missing As New List(Of String)
+        Dim Walk As Action(Of Menu.MenuItemCollection) = Nothing
+        Walk = Sub(Items)
+                   For Each Item As MenuItem In Items
+                       If Item.MenuItems.Count > 0 Then
+                           Walk(Item.MenuItems)
+                       ElseIf Item.Text <> "-" AndAlso CType(EventsOf.GetValue(Item), System.ComponentModel.EventHandlerList)(Key) Is Nothing Then
+                           Missing.Add(Item.Text)
+                       End If
+                   Next
+               End Sub
+        Walk(FMain.Menu.MenuItems)
+        Assert.Empty(Missing)
+    End Sub
+
+    <Fact>
+    Public Sub LogsOffAndLogsInAgainIntoANewMainWindow()
+        Dim First = FMain
+        FMain.ABLogoff.PerformClick()
+        Application.DoEvents()
+        Assert.True(First.IsDisposed)
+        Assert.True(Start.Visible)
+        Assert.Equal("", Start.EnPassword.Text)
+        Assert.Equal(0, CInt(M.Value("Select Count(*) from ManageNetwork where WSFlag = True")))
+
+        Start.EnUserId.Text = "admin"
+        Start.EnPassword.Text = "secret"
+        Start.PBLogin.PerformClick()
+        Application.DoEvents()
+        Assert.NotSame(First, FMain)
+        Assert.True(FMain.Visible)
+        Assert.False(Start.Visible)
+        Assert.Equal(1, CInt(M.Value("Select Count(*) from ManageNetwork where WSFlag = True")))
+    End Sub
+
+End Class
