@@ -399,6 +399,15 @@ Public Class CADORecordset
 
 
     ''' <summary>
+    ''' Default member: Rs("Name") is Rs.Fields("Name").
+    ''' </summary>
+    Default Public ReadOnly Property Item(ByVal ColName As String) As Object
+        Get
+            Return Fields(ColName)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Returns a CFields declared as Object, so callers use it late-bound.
     ''' </summary>
     Public Function Fields(ByVal ColName As String) As Object
@@ -425,6 +434,7 @@ Public Class CADORecordset
 
         Dim Result As New CFields
 
+        Result.Recordset = Me
         Try
             Result.Count = CType(Ds.Columns.Count, Int16)
         Catch e As Exception

@@ -5,6 +5,22 @@ Public Class CFields
     Public FieldType As Type
     Public AllowDBNull As Boolean
     Public MaxLength As Int64
+    ' The recordset that made this object through Fields(), so Item can read its columns.
+    Friend Recordset As CADORecordset
+
+    ''' <summary>
+    ''' A column of the recordset's current row by name, as rs.Fields.Item("Name").
+    ''' </summary>
+    Public Function Item(ByVal ColName As String) As CFields
+        Return Recordset.Fields(ColName)
+    End Function
+
+    ''' <summary>
+    ''' A column of the recordset's current row by position, as rs.Fields.Item(0).
+    ''' </summary>
+    Public Function Item(ByVal Col As Integer) As CFields
+        Return Recordset.Fields(Col)
+    End Function
     ''' <summary>
     ''' Returns the value as literal text for an SQL statement. DBNull becomes Null except for
     ''' non-nullable text.

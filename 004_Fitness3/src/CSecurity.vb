@@ -89,6 +89,15 @@ Public NotInheritable Class CSecurity
 
     End Sub
 
+    ''' <summary>
+    ''' Ends the program when Init finds no valid registration and the user does not register:
+    ''' closes the database and stops.
+    ''' </summary>
+    Public Sub EndApp()
+        If DB.State <> ConnectionState.Closed Then DB.Close()
+        End
+    End Sub
+
     Public Function GetLicenses() As Short
         Dim SQL As String
         Dim r As New CADORecordset

@@ -24,11 +24,58 @@ Module Common
         Dim lpData As IntPtr
     End Structure
     ''' <summary>
-    ''' The "A" entry points marshal strings as ANSI. The StringBuilder must have a capacity of at
-    ''' least nSize.
+    ''' Managed body of kernel32's GetPrivateProfileStringA (no Windows DLL under Mono): copies Key of
+    ''' [Section] from the INI file into lpReturnedString (at most nSize - 1 characters), or lpDefault
+    ''' when the file, section or key is missing, and returns the length copied.
     ''' </summary>
-    Public Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
-    Public Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    Public Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
+        Dim Value As String = lpDefault
+        Dim InSection As Boolean = False
+        If IO.File.Exists(lpFileName) Then
+            For Each L As String In IO.File.ReadAllLines(lpFileName)
+                L = L.Trim()
+                If L.StartsWith("[") Then
+                    InSection = String.Equals(L.Trim("["c, "]"c), lpApplicationName, StringComparison.OrdinalIgnoreCase)
+                ElseIf InSection AndAlso L.IndexOf("="c) > 0 AndAlso String.Equals(L.Substring(0, L.IndexOf("="c)).Trim(), lpKeyName, StringComparison.OrdinalIgnoreCase) Then
+                    Value = L.Substring(L.IndexOf("="c) + 1).Trim()
+                    Exit For
+                End If
+            Next
+        End If
+        If Value.Length > nSize - 1 Then Value = Value.Substring(0, nSize - 1)
+        lpReturnedString.Length = 0
+        lpReturnedString.Append(Value)
+        Return Value.Length
+    End Function
+    ''' <summary>
+    ''' Managed body of kernel32's WritePrivateProfileStringA: sets Key=Value in [Section] of the INI
+    ''' file, adding the section, key or file as needed. Returns 0 when the file can't be written.
+    ''' </summary>
+    Public Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Dim Lines As New List(Of String)
+        Dim I As Integer
+        Try
+            If IO.File.Exists(lpFileName) Then Lines.AddRange(IO.File.ReadAllLines(lpFileName))
+            I = Lines.FindIndex(Function(L) String.Equals(L.Trim(), "[" & lpApplicationName & "]", StringComparison.OrdinalIgnoreCase))
+            If I < 0 Then
+                Lines.Add("[" & lpApplicationName & "]")
+                I = Lines.Count - 1
+            End If
+            I += 1
+            Do While I < Lines.Count AndAlso Not Lines(I).Trim().StartsWith("[")
+                If Lines(I).IndexOf("="c) > 0 AndAlso String.Equals(Lines(I).Substring(0, Lines(I).IndexOf("="c)).Trim(), lpKeyName, StringComparison.OrdinalIgnoreCase) Then
+                    Lines.RemoveAt(I)
+                    Exit Do
+                End If
+                I += 1
+            Loop
+            Lines.Insert(I, lpKeyName & "=" & lpString)
+            IO.File.WriteAllLines(lpFileName, Lines.ToArray())
+        Catch
+            Return 0
+        End Try
+        Return 1
+    End Function
     Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassWindow As String, ByVal lpWindowName As String) As IntPtr
     Public Declare Auto Function SendMessage Lib "user32" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByRef lParam As CopyData) As Boolean
     Public Declare Function IsWindow Lib "user32" (ByVal hWnd As IntPtr) As Boolean
@@ -90,7 +137,7 @@ Module Common
     ''' With SQuote set, double quotes become single quotes. Otherwise it strips " ' [ ], and #
     ''' becomes "Number ".
     ''' </summary>
-    Public Function DeQuote(ByRef S As String, ByRef SQuote As Boolean) As String
+    Public Function DeQuote(ByRef S As String, Optional ByRef SQuote As Boolean = False) As String
         Dim s1 As String
         Dim I As Short
         If IsDBNull(S) Then Return ""

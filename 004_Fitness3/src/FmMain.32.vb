@@ -179,7 +179,7 @@ Partial Public Class FmMain
         End If
 
         ' Copied after the radio button is set so the flag matches the saved preference.
-        CommonFlag = RBCommon.Checked
+        Exercises.CommonFlag = RBCommon.Checked
 
         '////////////////////////////////////////////////////////////////////////////////////////////////////////
         '   Disable all pieces of the program that the user does not have access to.
