@@ -172,7 +172,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub TBPlanDays_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs)
+    Private Sub TBPlanDays_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles TBPlanDays.SelectedTabChanged
 
         If Me.Plan Is Nothing Then
             Exit Sub
@@ -362,13 +362,13 @@ Partial Public Class FmMain
     ''' CheckedChanged fires for the button being unchecked as well as the one being checked. The
     ''' Checked test keeps the tests from loading twice.
     ''' </summary>
-    Private Sub RBTestsAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RBTestsAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBTestsAll.CheckedChanged
         If Me.RBTestsAll.Checked = True Then GetClientTests(0)
     End Sub
-    Private Sub RBTestsGoals_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RBTestsGoals_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBTestsGoals.CheckedChanged
         If Me.RBTestsGoals.Checked = True Then GetClientTests(1)
     End Sub
-    Private Sub RBTestsPerformed_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RBTestsPerformed_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBTestsPerformed.CheckedChanged
         If Me.RBTestsPerformed.Checked = True Then GetClientTests(2)
     End Sub
 

@@ -262,7 +262,7 @@ Partial Public Class FmMain
         rs.Close()
     End Function
 
-    Private Sub PBRight_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBRight_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRight.Click
         ' In the category view a root node is a category and cannot be moved. In the protocol view
         ' a root node moves all its tests at once.
         If TRTests.ActiveNode Is Nothing OrElse (RBTestsAll.Checked And TRTests.ActiveNode.Parent Is Nothing) Then GoTo ErrH
@@ -302,7 +302,7 @@ ErrH:
 eventExitSub:
     End Sub
 
-    Private Sub PBLeft_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBLeft_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBLeft.Click
         If TRSelected.ActiveNode Is Nothing OrElse TRSelected.SelectedNodes.Count = 0 Then GoTo ErrH
         Dim Index As Int16
         Index = TRSelected.ActiveNode.Index
@@ -407,7 +407,7 @@ eventExitSub:
     End Sub
 
 
-    Private Sub PBSelectTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBSelectTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBSelectTests.Click
         Dim Key As String
         Dim SNode, DNode, TempNode As UltraTreeNode
         For Each SNode In TRTests.Nodes
@@ -438,7 +438,7 @@ eventExitSub:
         Changed = True
     End Sub
 
-    Private Sub PBUpTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBUpTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBUpTest.Click
         If TRSelected.ActiveNode Is Nothing Then GoTo ErrH
         If TRSelected.ActiveNode.Index = 0 Then
             MsgBox("The Test is already at the top of the list", MsgBoxStyle.OkOnly, Security.Title)

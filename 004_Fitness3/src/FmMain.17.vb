@@ -7,7 +7,7 @@ Partial Public Class FmMain
 
     Public WithEvents PBPrintTestWorksheet As System.Windows.Forms.Button
 
-    Private Sub PBDownTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBDownTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBDownTest.Click
         Dim Order As Short
         Dim M As Infragistics.Win.UltraWinTree.UltraTreeNode
         If TRSelected.ActiveNode Is Nothing Then
@@ -29,7 +29,7 @@ Partial Public Class FmMain
             Changed = True
         End If
     End Sub
-    Private Sub PBPerformTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPerformTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPerformTests.Click
         Dim FmT As New FmTest
         Dim N As Infragistics.Win.UltraWinTree.UltraTreeNode
         If TRSelected.Nodes.Count < 1 Then
@@ -79,7 +79,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub PBAddTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddTest.Click
         Dim FmT As New FmEditTest
 
         If Not Security.IsAdmin Then
@@ -90,7 +90,7 @@ Partial Public Class FmMain
             If RBTestsAll.Checked Then GetClientTests(0)
         End If
     End Sub
-    Private Sub PBViewTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBViewTest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBViewTest.Click
         Dim FmT As New FmEditTest
         Dim T As CTest
 
@@ -115,7 +115,7 @@ Partial Public Class FmMain
             End If
         End If
     End Sub
-    Private Sub PBPrintTestWork_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPrintTestWork_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPrintTestWorksheet.Click, PBViewTestWorksheet.Click
         Dim Direct As Boolean = False
         Dim N As Infragistics.Win.UltraWinTree.UltraTreeNode
         Dim T As New CTests
@@ -153,7 +153,7 @@ Partial Public Class FmMain
             FmRpt.ShowDialog(Me)
         End If
     End Sub
-    Private Sub PBHelpTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PBHelpTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBHelpTests.Click
         AppHelp(Me, "Tests.htm", "B")
     End Sub
 

@@ -184,4 +184,135 @@ Partial Public Class FmMain
         ' Integer division truncates. Ages 35 and 42 give 77 \ 2 = 38.
         GetPhysioAge = AgeSum \ Ndx
     End Function
+    ''' <summary>
+    ''' Fills the view of the Test Results tab that is shown (Charts, List or Physiologic Age) for
+    ''' the client and the chosen dates.
+    ''' </summary>
+    Public Sub GetClientTestResults()
+        If Client Is Nothing OrElse TBTests.SelectedTab Is Nothing Then Exit Sub
+        Select Case TBTests.SelectedTab.Index
+            Case 0
+                GetClientCharts()
+            Case 1
+                GetClientTestResultsList()
+            Case 2
+                GetClientPhysioCharts()
+        End Select
+    End Sub
+
+    Private Sub TBTests_ActiveTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.ActiveTabChangedEventArgs) Handles TBTests.ActiveTabChanged
+        GetClientTestResults()
+    End Sub
+
+    Private Sub EnTestDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnTestStartDate.ValueChanged, EnTestEndDate.ValueChanged
+        ' A new range replaces the dates chosen with Choose Test Dates.
+        TestDates = Nothing
+        GetClientTestResults()
+    End Sub
+
+    Private Sub PBChooseTestDates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBChooseTestDates.Click
+        Dim F As New FmTestDates
+        F.ClientId = Client.ClientId
+        F.TestDates = TestDates
+        F.ShowDialog(Me)
+        If Not F.CancelFlag Then
+            TestDates = F.TestDates
+            GetClientTestResults()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Result rows show their unbound columns from the hidden ones: the value and goal (a blood
+    ''' pressure as Value/Value2), the units the result was entered in, and whether the goal was
+    ''' met (Picture1) or not (Picture2).
+    ''' </summary>
+    Private Sub GRTests_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRTests.InitializeRow
+        Dim R As DataRowView = e.Row.ListObject
+        Dim Units As DataTable
+
+        ' The grouped list's test rows hold no result.
+        If Not R.Row.Table.Columns.Contains("Key") Then Exit Sub
+        e.Row.Cells("ValueVal").Value = R("Value") & IIf(IsDBNull(R("Value2")), "", "/" & R("Value2"))
+        e.Row.Cells("GoalVal").Value = R("Goal") & IIf(IsDBNull(R("Goal2")) Or R("Goal") & "" = "", "", "/" & R("Goal2"))
+        e.Row.Cells("UnitsVal").Value = R("Units")
+        If Not IsDBNull(R("SubList")) AndAlso R("SubList") > 0 Then
+            ' TestUnitsCode -1 is the list's default unit.
+            Units = DBTable("Select Description from ListCode where ListCode = ? and (Code = ? or (? = -1 and [Default] = True))", R("SubList"), R("TestUnitsCode"), R("TestUnitsCode"))
+            If Units.Rows.Count > 0 Then e.Row.Cells("UnitsVal").Value = Units.Rows(0)(0)
+        End If
+        If R("Goal") & "" = "" OrElse Not IsNumeric(R("Value")) OrElse IsDBNull(R("TestDirectionUp")) Then
+            e.Row.Cells("Pic").Value = DBNull.Value
+        ElseIf If(CBool(R("TestDirectionUp")), CDbl(R("Value")) >= CDbl(R("Goal")), CDbl(R("Value")) <= CDbl(R("Goal"))) Then
+            e.Row.Cells("Pic").Value = Picture1.Image
+        Else
+            e.Row.Cells("Pic").Value = Picture2.Image
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The result row selected in the list, or Nothing (with a message) when none is.
+    ''' </summary>
+    Private Function SelectedTestResult(ByVal Msg As String) As DataRowView
+        If Not GRTests.ActiveRow Is Nothing Then
+            SelectedTestResult = GRTests.ActiveRow.ListObject
+            If SelectedTestResult.Row.Table.Columns.Contains("Key") Then Exit Function
+        End If
+        MsgBox(Msg, MsgBoxStyle.OkOnly, Security.Title)
+        Return Nothing
+    End Function
+
+    Private Sub PBViewTest2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBViewTest2.Click
+        Dim F As New FmTest
+        Dim Tests As New CTests
+        Dim R As DataRowView = SelectedTestResult("Select a test result to view or edit.")
+        If R Is Nothing Then Exit Sub
+        Tests.Add(New CTest(CShort(R("TestId")), CStr(R("TestCode")), Client.ClientId, R("Key")))
+        F.Tests = Tests
+        F.ShowDialog(Me)
+        GetClientTestResultsList()
+    End Sub
+
+    Private Sub PBDeleteTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBDeleteTest.Click
+        Dim R As DataRowView = SelectedTestResult("Select a test result to delete.")
+        If R Is Nothing Then Exit Sub
+        If MsgBox("Are you sure you want to delete the test result?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
+            DBExecute("Delete from ClientTests where ClientId = ? and TestId = ? and TestCode = ? and [Key] = ?", Client.ClientId, R("TestId"), R("TestCode"), R("Key"))
+            Audit.Add(Client.ClientId, "Test results have been deleted for " & Client.Name)
+            GetClientTestResultsList()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Views and edits the client's results, within the dates shown, of the tests of the
+    ''' physiologic age protocol (protocol 1, as Tasks > Physiologic Test).
+    ''' </summary>
+    Private Sub PBViewPhysioAge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBViewPhysioAge.Click
+        Dim F As New FmTest
+        Dim Tests As New CTests
+        Dim SQL As String
+        SQL = "Select ClientTests.TestId, ClientTests.TestCode, ClientTests.[Key] from ClientTests, TestProtocolTests "
+        SQL = SQL & "where TestProtocolTests.ProtocolId = 1 and ClientTests.TestId = TestProtocolTests.TestId and "
+        SQL = SQL & "ClientTests.TestCode = TestProtocolTests.TestCode and ClientTests.ClientId = ? and "
+        SQL = SQL & "ClientTests.CreateDate >= ? and ClientTests.CreateDate < ? order by TestProtocolTests.TestOrder, ClientTests.CreateDate"
+        For Each R As DataRow In DBTable(SQL, Client.ClientId, CDate(EnTestStartDate.Value).Date, CDate(EnTestEndDate.Value).Date.AddDays(1)).Rows
+            Tests.Add(New CTest(CShort(R("TestId")), CStr(R("TestCode")), Client.ClientId, R("Key")))
+        Next
+        F.Tests = Tests
+        F.ShowDialog(Me)
+        GetClientPhysioCharts()
+    End Sub
+
+    ''' <summary>
+    ''' Chart annotations of the physiologic age chart; its Tag holds the test code and id, as the
+    ''' test charts' do (PBTestAnnotate_Click).
+    ''' </summary>
+    Private Sub PBAnnotatePhysioAge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBAnnotatePhysioAge.Click
+        Dim frm As New FmAnnotations
+        If ChPhysio.Tag Is Nothing Then Exit Sub
+        frm.TestCode = ChPhysio.Tag.ToString.Substring(0, 1)
+        frm.TestId = ChPhysio.Tag.ToString.Substring(1)
+        frm.ClientId = Client.ClientId
+        frm.ShowDialog(Me)
+        GetClientPhysioCharts()
+    End Sub
 End Class

@@ -134,7 +134,7 @@ Partial Public Class FmMain
 
         End If
     End Sub
-    Private Sub RBAnatomical_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RBAnatomical_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RBAnatomical.CheckedChanged
 
         ' CheckedChanged also fires on the button being unchecked. This exit stops the list being
         ' rebuilt twice.
@@ -159,7 +159,7 @@ Partial Public Class FmMain
 
 
     End Sub
-    Private Sub RBCommon_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RBCommon_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RBCommon.CheckedChanged
 
         If Not (eventSender.Checked) Then Exit Sub
         If TRExercise.Visible Then
@@ -224,7 +224,7 @@ Partial Public Class FmMain
         Return True
 
     End Function
-    Private Sub PBSelect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBSelect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBSelectWarmUp.Click, PBSelectWorkout.Click, PBSelectCoolDown.Click
 
         If TRExercise.ActiveNode Is Nothing Then
             MsgBox("Select an Exercise on the left to move it.", MsgBoxStyle.OkOnly, Security.Title)
@@ -268,7 +268,7 @@ Partial Public Class FmMain
         Changed = True
 
     End Sub
-    Private Sub PBRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBRemove_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRemoveWarmUp.Click, PBRemoveWorkout.Click, PBRemoveCoolDown.Click
         Dim A As String
         Dim I As Short
         Dim Typ As String
@@ -298,7 +298,7 @@ Partial Public Class FmMain
 
 
     End Sub
-    Private Sub PBCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBCopy.Click
         Dim N As Infragistics.Win.UltraWinTree.UltraTreeNode
         Dim Nd As Infragistics.Win.UltraWinTree.UltraTreeNode
 
@@ -357,7 +357,7 @@ Partial Public Class FmMain
 
 
     End Sub
-    Private Sub PBDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBDownWarmup.Click, PBDownWorkout.Click, PBDownCoolDown.Click
         Dim A As String
         Dim I, IL As Short
         Dim TR As Infragistics.Win.UltraWinTree.UltraTree

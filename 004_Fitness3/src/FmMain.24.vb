@@ -8,7 +8,7 @@ Partial Public Class FmMain
 #End Region
 
 #Region "Buttons"
-    Private Sub PBUp_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBUp_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBUpWarmUp.Click, PBUpWorkout.Click, PBUpCoolDown.Click
         Dim Counter As Short
         Dim Code As String
         Dim Index As Short
@@ -53,14 +53,14 @@ Partial Public Class FmMain
         Changed = True
     End Sub
 
-    Private Sub PBVary_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBVary_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBVary.Click
         Exercises.Vary()
         Exercises.GetList(TRWarmUp, "U", RBCommon.Checked)
         Exercises.GetList(TRWorkout, "M", RBCommon.Checked)
         Exercises.GetList(TRCoolDown, "D", RBCommon.Checked)
     End Sub
 
-    Private Sub PBNext_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBNext_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBNext.Click
         If TRWarmUp.Nodes.Count > 0 Or TRWorkout.Nodes.Count > 0 Or TRCoolDown.Nodes.Count > 0 Then
             ' Moves to the settings tab only once at least one of the three lists holds an
             ' exercise.
@@ -70,13 +70,13 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBViewExercises_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBViewExercises_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBViewExercises.Click
         FmExercise.ShowDialog()
         ' The client's exercises are reloaded once the modal dialog closes.
         GetClientExercises()
     End Sub
 
-    Private Sub PBExpert_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBExpert_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBExpert.Click
         Dim Version As String
         Dim Path As String
         ' The ini setting wins; the registry Link value is used only when it is empty, and an
@@ -149,14 +149,14 @@ Partial Public Class FmMain
 #End Region
 
 #Region "Help"
-    Private Sub PBHelpProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PBHelpProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBHelpProgram.Click
         AppHelp(Me, "Create_New_Program.htm", "F")
     End Sub
 #End Region
 
 #Region "GRExercises"
 
-    Private Sub GRExercises_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub GRExercises_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles GRExercises.MouseClick
         Dim ACurrentElement As Infragistics.Win.UIElement
         Dim ACurrentHeaderElement As Infragistics.Win.UltraWinGrid.HeaderUIElement
         Dim AColumnHeader As Infragistics.Win.UltraWinGrid.ColumnHeader
@@ -203,7 +203,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRExercises_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub GRExercises_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles GRExercises.MouseDown
         'Brings up the ABMenu
         Dim MSQL As String
         Dim RS As New CADORecordset
@@ -275,7 +275,7 @@ Partial Public Class FmMain
         Exercises.GetList(TRCoolDown, "D", RBCommon.Checked)
     End Sub
 
-    Private Sub GRExercises_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub GRExercises_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRExercises.InitializeRow
         Dim Exercise As CExercise
         ' Rows bound to anything other than CExercise are left unstyled.
         If e.Row.ListObject.GetType.ToString = "Fitness3.CExercise" Then
@@ -289,7 +289,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRExercises_BeforeExitEditMode(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeExitEditModeEventArgs)
+    Private Sub GRExercises_BeforeExitEditMode(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeExitEditModeEventArgs) Handles GRExercises.BeforeExitEditMode
         Dim Exercise As CExercise
 
         'Checks to see whether the state of the Sets or Reps cell is pyramids, if so,

@@ -206,7 +206,7 @@ Partial Public Class FmMain
         Return True
     End Function
 
-    Private Sub RBRAnatomical_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RBRAnatomical_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RBRAnatomical.CheckedChanged
         ' CheckedChanged also fires on the button being unchecked. Without this check the list
         ' would reload twice per switch.
         If Not eventSender.Checked Then Exit Sub
@@ -214,37 +214,37 @@ Partial Public Class FmMain
         GetResultsExercises()
     End Sub
 
-    Private Sub RBRCommon_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RBRCommon_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RBRCommon.CheckedChanged
         If Not eventSender.Checked Then Exit Sub
         ClearExerciseResults()
         GetResultsExercises()
     End Sub
 
-    Private Sub CmRepetitions_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub CmRepetitions_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CMRepetitions.TextChanged
         Changed = True
     End Sub
 
-    Private Sub CmWeight_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub CmWeight_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmWeight.TextChanged
         Changed = True
     End Sub
 
-    Private Sub EnSets_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub EnSets_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnSets.ValueChanged
         Changed = True
     End Sub
 
-    Private Sub EnReps_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnReps_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnReps.ValueChanged
         Changed = True
     End Sub
 
-    Private Sub EnUse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnUse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnUse.TextChanged
         Changed = True
     End Sub
 
-    Private Sub CMTimes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CMTimes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMTimes.SelectedIndexChanged
         Changed = True
     End Sub
 
-    Private Sub PBSaveResults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBSaveResults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBSaveResults.Click
         ' Clicking save with nothing valid selected also discards the pending-change flag.
         If TRRExercise.ActiveNode Is Nothing Then MsgBox("Select an Exercise to save it.", , Security.Title) : Changed = False : Exit Sub
         ' Exercise nodes are at level 2: program, then section, then exercise.
@@ -268,7 +268,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBRemoveExercise_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBRemoveExercise_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRemoveExercise.Click
         Dim Program As String = ""
         Dim Cnt As Short = 0
         Dim Exercise As String = ""

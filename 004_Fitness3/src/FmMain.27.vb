@@ -105,7 +105,7 @@ Partial Public Class FmMain
     End Sub
 
 
-    Private Sub PBResultPyramid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBResultPyramid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBResultPyramid.Click
         ' Show the pyramids
 
         Dim FmPyramids As New FmPyramids
@@ -159,7 +159,7 @@ Partial Public Class FmMain
         GetPyramidResults = True
     End Function
 
-    Private Sub PBPrintExerciseResults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPrintExerciseResults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPrintExerciseResults.Click, PBViewExerciseResults.Click
         Dim Pyramid As Boolean = False
         Dim FmReport As FmReport
         Dim RptSettings As CReport
@@ -203,7 +203,7 @@ Partial Public Class FmMain
     End Sub
 
 
-    Private Sub PBHelpExerResults_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PBHelpExerResults_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PBHelpExerResults.Click
         AppHelp(Me, "Enter_Results.htm", "F")
     End Sub
 

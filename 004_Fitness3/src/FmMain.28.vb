@@ -350,7 +350,7 @@ Partial Public Class FmMain
         Return True
     End Function
 
-    Private Sub GRForms_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub GRForms_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRForms.InitializeRow
         ' 1/1/1900 is the stored value for a given form with no date, as written below. It is
         ' shown as blank.
         If Not IsDBNull(e.Row.Cells("GivenDate").Value) AndAlso e.Row.Cells("GivenDate").Value = CDate("1/1/1900") Then
@@ -359,7 +359,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRForms_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs)
+    Private Sub GRForms_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles GRForms.AfterRowUpdate
         Dim SQL As String
         With e.Row
 
@@ -383,7 +383,7 @@ Partial Public Class FmMain
         End With
     End Sub
 
-    Private Sub GRForms_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs)
+    Private Sub GRForms_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles GRForms.BeforeCellActivate
         ' GivenDate can only be edited once Complete is checked.
         If e.Cell.Column.Key = "GivenDate" And e.Cell.Row.Cells("Complete").Value = False Then
             e.Cancel = True

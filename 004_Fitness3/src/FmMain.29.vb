@@ -23,7 +23,7 @@ Partial Public Class FmMain
 #Region "Event Procedures"
 
 
-    Private Sub GRForms_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs)
+    Private Sub GRForms_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GRForms.CellChange
         '  Relay any changes that occur to the pass component bound in the Cell
         Dim Row As System.Data.DataRowView
         Row = e.Cell.Row.ListObject
@@ -52,7 +52,7 @@ Partial Public Class FmMain
         e.Cell.Row.Cells("Complete").Refresh()
 
     End Sub
-	Private Sub PBPrintForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub PBPrintForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBPrintForm.Click
         '  Print the selected document
         Dim Form As CTopic
         Dim Topic As New TXTextControl.TextControl
@@ -75,7 +75,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub PBEmailForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBEmailForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBEmailForm.Click
         '  Email the selected document
         Dim mail As New FmEmail
         If Security.Demo Then
@@ -90,7 +90,7 @@ Partial Public Class FmMain
 
     End Sub
 
-	Private Sub PBViewForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub PBViewForm_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBViewForm.Click
 		'  Open the document for editing purposes
 		Dim FrmEd As New FmPatEd
 		If GRForms.ActiveRow Is Nothing Then
@@ -169,7 +169,7 @@ Partial Public Class FmMain
 		GetClientHandouts = True
 	End Function
 
-    Private Sub GRTopics_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs)
+    Private Sub GRTopics_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRTopics.InitializeRow
         If Not IsDBNull(e.Row.Cells("GivenDate").Value) Then
             ' 1/1/1900 is the placeholder GRTopics_AfterRowUpdate writes for a missing date, so it
             ' is shown as empty.
@@ -180,7 +180,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRTopics_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs)
+    Private Sub GRTopics_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles GRTopics.AfterRowUpdate
 
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
         Dim Sql As String
@@ -206,7 +206,7 @@ Partial Public Class FmMain
         End If
 
     End Sub
-    Private Sub PBEmailTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+    Private Sub PBEmailTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBEmailTopic.Click
         '  Email the selected document
         Dim mail As New FmEmail
 
@@ -222,7 +222,7 @@ Partial Public Class FmMain
 
     End Sub
 
-	Private Sub PBPrintTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub PBPrintTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBPrintTopic.Click
 		'  Print the selected document
         Dim Form As CTopic
         Dim Topic As New TXTextControl.TextControl
@@ -242,7 +242,7 @@ Partial Public Class FmMain
 
 	End Sub
 
-	Private Sub PBViewTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
+	Private Sub PBViewTopic_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles PBViewTopic.Click
 		'  Open the document for editing purposes
 		Dim FrmEd As New FmPatEd
 		If GRTopics.ActiveRow Is Nothing Then
@@ -289,7 +289,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub GRTopics_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs)
+    Private Sub GRTopics_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles GRTopics.BeforeCellActivate
 
         ' The date can only be edited once the handout is marked Given.
         If e.Cell.Column.Key = "GivenDate" And e.Cell.Row.Cells("Given").Value = False Then
@@ -298,7 +298,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub GRTopics_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs)
+    Private Sub GRTopics_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GRTopics.CellChange
         '  Relay any changes that occur to the pass component bound in the Cell
         Dim Row As System.Data.DataRowView
         Row = e.Cell.Row.ListObject
@@ -314,22 +314,22 @@ Partial Public Class FmMain
         e.Cell.Row.Cells("Given").Refresh()
 
     End Sub
-	Private Sub PBHelpForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub PBHelpForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBHelpForms.Click
 		AppHelp(Me, "Forms.htm", "F")
 
 	End Sub
-	Private Sub ABLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABLogin.Click
 		' Logout is set before Close so it is already True while the form closes.
 		Logout = True
 		FStart.Show()
 		Me.Close()
 	End Sub
-	Private Sub ABLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABLogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABLogout.Click
 		Logout = True
 		FStart.Show()
 		Me.Close()
 	End Sub
-	Private Sub ABBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABBackup.Click
 		Dim Dlg As New SaveFileDialog
 
 		Dlg.Title = "Please select the directory to backup to."
@@ -348,7 +348,7 @@ Partial Public Class FmMain
 			SetReg("BackupDir", Dlg.FileName)
 		End If
 	End Sub
-	Private Sub ABRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABRestore.Click
 		Dim Dlg As New OpenFileDialog
 		Dim MB As Integer
 
@@ -369,22 +369,22 @@ Partial Public Class FmMain
 			End If
 		End If
 	End Sub
-	Private Sub ABSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABSave.Click
         '  Saves any active component content to the database.
-        If ChangeTab(Me.TBMain.TabIndex, 0) = True Then MsgBox("Saved.", MsgBoxStyle.OkOnly, Security.Title)
+        If ChangeTab(CShort(TBMain.SelectedTab.Index), 0) = True Then MsgBox("Saved.", MsgBoxStyle.OkOnly, Security.Title)
 
 	End Sub
 
-	Private Sub ABExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABExit.Click
 		Me.Close()
 
 	End Sub
-	Private Sub ABRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub ABRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABRegister.Click
 		Dim ser As New FmSerial
 		ser.ShowDialog(Me)
-		' The form closes once registration leaves demo mode. If the copy is still a demo, the
-		' form stays open.
-		If Not Security.Demo Then Me.Close()
+		' Once a code is accepted and the copy is no longer a demo, the program closes for the
+		' restart the dialog asks for. Cancel or a demo code leaves it open.
+		If ser.Register And Not Security.Demo Then Me.Close()
 	End Sub
     Private Sub ABRegFunctional_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABRegFunctional.Click
         Dim ser As New FmSerial
@@ -393,7 +393,7 @@ Partial Public Class FmMain
         ser.Functional = True
         ser.ShowDialog(Me)
     End Sub
-    Private Sub ABRegisterMealPlans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABRegisterMealPlans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABRegisterMealPlans.Click
         Dim ser As New FmSerial
         ser.MealPlans = True
         ser.ShowDialog(Me)

@@ -238,7 +238,7 @@ Partial Public Class FmMain
     End Sub
     Private Sub ABSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABSettings.Click
         Dim TF As FmSet = New FmSet
-        FmSet.ShowDialog(Me)
+        TF.ShowDialog(Me)
     End Sub
     Private Sub ABAddClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABAddClient.Click
         ' Reuses the add-client button handler with Me as sender and Nothing as the event args.
@@ -286,7 +286,7 @@ Partial Public Class FmMain
         Dim TF As FmMETCalc = New FmMETCalc
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABAdminExercies_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABAdminExercies_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABAdminExercises.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -296,7 +296,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Public Sub ABAlternatives_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABAlternatives_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABAlternatives.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -305,7 +305,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Public Sub ABAdminClients_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABAdminClients_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABAdminClients.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -314,7 +314,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Public Sub ABAdminInactive_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABAdminInactive_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABAdminInactive.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -325,7 +325,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Public Sub ABReportGoals_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABReportGoals_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABReportGoals.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -352,7 +352,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Private Sub ABMealPlanList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABMealPlanList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABMealPlanList.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -361,7 +361,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Private Sub ABRecipeList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABRecipeList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABRecipeList.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -370,7 +370,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Private Sub ABFormsTopics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABFormsTopics_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABFormsTopics.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -379,7 +379,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Private Sub ABReportStaff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABReportStaff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABReportStaff.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -388,7 +388,7 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Private Sub ABReportsTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ABReportsTests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ABReportsTests.Click
         Dim RptInfo As CReport
         Dim Report As FmReport
         RptInfo = New CReport
@@ -406,23 +406,23 @@ Partial Public Class FmMain
         Report.RptSettings = RptInfo
         Report.ShowDialog(Me)
     End Sub
-    Public Sub ABGoalWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABGoalWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABGoalWizard.Click
         Dim TF As FmGoalWiz1 = New FmGoalWiz1
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABTestWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABTestWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABTestWizard.Click
         Dim TF As FmTestWiz = New FmTestWiz
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABExerciseWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABExerciseWizard_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABExerciseWiz.Click
         Dim TF As FmExerciseWiz = New FmExerciseWiz
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABGoals_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABGoals_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABGoals.Click
         Dim TF As FmGoals = New FmGoals
-        FmGoals.ShowDialog(Me)
+        TF.ShowDialog(Me)
     End Sub
-    Public Sub ABTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABTests_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABTests.Click
         Dim TF As FMTestList = New FMTestList
         TF.ShowDialog(Me)
     End Sub
@@ -436,31 +436,31 @@ Partial Public Class FmMain
         End If
 
     End Sub
-    Public Sub ABExercises_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABExercises_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABExercises.Click
         Dim TF As FmExercise = New FmExercise
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABForms_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABForms_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABForms.Click
         Dim TF As FmForms = New FmForms
         ' The same FmForms dialog serves forms and topics. FormType "F" opens forms and "H" opens
         ' topics, matching the menu items that call it.
         TF.FormType = "F"
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABTopics_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABTopics_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABTopics.Click
         Dim TF As FmForms = New FmForms
         TF.FormType = "H"
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABNutDefaults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABNutDefaults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABNutDefaults.Click
         Dim TF As FmNutParams = New FmNutParams
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABMealPlan_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABMealPlan_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABMealPlans.Click
         Dim TF As FmPlanList = New FmPlanList
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABRecipes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABRecipes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABRecipes.Click
         Dim TF As FmDishList = New FmDishList
         TF.ShowDialog(Me)
         ' History is refreshed only for a client that has an id above zero.
@@ -468,19 +468,19 @@ Partial Public Class FmMain
             GetHistoryInformation()
         End If
     End Sub
-    Public Sub ABFoods_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABFoods_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABFoods.Click
         Dim TF As FmFoodList = New FmFoodList
         TF.ShowDialog(Me)
         If Not Client Is Nothing AndAlso Client.ClientId > 0 Then
             GetHistoryInformation()
         End If
     End Sub
-    Public Sub ABForms1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABForms1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABForms1.Click
         Dim TF As FmForms = New FmForms
         TF.FormType = "F"
         TF.ShowDialog(Me)
     End Sub
-    Public Sub ABTopics1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABTopics1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABTopics1.Click
         Dim TF As FmForms = New FmForms
         TF.FormType = "H"
         TF.ShowDialog(Me)

@@ -34,15 +34,15 @@ Partial Public Class FmMain
         Process.Start(PicPath & "adding_foods_and_recipes.mp4")
     End Sub
 
-    Public Sub ABContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABContents.Click
         AppHelp(Me, "", "B")
     End Sub
 
-    Public Sub ABFAQ_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABFAQ_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABHelpFAQ.Click
         AppHelp(Me, "FAQ.htm", "F")
     End Sub
 
-    Public Sub ABHomePage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABHomePage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABHomePage.Click
         If Security.Title = "Total PT Fitness Assessment V3" Or Security.Title = "Total PT Fitness Nutrition V3" Or Security.Title = "Total PT Fitness Nutrition/Assessment V3" Then
             Process.Start("http://www.product-one.example")
         ElseIf Security.Title = "Nutrition Maker Desktop V3" Then
@@ -52,7 +52,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Public Sub ABSupportPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABSupportPage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABSupportPage.Click
         If Security.Title = "Total PT Fitness Assessment V3" Or Security.Title = "Total PT Fitness Nutrition V3" Or Security.Title = "Total PT Fitness Nutrition/Assessment V3" Then
             Process.Start("http://www.product-one.example/support?view=desktop")
         ElseIf Security.Title = "Nutrition Maker Desktop V3" Then
@@ -82,7 +82,7 @@ Partial Public Class FmMain
         Process.Start(My.Application.Info.DirectoryPath & "\NutritionMakerGettingStarted.pdf")
     End Sub
 
-    Public Sub ABAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Public Sub ABAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ABAbout.Click
         ' The About box is modal and owned by the main window, so the main window is blocked until
         ' it closes.
         Dim Form As FmAbout

@@ -100,6 +100,7 @@ Partial Public Class FmMain
                 ' The next backup is due BackupDays after now. With the default of 14, it falls
                 ' two weeks after this close.
                 SetReg("Backup", DateAdd("d", CInt(GetReg("BackupDays", "14")), Now))
+                msg.Close()
                 Cursor.Current = Cursors.Default
             End If
             ' Unless logging out, the connection is closed and End stops the whole application at
@@ -314,9 +315,8 @@ Partial Public Class FmMain
             ClientCount.Close()
         End If
 
-        ' With T = 0 the Select sees -1, so this call never saves or blocks and always returns
-        ' True.
-        If Not ChangeTab(0) Then Exit Sub
+        ' The current tab is saved first, as for a search.
+        If Not ChangeTab(CShort(TBMain.ActiveTab.Index)) Then Exit Sub
         ClearMain()
         SplitContainer1.SplitterDistance = 178
         Add.ShowDialog(Me)

@@ -170,7 +170,7 @@ Partial Public Class FmMain
         ' Reports need a selected client but no licensed module.
         TBMain.SelectedTab = TBMain.Tabs(12)
     End Sub
-    Private Sub PBAddPhone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddPhone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddPhone.Click
         Dim RS As New CADORecordset
         Dim Inp As New FmInput
         Dim SQl As String, I As Short

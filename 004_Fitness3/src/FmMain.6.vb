@@ -10,7 +10,7 @@ Partial Public Class FmMain
 	'Client Demographics Screen
 	'================================================================
 	
-	Private Sub PBEditPhone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub PBEditPhone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBEditPhone.Click
 		Dim FrmInput As New FmInput
 		Dim Str As String
 		
@@ -42,7 +42,7 @@ Partial Public Class FmMain
 	''' <summary>
 	''' Deletes the selected phone entry after a Yes confirmation, then reloads the phone grid.
 	''' </summary>
-	Private Sub PBRemovePhone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub PBRemovePhone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRemovePhone.Click
 		Dim Reply As MsgBoxResult
 		Dim Str As String
 		
@@ -62,7 +62,7 @@ Partial Public Class FmMain
 		End If
 	End Sub
 	
-	Private Sub GRClientPhone_DoubleClickRow(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+	Private Sub GRClientPhone_DoubleClickRow(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles GRClientPhone.DoubleClickRow
 		' A double click on a row opens the same edit as the Edit button.
 		Call PBEditPhone_Click(Me, Nothing)
     End Sub
@@ -70,7 +70,7 @@ Partial Public Class FmMain
     ''' <summary>
     ''' Adds an email entry to ClientLists under the next free ListId for this client.
     ''' </summary>
-    Private Sub PBAddEmail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddEmail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddEmail.Click
         Dim RS As New CADORecordset
         Dim FrmInput As New FmInput
         Dim Str As String
@@ -107,7 +107,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBEditEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PBEditEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBEditEmail.Click
         Dim FrmInput As New FmInput
         Dim Str As String
 
@@ -131,7 +131,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBRemoveEmail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBRemoveEmail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRemoveEmail.Click
         Dim Reply As MsgBoxResult
         Dim Str As String
 
@@ -151,14 +151,14 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRClientEmail_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+    Private Sub GRClientEmail_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles GRClientEmail.DoubleClickRow
         Call PBEditEmail_Click(Me, Nothing)
     End Sub
 
     ''' <summary>
     ''' Adds a doctor entry, which also stores Value3, under the next free ListId for this client.
     ''' </summary>
-    Private Sub PBAddDoctor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddDoctor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddDoctor.Click
         Dim RS As New CADORecordset
         Dim FrmInput As New FmInput
         Dim Str As String
@@ -189,7 +189,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBEditDoctor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PBEditDoctor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBEditDoctor.Click
         Dim FrmInput As New FmInput
         Dim Str As String
 
@@ -214,7 +214,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBRemoveDoctor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBRemoveDoctor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRemoveDoctor.Click
         Dim Reply As MsgBoxResult
         Dim Str As String
 
@@ -234,7 +234,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub GRClientDoctors_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs)
+    Private Sub GRClientDoctors_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles GRClientDoctors.DoubleClickRow
         Call PBEditDoctor_Click(Me, Nothing)
 	End Sub
 	
@@ -423,7 +423,7 @@ Partial Public Class FmMain
         End Try
     End Sub
 	
-	Private Sub EnClientPhone_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub EnClientPhone_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnClientPhone.Leave
 		Dim strTemp As String
 		
 		If EnClientPhone.Text.Trim.Length > 0 Then
@@ -441,7 +441,7 @@ Partial Public Class FmMain
 		End If
 	End Sub
 	
-	Private Sub EnClientHeight_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub EnClientHeight_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnClientHeight.Leave
         ' The height is rewritten through Common.FeetToInches each time the box is left.
         EnClientHeight.Text = Common.FeetToInches(EnClientHeight.Text)
 	End Sub
@@ -559,7 +559,7 @@ Partial Public Class FmMain
 		Return True
 	End Function
 	
-	Private Sub PBViewDemo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub PBViewDemo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBClientView.Click
 		Dim FrmReport As New FmReport
 		Dim RptSettings As New CReport
 		

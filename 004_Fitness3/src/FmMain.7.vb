@@ -14,7 +14,7 @@ Partial Public Class FmMain
 
 #Region "Demo Printing"
 
-    Private Sub PBPrintDemo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPrintDemo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBClientPrint.Click
         Dim ClRpt As New CReport
         Dim ClientReport As New RPClientDemo
 
@@ -39,7 +39,7 @@ Partial Public Class FmMain
 
 #Region "General"
 
-    Private Sub PBClientHelp_Click(ByVal pSender As Object, ByVal pE As System.EventArgs)
+    Private Sub PBClientHelp_Click(ByVal pSender As Object, ByVal pE As System.EventArgs) Handles PBClientHelp.Click
         AppHelp(Me, "Client_Info.htm", "B")
     End Sub
 

@@ -93,23 +93,12 @@ Public Class FmStart
 
     ' Reads the Practitioner row the condition selects into Security; False when there is none.
     Private Function SetUser(ByVal Condition As String, ByVal ParamArray Values() As Object) As Boolean
-        Dim T As DataTable = Query("Select Practitioner_Code, Practitioner_Name, PractitionerType from Practitioner where " & Condition, Values)
+        Dim T As DataTable = DBTable("Select Practitioner_Code, Practitioner_Name, PractitionerType from Practitioner where " & Condition, Values)
         If T.Rows.Count = 0 Then Return False
         Security.PractitionerCode = T.Rows(0)("Practitioner_Code")
         Security.Practitioner = T.Rows(0)("Practitioner_Name") & ""
         Security.IsAdmin = (T.Rows(0)("PractitionerType") & "") = "A"
         Return True
-    End Function
-
-    Private Function Query(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim Cmd As New OleDb.OleDbCommand(SQL, DB)
-        Dim DA As New OleDb.OleDbDataAdapter
-        Query = New DataTable
-        For Each V As Object In Values
-            Cmd.Parameters.AddWithValue("?", V)
-        Next
-        DA.SelectCommand = Cmd
-        DA.Fill(Query)
     End Function
 
     ''' <summary>
@@ -135,7 +124,7 @@ Public Class FmStart
         Dim Code As String
 
         ' This computer's seat left by a run that did not close.
-        Execute("Delete From MakerNetwork where WSFlag = True and NetworkCode = ?", GetReg("NetworkCode", ""))
+        DBExecute("Delete From MakerNetwork where WSFlag = True and NetworkCode = ?", GetReg("NetworkCode", ""))
         Rs.Open("Select NetworkCode from MakerNetwork where WSFlag = False", DB)
         If Not Rs.EOF Then
             ' A code that does not decode to a number counts as one licence, as in Settings.
@@ -154,18 +143,10 @@ Public Class FmStart
         End If
         Rs.Close()
         Code = Guid.NewGuid().ToString("N")
-        Execute("Insert into MakerNetwork (NetworkCode, WSFlag) Values (?, ?)", Code, True)
+        DBExecute("Insert into MakerNetwork (NetworkCode, WSFlag) Values (?, ?)", Code, True)
         SetReg("NetworkCode", Code)
         Return True
     End Function
-
-    Private Sub Execute(ByVal SQL As String, ByVal ParamArray Values() As Object)
-        Dim Cmd As New OleDb.OleDbCommand(SQL, DB)
-        For Each V As Object In Values
-            Cmd.Parameters.AddWithValue("?", V)
-        Next
-        Cmd.ExecuteNonQuery()
-    End Sub
 
     Private Sub PBOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBOk.Click
         Dim T As DataTable
@@ -174,7 +155,7 @@ Public Class FmStart
             Exit Sub
         End If
         ' The reminder the user entered with the password (FmNewPract).
-        T = Query("Select Question from Practitioner where PractitionerLogin = ?", UCase(Trim(EnUserId.Text)))
+        T = DBTable("Select Question from Practitioner where PractitionerLogin = ?", UCase(Trim(EnUserId.Text)))
         If T.Rows.Count = 0 Then
             MsgBox("The User Id or Password is not valid.", MsgBoxStyle.OkOnly, Security.Title)
         Else

@@ -9,7 +9,7 @@ Partial Public Class FmMain
 	Public WithEvents RBRAnatomical As System.Windows.Forms.RadioButton
 
 
-    Private Sub GRExercises_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs)
+    Private Sub GRExercises_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles GRExercises.BeforeCellActivate
         'Exit if dropdown already defined
         Dim Dropdown As Infragistics.Win.ValueList
 
@@ -68,7 +68,7 @@ Partial Public Class FmMain
         End If
     End Sub
 	
-    Private Sub PBPyramid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPyramid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPyramid.Click
         Dim f As FmPyramids = New FmPyramids()
         ' The comparison is on the exact type name, so only rows bound to CExercise pass. Rows of
         ' any other list object, including a subclass, are rejected.
@@ -117,7 +117,7 @@ Partial Public Class FmMain
         Me.Changed = False
     End Sub
 
-    Private Sub PBSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBSave.Click
 
         If Exercises.Count = 0 Then
             MsgBox("Select at least one Exercise to save it.", MsgBoxStyle.OkOnly, Security.Title)
@@ -128,7 +128,7 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub PBPrintExercise_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPrintExercise_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPrintExercise.Click, PBViewExercise.Click
         Dim Preview As Boolean = False
         Dim R As CReport = New CReport()
 
@@ -160,7 +160,7 @@ Partial Public Class FmMain
         End If
     End Sub
 
-    Private Sub PBHelpSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PBHelpSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PBHelpSettings.Click
         AppHelp(Me, "Create_New_Program.htm", "F")
     End Sub
     

@@ -588,6 +588,31 @@ False_Entry:
 
     End Sub
 
+    ''' <summary>
+    ''' Rows of a query whose values are passed as positional ? parameters.
+    ''' </summary>
+    Public Function DBTable(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim Cmd As New OleDb.OleDbCommand(SQL, DB)
+        Dim DA As New OleDb.OleDbDataAdapter
+        DBTable = New DataTable
+        For Each V As Object In Values
+            Cmd.Parameters.AddWithValue("?", V)
+        Next
+        DA.SelectCommand = Cmd
+        DA.Fill(DBTable)
+    End Function
+
+    ''' <summary>
+    ''' Runs a statement whose values are passed as positional ? parameters.
+    ''' </summary>
+    Public Sub DBExecute(ByVal SQL As String, ByVal ParamArray Values() As Object)
+        Dim Cmd As New OleDb.OleDbCommand(SQL, DB)
+        For Each V As Object In Values
+            Cmd.Parameters.AddWithValue("?", V)
+        Next
+        Cmd.ExecuteNonQuery()
+    End Sub
+
     Public Function GetReg(ByRef Name As String, ByRef Def As String) As String
         GetReg = GetSetting(Security.OldTitle, Security.Section, Name, Def)
     End Function
