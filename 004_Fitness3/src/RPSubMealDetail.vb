@@ -103,23 +103,23 @@ Public Class RPSubMealDetail
             If ReportType = "M" Then
                 ' NutrDecimals gives Math.Round its digits, which must be 0 to 15 or it throws.
                 ' Midpoints round to even, so 0.25 at one digit prints 0.2.
-                LCalories.Text = IIf(F.SugarsFlag, Math.Round(F.Sugars, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LFat.Text = IIf(F.IronFlag, Math.Round(F.Iron, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LCarbs.Text = IIf(F.VitaminAFlag, Math.Round(F.VitaminA, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LProtein.Text = IIf(F.ZincFlag, Math.Round(F.Zinc, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LSatFat.Text = IIf(F.CalciumFlag, Math.Round(F.Calcium, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LCholesterol.Text = IIf(F.SeleniumFlag, Math.Round(F.Selenium, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LFiber.Text = IIf(F.MagnesiumFlag, Math.Round(F.Magnesium, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LSodium.Text = IIf(F.PotassiumFlag, Math.Round(F.Potassium, GetReg("NutrDecimals", "1")).ToString, "N/A")
+                LCalories.Text = IIf(F.SugarsFlag, Math.Round(F.Sugars, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LFat.Text = IIf(F.IronFlag, Math.Round(F.Iron, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LCarbs.Text = IIf(F.VitaminAFlag, Math.Round(F.VitaminA, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LProtein.Text = IIf(F.ZincFlag, Math.Round(F.Zinc, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LSatFat.Text = IIf(F.CalciumFlag, Math.Round(F.Calcium, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LCholesterol.Text = IIf(F.SeleniumFlag, Math.Round(F.Selenium, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LFiber.Text = IIf(F.MagnesiumFlag, Math.Round(F.Magnesium, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LSodium.Text = IIf(F.PotassiumFlag, Math.Round(F.Potassium, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
             Else
-                LCalories.Text = IIf(F.CaloriesFlag, Math.Round(F.Calories, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LFat.Text = IIf(F.FatFlag, Math.Round(F.Fat, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LCarbs.Text = IIf(F.CarbsFlag, Math.Round(F.Carbs, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LProtein.Text = IIf(F.ProteinFlag, Math.Round(F.Protein, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LSatFat.Text = IIf(F.SatFatFlag, Math.Round(F.SatFat, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LCholesterol.Text = IIf(F.CholesterolFlag, Math.Round(F.Cholesterol, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LFiber.Text = IIf(F.FiberFlag, Math.Round(F.Fiber, GetReg("NutrDecimals", "1")).ToString, "N/A")
-                LSodium.Text = IIf(F.SodiumFlag, Math.Round(F.Sodium, GetReg("NutrDecimals", "1")).ToString, "N/A")
+                LCalories.Text = IIf(F.CaloriesFlag, Math.Round(F.Calories, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LFat.Text = IIf(F.FatFlag, Math.Round(F.Fat, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LCarbs.Text = IIf(F.CarbsFlag, Math.Round(F.Carbs, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LProtein.Text = IIf(F.ProteinFlag, Math.Round(F.Protein, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LSatFat.Text = IIf(F.SatFatFlag, Math.Round(F.SatFat, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LCholesterol.Text = IIf(F.CholesterolFlag, Math.Round(F.Cholesterol, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LFiber.Text = IIf(F.FiberFlag, Math.Round(F.Fiber, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
+                LSodium.Text = IIf(F.SodiumFlag, Math.Round(F.Sodium, CInt(GetReg("NutrDecimals", "1"))).ToString, "N/A")
             End If
 
         End If
@@ -144,23 +144,23 @@ Public Class RPSubMealDetail
 
         ' The order here must match Detail1_Format, so each total sits under its own column.
         If ReportType = "M" Then
-            LTCalories.Text = Math.Round(Meal.Sugars, GetReg("NutrDecimals", "1")).ToString
-            LTFat.Text = Math.Round(Meal.Iron, GetReg("NutrDecimals", "1")).ToString
-            LTCarbs.Text = Math.Round(Meal.VitaminA, GetReg("NutrDecimals", "1")).ToString
-            LTProtein.Text = Math.Round(Meal.Zinc, GetReg("NutrDecimals", "1")).ToString
-            LTSatFat.Text = Math.Round(Meal.Calcium, GetReg("NutrDecimals", "1")).ToString
-            LTCholesterol.Text = Math.Round(Meal.Selenium, GetReg("NutrDecimals", "1")).ToString
-            LTFiber.Text = Math.Round(Meal.Magnesium, GetReg("NutrDecimals", "1")).ToString
-            LTSodium.Text = Math.Round(Meal.Potassium, GetReg("NutrDecimals", "1")).ToString
+            LTCalories.Text = Math.Round(Meal.Sugars, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTFat.Text = Math.Round(Meal.Iron, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTCarbs.Text = Math.Round(Meal.VitaminA, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTProtein.Text = Math.Round(Meal.Zinc, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTSatFat.Text = Math.Round(Meal.Calcium, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTCholesterol.Text = Math.Round(Meal.Selenium, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTFiber.Text = Math.Round(Meal.Magnesium, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTSodium.Text = Math.Round(Meal.Potassium, CInt(GetReg("NutrDecimals", "1"))).ToString
         Else
-            LTCalories.Text = Math.Round(Meal.Calories, GetReg("NutrDecimals", "1")).ToString
-            LTFat.Text = Math.Round(Meal.Fat, GetReg("NutrDecimals", "1")).ToString
-            LTCarbs.Text = Math.Round(Meal.Carbs, GetReg("NutrDecimals", "1")).ToString
-            LTProtein.Text = Math.Round(Meal.Protein, GetReg("NutrDecimals", "1")).ToString
-            LTSatFat.Text = Math.Round(Meal.SatFat, GetReg("NutrDecimals", "1")).ToString
-            LTCholesterol.Text = Math.Round(Meal.Cholesterol, GetReg("NutrDecimals", "1")).ToString
-            LTFiber.Text = Math.Round(Meal.Fiber, GetReg("NutrDecimals", "1")).ToString
-            LTSodium.Text = Math.Round(Meal.Sodium, GetReg("NutrDecimals", "1")).ToString
+            LTCalories.Text = Math.Round(Meal.Calories, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTFat.Text = Math.Round(Meal.Fat, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTCarbs.Text = Math.Round(Meal.Carbs, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTProtein.Text = Math.Round(Meal.Protein, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTSatFat.Text = Math.Round(Meal.SatFat, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTCholesterol.Text = Math.Round(Meal.Cholesterol, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTFiber.Text = Math.Round(Meal.Fiber, CInt(GetReg("NutrDecimals", "1"))).ToString
+            LTSodium.Text = Math.Round(Meal.Sodium, CInt(GetReg("NutrDecimals", "1"))).ToString
         End If
 
     End Sub
