@@ -76,9 +76,20 @@ Module Common
         End Try
         Return 1
     End Function
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassWindow As String, ByVal lpWindowName As String) As IntPtr
+    ''' <summary>
+    ''' Managed body of user32's FindWindowA: another program's window can't be looked up off
+    ''' Windows, so none is found and LaunchApp starts the program instead.
+    ''' </summary>
+    Public Function FindWindow(ByVal lpClassWindow As String, ByVal lpWindowName As String) As IntPtr
+        Return IntPtr.Zero
+    End Function
     Public Declare Auto Function SendMessage Lib "user32" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByRef lParam As CopyData) As Boolean
-    Public Declare Function IsWindow Lib "user32" (ByVal hWnd As IntPtr) As Boolean
+    ''' <summary>
+    ''' Managed body of user32's IsWindow: a handle FindWindow found (none off Windows).
+    ''' </summary>
+    Public Function IsWindow(ByVal hWnd As IntPtr) As Boolean
+        Return hWnd <> IntPtr.Zero
+    End Function
     Public Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As IntPtr) As Boolean
     Public Declare Function IsIconic Lib "user32" (ByVal hWnd As IntPtr) As Boolean
     Public Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As Long) As Long
