@@ -168,7 +168,7 @@ L0:
     End Sub
 
 
-    Private Function GetLogo() As Image
+    Private Function GetLogo() As System.Drawing.Image
 
         Dim RS As New CADORecordset
         Dim SQL As String, PName As String
@@ -234,7 +234,7 @@ L0:
         G = e.Graphics
 
         ' The logo is read from the database and the file again on every page.
-        Dim Logo As Image = GetLogo()
+        Dim Logo As System.Drawing.Image = GetLogo()
         If Not Logo Is Nothing Then
             G.DrawImage(Logo, 5, 5, Logo.Width, Logo.Height)
         End If

@@ -14,7 +14,7 @@ Public Class RPNutEntree
 
     Private Sub RPNutEntree_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
 
-        Meal = New CFood(0, "E", 0, 0, "Z", rptSettings.MealCode, rptSettings.MealId)
+        Meal = New CFood(0, "E", 0, 0S, "Z", rptSettings.MealCode, rptSettings.MealId)
 
     End Sub
 
