@@ -37,6 +37,8 @@ Partial Public Class FmMain
 			' position, which as a 0-based Substring start skips just past it. "Main|logo.png"
 			' gives 5 and "logo.png". With no bar, InStr returns 0 and the whole text is used.
 			Temp = Temp.Substring(InStr(Temp, "|"))
+			' FmLogos stores the name without its extension and saves the picture as .cmp.
+			If Not Temp.Contains(".") Then Temp &= ".cmp"
 			Try
 				ImLogo.Image = Image.FromFile(PicPath & Temp)
 			Catch
@@ -248,8 +250,8 @@ Partial Public Class FmMain
 	''' rerun only touches what is still missing.
 	''' </summary>
 	Private Sub PBAdminFix_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAdminFix.Click
-		' Holds both item and client ids. CShort raises OverflowException for values above 32767.
-		Dim ItemId As Short
+		' Holds both item and client ids.
+		Dim ItemId As Integer
 		Dim RS1 As New CADORecordset
 		Dim RS2 As New CADORecordset
 		Dim RS3 As New CADORecordset
@@ -275,7 +277,7 @@ Partial Public Class FmMain
 				If fm.CancelFlag Then
 					ItemId = -1
 				Else
-					ItemId = CShort(fm.AnswerId)
+					ItemId = CInt(fm.AnswerId)
 				End If
 			Else
 				ItemId = RS2.Fields(0).Value
@@ -317,7 +319,7 @@ Partial Public Class FmMain
 						If fm.CancelFlag Then
 							ItemId = -1
 						Else
-							ItemId = CShort(fm.AnswerId)
+							ItemId = CInt(fm.AnswerId)
 						End If
 					Else
 						ItemId = RS3.Fields(0).Value

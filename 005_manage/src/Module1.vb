@@ -27,6 +27,12 @@ Module Module1
     Public FMain As FmMain
     Public FStart As FmStart
     Public DsHours As CADORecordset
+    ' Query timing kept by the recordset (linked from 004) when DebugFlag is set.
+    Public DebugFlag As Boolean = False
+    Public DebugTotalTime As Double = 0
+    Public DebugQueryCount As Double = 0
+    Public DebugMaxTime As Double = 0
+    Public DebugMinTime As Double = 0
 
 
     Public Sub CheckForUpdate(Optional ByVal ShowMsg As Boolean = False)
@@ -165,7 +171,7 @@ L0:
 
         If Code = "" Then
             GetExerciseDemo = True
-        ElseIf Code.Substring(0, 4) = "40A0" Then
+        ElseIf Code.Length < 4 OrElse Code.Substring(0, 4) = "40A0" Then
             GetExerciseDemo = True
         Else
             GetExerciseDemo = False
@@ -177,7 +183,7 @@ L0:
 
         If code = "" Then
             GetExerciseDemo5 = True
-        ElseIf code.Substring(0, 4) = "50A0" Then
+        ElseIf code.Length < 4 OrElse code.Substring(0, 4) = "50A0" Then
             GetExerciseDemo5 = True
         Else
             GetExerciseDemo5 = False
@@ -189,7 +195,7 @@ L0:
 
         If Code = "" Then
             GetMakerDemo = True
-        ElseIf Code.Substring(0, 4) = "AAAA" Then
+        ElseIf Code.Length < 4 OrElse Code.Substring(0, 4) = "AAAA" Then
             GetMakerDemo = True
         Else
             GetMakerDemo = False
@@ -358,11 +364,35 @@ L0:
         End If
         Exit Function
     End Function
+    ''' <summary>
+    ''' Help for the forms linked from 004_Fitness3 (FmLogos): the topic S of the help at HelpPath.
+    ''' </summary>
+    Public Sub AppHelp(ByRef ParentForm As System.Windows.Forms.Form, ByVal S As String, Optional ByVal F As String = "B")
+        Help.ShowHelp(ParentForm, HelpPath, S)
+    End Sub
+    ''' <summary>
+    ''' A command on DB whose ? marks take Values in order.
+    ''' </summary>
+    Public Function SQLCommand(ByVal SQL As String, ByVal ParamArray Values() As Object) As OleDb.OleDbCommand
+        SQLCommand = New OleDb.OleDbCommand(SQL, DB)
+        For Each V As Object In Values
+            SQLCommand.Parameters.AddWithValue("P" & SQLCommand.Parameters.Count, V)
+        Next
+    End Function
+    ''' <summary>
+    ''' The rows of a query on DB whose ? marks take Values in order.
+    ''' </summary>
+    Public Function OpenTable(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        Dim DA As New OleDb.OleDbDataAdapter(SQLCommand(SQL, Values))
+        DA.Fill(T)
+        Return T
+    End Function
     Public Function SetReg(ByVal Key As String, ByVal Val As String) As Boolean
         SaveSetting(Security.OldTitle, Security.Section, Key, Val)
         SetReg = True
     End Function
-    Public Function GetReg(ByRef Name As String, ByRef Def As String) As String
+    Public Function GetReg(ByRef Name As String, Optional ByRef Def As String = "") As String
         GetReg = GetSetting(Security.OldTitle, Security.Section, Name, Def)
     End Function
     Public Function IsNumber(ByVal Value As String) As Boolean
