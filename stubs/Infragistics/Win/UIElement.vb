@@ -357,3 +357,4 @@ Namespace Infragistics.Win
     End Class
 
 End Namespace
+
