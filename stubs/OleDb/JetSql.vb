@@ -54,6 +54,7 @@ Namespace Global.System.Data.OleDb
         Public IsDdl As Boolean
         Private Orig As List(Of Tok)
         Private AttachFile As Func(Of String, String)
+        Private Shadowed As HashSet(Of String)
 
         Public Function Sql() As String
             Dim sb As New StringBuilder
@@ -147,9 +148,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ' attach gives the schema name under which another file is open on the connection.
-        Friend Shared Function Translate(ByVal sql As String, ByVal attach As Func(Of String, String)) As JetSql
+        ' shadowed: tables of the attached files that the main file lacks, named as main.[T].
+        Friend Shared Function Translate(ByVal sql As String, ByVal attach As Func(Of String, String), Optional ByVal shadowed As HashSet(Of String) = Nothing) As JetSql
             Dim r As New JetSql
             r.AttachFile = attach
+            r.Shadowed = shadowed
             r.Orig = Tokenize(sql)
             r.Run()
             Return r
@@ -163,6 +166,10 @@ Namespace Global.System.Data.OleDb
                 Dim t = Orig(i)
                 Dim u = t.Upper()
                 Dim o As String = t.Text
+                If Shadowed IsNot Nothing AndAlso (t.Kind = K.Ident OrElse t.Kind = K.Bracket) AndAlso OrigAt(PrevSig(i)) <> "." AndAlso OrigAt(NextSig(i)) <> "." AndAlso Shadowed.Contains(Unbracket(t.Text).ToUpperInvariant()) Then
+                    Toks.Add(New Tok(t.Kind, "main.[" & Unbracket(t.Text) & "]"))
+                    Continue For
+                End If
                 Select Case t.Kind
                     Case K.DateLit
                         Dim d As DateTime

@@ -139,6 +139,8 @@ Namespace Global.System.Data.OleDb
                 Dim j As JetSql = Nothing
                 Try
                     j = JetSql.Translate(Text, AddressOf Conn.Attach)
+                    Dim shadowed = Conn.Shadowed()
+                    If shadowed IsNot Nothing AndAlso shadowed.Count > 0 Then j = JetSql.Translate(Text, AddressOf Conn.Attach, shadowed)
                     Dim dates As New HashSet(Of String)
                     Dim sql = Statement(j, dates)
                     Using c = Conn.Inner.CreateCommand()
@@ -190,7 +192,7 @@ Namespace Global.System.Data.OleDb
                         If Not target.ContainsKey(c) Then Throw New OleDbException("The INSERT INTO statement contains the following unknown field name: '" & c & "'.", OleDbException.InCommand)
                     Next
                     Dim list = "[" & String.Join("], [", source.Keys) & "]"
-                    Return "INSERT INTO [" & j.InsertTable & "] (" & list & ") SELECT " & list & " FROM " & src
+                    Return "INSERT INTO main.[" & j.InsertTable & "] (" & list & ") SELECT " & list & " FROM " & src
                 End If
             ElseIf j.IntoTable IsNot Nothing AndAlso j.SourceTable IsNot Nothing Then
                 Dim create As Object
@@ -206,9 +208,9 @@ Namespace Global.System.Data.OleDb
                         If t(n).Kind <> JetSql.K.Ws Then seen += 1
                         n += 1
                     End While
-                    t(n - 1).Text = "[" & j.IntoTable & "]"
+                    t(n - 1).Text = "main.[" & j.IntoTable & "]"
                     Conn.Exec(String.Concat(t.Select(Function(x) x.Text)))
-                    Return "INSERT INTO [" & j.IntoTable & "] SELECT * FROM " & src
+                    Return "INSERT INTO main.[" & j.IntoTable & "] SELECT * FROM " & src
                 End If
             End If
             Return j.Sql()

@@ -102,6 +102,23 @@ Namespace Global.System.Data.OleDb
             Return name
         End Function
 
+        ' Tables of the attached files that the main file lacks (upper case): a statement names them
+        ' as main.[T], so that SQLite doesn't resolve them to the other file; Nothing when none is attached.
+        Friend Function Shadowed() As HashSet(Of String)
+            If Attached.Count = 0 Then Return Nothing
+            Dim names As New HashSet(Of String)
+            Using c = Inner.CreateCommand()
+                c.CommandText = String.Join(" UNION ", Attached.Values.Select(Function(a) "SELECT name FROM " & a & ".sqlite_master WHERE type = 'table'")) &
+                    " EXCEPT SELECT name FROM main.sqlite_master WHERE type = 'table'"
+                Using r = c.ExecuteReader()
+                    While r.Read()
+                        names.Add(r.GetString(0).ToUpperInvariant())
+                    End While
+                End Using
+            End Using
+            Return names
+        End Function
+
         Friend Sub Exec(ByVal sql As String)
             Using c = Inner.CreateCommand()
                 c.CommandText = sql

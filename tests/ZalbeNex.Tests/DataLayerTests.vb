@@ -50,13 +50,23 @@ Public Class DataLayerTests
         Exec("Insert into Payments (PaymentId, ClientId, PaymentDate, Amount, PaymentCode) Values (5, 1, #12/31/2020#, 12.5, 'C')", src)
         Exec("Insert into Payments (PaymentId, ClientId, PaymentDate, Amount, PaymentCode) Values (6, 1, #01/02/2021#, 3, 'K')", src)
         Exec("Insert into Payments (PaymentId, ClientId, Amount) Values (9, 1, 1)")
+        Exec("Create Table OnlySrc (Id Int)", src)
+        Exec("Insert into OnlySrc (Id) Values (1)", src)
 
         Dim tr = DB.BeginTransaction()
         Exec("Delete From Payments")
         Assert.Equal(2, Run("INSERT INTO Payments SELECT * FROM " & External(srcDir, "Payments"), tr))
         Dim e = Assert.ThrowsAny(Of DbException)(Sub() Run("INSERT INTO Missing SELECT * FROM " & External(srcDir, "Missing"), tr))
         Assert.Equal(-2147217865, e.ErrorCode)
+        ' A table only the other file holds is missing here too: neither emptied nor copied into itself.
+        e = Assert.ThrowsAny(Of DbException)(Sub() Run("Delete From OnlySrc", tr))
+        Assert.Equal(-2147217865, e.ErrorCode)
+        e = Assert.ThrowsAny(Of DbException)(Sub() Run("INSERT INTO OnlySrc SELECT * FROM " & External(srcDir, "OnlySrc"), tr))
+        Assert.Equal(-2147217865, e.ErrorCode)
         tr.Commit()
+        Dim kept As New CADORecordset
+        kept.Open("Select * from OnlySrc", src)
+        Assert.Equal(1, kept.RecordCount)
         ' A source column the target lacks: ReplaceTable drops the table and rebuilds it with SELECT INTO.
         Exec("Alter Table Payments ADD Extra Int", src)
         tr = DB.BeginTransaction()
