@@ -71,6 +71,8 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.BackgroundColor = SystemColors.Window
             MyBase.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             MyBase.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            ' Made now so it follows the mouse from the first move on.
+            Dim el As UltraGridUIElement = mLayout.UIElement
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -455,7 +457,14 @@ Namespace Infragistics.Win.UltraWinGrid
                     End If
                     MyBase.Rows.Add(vr)
                 Next
-                SyncCurrentCell()
+                If mActiveRow Is Nothing Then
+                    Try
+                        CurrentCell = Nothing
+                    Catch
+                    End Try
+                Else
+                    SyncCurrentCell()
+                End If
             Finally
                 mBuilding = False
             End Try
@@ -773,8 +782,10 @@ Namespace Infragistics.Win.UltraWinGrid
                 RemoveHandler mEditBox.TextChanged, AddressOf EditBox_TextChanged
                 RemoveHandler mEditBox.KeyDown, AddressOf EditBox_KeyDown
             End If
+            If TypeOf mEditBox Is ComboBox Then RemoveHandler CType(mEditBox, ComboBox).SelectedIndexChanged, AddressOf EditBox_TextChanged
             mEditBox = e.Control
             If TypeOf mEditBox Is TextBox Then AddHandler mEditBox.TextChanged, AddressOf EditBox_TextChanged
+            If TypeOf mEditBox Is ComboBox Then AddHandler CType(mEditBox, ComboBox).SelectedIndexChanged, AddressOf EditBox_TextChanged
             AddHandler mEditBox.KeyDown, AddressOf EditBox_KeyDown
         End Sub
         Private Sub EditBox_TextChanged(sender As Object, e As EventArgs)
@@ -836,7 +847,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             Dim vc As DataGridViewCell = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)
-            If TypeOf vc Is DataGridViewCheckBoxCell OrElse TypeOf vc Is DataGridViewComboBoxCell OrElse TypeOf vc Is DataGridViewButtonCell Then Return
+            If TypeOf vc Is DataGridViewButtonCell Then Return
             If Not CommitEdit(c, e.FormattedValue) Then e.Cancel = True
         End Sub
 
@@ -848,6 +859,15 @@ Namespace Infragistics.Win.UltraWinGrid
                 If EventsOn Then RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
             End If
             If mViewDirty Then InvalidateView()
+        End Sub
+
+        ''' <summary>A click on the row already current (but not yet active) activates it.</summary>
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDown(e)
+            If mBuilding OrElse e.RowIndex < 0 OrElse CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> e.RowIndex Then Return
+            If RowAt(e.RowIndex) IsNot mActiveRow OrElse (e.ColumnIndex = CurrentCell.ColumnIndex AndAlso mActiveCell Is Nothing) Then
+                OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
+            End If
         End Sub
 
         Protected Overrides Sub OnCellEnter(e As DataGridViewCellEventArgs)
@@ -887,9 +907,23 @@ Namespace Infragistics.Win.UltraWinGrid
             If r.DataChanged Then UpdateRow(r)
         End Sub
 
+        ''' <summary>A check box toggled by click or space: CellChange, then the value goes to the object.</summary>
+        Private Sub CheckToggled()
+            If CurrentCell Is Nothing OrElse Not TypeOf CurrentCell Is DataGridViewCheckBoxCell OrElse Not IsCurrentCellInEditMode Then Return
+            Dim c As UltraGridCell = CellAt(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
+            If c Is Nothing OrElse ToBool(CurrentCell.EditedFormattedValue) = ToBool(c.Value) Then Return
+            If EventsOn Then RaiseEvent CellChange(Me, New CellEventArgs(c))
+            If IsEditing(c) Then CommitEdit(c, CurrentCell.EditedFormattedValue)
+        End Sub
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            If e.KeyCode = Keys.Space Then BeginInvoke(New MethodInvoker(AddressOf CheckToggled))
+        End Sub
+
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If TypeOf MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewCheckBoxCell Then BeginInvoke(New MethodInvoker(AddressOf CheckToggled))
             If TypeOf MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewButtonCell Then
                 Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
                 If c IsNot Nothing AndAlso EventsOn Then RaiseEvent ClickCellButton(Me, New CellEventArgs(c))

@@ -693,6 +693,8 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub New()
             mNodes = New TreeNodesCollection(MyBase.Nodes, Nothing, Me)
             HideSelection = False
+            ' Made now so it follows the mouse from the first move on.
+            mUIElement = New UltraTreeUIElement(Me)
         End Sub
 
         Public Shadows ReadOnly Property Nodes As TreeNodesCollection
