@@ -147,6 +147,10 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             If e.ListChangedType = ListChangedType.PropertyDescriptorAdded OrElse e.ListChangedType = ListChangedType.PropertyDescriptorChanged OrElse
                e.ListChangedType = ListChangedType.PropertyDescriptorDeleted Then Return
+            If mGrid.AddingNew Then
+                Load(False)
+                Return
+            End If
             Load(True)
             mGrid.InvalidateView()
         End Sub

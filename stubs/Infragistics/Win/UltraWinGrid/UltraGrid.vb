@@ -58,6 +58,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mBuilding As Boolean
         Private mSettingDisplay As Boolean
         Private mAddingNew As Boolean
+        ''' <summary>True while the grid itself adds or commits a row (the list's change notice is then its own).</summary>
+        Friend ReadOnly Property AddingNew As Boolean
+            Get
+                Return mAddingNew
+            End Get
+        End Property
         Private mEditBox As Control
         Private mSlots As Integer
 
@@ -755,6 +761,7 @@ Namespace Infragistics.Win.UltraWinGrid
             r.DataChanged = True
             FireInitializeRow(r, False)
             mActiveRow = r
+            If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex Then mActiveCell = CellAt(rowIndex, CurrentCell.ColumnIndex)
             Dim fresh As New DataGridViewRow With {.Tag = New AddLine(rc)}
             For i As Integer = 0 To MyBase.Columns.Count - 1
                 fresh.Cells.Add(New DataGridViewTextBoxCell)
