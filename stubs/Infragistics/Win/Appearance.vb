@@ -13,24 +13,13 @@ Namespace Infragistics.Win
 
     Public Enum GradientStyle
         [Default] = 0
-        None = 1
         Vertical = 2
         Horizontal = 3
-        BackwardDiagonal = 4
         ForwardDiagonal = 5
-        Elliptical = 6
-        Rectangular = 7
-        Circular = 8
-        VerticalBump = 9
-        HorizontalBump = 10
     End Enum
 
     Public Enum GradientAlignment
-        [Default] = 0
         Element = 1
-        Container = 2
-        Form = 3
-        Client = 4
     End Enum
 
     Public Enum BackHatchStyle
@@ -45,9 +34,7 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum Alpha
-        [Default] = 0
         UseAlphaLevel = 1
-        Transparent = 2
         Opaque = 3
     End Enum
 
@@ -60,71 +47,46 @@ Namespace Infragistics.Win
 
     Public Enum VAlign
         [Default] = 0
-        Top = 1
         Middle = 2
-        Bottom = 3
     End Enum
 
     Public Enum TextTrimming
-        [Default] = 0
-        None = 1
-        Character = 2
-        Word = 3
         EllipsisCharacter = 4
-        EllipsisWord = 5
-        EllipsisPath = 6
     End Enum
 
     Public Enum ImageBackgroundStyle
-        [Default] = 0
         Centered = 1
         Stretched = 2
-        Tiled = 3
     End Enum
 
     Public Enum UIElementBorderStyle
-        [Default] = 0
         None = 1
         Dotted = 2
-        Dashed = 3
         Solid = 4
-        Inset = 5
-        Raised = 6
         InsetSoft = 7
-        RaisedSoft = 8
-        Etched = 9
-        Rounded1 = 10
     End Enum
 
     Public Enum HeaderStyle
-        [Default] = 0
-        Standard = 1
         WindowsXPCommand = 2
         XPThemed = 3
     End Enum
 
     Public Enum ButtonDisplayStyle
-        Always = 0
         OnMouseEnter = 1
-        OnMouseHover = 2
         Never = 3
     End Enum
 
     Public Enum CheckStyle
-        None = 0
         CheckBox = 1
         CheckBoxWithDefault = 2
     End Enum
 
     Public Enum DropDownStyle
-        [Default] = 0
         DropDown = 1
         DropDownList = 2
     End Enum
 
     Public Enum EditorWithComboValueSource
-        [Default] = 0
-        SelectedItem = 1
         CheckedItems = 2
     End Enum
 

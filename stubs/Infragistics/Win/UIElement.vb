@@ -16,15 +16,6 @@ Namespace Infragistics.Win
     Public Enum DrawPhase
         None = 0
         BeforeDrawElement = 1
-        BeforeDrawBackColor = 2
-        AfterDrawBackColor = 4
-        BeforeDrawImageBackground = 8
-        AfterDrawImageBackground = 16
-        BeforeDrawBorders = 32
-        AfterDrawBorders = 64
-        BeforeDrawForeground = 128
-        AfterDrawForeground = 256
-        BeforeDrawChildElements = 512
         AfterDrawElement = 1024
     End Enum
 

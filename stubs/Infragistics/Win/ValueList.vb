@@ -80,8 +80,6 @@ Namespace Infragistics.Win
             Me.Key = key
         End Sub
         Public Property Key As String
-        Public Property SortStyle As ValueListSortStyle
-        Public Property DisplayStyle As ValueListDisplayStyle
         Public ReadOnly Property ValueListItems As ValueListItemsCollection
             Get
                 Return mItems
@@ -96,19 +94,7 @@ Namespace Infragistics.Win
         End Function
     End Class
 
-    Public Enum ValueListSortStyle
-        None = 0
-        Ascending = 1
-        Descending = 2
-    End Enum
 
-    Public Enum ValueListDisplayStyle
-        [Default] = 0
-        DisplayText = 1
-        DataValue = 2
-        Picture = 3
-        DisplayTextAndPicture = 4
-    End Enum
 
     ''' <summary>Base of the editors a grid column edits its cells with.</summary>
     Public MustInherit Class EmbeddableEditorBase

@@ -6,25 +6,18 @@ Imports System.Globalization
 
 Namespace Infragistics.Win.UltraWinMaskedEdit
     Public Enum MaskMode
-        Raw = 0
         IncludePromptChars = 1
         IncludeLiterals = 2
-        IncludeBoth = 3
-        IncludeLiteralsWithPadding = 4
     End Enum
 End Namespace
 
 Namespace Infragistics.Win.UltraWinEditors
 
     Public Enum SpinButtonItem
-        First = 0
-        Last = 1
         NextItem = 2
         [Next] = 2
         PreviousItem = 3
         Previous = 3
-        NextPage = 4
-        PreviousPage = 5
     End Enum
 
     Public Class SpinButtonClickEventArgs

@@ -4,35 +4,22 @@ Imports System.ComponentModel
 Namespace Infragistics.Win.UltraWinGrid
 
     Public Enum ScrollStyle
-        [Default] = 0
-        Deferred = 1
         Immediate = 2
     End Enum
     Public Enum ScrollBounds
-        [Default] = 0
         ScrollToLastItem = 1
         ScrollToFill = 2
     End Enum
     Public Enum AutoFitStyle
-        None = 0
         ResizeAllColumns = 1
-        ExtendLastColumn = 2
     End Enum
     Public Enum HeaderClickAction
-        [Default] = 0
-        [Select] = 1
         SortSingle = 2
         SortMulti = 3
-        ExternalSortSingle = 4
-        ExternalSortMulti = 5
     End Enum
     Public Enum CellClickAction
-        [Default] = 0
-        Edit = 1
         RowSelect = 2
-        CellSelect = 3
         EditAndSelectText = 4
-        ActivateOnly = 5
     End Enum
     Public Enum AllowAddNew
         [Default] = 0
@@ -45,73 +32,31 @@ Namespace Infragistics.Win.UltraWinGrid
         FixedAddRowOnBottom = 7
     End Enum
     Public Enum AllowColSizing
-        [Default] = 0
-        None = 1
-        Synchronized = 2
         Free = 3
     End Enum
     Public Enum Nullable
-        Automatic = 0
-        Null = 1
         EmptyString = 2
-        [Nothing] = 3
-        Disallow = 4
     End Enum
     Public Enum SortIndicator
-        [Default] = 0
         None = 1
         Ascending = 2
         Descending = 3
-        Disabled = 4
     End Enum
     Public Enum ColumnStyle
         [Default] = 0
         Edit = 1
-        EditButton = 2
         CheckBox = 3
         TriStateCheckBox = 4
         DropDown = 5
         DropDownList = 6
-        DropDownValidate = 7
         Button = 8
-        DropDownCalendar = 9
-        [Date] = 10
-        DateWithoutDropDown = 11
-        DateWithSpin = 12
-        DateTime = 13
-        DateTimeWithoutDropDown = 14
-        DateTimeWithSpin = 15
-        Color = 16
-        Currency = 17
-        CurrencyNonNegative = 18
-        CurrencyPositive = 19
-        [Double] = 20
         DoubleNonNegative = 21
-        DoublePositive = 22
-        DoubleWithSpin = 23
-        DoubleNonNegativeWithSpin = 24
-        DoublePositiveWithSpin = 25
-        [Integer] = 26
-        IntegerNonNegative = 27
-        IntegerPositive = 28
-        IntegerWithSpin = 29
-        IntegerNonNegativeWithSpin = 30
-        IntegerPositiveWithSpin = 31
-        Time = 32
-        TimeWithSpin = 33
         Image = 34
-        URL = 35
-        FormattedText = 36
-        TimeZone = 37
-        Font = 38
         NumericValid = 39
         EmbeddableSpinner = 40
     End Enum
     Public Enum ButtonDisplayStyle
         OnMouseEnter = 0
-        Always = 1
-        OnCellActivate = 2
-        OnRowActivate = 3
     End Enum
     Public Enum Activation
         AllowEdit = 0
@@ -122,10 +67,6 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Enum UltraGridAction
         FirstCellInRow = 0
         LastCellInRow = 1
-        FirstCellInBand = 2
-        LastCellInBand = 3
-        FirstCellInGrid = 4
-        LastCellInGrid = 5
         NextCell = 6
         PrevCell = 7
         NextCellByTab = 8
@@ -138,17 +79,11 @@ Namespace Infragistics.Win.UltraWinGrid
         ExitEditMode = 15
         CommitRow = 16
         UndoCell = 17
-        UndoRow = 18
         DeleteRows = 19
-        ToggleCheckbox = 20
     End Enum
     Public Enum SelectType
-        [Default] = 0
         None = 1
         [Single] = 2
-        Extended = 3
-        SingleAutoDrag = 4
-        ExtendedAutoDrag = 5
     End Enum
     Public Enum RefreshRow
         RefreshDisplay = 0
@@ -156,32 +91,20 @@ Namespace Infragistics.Win.UltraWinGrid
         FireInitializeRow = 2
     End Enum
     Public Enum UpdateMode
-        OnRowChangeOrLostFocus = 0
-        OnCellChangeOrLostFocus = 1
-        OnRowChange = 2
-        OnCellChange = 3
         OnUpdate = 4
     End Enum
     Public Enum RowLayoutStyle
-        None = 0
         ColumnLayout = 1
-        GroupLayout = 2
     End Enum
     Public Enum ViewStyleBand
-        Vertical = 0
-        Horizontal = 1
         OutlookGroupBy = 2
     End Enum
     Public Enum ViewStyle
-        SingleBand = 0
         MultiBand = 1
     End Enum
     Public Enum ShowExpansionIndicator
-        [Default] = 0
-        Always = 1
         Never = 2
         CheckOnExpand = 3
-        CheckOnDisplay = 4
     End Enum
 
     Public Class CellEventArgs

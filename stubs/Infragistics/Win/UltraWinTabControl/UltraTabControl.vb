@@ -9,34 +9,16 @@ Imports System.Drawing.Drawing2D
 Namespace Infragistics.Win.UltraWinTabs
 
     Public Enum TabOrientation
-        [Default] = 0
-        TopLeft = 1
-        TopRight = 2
-        BottomLeft = 3
-        BottomRight = 4
         LeftTop = 5
         LeftBottom = 6
-        RightTop = 7
-        RightBottom = 8
     End Enum
     Public Enum TextOrientation
-        [Default] = 0
         Horizontal = 1
         VerticalLeftFacing = 2
         VerticalRightFacing = 3
-        HorizontalInverted = 4
     End Enum
     Public Enum TabLayoutStyle
-        [Default] = 0
-        SingleRowAutoSize = 1
-        SingleRowFixed = 2
-        SingleRowSizeToFit = 3
-        SingleRowCompressed = 4
         SingleRowTabsPerRow = 5
-        MultiRowAutoSize = 6
-        MultiRowFixed = 7
-        MultiRowSizeToFit = 8
-        MultiRowTabsPerRow = 9
     End Enum
 
     ''' <summary>Page margins of a tab control.</summary>
@@ -63,26 +45,18 @@ End Namespace
 Namespace Infragistics.Win.UltraWinTabControl
 
     Public Enum UltraTabControlStyle
-        [Default] = 0
-        Flat = 1
-        PropertyPage = 2
         PropertyPageFlat = 3
         Wizard = 4
         Excel = 5
-        VisualStudio = 6
         Office2003 = 7
         StateButtons = 8
         VisualStudio2005 = 9
         Office2007 = 10
-        NotePage = 11
-        NotePageFlat = 12
     End Enum
     Public Enum ViewStyle
-        [Default] = 0
         Standard = 1
         Office2003 = 2
         Office2007 = 3
-        VisualStudio2005 = 4
     End Enum
 
     Public Class UltraTab

@@ -12,7 +12,6 @@ Namespace Infragistics.Win.UltraWinToolbars
         Bottom = 1
         Left = 2
         Right = 3
-        Floating = 4
     End Enum
 
     <TypeConverter(GetType(ExpandableObjectConverter))>

@@ -7,42 +7,22 @@ Imports System.ComponentModel
 Namespace Infragistics.Win.UltraWinTree
 
     Public Enum SelectType
-        [Default] = 0
         None = 1
         [Single] = 2
-        Extended = 3
-        SingleAutoDrag = 4
-        ExtendedAutoDrag = 5
     End Enum
     Public Enum ShowExpansionIndicator
-        [Default] = 0
-        Always = 1
         Never = 2
         CheckOnExpand = 3
-        CheckOnDisplay = 4
     End Enum
     Public Enum NodeConnectorStyle
-        [Default] = 0
         None = 1
-        Dotted = 2
-        Dashed = 3
-        Solid = 4
-        Inset = 5
     End Enum
     Public Enum AutoFitColumns
-        [Default] = 0
         None = 1
         ResizeAllColumns = 2
-        ExtendLastColumn = 3
     End Enum
     Public Enum NodeLayoutLabelPosition
-        [Default] = 0
         None = 1
-        Left = 2
-        Right = 3
-        Top = 4
-        Bottom = 5
-        LabelOnly = 6
     End Enum
     Public Enum ExpandAllType
         Always = 0
