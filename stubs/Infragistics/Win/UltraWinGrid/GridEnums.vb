@@ -56,6 +56,7 @@ Namespace Infragistics.Win.UltraWinGrid
         EmbeddableSpinner = 40
     End Enum
     Public Enum ButtonDisplayStyle
+        Always = 1
         OnMouseEnter = 0
     End Enum
     Public Enum Activation
