@@ -104,7 +104,6 @@ Namespace Infragistics.Win
     Public Class EditorWithMask
         Inherits EmbeddableEditorBase
         Public Property SpinIncrement As Object = 1
-        Public Property InputMask As String
     End Class
 
     Public Class EditorWithText

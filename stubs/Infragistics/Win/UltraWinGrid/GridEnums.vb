@@ -238,8 +238,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Me.ForceExit = forceExit
         End Sub
         Public Property RaiseErrorEvent As Boolean = True
-        Public Property RestoreOriginalValue As Boolean = True
-        Public Property StayInEditMode As Boolean = True
         Public ReadOnly Property ForceExit As Boolean
     End Class
     Public Delegate Sub CellDataErrorEventHandler(sender As Object, e As CellDataErrorEventArgs)

@@ -112,14 +112,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetApp("TemplateAddRow", value)
             End Set
         End Property
-        Public Property RowAlternateAppearance As Appearance
-            Get
-                Return App("RowAlternate")
-            End Get
-            Set(value As Appearance)
-                SetApp("RowAlternate", value)
-            End Set
-        End Property
 
         Private mAllowAddNew As AllowAddNew
         Public Property AllowAddNew As AllowAddNew
@@ -201,7 +193,6 @@ Namespace Infragistics.Win.UltraWinGrid
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class RowLayoutColumnInfo
         Public Property PreferredCellSize As Size
-        Public Property PreferredLabelSize As Size
     End Class
 
     ''' <summary>The designer's bands, handed to the layout before any data is bound.</summary>
@@ -748,9 +739,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property MinValue As Object
         Public Property MaxValue As Object
         Public Property Nullable As Nullable
-        Public Property AutoEdit As Boolean = True
         Public Property MaxLength As Integer
-        Public Property CellMultiLine As DefaultableBoolean
         Public ReadOnly Property RowLayoutColumnInfo As New RowLayoutColumnInfo
         ''' <summary>A calculation formula (no calc manager is on the forms, so it is only kept).</summary>
         Public Property Formula As String

@@ -333,11 +333,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return mInInit
             End Get
         End Property
-        Public ReadOnly Property IsAddRow As Boolean
-            Get
-                Return TypeOf mObj Is DataRowView AndAlso CType(mObj, DataRowView).IsNew
-            End Get
-        End Property
         ''' <summary>True while a bound cell holds an edit not yet ended on the list object.</summary>
         Public Property DataChanged As Boolean
         Public Property Hidden As Boolean
@@ -345,11 +340,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property IsSelected As Boolean Implements Infragistics.Shared.ISelectableItem.IsSelected
             Get
                 Return Selected
-            End Get
-        End Property
-        Public ReadOnly Property IsActiveRow As Boolean
-            Get
-                Return Grid.ActiveRow Is Me
             End Get
         End Property
         Public Property Appearance As Appearance
@@ -518,11 +508,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return Selected
             End Get
         End Property
-        Public ReadOnly Property IsActiveCell As Boolean
-            Get
-                Return mRow.Grid.ActiveCell Is Me
-            End Get
-        End Property
 
         Public Property Value As Object
             Get
@@ -602,15 +587,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 Return mAppearance
             End Get
-        End Property
-        Public Property ButtonAppearance As Appearance
-            Get
-                If mButtonAppearance Is Nothing Then mButtonAppearance = New Appearance
-                Return mButtonAppearance
-            End Get
-            Set(value As Appearance)
-                mButtonAppearance = value
-            End Set
         End Property
         Public Property Style As ColumnStyle
             Get

@@ -295,10 +295,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Return True
         End Function
 
-        Public Sub UpdateData()
-            If IsCurrentCellInEditMode Then EndEdit()
-            If mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged Then UpdateRow(mActiveRow)
-        End Sub
 
         Public Property ActiveRow As UltraGridRow
             Get

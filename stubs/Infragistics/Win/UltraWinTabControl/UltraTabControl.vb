@@ -95,8 +95,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property ToolTipText As String
         Public Property Appearance As Appearance = New Appearance
         Public Property ClientAreaAppearance As Appearance = New Appearance
-        Public Property ActiveAppearance As Appearance = New Appearance
-        Public Property SelectedAppearance As Appearance = New Appearance
         Public Property TabPage As UltraTabPageControl
             Get
                 Return mPage
@@ -126,8 +124,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Return Selected
             End Get
         End Property
-        Public Sub EnsureTabInView()
-        End Sub
         Friend Bounds As Rectangle
         Friend Wrap As Boolean
     End Class
@@ -360,7 +356,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Property SelectedTabAppearance As Appearance = New Appearance
         Public Property ClientAreaAppearance As Appearance = New Appearance
         Public Property TabHeaderAreaAppearance As Appearance = New Appearance
-        Public Property HotTrackAppearance As Appearance = New Appearance
         Public Property CreationFilter As IUIElementCreationFilter
         Public Property DrawFilter As IUIElementDrawFilter
         Public Property BackColorInternal As Color

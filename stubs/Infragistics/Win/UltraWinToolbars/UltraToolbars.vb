@@ -107,16 +107,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Return OwnerTools IsNot Nothing AndAlso TypeOf OwnerTools.Owner Is PopupMenuTool
             End Get
         End Property
-        Public ReadOnly Property OwnerIsToolbar As Boolean
-            Get
-                Return OwnerTools IsNot Nothing AndAlso TypeOf OwnerTools.Owner Is UltraToolbar
-            End Get
-        End Property
-        Public ReadOnly Property OwningToolbar As UltraToolbar
-            Get
-                Return If(OwnerTools Is Nothing, Nothing, TryCast(OwnerTools.Owner, UltraToolbar))
-            End Get
-        End Property
         Public ReadOnly Property ToolbarsManager As UltraToolbarsManager
             Get
                 Return Manager
@@ -163,7 +153,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Me.OptionSetKey = optionSetKey
         End Sub
         Public Property OptionSetKey As String
-        Public Property MenuDisplayStyle As Integer
         Public Property Checked As Boolean
             Get
                 Return mChecked
@@ -287,11 +276,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Add(inst)
             Return inst
         End Function
-        Public Sub AddToolRange(keys() As String)
-            For Each k As String In keys
-                AddTool(k)
-            Next
-        End Sub
         ''' <summary>Removes a tool; removing a root tool removes its instances as well.</summary>
         Public Sub Remove(tool As ToolBase)
             If Not mList.Remove(tool) Then Return
@@ -344,7 +328,6 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If Strip IsNot Nothing Then Strip.Visible = value
             End Set
         End Property
-        Public Property ShowInToolbarList As Boolean = True
         Public ReadOnly Property Tools As ToolsCollection
             Get
                 Return mTools
@@ -484,9 +467,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Property DesignerFlags As Integer
         Public Property Appearance As Appearance = New Appearance
         Public Property ImageSizeSmall As Size
-        Public Property ImageSizeLarge As Size
         Public Property ImageTransparentColor As Color
-        Public Property ImageListSmall As ImageList
         Public Property LockToolbars As Boolean
         Public Property ShowFullMenusDelay As Integer
         Public Property ShowQuickCustomizeButton As Boolean = True

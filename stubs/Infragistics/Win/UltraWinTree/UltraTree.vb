@@ -55,9 +55,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Property
         Public Property SelectionType As SelectType
         Public Property ShowExpansionIndicator As ShowExpansionIndicator
-        Public Property ActiveNodeAppearance As Appearance = New Appearance
-        Public Property SelectedNodeAppearance As Appearance = New Appearance
-        Public Property HotTracking As DefaultableBoolean
         Public Property Sort As Integer
     End Class
 
@@ -396,9 +393,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub CollapseAll()
             TN.Collapse(False)
         End Sub
-        Public Sub BringIntoView()
-            TN.EnsureVisible()
-        End Sub
         Public Sub Remove()
             Dim pc As TreeNodesCollection = ParentNodesCollection
             If pc IsNot Nothing Then pc.Remove(Me) Else TN.Remove()
@@ -728,11 +722,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Function
         Public Function GetNodeFromPoint(x As Integer, y As Integer) As UltraTreeNode
             Return GetNodeFromPoint(New Point(x, y))
-        End Function
-        Public Function GetNodeByKey(key As String) As UltraTreeNode
-            Dim n As UltraTreeNode = Nothing
-            If key IsNot Nothing Then mKeys.TryGetValue(key, n)
-            Return n
         End Function
 
 #Region "Keys"
