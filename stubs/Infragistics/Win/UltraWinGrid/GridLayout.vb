@@ -309,8 +309,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(layout As UltraGridLayout)
             mLayout = layout
         End Sub
+        ''' <summary>Adds a band; a top band (parent -1) takes the place of the one made before any was given.</summary>
         Friend Sub AddBand(band As UltraGridBand)
             band.mLayout = mLayout
+            If band.mParentIndex < 0 AndAlso mList.Count > 0 Then
+                band.mIndex = 0
+                mList(0) = band
+                Return
+            End If
             band.mIndex = mList.Count
             mList.Add(band)
         End Sub
