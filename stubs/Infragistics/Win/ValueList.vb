@@ -23,9 +23,18 @@ Namespace Infragistics.Win
                 mDisplayText = value
             End Set
         End Property
+        Friend Owner As ValueListItemsCollection
+        Private mCheck As CheckState
         Public Property CheckState As CheckState
-        Public Property Tag As Object
-        Public Property Appearance As Appearance
+            Get
+                Return mCheck
+            End Get
+            Set(value As CheckState)
+                mCheck = value
+                If Owner IsNot Nothing Then Owner.OnItemChanged()
+            End Set
+        End Property
+
         Public Overrides Function ToString() As String
             Return DisplayText
         End Function
@@ -41,12 +50,16 @@ Namespace Infragistics.Win
             Return Add(New ValueListItem(dataValue, displayText))
         End Function
         Public Function Add(item As ValueListItem) As ValueListItem
+            item.Owner = Me
             List.Add(item)
             Return item
         End Function
+        Friend Sub OnItemChanged()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
         Public Sub AddRange(items() As ValueListItem)
             For Each i As ValueListItem In items
-                List.Add(i)
+                Add(i)
             Next
         End Sub
         Public Sub Remove(item As ValueListItem)
