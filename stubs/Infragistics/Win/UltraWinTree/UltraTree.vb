@@ -647,6 +647,7 @@ Namespace Infragistics.Win.UltraWinTree
 
     Public Class UltraTree
         Inherits TreeView
+        Implements ISupportInitialize
 
         Public Shadows Event AfterSelect As AfterNodeSelectEventHandler
         Public Shadows Event BeforeSelect As BeforeNodeSelectEventHandler
@@ -669,6 +670,11 @@ Namespace Infragistics.Win.UltraWinTree
             HideSelection = False
             ' Made now so it follows the mouse from the first move on.
             mUIElement = New UltraTreeUIElement(Me)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Public Shadows ReadOnly Property Nodes As TreeNodesCollection
