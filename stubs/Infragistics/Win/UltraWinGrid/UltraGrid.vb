@@ -796,16 +796,18 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim c As UltraGridCell = CellAt(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
             If c IsNot Nothing AndAlso EventsOn Then RaiseEvent CellChange(Me, New CellEventArgs(c))
         End Sub
-        ''' <summary>Keys typed in the editor reach the grid's KeyDown first, as the grid's own keys do.</summary>
+        ''' <summary>Keys typed in the editor reach the grid's KeyDown, as the grid's own keys do.</summary>
         Private Sub EditBox_KeyDown(sender As Object, e As KeyEventArgs)
-            Select Case e.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter, Keys.Tab, Keys.Escape
-                    Return
-            End Select
+            If e.KeyData = mKeyRaised Then
+                mKeyRaised = Keys.None
+                Return
+            End If
             OnKeyDown(e)
         End Sub
+        Private mKeyRaised As Keys = Keys.None
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
             If IsCurrentCellInEditMode Then
+                mKeyRaised = e.KeyData
                 OnKeyDown(e)
                 If e.Handled Then Return True
             End If
