@@ -806,10 +806,13 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Private mKeyRaised As Keys = Keys.None
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            mKeyRaised = Keys.None
             If IsCurrentCellInEditMode Then
-                mKeyRaised = e.KeyData
                 OnKeyDown(e)
                 If e.Handled Then Return True
+                If MyBase.ProcessDataGridViewKey(e) Then Return True
+                mKeyRaised = e.KeyData
+                Return False
             End If
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
