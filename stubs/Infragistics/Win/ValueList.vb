@@ -16,7 +16,7 @@ Namespace Infragistics.Win
         Private mDisplayText As String
         Public Property DisplayText As String
             Get
-                If mDisplayText Is Nothing AndAlso DataValue IsNot Nothing Then Return Convert.ToString(DataValue)
+                If String.IsNullOrEmpty(mDisplayText) AndAlso DataValue IsNot Nothing Then Return Convert.ToString(DataValue)
                 Return mDisplayText
             End Get
             Set(value As String)
