@@ -490,12 +490,13 @@ Namespace Infragistics.Win.UltraWinEditors
             Dim y As Integer = 2
             For i As Integer = 0 To mItems.Count - 1
                 Dim idx As Integer = i
-                Dim rb As New RadioButton With {.Text = mItems(i).DisplayText, .AutoSize = True, .Location = New Point(2, y), .Checked = (i = mChecked)}
+                Dim rb As New RadioButton With {.Text = mItems(i).DisplayText, .Location = New Point(2, y), .Checked = (i = mChecked)}
+                rb.Size = New Size(Math.Max(20, Width - 4), Font.Height + 4)
                 AddHandler rb.CheckedChanged, Sub(s, e)
                                                   If rb.Checked Then CheckedIndex = idx
                                               End Sub
                 Controls.Add(rb)
-                y += rb.PreferredSize.Height + mSpacing
+                y += rb.Height + mSpacing
             Next
             ResumeLayout()
         End Sub
