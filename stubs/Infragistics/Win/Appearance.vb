@@ -282,44 +282,7 @@ Namespace Infragistics.Win
 
     Public Class Appearance
         Inherits AppearanceBase
-        Private mKey As String
-        Public Sub New()
-        End Sub
-        Public Sub New(key As String)
-            mKey = key
-        End Sub
-        Public Property Key As String
-            Get
-                Return mKey
-            End Get
-            Set(value As String)
-                mKey = value
-            End Set
-        End Property
     End Class
 
-    ''' <summary>Named appearances of a control.</summary>
-    Public Class AppearancesCollection
-        Inherits CollectionBase
-        Public Function Add(key As String) As Appearance
-            Dim a As New Appearance(key)
-            List.Add(a)
-            Return a
-        End Function
-        Public Function Add(a As Appearance) As Integer
-            Return List.Add(a)
-        End Function
-        Default Public ReadOnly Property Item(index As Object) As Appearance
-            Get
-                If TypeOf index Is String Then
-                    For Each a As Appearance In List
-                        If String.Equals(a.Key, CStr(index), StringComparison.OrdinalIgnoreCase) Then Return a
-                    Next
-                    Return Add(CStr(index))
-                End If
-                Return CType(List(CInt(index)), Appearance)
-            End Get
-        End Property
-    End Class
 
 End Namespace

@@ -119,8 +119,4 @@ Namespace Infragistics.Win
         Public Property SpinIncrement As Object = 1
     End Class
 
-    Public Class EditorWithText
-        Inherits EmbeddableEditorBase
-    End Class
-
 End Namespace

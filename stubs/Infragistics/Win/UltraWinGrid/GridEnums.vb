@@ -184,19 +184,6 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
     Public Delegate Sub InitializeRowEventHandler(sender As Object, e As InitializeRowEventArgs)
 
-    Public Class InitializeLayoutEventArgs
-        Inherits EventArgs
-        Private ReadOnly mLayout As UltraGridLayout
-        Public Sub New(layout As UltraGridLayout)
-            mLayout = layout
-        End Sub
-        Public ReadOnly Property Layout As UltraGridLayout
-            Get
-                Return mLayout
-            End Get
-        End Property
-    End Class
-    Public Delegate Sub InitializeLayoutEventHandler(sender As Object, e As InitializeLayoutEventArgs)
 
     Public Class BeforeExitEditModeEventArgs
         Inherits CancelEventArgs

@@ -213,7 +213,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly mBands As BandsCollection
         Private ReadOnly mOverride As New UltraGridOverride
         Private mAppearance As New Appearance
-        Private ReadOnly mAppearances As New AppearancesCollection
         Private ReadOnly mGroupByBox As New GroupByBox
         Private ReadOnly mSerializer As BandsSerializer
         Private mUIElement As UltraGridUIElement
@@ -258,11 +257,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 AddHandler mAppearance.Changed, Sub(s, e) Changed()
                 Changed()
             End Set
-        End Property
-        Public ReadOnly Property Appearances As AppearancesCollection
-            Get
-                Return mAppearances
-            End Get
         End Property
         Public ReadOnly Property GroupByBox As GroupByBox
             Get
@@ -401,7 +395,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
         ''' <summary>How deep the band sits (0 for the top band).</summary>
-        Public ReadOnly Property HierarchicalLevel As Integer
+        Friend ReadOnly Property HierarchicalLevel As Integer
             Get
                 Dim n As Integer = 0
                 Dim b As UltraGridBand = ParentBand

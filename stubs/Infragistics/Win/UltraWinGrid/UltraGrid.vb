@@ -30,14 +30,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits DataGridView
 
         Public Event InitializeRow As InitializeRowEventHandler
-        Public Event InitializeLayout As InitializeLayoutEventHandler
         Public Event CellChange As CellEventHandler
         Public Event AfterCellUpdate As CellEventHandler
         Public Event ClickCellButton As CellEventHandler
         Public Event BeforeCellActivate As CancelableCellEventHandler
-        Public Event AfterCellActivate As EventHandler
         Public Event BeforeExitEditMode As BeforeExitEditModeEventHandler
-        Public Event AfterExitEditMode As EventHandler
         Public Event AfterRowActivate As EventHandler
         Public Event BeforeRowDeactivate As CancelEventHandler
         Public Event BeforeRowUpdate As CancelableRowEventHandler
@@ -184,7 +181,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Else
                 band0.BindColumns(Nothing, False)
             End If
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(mLayout))
             mRows = New RowsCollection(Me, band0, Nothing, list)
             mRows.Load(True)
             InvalidateView()
@@ -864,7 +860,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If c IsNot Nothing AndAlso Not mBuilding Then
                 BeginInvoke(New MethodInvoker(Sub() RefreshCellDisplay(c, False)))
-                If EventsOn Then RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
             End If
             If mViewDirty Then InvalidateView()
         End Sub
@@ -894,7 +889,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim vl As Object = c.EffectiveValueList
                 If EventsOn Then RaiseEvent BeforeCellActivate(Me, New CancelableCellEventArgs(c))
                 mActiveCell = c
-                If EventsOn Then RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
                 If c.EffectiveStyle <> st OrElse c.EffectiveValueList IsNot vl Then BeginInvoke(New MethodInvoker(Sub() RetypeCurrent(c)))
             End If
         End Sub

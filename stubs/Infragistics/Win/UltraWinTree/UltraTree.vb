@@ -418,11 +418,6 @@ Namespace Infragistics.Win.UltraWinTree
                 Return If(mTree, If(mParent Is Nothing, Nothing, mParent.Control))
             End Get
         End Property
-        Public ReadOnly Property ParentNode As UltraTreeNode
-            Get
-                Return mParent
-            End Get
-        End Property
         Public ReadOnly Property Count As Integer
             Get
                 Return mNodes.Count
@@ -537,19 +532,6 @@ Namespace Infragistics.Win.UltraWinTree
     End Class
     Public Delegate Sub AfterNodeChangedEventHandler(sender As Object, e As NodeEventArgs)
 
-    Public Class CancelableNodeEventArgs
-        Inherits CancelEventArgs
-        Private ReadOnly mNode As UltraTreeNode
-        Public Sub New(node As UltraTreeNode)
-            mNode = node
-        End Sub
-        Public ReadOnly Property TreeNode As UltraTreeNode
-            Get
-                Return mNode
-            End Get
-        End Property
-    End Class
-    Public Delegate Sub BeforeNodeChangedEventHandler(sender As Object, e As CancelableNodeEventArgs)
 
     Public Class SelectEventArgs
         Inherits EventArgs
@@ -652,8 +634,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Shadows Event AfterSelect As AfterNodeSelectEventHandler
         Public Shadows Event BeforeSelect As BeforeNodeSelectEventHandler
         Public Shadows Event AfterExpand As AfterNodeChangedEventHandler
-        Public Shadows Event AfterCollapse As AfterNodeChangedEventHandler
-        Public Shadows Event BeforeExpand As BeforeNodeChangedEventHandler
         Public Event InitializeDataNode As InitializeDataNodeEventHandler
 
         Private ReadOnly mNodes As TreeNodesCollection
@@ -862,19 +842,9 @@ Namespace Infragistics.Win.UltraWinTree
             Dim n As UltraTreeNode = If(e.Node Is Nothing, Nothing, TryCast(e.Node.Tag, UltraTreeNode))
             RaiseEvent AfterSelect(Me, New SelectEventArgs(New SelectedNodesCollection(n)))
         End Sub
-        Protected Overrides Sub OnBeforeExpand(e As TreeViewCancelEventArgs)
-            MyBase.OnBeforeExpand(e)
-            Dim ce As New CancelableNodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode))
-            RaiseEvent BeforeExpand(Me, ce)
-            If ce.Cancel Then e.Cancel = True
-        End Sub
         Protected Overrides Sub OnAfterExpand(e As TreeViewEventArgs)
             MyBase.OnAfterExpand(e)
             RaiseEvent AfterExpand(Me, New NodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode)))
-        End Sub
-        Protected Overrides Sub OnAfterCollapse(e As TreeViewEventArgs)
-            MyBase.OnAfterCollapse(e)
-            RaiseEvent AfterCollapse(Me, New NodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode)))
         End Sub
         ''' <summary>A click selects the node under the mouse at once (before a drag starts from it).</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
