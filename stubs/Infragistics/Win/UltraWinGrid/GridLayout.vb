@@ -112,14 +112,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetApp("TemplateAddRow", value)
             End Set
         End Property
-        Public Property RowAlternateAppearance As Appearance
-            Get
-                Return App("RowAlternate")
-            End Get
-            Set(value As Appearance)
-                SetApp("RowAlternate", value)
-            End Set
-        End Property
 
         Private mAllowAddNew As AllowAddNew
         Public Property AllowAddNew As AllowAddNew
@@ -201,7 +193,6 @@ Namespace Infragistics.Win.UltraWinGrid
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class RowLayoutColumnInfo
         Public Property PreferredCellSize As Size
-        Public Property PreferredLabelSize As Size
     End Class
 
     ''' <summary>The designer's bands, handed to the layout before any data is bound.</summary>
@@ -222,7 +213,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly mBands As BandsCollection
         Private ReadOnly mOverride As New UltraGridOverride
         Private mAppearance As New Appearance
-        Private ReadOnly mAppearances As New AppearancesCollection
         Private ReadOnly mGroupByBox As New GroupByBox
         Private ReadOnly mSerializer As BandsSerializer
         Private mUIElement As UltraGridUIElement
@@ -267,11 +257,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 AddHandler mAppearance.Changed, Sub(s, e) Changed()
                 Changed()
             End Set
-        End Property
-        Public ReadOnly Property Appearances As AppearancesCollection
-            Get
-                Return mAppearances
-            End Get
         End Property
         Public ReadOnly Property GroupByBox As GroupByBox
             Get
@@ -318,8 +303,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(layout As UltraGridLayout)
             mLayout = layout
         End Sub
+        ''' <summary>Adds a band; a top band (parent -1) takes the place of the one made before any was given.</summary>
         Friend Sub AddBand(band As UltraGridBand)
             band.mLayout = mLayout
+            If band.mParentIndex < 0 AndAlso mList.Count > 0 Then
+                band.mIndex = 0
+                mList(0) = band
+                Return
+            End If
             band.mIndex = mList.Count
             mList.Add(band)
         End Sub
@@ -404,7 +395,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
         ''' <summary>How deep the band sits (0 for the top band).</summary>
-        Public ReadOnly Property HierarchicalLevel As Integer
+        Friend ReadOnly Property HierarchicalLevel As Integer
             Get
                 Dim n As Integer = 0
                 Dim b As UltraGridBand = ParentBand
@@ -748,9 +739,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property MinValue As Object
         Public Property MaxValue As Object
         Public Property Nullable As Nullable
-        Public Property AutoEdit As Boolean = True
         Public Property MaxLength As Integer
-        Public Property CellMultiLine As DefaultableBoolean
         Public ReadOnly Property RowLayoutColumnInfo As New RowLayoutColumnInfo
         ''' <summary>A calculation formula (no calc manager is on the forms, so it is only kept).</summary>
         Public Property Formula As String

@@ -30,14 +30,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits DataGridView
 
         Public Event InitializeRow As InitializeRowEventHandler
-        Public Event InitializeLayout As InitializeLayoutEventHandler
         Public Event CellChange As CellEventHandler
         Public Event AfterCellUpdate As CellEventHandler
         Public Event ClickCellButton As CellEventHandler
         Public Event BeforeCellActivate As CancelableCellEventHandler
-        Public Event AfterCellActivate As EventHandler
         Public Event BeforeExitEditMode As BeforeExitEditModeEventHandler
-        Public Event AfterExitEditMode As EventHandler
         Public Event AfterRowActivate As EventHandler
         Public Event BeforeRowDeactivate As CancelEventHandler
         Public Event BeforeRowUpdate As CancelableRowEventHandler
@@ -58,6 +55,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mBuilding As Boolean
         Private mSettingDisplay As Boolean
         Private mAddingNew As Boolean
+        ''' <summary>True while the grid itself adds or commits a row (the list's change notice is then its own).</summary>
+        Friend ReadOnly Property AddingNew As Boolean
+            Get
+                Return mAddingNew
+            End Get
+        End Property
         Private mEditBox As Control
         Private mSlots As Integer
 
@@ -71,6 +74,8 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.BackgroundColor = SystemColors.Window
             MyBase.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             MyBase.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            ' Made now so it follows the mouse from the first move on.
+            Dim el As UltraGridUIElement = mLayout.UIElement
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -176,7 +181,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Else
                 band0.BindColumns(Nothing, False)
             End If
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(mLayout))
             mRows = New RowsCollection(Me, band0, Nothing, list)
             mRows.Load(True)
             InvalidateView()
@@ -287,10 +291,6 @@ Namespace Infragistics.Win.UltraWinGrid
             Return True
         End Function
 
-        Public Sub UpdateData()
-            If IsCurrentCellInEditMode Then EndEdit()
-            If mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged Then UpdateRow(mActiveRow)
-        End Sub
 
         Public Property ActiveRow As UltraGridRow
             Get
@@ -455,7 +455,14 @@ Namespace Infragistics.Win.UltraWinGrid
                     End If
                     MyBase.Rows.Add(vr)
                 Next
-                SyncCurrentCell()
+                If mActiveRow Is Nothing Then
+                    Try
+                        CurrentCell = Nothing
+                    Catch
+                    End Try
+                Else
+                    SyncCurrentCell()
+                End If
             Finally
                 mBuilding = False
             End Try
@@ -746,6 +753,7 @@ Namespace Infragistics.Win.UltraWinGrid
             r.DataChanged = True
             FireInitializeRow(r, False)
             mActiveRow = r
+            If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex Then mActiveCell = CellAt(rowIndex, CurrentCell.ColumnIndex)
             Dim fresh As New DataGridViewRow With {.Tag = New AddLine(rc)}
             For i As Integer = 0 To MyBase.Columns.Count - 1
                 fresh.Cells.Add(New DataGridViewTextBoxCell)
@@ -773,8 +781,10 @@ Namespace Infragistics.Win.UltraWinGrid
                 RemoveHandler mEditBox.TextChanged, AddressOf EditBox_TextChanged
                 RemoveHandler mEditBox.KeyDown, AddressOf EditBox_KeyDown
             End If
+            If TypeOf mEditBox Is ComboBox Then RemoveHandler CType(mEditBox, ComboBox).SelectedIndexChanged, AddressOf EditBox_TextChanged
             mEditBox = e.Control
             If TypeOf mEditBox Is TextBox Then AddHandler mEditBox.TextChanged, AddressOf EditBox_TextChanged
+            If TypeOf mEditBox Is ComboBox Then AddHandler CType(mEditBox, ComboBox).SelectedIndexChanged, AddressOf EditBox_TextChanged
             AddHandler mEditBox.KeyDown, AddressOf EditBox_KeyDown
         End Sub
         Private Sub EditBox_TextChanged(sender As Object, e As EventArgs)
@@ -782,18 +792,23 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim c As UltraGridCell = CellAt(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
             If c IsNot Nothing AndAlso EventsOn Then RaiseEvent CellChange(Me, New CellEventArgs(c))
         End Sub
-        ''' <summary>Keys typed in the editor reach the grid's KeyDown first, as the grid's own keys do.</summary>
+        ''' <summary>Keys typed in the editor reach the grid's KeyDown, as the grid's own keys do.</summary>
         Private Sub EditBox_KeyDown(sender As Object, e As KeyEventArgs)
-            Select Case e.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Enter, Keys.Tab, Keys.Escape
-                    Return
-            End Select
+            If e.KeyData = mKeyRaised Then
+                mKeyRaised = Keys.None
+                Return
+            End If
             OnKeyDown(e)
         End Sub
+        Private mKeyRaised As Keys = Keys.None
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            mKeyRaised = Keys.None
             If IsCurrentCellInEditMode Then
                 OnKeyDown(e)
                 If e.Handled Then Return True
+                If MyBase.ProcessDataGridViewKey(e) Then Return True
+                mKeyRaised = e.KeyData
+                Return False
             End If
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
@@ -836,7 +851,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             Dim vc As DataGridViewCell = MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex)
-            If TypeOf vc Is DataGridViewCheckBoxCell OrElse TypeOf vc Is DataGridViewComboBoxCell OrElse TypeOf vc Is DataGridViewButtonCell Then Return
+            If TypeOf vc Is DataGridViewButtonCell Then Return
             If Not CommitEdit(c, e.FormattedValue) Then e.Cancel = True
         End Sub
 
@@ -845,9 +860,17 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If c IsNot Nothing AndAlso Not mBuilding Then
                 BeginInvoke(New MethodInvoker(Sub() RefreshCellDisplay(c, False)))
-                If EventsOn Then RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
             End If
             If mViewDirty Then InvalidateView()
+        End Sub
+
+        ''' <summary>A click on the row already current (but not yet active) activates it.</summary>
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDown(e)
+            If mBuilding OrElse e.RowIndex < 0 OrElse CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> e.RowIndex Then Return
+            If RowAt(e.RowIndex) IsNot mActiveRow OrElse (e.ColumnIndex = CurrentCell.ColumnIndex AndAlso mActiveCell Is Nothing) Then
+                OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
+            End If
         End Sub
 
         Protected Overrides Sub OnCellEnter(e As DataGridViewCellEventArgs)
@@ -866,7 +889,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim vl As Object = c.EffectiveValueList
                 If EventsOn Then RaiseEvent BeforeCellActivate(Me, New CancelableCellEventArgs(c))
                 mActiveCell = c
-                If EventsOn Then RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
                 If c.EffectiveStyle <> st OrElse c.EffectiveValueList IsNot vl Then BeginInvoke(New MethodInvoker(Sub() RetypeCurrent(c)))
             End If
         End Sub
@@ -887,9 +909,23 @@ Namespace Infragistics.Win.UltraWinGrid
             If r.DataChanged Then UpdateRow(r)
         End Sub
 
+        ''' <summary>A check box toggled by click or space: CellChange, then the value goes to the object.</summary>
+        Private Sub CheckToggled()
+            If CurrentCell Is Nothing OrElse Not TypeOf CurrentCell Is DataGridViewCheckBoxCell OrElse Not IsCurrentCellInEditMode Then Return
+            Dim c As UltraGridCell = CellAt(CurrentCell.RowIndex, CurrentCell.ColumnIndex)
+            If c Is Nothing OrElse ToBool(CurrentCell.EditedFormattedValue) = ToBool(c.Value) Then Return
+            If EventsOn Then RaiseEvent CellChange(Me, New CellEventArgs(c))
+            If IsEditing(c) Then CommitEdit(c, CurrentCell.EditedFormattedValue)
+        End Sub
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            If e.KeyCode = Keys.Space Then BeginInvoke(New MethodInvoker(AddressOf CheckToggled))
+        End Sub
+
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If TypeOf MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewCheckBoxCell Then BeginInvoke(New MethodInvoker(AddressOf CheckToggled))
             If TypeOf MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewButtonCell Then
                 Dim c As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
                 If c IsNot Nothing AndAlso EventsOn Then RaiseEvent ClickCellButton(Me, New CellEventArgs(c))

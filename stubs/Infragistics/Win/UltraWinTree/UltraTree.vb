@@ -7,42 +7,22 @@ Imports System.ComponentModel
 Namespace Infragistics.Win.UltraWinTree
 
     Public Enum SelectType
-        [Default] = 0
         None = 1
         [Single] = 2
-        Extended = 3
-        SingleAutoDrag = 4
-        ExtendedAutoDrag = 5
     End Enum
     Public Enum ShowExpansionIndicator
-        [Default] = 0
-        Always = 1
         Never = 2
         CheckOnExpand = 3
-        CheckOnDisplay = 4
     End Enum
     Public Enum NodeConnectorStyle
-        [Default] = 0
         None = 1
-        Dotted = 2
-        Dashed = 3
-        Solid = 4
-        Inset = 5
     End Enum
     Public Enum AutoFitColumns
-        [Default] = 0
         None = 1
         ResizeAllColumns = 2
-        ExtendLastColumn = 3
     End Enum
     Public Enum NodeLayoutLabelPosition
-        [Default] = 0
         None = 1
-        Left = 2
-        Right = 3
-        Top = 4
-        Bottom = 5
-        LabelOnly = 6
     End Enum
     Public Enum ExpandAllType
         Always = 0
@@ -75,9 +55,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Property
         Public Property SelectionType As SelectType
         Public Property ShowExpansionIndicator As ShowExpansionIndicator
-        Public Property ActiveNodeAppearance As Appearance = New Appearance
-        Public Property SelectedNodeAppearance As Appearance = New Appearance
-        Public Property HotTracking As DefaultableBoolean
         Public Property Sort As Integer
     End Class
 
@@ -416,9 +393,6 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub CollapseAll()
             TN.Collapse(False)
         End Sub
-        Public Sub BringIntoView()
-            TN.EnsureVisible()
-        End Sub
         Public Sub Remove()
             Dim pc As TreeNodesCollection = ParentNodesCollection
             If pc IsNot Nothing Then pc.Remove(Me) Else TN.Remove()
@@ -442,11 +416,6 @@ Namespace Infragistics.Win.UltraWinTree
         Private ReadOnly Property Tree As UltraTree
             Get
                 Return If(mTree, If(mParent Is Nothing, Nothing, mParent.Control))
-            End Get
-        End Property
-        Public ReadOnly Property ParentNode As UltraTreeNode
-            Get
-                Return mParent
             End Get
         End Property
         Public ReadOnly Property Count As Integer
@@ -563,19 +532,6 @@ Namespace Infragistics.Win.UltraWinTree
     End Class
     Public Delegate Sub AfterNodeChangedEventHandler(sender As Object, e As NodeEventArgs)
 
-    Public Class CancelableNodeEventArgs
-        Inherits CancelEventArgs
-        Private ReadOnly mNode As UltraTreeNode
-        Public Sub New(node As UltraTreeNode)
-            mNode = node
-        End Sub
-        Public ReadOnly Property TreeNode As UltraTreeNode
-            Get
-                Return mNode
-            End Get
-        End Property
-    End Class
-    Public Delegate Sub BeforeNodeChangedEventHandler(sender As Object, e As CancelableNodeEventArgs)
 
     Public Class SelectEventArgs
         Inherits EventArgs
@@ -673,12 +629,11 @@ Namespace Infragistics.Win.UltraWinTree
 
     Public Class UltraTree
         Inherits TreeView
+        Implements ISupportInitialize
 
         Public Shadows Event AfterSelect As AfterNodeSelectEventHandler
         Public Shadows Event BeforeSelect As BeforeNodeSelectEventHandler
         Public Shadows Event AfterExpand As AfterNodeChangedEventHandler
-        Public Shadows Event AfterCollapse As AfterNodeChangedEventHandler
-        Public Shadows Event BeforeExpand As BeforeNodeChangedEventHandler
         Public Event InitializeDataNode As InitializeDataNodeEventHandler
 
         Private ReadOnly mNodes As TreeNodesCollection
@@ -693,6 +648,13 @@ Namespace Infragistics.Win.UltraWinTree
         Public Sub New()
             mNodes = New TreeNodesCollection(MyBase.Nodes, Nothing, Me)
             HideSelection = False
+            ' Made now so it follows the mouse from the first move on.
+            mUIElement = New UltraTreeUIElement(Me)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Public Shadows ReadOnly Property Nodes As TreeNodesCollection
@@ -746,11 +708,6 @@ Namespace Infragistics.Win.UltraWinTree
         End Function
         Public Function GetNodeFromPoint(x As Integer, y As Integer) As UltraTreeNode
             Return GetNodeFromPoint(New Point(x, y))
-        End Function
-        Public Function GetNodeByKey(key As String) As UltraTreeNode
-            Dim n As UltraTreeNode = Nothing
-            If key IsNot Nothing Then mKeys.TryGetValue(key, n)
-            Return n
         End Function
 
 #Region "Keys"
@@ -885,19 +842,9 @@ Namespace Infragistics.Win.UltraWinTree
             Dim n As UltraTreeNode = If(e.Node Is Nothing, Nothing, TryCast(e.Node.Tag, UltraTreeNode))
             RaiseEvent AfterSelect(Me, New SelectEventArgs(New SelectedNodesCollection(n)))
         End Sub
-        Protected Overrides Sub OnBeforeExpand(e As TreeViewCancelEventArgs)
-            MyBase.OnBeforeExpand(e)
-            Dim ce As New CancelableNodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode))
-            RaiseEvent BeforeExpand(Me, ce)
-            If ce.Cancel Then e.Cancel = True
-        End Sub
         Protected Overrides Sub OnAfterExpand(e As TreeViewEventArgs)
             MyBase.OnAfterExpand(e)
             RaiseEvent AfterExpand(Me, New NodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode)))
-        End Sub
-        Protected Overrides Sub OnAfterCollapse(e As TreeViewEventArgs)
-            MyBase.OnAfterCollapse(e)
-            RaiseEvent AfterCollapse(Me, New NodeEventArgs(TryCast(e.Node.Tag, UltraTreeNode)))
         End Sub
         ''' <summary>A click selects the node under the mouse at once (before a drag starts from it).</summary>
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
