@@ -14,6 +14,7 @@ Public Class MainWindowTests
         Start = M.LoggedIn()
         Start.OpenMain()
         Application.DoEvents()
+        Assert.Empty(M.Errors)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

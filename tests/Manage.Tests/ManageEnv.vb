@@ -9,6 +9,8 @@ Public NotInheritable Class ManageEnv
 
     Public ReadOnly Env As New TestEnv
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Exceptions the program's handlers threw (Module1 shows these in a message box).</summary>
+    Public ReadOnly Errors As New List(Of Exception)
     Private ReadOnly Answerer As New Timer With {.Interval = 50}
     ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
     Public Answer As String = "OK"
@@ -25,6 +27,7 @@ Public NotInheritable Class ManageEnv
              "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
         AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
         Answerer.Start()
+        AddHandler Application.ThreadException, AddressOf Failed
     End Sub
 
     ''' <summary>Runs SQL on a connection of the program's own OleDb classes.</summary>
@@ -55,6 +58,10 @@ Public NotInheritable Class ManageEnv
 
     Private Shared Sub Assert(ByVal B As Boolean, ByVal What As String)
         If Not B Then Throw New InvalidOperationException(What & " failed")
+    End Sub
+
+    Private Sub Failed(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        Errors.Add(e.Exception)
     End Sub
 
     ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
@@ -88,6 +95,7 @@ Public NotInheritable Class ManageEnv
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
+        RemoveHandler Application.ThreadException, AddressOf Failed
         Try
             If FMain IsNot Nothing AndAlso Not FMain.IsDisposed Then
                 Member(FMain, "LogoffFlag")
