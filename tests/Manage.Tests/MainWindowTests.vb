@@ -9,8 +9,7 @@ Public Class MainWindowTests
     Private ReadOnly Start As FmStart
 
     Public Sub New()
-        M.Exec("Insert into Client (ClientId, ClientPTId, Name, Status, CreateDate, StartDate, Practitioner_Code, HeightUnitsCode, DOB) " &
-               "Values (2, '2', 'Carl Client', 'A', #01/01/2020#, #01/01/2020#, 2, 2, #01/01/1980#)")
+        M.AddClient(2, "Carl Client")
         Start = M.LoggedIn()
         Start.OpenMain()
         Application.DoEvents()

@@ -30,6 +30,13 @@ Public NotInheritable Class ManageEnv
         AddHandler Application.ThreadException, AddressOf Failed
     End Sub
 
+    ''' <summary>A client row as FmAddClient writes it, with trainer 2.</summary>
+    Public Sub AddClient(ByVal Id As Integer, ByVal Name As String)
+        Exec("Insert into Client (ClientId, ClientPTId, Name, Gender, DOB, Height, HeightUnitsCode, Status, CreateDate, Practitioner_Code, " &
+             "TargetWeightDate, ActivityLevelCode, Fat, Carbohydrates, Protein) Values (" & Id & ", '" & Id & "', '" & Name & "', 'M', " &
+             "'01/01/1980', 70, 2, 'A', '01/01/2020', 2, #1/1/1900#, 'S', 25, 55, 20)")
+    End Sub
+
     ''' <summary>Runs SQL on a connection of the program's own OleDb classes.</summary>
     Public Sub Exec(ByVal SQL As String)
         Using C As DbConnection = Env.Connect(GetType(FmStart))
