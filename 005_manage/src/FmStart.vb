@@ -7,8 +7,13 @@ Public Class FmStart
 
     Private Sub FmStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FStart = Me
-        CheckLicence()
-        If Not StartUp() Then End
+        ' Module1.Main starts with no Security: the licence is checked and the program set up here.
+        ' A start that is already past the check (the tests set up the state it leaves) goes on
+        ' from there.
+        If Security Is Nothing Then
+            CheckLicence()
+            If Not StartUp() Then End
+        End If
         RefreshScreen()
     End Sub
 
