@@ -344,6 +344,7 @@ Partial Public Class FmMain
 
         End If
 
+        Pnl.Close()
         ' End stops the process at once. When logging off it is skipped, so the application keeps
         ' running.
         If Not LogoffFlag Then End
