@@ -12,6 +12,10 @@ Public MustInherit Class CListReport
     Public RptSettings As CReport
     Protected Title As String = ""
     Protected GroupField As String = ""
+    ''' <summary>Room in the page header below the title for a report's own lines (AddSections puts
+    ''' them in PH from 0.8 inch down); the captions move down by as much.</summary>
+    Protected HeaderSpace As Single = 0
+    Protected ReadOnly PH As New AR.PageHeader
 
     Private Class Column
         Public Field, Format As String
@@ -59,7 +63,7 @@ Public MustInherit Class CListReport
     End Function
 
     ''' <summary>
-    ''' Where a report adds sections of its own (a report header or footer).
+    ''' Where a report adds sections of its own (a report footer) or lines to PH.
     ''' </summary>
     Protected Overridable Sub AddSections()
     End Sub
@@ -93,7 +97,7 @@ Public MustInherit Class CListReport
 
     Private Sub CListReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim Rows As DataTable
-        Dim PH As New AR.PageHeader, Detail As New AR.Detail, PF As New AR.PageFooter
+        Dim Detail As New AR.Detail, PF As New AR.PageFooter
         Dim Logo As New AR.Picture With {.Location = New PointF(0, 0), .Size = New SizeF(1.8125!, 0.75!), .SizeMode = AR.SizeModes.Zoom, .PictureAlignment = AR.PictureAlignment.TopLeft}
         Dim HasTotal As Boolean
 
@@ -106,12 +110,15 @@ Public MustInherit Class CListReport
 
         Rows = GetRows()
 
-        PH.Height = 1.15!
+        PH.Height = 1.15! + HeaderSpace
+        For Each C As AR.ARControl In Captions
+            C.Top += HeaderSpace
+        Next
         LPage = New AR.Label With {.Location = New PointF(5.6!, 0.2!), .Size = New SizeF(1.9!, 0.2!), .Alignment = AR.TextAlignment.Right}
         PH.Controls.AddRange(New AR.ARControl() {Logo, LPage, _
             New AR.Label With {.Text = Title, .Location = New PointF(1.9!, 0), .Size = New SizeF(3.6!, 0.75!), .Font = New Font("Arial", 14, FontStyle.Bold)}, _
             New AR.Label With {.Text = "Date: " & Format(Date.Now, "short date"), .Location = New PointF(5.6!, 0), .Size = New SizeF(1.9!, 0.2!), .Alignment = AR.TextAlignment.Right}, _
-            New AR.Line With {.X1 = 0, .Y1 = 1.1!, .X2 = PrintWidth, .Y2 = 1.1!}})
+            New AR.Line With {.X1 = 0, .Y1 = 1.1! + HeaderSpace, .X2 = PrintWidth, .Y2 = 1.1! + HeaderSpace}})
         PH.Controls.AddRange(Captions.ToArray)
         AddHandler PH.Format, Sub() LPage.Text = "Page " & Me.PageNumber.ToString
         Sections.Add(PH)

@@ -15,13 +15,13 @@ Public Class RPClientList
         AddColumn("Trainer", "Trainer", 1.6!)
         AddColumn("Client Since", "StartDate", 1.0!, "Short Date")
 
-        SQL = "Select Client.ClientId, Name, City, StartDate, Practitioner_Name as Trainer, "
+        SQL = "Select Client.ClientId, Client.Name, Client.City, Client.StartDate, Practitioner_Name as Trainer, "
         SQL &= "(Select Min(Value1) from ClientLists where ClientLists.ClientId = Client.ClientId and ListType = 'P') as Phone "
         SQL &= "from Client left join Practitioner on Client.Practitioner_Code = Practitioner.Practitioner_Code "
-        SQL &= "where Status " & IIf(RptSettings.InactiveClients, "<> 'A' ", "= 'A' ")
+        SQL &= "where Client.Status " & IIf(RptSettings.InactiveClients, "<> 'A' ", "= 'A' ")
         ' As the client lists: client 1, the sample client, only in a demonstration copy.
         If Not Security.Demo Then SQL &= "and Client.ClientId > 1 "
-        SQL &= "order by Name"
+        SQL &= "order by Client.Name"
         Return OpenTable(SQL)
     End Function
 

@@ -16,6 +16,7 @@ Public Class RPInvoice
         Dim T As DataTable
 
         Title = "Invoice #" & RptSettings.InvoiceNumber
+        HeaderSpace = 1.4!
         AddColumn("Date", "Day", 0.9!, "Short Date")
         AddColumn("Description", "Description", 3.0!)
         AddColumn("Qty", "Quantity", 0.6!, "0")
@@ -45,23 +46,21 @@ Public Class RPInvoice
     End Function
 
     Protected Overrides Sub AddSections()
-        Dim RH As New AR.ReportHeader With {.Height = 1.4!}
         Dim RF As New AR.ReportFooter
         Dim Y As Single, Due As Double, S As String
         Dim Facility As String() = {GetReg("Facility", ""), GetReg("Address1", ""), GetReg("Address2", ""), GetReg("Address3", ""), Trim(GetReg("City", "") & " " & GetReg("State", "") & " " & GetReg("Zip", "")), GetReg("Phone", "")}
 
         ' The client billed on the left, the facility and the invoice on the right.
-        RH.Controls.Add(Box("Bill To:", 0, 0.1!, 3, True))
-        Y = 0.3!
+        PH.Controls.Add(Box("Bill To:", 0, 0.8!, 3, True))
+        Y = 1.0!
         For Each S In New String() {Client.Name, Client.Address1, Client.Address2, Trim(Client.City & " " & Client.State & " " & Client.Zip)}
-            If Trim(S & "") <> "" Then RH.Controls.Add(Box(S, 0, Y, 3.5!)) : Y += 0.19!
+            If Trim(S & "") <> "" Then PH.Controls.Add(Box(S, 0, Y, 3.5!)) : Y += 0.19!
         Next
-        Y = 0.1!
+        Y = 0.8!
         For Each S In Facility
-            If S <> "" Then RH.Controls.Add(Box(S, 4.0!, Y, 3.5!, Y = 0.1!, True)) : Y += 0.19!
+            If S <> "" Then PH.Controls.Add(Box(S, 4.0!, Y, 3.5!, Y = 0.8!, True)) : Y += 0.19!
         Next
-        RH.Controls.Add(Box("Invoice Date: " & Format(Invoice("CreateDate"), "short date"), 4.0!, 1.2!, 3.5!, False, True))
-        Sections.Add(RH)
+        PH.Controls.Add(Box("Invoice Date: " & Format(Invoice("CreateDate"), "short date"), 4.0!, 1.95!, 3.5!, False, True))
 
         ' Subtotal, tax, total, then what is paid and owed.
         Y = 0.1!
