@@ -13,9 +13,9 @@ Public Class RPClientList
         AddColumn("Phone", "Phone", 1.3!)
         AddColumn("City", "City", 1.4!)
         AddColumn("Trainer", "Trainer", 1.6!)
-        AddColumn("Client Since", "StartDate", 1.0!, "Short Date")
+        AddColumn("Client Since", "CreateDate", 1.0!, "Short Date")
 
-        SQL = "Select Client.ClientId, Client.Name, Client.City, Client.StartDate, Practitioner_Name as Trainer, "
+        SQL = "Select Client.ClientId, Client.Name, Client.City, Client.CreateDate, Practitioner_Name as Trainer, "
         SQL &= "(Select Min(Value1) from ClientLists where ClientLists.ClientId = Client.ClientId and ListType = 'P') as Phone "
         SQL &= "from Client left join Practitioner on Client.Practitioner_Code = Practitioner.Practitioner_Code "
         SQL &= "where Client.Status " & IIf(RptSettings.InactiveClients, "<> 'A' ", "= 'A' ")
