@@ -14,6 +14,8 @@ Public NotInheritable Class ManageEnv
     Private ReadOnly Answerer As New Timer With {.Interval = 50}
     ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
     Public Answer As String = "OK"
+    ''' <summary>What to do with the program's other modal forms, by form class name.</summary>
+    Public ReadOnly OnForm As New Dictionary(Of String, Action(Of Form))
 
     Public Sub New(Optional ByVal Demo As Boolean = False)
         Security = New CSecurity With {.Section = "ManagementMaker", .Title = "Management Maker", .OldTitle = "Management Maker",
@@ -74,7 +76,10 @@ Public NotInheritable Class ManageEnv
     ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If F.GetType().Name = "MessageBoxForm" Then
+            If OnForm.ContainsKey(F.GetType().Name) AndAlso F.Visible AndAlso F.Tag Is Nothing Then
+                F.Tag = "answered"
+                OnForm(F.GetType().Name)(F)
+            ElseIf F.GetType().Name = "MessageBoxForm" Then
                 Dim Text = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
                 Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
                 Messages.Add(If(Msg, Text))

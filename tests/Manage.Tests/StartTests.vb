@@ -1,22 +1,127 @@
 Imports Xunit
 
+' FmStart: the licence check in force, then everything between it and the main window.
 Public Class StartTests
 
     <Fact>
-    Public Sub LogsInAndOpensTheMainWindowOnTheSchedule()
+    Public Sub AFreshStartShowsTheRegistrationDialog()
+        Using Env As New TestEnv
+            Dim P As New ProcessStartInfo("mono", """" & GetType(FmStart).Assembly.Location & """") With {.UseShellExecute = False}
+            P.EnvironmentVariables("HOME") = Env.Home
+            P.EnvironmentVariables("MONO_IOMAP") = "all"
+            Using Program = Process.Start(P)
+                Dim Found As Boolean = False
+                For I = 1 To 60
+                    Threading.Thread.Sleep(500)
+                    Using Shot = Process.Start(New ProcessStartInfo("import", "-window ""Register Management Maker"" """ & Env.Folder & "shot.png""") With {.UseShellExecute = False, .RedirectStandardError = True})
+                        Shot.WaitForExit()
+                        Found = Shot.ExitCode = 0
+                    End Using
+                    If Found Or Program.HasExited Then Exit For
+                Next
+                If Not Program.HasExited Then Program.Kill()
+                Assert.True(Found)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogsInAndOpensTheMainWindowOnTheScheduleWithASeat()
         Using M As New ManageEnv
             Dim F = M.LoggedIn()
+            Assert.Equal("Ann Admin", GlobalPractitioner)
+            Assert.Equal(2, GlobalPractitionerCode)
+            Assert.True(GlobalAdmin)
             Assert.True(F.OpenMain())
             Application.DoEvents()
-            Using B As New Bitmap(Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height)
-                Using G = Graphics.FromImage(B)
-                    G.CopyFromScreen(0, 0, 0, 0, B.Size)
-                End Using
-                B.Save("/tmp/mrun/main.png")
-            End Using
-            Assert.Equal("Ann Admin", GlobalPractitioner)
             Assert.True(FMain.Visible)
+            Assert.False(F.Visible)
+            Assert.Equal(0, FMain.PBAddMembership.SelectedTab.Index)
+            Assert.Equal(GetReg("NetworkCode"), M.Value("Select NetworkCode from ManageNetwork where WSFlag = True"))
             Assert.Empty(M.Messages)
+            Assert.Empty(M.Errors)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartUpAppliesAPendingRestoreAndWritesThePathsTheOtherProgramsRead()
+        Using M As New ManageEnv
+            Dim Backup = M.Env.Folder & "backup/"
+            TestEnv.MakeDatabase(Backup)
+            SetReg("Restore", "True")
+            SetReg("RestoreDir", Backup & "expro4.mdb")
+            SetReg("PicPath", M.Env.Folder & "pics")
+            M.LoggedIn("sample", "") ' the restored file is a fresh one, with only the sample trainer
+            Assert.Equal("False", GetReg("Restore"))
+            Assert.Equal(DBNull.Value, M.Value("Select Practitioner_Name from Practitioner where Practitioner_Code = 2") ?? DBNull.Value)
+            Assert.Equal(M.Env.Folder, GetReg("DBMPath"))
+            Assert.Equal(M.Env.Folder & "pics\", PicPath)
+            Assert.Equal(Application.StartupPath & "\", GetReg("ExePath"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartUpTakesTheDatabaseFolderFromElteToIniBesideTheProgram()
+        Using M As New ManageEnv
+            Dim Ini = Application.StartupPath & "/ElteTo.ini"
+            Dim Other = M.Env.Folder & "other/"
+            TestEnv.MakeDatabase(Other)
+            IO.File.WriteAllText(Ini, "[ElteTo]" & vbLf & "DBMPath=" & Other & vbLf)
+            Try
+                SetReg("DBMPath", M.Env.Folder & "missing/")
+                Assert.True(New FmStart().StartUp())
+                Assert.Equal(Other, DBMPath)
+            Finally
+                IO.File.Delete(Ini)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoginTakesTheListedStaffWithTheirPassword()
+        Using M As New ManageEnv
+            M.Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, DeleteFlag) Values (3, 'Gone', 'U', 'GONE', 'X', -1)")
+            Dim F As New FmStart
+            Assert.True(F.StartUp())
+            Assert.False(F.Login("admin", "wrong"))
+            Assert.False(F.Login("gone", "x"))
+            Assert.False(F.Login("sample", ""))
+            Assert.True(F.Login(" Admin ", "Secret"))
+        End Using
+        ' A demonstration copy works with the sample trainer only.
+        Using M As New ManageEnv(Demo:=True)
+            Dim F As New FmStart
+            Assert.True(F.StartUp())
+            Assert.False(F.Login("admin", "secret"))
+            Assert.True(F.Login("sample", ""))
+            Assert.Equal(1, GlobalPractitionerCode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ALicensedCopyWithoutStaffAsksForItsAdministrator()
+        Using M As New ManageEnv
+            M.Exec("Delete from Practitioner where Practitioner_Code = 2")
+            M.OnForm("FmAddStaff") = Sub(F)
+                                          Dim S = CType(F, FmAddStaff)
+                                          S.EnName.Text = "Olga Owner" : S.EnUserId.Text = "olga"
+                                          S.EnPassword.Text = "pw" : S.EnPassword2.Text = "pw" : S.EnReminder.Text = "pet"
+                                          S.PBOk.PerformClick()
+                                      End Sub
+            Dim Start = M.LoggedIn("OLGA", "pw")
+            Assert.True(GlobalAdmin)
+            Assert.Equal("Olga Owner", GlobalPractitioner)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowIsRefusedWhenEveryNetworkCopyIsInUse()
+        Using M As New ManageEnv
+            M.Exec("Insert into ManageNetwork (NetworkCode, WSFlag) Values ('other workstation', -1)")
+            Dim F = M.LoggedIn()
+            Assert.False(F.OpenMain())
+            Assert.Null(FMain)
+            Assert.Contains("All 1 network copies of Management Maker are in use.", M.Messages)
         End Using
     End Sub
 
