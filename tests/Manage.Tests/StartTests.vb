@@ -53,7 +53,7 @@ Public Class StartTests
             SetReg("PicPath", M.Env.Folder & "pics")
             M.LoggedIn("sample", "") ' the restored file is a fresh one, with only the sample trainer
             Assert.Equal("False", GetReg("Restore"))
-            Assert.Equal(DBNull.Value, M.Value("Select Practitioner_Name from Practitioner where Practitioner_Code = 2") ?? DBNull.Value)
+            Assert.Null(M.Value("Select Practitioner_Name from Practitioner where Practitioner_Code = 2"))
             Assert.Equal(M.Env.Folder, GetReg("DBMPath"))
             Assert.Equal(M.Env.Folder & "pics\", PicPath)
             Assert.Equal(Application.StartupPath & "\", GetReg("ExePath"))
