@@ -9,9 +9,13 @@ Public NotInheritable Class ManageEnv
 
     Public ReadOnly Env As New TestEnv
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Exceptions the program's handlers threw (Module1 shows these in a message box).</summary>
+    Public ReadOnly Errors As New List(Of Exception)
     Private ReadOnly Answerer As New Timer With {.Interval = 50}
     ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
     Public Answer As String = "OK"
+    ''' <summary>What to do with the program's other modal forms, by form class name.</summary>
+    Public ReadOnly OnForm As New Dictionary(Of String, Action(Of Form))
 
     Public Sub New(Optional ByVal Demo As Boolean = False)
         Security = New CSecurity With {.Section = "ManagementMaker", .Title = "Management Maker", .OldTitle = "Management Maker",
@@ -25,6 +29,14 @@ Public NotInheritable Class ManageEnv
              "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
         AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
         Answerer.Start()
+        AddHandler Application.ThreadException, AddressOf Failed
+    End Sub
+
+    ''' <summary>A client row as FmAddClient writes it, with trainer 2.</summary>
+    Public Sub AddClient(ByVal Id As Integer, ByVal Name As String)
+        Exec("Insert into Client (ClientId, ClientPTId, Name, Gender, DOB, Height, HeightUnitsCode, Status, CreateDate, Practitioner_Code, " &
+             "TargetWeightDate, ActivityLevelCode, Fat, Carbohydrates, Protein) Values (" & Id & ", '" & Id & "', '" & Name & "', 'M', " &
+             "'01/01/1980', 70, 2, 'A', '01/01/2020', 2, #1/1/1900#, 'S', 25, 55, 20)")
     End Sub
 
     ''' <summary>Runs SQL on a connection of the program's own OleDb classes.</summary>
@@ -57,10 +69,17 @@ Public NotInheritable Class ManageEnv
         If Not B Then Throw New InvalidOperationException(What & " failed")
     End Sub
 
+    Private Sub Failed(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        Errors.Add(e.Exception)
+    End Sub
+
     ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If F.GetType().Name = "MessageBoxForm" Then
+            If OnForm.ContainsKey(F.GetType().Name) AndAlso F.Visible AndAlso F.Tag Is Nothing Then
+                F.Tag = "answered"
+                OnForm(F.GetType().Name)(F)
+            ElseIf F.GetType().Name = "MessageBoxForm" Then
                 Dim Text = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
                 Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
                 Messages.Add(If(Msg, Text))
@@ -88,6 +107,7 @@ Public NotInheritable Class ManageEnv
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
+        RemoveHandler Application.ThreadException, AddressOf Failed
         Try
             If FMain IsNot Nothing AndAlso Not FMain.IsDisposed Then
                 Member(FMain, "LogoffFlag")
