@@ -7,6 +7,12 @@ Public Class FmStart
     ' Section of the registry keys (GetSetting(Title, "FitnessMaker", Key)) the suite shares.
     Public Const REGSECTION As String = "FitnessMaker"
 
+    ' StartUp succeeded; the number of times the window has been shown; runs AutoLogin once the
+    ' window is up.
+    Private Started As Boolean
+    Private Shows As Integer
+    Private WithEvents Defer As New Timer With {.Interval = 1}
+
     Private Sub FmStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FStart = Me
         ' The licence check: without a valid registration FmSerial asks for a code, and Cancel ends
@@ -16,7 +22,8 @@ Public Class FmStart
             Security.Init(REGSECTION, FMTITLE)
         End If
         Me.Text = Security.Title
-        If Not StartUp() Then Me.Close()
+        Started = StartUp()
+        If Started Then Defer.Start() Else Me.Close()
     End Sub
 
     ''' <summary>
@@ -51,34 +58,45 @@ Public Class FmStart
         Return True
     End Function
 
-    Private Sub FmStart_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        If DB.State = ConnectionState.Closed Then Exit Sub
-        If Not HasUsers() Then
-            ' No user yet: the first one, an administrator, must be entered (FmNewPract won't
-            ' close before it is saved).
+    Private Sub FmStart_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then Exit Sub
+        EnPassword.Text = ""
+        EnUserId.Focus()
+        ' Shown again by a log out: once the main window that logged out has closed.
+        If Shows > 0 Then Defer.Start()
+    End Sub
+
+    Private Sub Defer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Defer.Tick
+        Defer.Stop()
+        AutoLogin()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the main window without asking where nobody needs to log in: the demonstration copy
+    ''' works as the sample trainer (Practitioner 1, whose clients its limit counts); with no user
+    ''' yet the first one, an administrator, is entered (FmNewPract won't close before it is
+    ''' saved); Settings > Automatically Log In keeps a user's log in for the program's start.
+    ''' </summary>
+    Private Sub AutoLogin()
+        Shows += 1
+        If Security.Demo Then
+            If SetUser("Practitioner_Code = ?", 1) Then OpenMain()
+        ElseIf Not HasUsers() Then
             Dim F As New FmNewPract
             F.PractitionerCode = -99
             F.ShowDialog(Me)
             If SetUser("Practitioner_Code = ?", F.PractitionerCode) Then OpenMain()
-        ElseIf GetReg("Password", "") <> "" Then
-            ' Settings > Automatically Log In keeps the user's log in.
+        ElseIf Shows = 1 AndAlso GetReg("Password", "") <> "" Then
             If Login(GetReg("Login", ""), GetReg("Password", "")) Then OpenMain()
         End If
     End Sub
 
-    Private Sub FmStart_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Visible Then
-            EnPassword.Text = ""
-            EnUserId.Focus()
-        End If
-    End Sub
-
     ''' <summary>
-    ''' True when at least one user can log in.
+    ''' True when a user other than the sample trainer (Practitioner 1) can log in.
     ''' </summary>
     Public Function HasUsers() As Boolean
         Dim Rs As New CADORecordset
-        Rs.Open("Select Count(*) from Practitioner where PractitionerLogin <> ''", DB)
+        Rs.Open("Select Count(*) from Practitioner where PractitionerLogin <> '' and Practitioner_Code <> 1", DB)
         HasUsers = Rs.Fields(0).Value > 0
         Rs.Close()
     End Function

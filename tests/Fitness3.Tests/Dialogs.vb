@@ -1,0 +1,28 @@
+' Answers the modal windows the code under test opens, from a timer on the UI thread: a message box
+' gets its first button (OK/Yes) unless Buttons names another, and its text is kept in Said; any
+' other dialog is handed to the next of Drive.
+Friend Class Dialogs
+    Implements IDisposable
+    Public ReadOnly Said As New List(Of String)
+    Public ReadOnly Buttons As New Queue(Of Integer)
+    Public ReadOnly Drive As New Queue(Of Action(Of Form))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private WithEvents Tick As New Timer With {.Interval = 100, .Enabled = True}
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs) Handles Tick.Tick
+        Const Inst As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If Not F.Modal OrElse Not F.Visible OrElse Not Seen.Add(F) Then Continue For
+            If F.GetType.Name = "MessageBoxForm" Then
+                Said.Add(CStr(F.GetType.GetField("msgbox_text", Inst).GetValue(F)))
+                CType(F.GetType.GetField("buttons", Inst).GetValue(F), Button())(If(Buttons.Count > 0, Buttons.Dequeue, 0)).PerformClick()
+            Else
+                Drive.Dequeue()(F)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tick.Dispose()
+    End Sub
+End Class
