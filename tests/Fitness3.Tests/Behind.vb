@@ -66,6 +66,20 @@ Friend Module Behind
                End Sub
     End Function
 
+    ''' <summary>Fills FmAddClient (auto id, male, 70 inches) and saves it.</summary>
+    Function NewClient(ByVal Name As String) As Action(Of Form)
+        Return Sub(F As Form)
+                   Dim A As FmAddClient = CType(F, FmAddClient)
+                   A.PBAuto.PerformClick()
+                   A.EnClientName.Text = Name
+                   A.CMGender.Text = "Male"
+                   A.EnDOB.Value = New Date(1980, 5, 6)
+                   A.EnHeight.Text = "70"
+                   A.CmUnits.SelectedItem = "Inches"
+                   A.PBOk.PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>Shows FmStart and waits for the main window.</summary>
     Function Start() As FmStart
         Dim S As New FmStart

@@ -17,7 +17,9 @@ Friend Class Dialogs
                 Said.Add(CStr(F.GetType.GetField("msgbox_text", Inst).GetValue(F)))
                 CType(F.GetType.GetField("buttons", Inst).GetValue(F), Button())(If(Buttons.Count > 0, Buttons.Dequeue, 0)).PerformClick()
             Else
-                Drive.Dequeue()(F)
+                ' Run once this tick has returned, so the drive may open further modal windows.
+                Dim Act As Action(Of Form) = Drive.Dequeue()
+                F.BeginInvoke(New MethodInvoker(Sub() Act(F)))
             End If
         Next
     End Sub
