@@ -111,9 +111,9 @@ Partial Public Class FmMain
         ' selected date adds its own clause covering that whole day. Dates are written as
         ' #MM/dd/yyyy# in en-US form whatever the machine culture is.
         If TestDates Is Nothing Then
-            SQl = SQl & "ClientTests.CreateDate >= #" & EnTestStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
+            SQl = SQl & "ClientTests.CreateDate >= #" & CDate(EnTestStartDate.Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
             ' Append 23:59:59 so results recorded during the end day are included.
-            SQl = SQl & EnTestEndDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) + " 23:59:59#) "
+            SQl = SQl & CDate(EnTestEndDate.Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) + " 23:59:59#) "
         Else
             For I = 0 To TestDates.Count - 1
                 SQl = SQl & "(ClientTests.CreateDate >= #" & TestDates(I).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
@@ -156,8 +156,8 @@ Partial Public Class FmMain
                 SQl = "Select CreateDate, Value, Value2 from ClientTests where ClientId = " & Client.ClientId.ToString
                 SQl = SQl & " and TestId = 53 and TestCode = 'E' and ("
                 If TestDates Is Nothing Then
-                    SQl = SQl & "ClientTests.CreateDate >= #" & EnTestStartDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
-                    SQl = SQl & EnTestEndDate.Value.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) + " 23:59:59#) "
+                    SQl = SQl & "ClientTests.CreateDate >= #" & CDate(EnTestStartDate.Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
+                    SQl = SQl & CDate(EnTestEndDate.Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) + " 23:59:59#) "
                 Else
                     For X = 0 To TestDates.Count - 1
                         SQl = SQl & "(ClientTests.CreateDate >= #" & TestDates(X).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate <= #"
