@@ -618,6 +618,9 @@ Namespace Infragistics.Win.UltraWinGrid
             mKey = key
             mHeader = New ColumnHeader(Me)
         End Sub
+        Public Sub New(key As String, index As Integer)
+            Me.New(key)
+        End Sub
         Public Sub New(key As String, index As Integer, valueList As Object, sortIndex As Integer, sortIndicator As SortIndicator, descending As Boolean)
             Me.New(key)
             mSortIndicator = sortIndicator

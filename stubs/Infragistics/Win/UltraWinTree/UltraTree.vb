@@ -509,13 +509,43 @@ Namespace Infragistics.Win.UltraWinTree
             End If
             mNodes.Clear()
         End Sub
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+        Public Function GetEnumerator() As NodeEnumerator
             Dim l As New List(Of UltraTreeNode)
             For Each tn As TreeNode In mNodes
                 l.Add(CType(tn.Tag, UltraTreeNode))
             Next
-            Return l.GetEnumerator()
+            Return New NodeEnumerator(l)
         End Function
+        Private Function GetIEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
+        End Function
+    End Class
+
+    ' The enumerator of a TreeNodesCollection: the nodes as they stood when it was made.
+    Public Class NodeEnumerator
+        Implements IEnumerator
+        Private ReadOnly mList As List(Of UltraTreeNode)
+        Private mIndex As Integer = -1
+        Friend Sub New(list As List(Of UltraTreeNode))
+            mList = list
+        End Sub
+        Public ReadOnly Property Current As UltraTreeNode
+            Get
+                Return mList(mIndex)
+            End Get
+        End Property
+        Private ReadOnly Property CurrentObject As Object Implements IEnumerator.Current
+            Get
+                Return Current
+            End Get
+        End Property
+        Public Function MoveNext() As Boolean Implements IEnumerator.MoveNext
+            mIndex += 1
+            Return mIndex < mList.Count
+        End Function
+        Public Sub Reset() Implements IEnumerator.Reset
+            mIndex = -1
+        End Sub
     End Class
 
     Public Class NodeEventArgs
