@@ -8,7 +8,7 @@ Partial Public Class RPTest
     ''' Fills the footer from saved settings and the signed-in practitioner each time it is
     ''' formatted.
     ''' </summary>
-    Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
         LFacility.Text = GetReg("Facility", "")
         EnProvidedBy.Text = Security.Practitioner
     End Sub

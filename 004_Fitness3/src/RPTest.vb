@@ -16,7 +16,7 @@ Partial Public Class RPTest
     ''' and 3 the male and female norms, 4 the date, and 10 is true when higher is better. Does
     ''' nothing when DsTests has no rows.
     ''' </summary>
-    Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         
         ' ****************************************************************************
         ' Variables
