@@ -35,7 +35,14 @@ Public Class RPExercises
     End Sub
 
     Private Sub PageHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader1.Format
-        EnPage.Text = PageNumber.ToString
+        ' A Page of -1 numbers this report's own pages; otherwise the count runs on from the
+        ' reports before it in a book.
+        If rptSettings.Page = -1 Then
+            EnPage.Text = PageNumber.ToString
+        Else
+            rptSettings.Page += 1
+            EnPage.Text = rptSettings.Page.ToString
+        End If
         EnDate.Text = Format(Now, "short date")
         ImLogo.Image = rptSettings.GetLogoImage
         EnClient.Text = rptSettings.Client.Name

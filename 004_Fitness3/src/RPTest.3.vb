@@ -37,7 +37,14 @@ Partial Public Class RPTest
     End Sub
 
     Private Sub PageHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader1.Format
-        EnPage.Text = PageNumber.ToString
+        ' A Page of -1 numbers this report's own pages; otherwise the count runs on from the
+        ' reports before it in a book.
+        If RptSettings.Page = -1 Then
+            EnPage.Text = PageNumber.ToString
+        Else
+            RptSettings.Page += 1
+            EnPage.Text = RptSettings.Page.ToString
+        End If
         EnDate.Text = Format(Now, "short date")
         ImLogo.Image = RptSettings.GetLogoImage()
         EnClient.Text = RptSettings.Client.Name
