@@ -67,13 +67,6 @@ Public Class RPClientGoals
             S &= If(S = "", "", vbCrLf) & R(0)
         Next
         EnExercises.Text = If(S = "", "None", S)
-        ' A line a text line; the exercises and the rule follow however many tests there are.
-        EnTests.Height = 0.17F * (EnTests.Text.Split(vbLf).Length) + 0.03F
-        LExercises.Top = EnTests.Top + EnTests.Height + 0.05F
-        EnExercises.Top = LExercises.Top
-        EnExercises.Height = 0.17F * (EnExercises.Text.Split(vbLf).Length) + 0.03F
-        LineGoal.Y1 = EnExercises.Top + EnExercises.Height + 0.05F
-        LineGoal.Y2 = LineGoal.Y1
     End Sub
 
     Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
