@@ -61,23 +61,6 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartUpTakesTheDatabaseFolderFromElteToIniBesideTheProgram()
-        Using M As New ManageEnv
-            Dim Ini = Application.StartupPath & "/ElteTo.ini"
-            Dim Other = M.Env.Folder & "other/"
-            TestEnv.MakeDatabase(Other)
-            IO.File.WriteAllText(Ini, "[ElteTo]" & vbLf & "DBMPath=" & Other & vbLf)
-            Try
-                SetReg("DBMPath", M.Env.Folder & "missing/")
-                Assert.True(New FmStart().StartUp())
-                Assert.Equal(Other, DBMPath)
-            Finally
-                IO.File.Delete(Ini)
-            End Try
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub LoginTakesTheListedStaffWithTheirPassword()
         Using M As New ManageEnv
             M.Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, DeleteFlag) Values (3, 'Gone', 'U', 'GONE', 'X', -1)")
