@@ -11,11 +11,12 @@ Public Class StartTests
             P.EnvironmentVariables("MONO_IOMAP") = "all"
             Using Program = Process.Start(P)
                 Dim Found As Boolean = False
-                For I = 1 To 60
-                    Threading.Thread.Sleep(500)
+                ' ImageMagick's import takes a picture of the window by its title (and waits for a
+                ' click while there is none, so each try is cut short).
+                For I = 1 To 20
+                    Threading.Thread.Sleep(1500)
                     Using Shot = Process.Start(New ProcessStartInfo("import", "-window ""Register Management Maker"" """ & Env.Folder & "shot.png""") With {.UseShellExecute = False, .RedirectStandardError = True})
-                        Shot.WaitForExit()
-                        Found = Shot.ExitCode = 0
+                        If Shot.WaitForExit(5000) Then Found = Shot.ExitCode = 0 Else Shot.Kill()
                     End Using
                     If Found Or Program.HasExited Then Exit For
                 Next
