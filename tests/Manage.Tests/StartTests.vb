@@ -6,7 +6,7 @@ Public Class StartTests
     <Fact>
     Public Sub AFreshStartShowsTheRegistrationDialog()
         Using Env As New TestEnv
-            Dim P As New ProcessStartInfo("mono", """" & GetType(FmStart).Assembly.Location & """") With {.UseShellExecute = False}
+            Dim P As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Manage.exe") & """") With {.UseShellExecute = False}
             P.EnvironmentVariables("HOME") = Env.Home
             P.EnvironmentVariables("MONO_IOMAP") = "all"
             Using Program = Process.Start(P)
