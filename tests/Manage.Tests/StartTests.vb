@@ -49,10 +49,14 @@ Public Class StartTests
         Using M As New ManageEnv
             Dim Backup = M.Env.Folder & "backup/"
             TestEnv.MakeDatabase(Backup)
+            Using C = M.Env.Connect(GetType(FmStart), Backup), Cmd = C.CreateCommand()
+                Cmd.CommandText = "Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword) Values (5, 'Rita Restored', 'A', 'RITA', 'PW')"
+                Cmd.ExecuteNonQuery()
+            End Using
             SetReg("Restore", "True")
             SetReg("RestoreDir", Backup & "expro4.mdb")
             SetReg("PicPath", M.Env.Folder & "pics")
-            M.LoggedIn("sample", "") ' the restored file is a fresh one, with only the sample trainer
+            M.LoggedIn("rita", "pw")
             Assert.Equal("False", GetReg("Restore"))
             Assert.Null(M.Value("Select Practitioner_Name from Practitioner where Practitioner_Code = 2"))
             Assert.Equal(M.Env.Folder, GetReg("DBMPath"))
