@@ -25,6 +25,8 @@ Public NotInheritable Class ManageEnv
         SetReg("CheckUpdate", "False")
         If DB.State = ConnectionState.Open Then DB.Close()
         DB = CType(Activator.CreateInstance(DB.GetType()), Object)
+        ' What an earlier test's run left in the globals a fresh start has unset.
+        Staffs = Nothing : Items = Nothing : FMain = Nothing : FStart = Nothing : DsHours = Nothing
         Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, Question, Visible, CalendarColor, StartDate) " &
              "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
         AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
@@ -78,13 +80,20 @@ Public NotInheritable Class ManageEnv
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If OnForm.ContainsKey(F.GetType().Name) AndAlso F.Visible AndAlso F.Tag Is Nothing Then
                 F.Tag = "answered"
-                OnForm(F.GetType().Name)(F)
-            ElseIf F.GetType().Name = "MessageBoxForm" Then
+                Dim Form = F
+                ' Run after this tick, so that the timer goes on answering what the action opens.
+                F.BeginInvoke(Sub() OnForm(Form.GetType().Name)(Form))
+            ElseIf F.GetType().Name = "MessageBoxForm" AndAlso F.Tag Is Nothing Then
+                F.Tag = "answered"
                 Dim Text = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
                 Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
                 Messages.Add(If(Msg, Text))
                 For Each B As Button In F.Controls.OfType(Of Button)()
-                    If B.Text.Replace("&", "") = Answer Then B.PerformClick() : Return
+                    If B.Text.Replace("&", "") = Answer Then
+                        Dim Button = B
+                        F.BeginInvoke(Sub() Button.PerformClick())
+                        Return
+                    End If
                 Next
                 F.Close()
             End If
@@ -110,7 +119,6 @@ Public NotInheritable Class ManageEnv
         RemoveHandler Application.ThreadException, AddressOf Failed
         Try
             If FMain IsNot Nothing AndAlso Not FMain.IsDisposed Then
-                Member(FMain, "LogoffFlag")
                 FMain.GetType().GetField("LogoffFlag", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(FMain, True)
                 FMain.Close()
             End If
