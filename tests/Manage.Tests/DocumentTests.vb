@@ -1,0 +1,109 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports Xunit
+
+' Client communications: the documents FmAddDocument keeps and the e-mail CDocument sends through
+' the server the E-mail Settings page saves.
+Public Class DocumentTests
+
+    ''' <summary>An SMTP server on this machine that takes one message and keeps it.</summary>
+    Private Class FakeSmtp
+        Public ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
+        Public Message As String = ""
+        Private ReadOnly Worker As Threading.Thread
+
+        Public Sub New()
+            Listener.Start()
+            Worker = New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+            Worker.Start()
+        End Sub
+
+        Public ReadOnly Property Port As Integer
+            Get
+                Return CType(Listener.LocalEndpoint, IPEndPoint).Port
+            End Get
+        End Property
+
+        Private Sub Serve()
+            Using C = Listener.AcceptTcpClient(), S = C.GetStream(), R As New IO.StreamReader(S), W As New IO.StreamWriter(S) With {.AutoFlush = True, .NewLine = vbCrLf}
+                W.WriteLine("220 fake")
+                Do
+                    Dim Line = R.ReadLine()
+                    If Line Is Nothing Then Exit Do
+                    If Line.StartsWith("DATA") Then
+                        W.WriteLine("354 go on")
+                        Do
+                            Line = R.ReadLine()
+                            If Line = "." Or Line Is Nothing Then Exit Do
+                            Message &= Line & vbLf
+                        Loop
+                        W.WriteLine("250 kept")
+                    ElseIf Line.StartsWith("QUIT") Then
+                        W.WriteLine("221 bye")
+                        Exit Do
+                    Else
+                        W.WriteLine("250 OK")
+                    End If
+                Loop
+            End Using
+            Listener.Stop()
+        End Sub
+    End Class
+
+    Private Shared Function AddDocument(ByVal DocType As String, ByVal Name As String, ByVal Text As String, Optional ByVal FileName As String = "") As FmAddDocument
+        Dim F As New FmAddDocument With {.DocType = DocType, .FileName = FileName}
+        F.Show()
+        If Name IsNot Nothing Then F.EnName.Text = Name
+        If Text IsNot Nothing Then F.TX.Text = Text
+        F.PBOk.PerformClick()
+        Return F
+    End Function
+
+    <Fact>
+    Public Sub EmailsAreKeptAsHtmlAndSentThroughTheServerTheSettingsPageSaves()
+        Using M As New ManageEnv, Server As New FakeSmtp
+            M.LoggedIn().OpenMain()
+            FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+            FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(7)
+            FMain.EnServer.Text = "127.0.0.1:" & Server.Port
+            FMain.EnEmailFrom.Text = "studio@example.com"
+            FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(0)
+
+            Dim F = AddDocument("E", "Spring offer", "Half price in May")
+            Assert.True(F.IsDisposed)
+            Assert.Equal("E", M.Value("Select DocType from Documents where DocName = 'Spring offer'"))
+            Dim FileName = CStr(M.Value("Select FileName from Documents where DocName = 'Spring offer'"))
+            Dim Html = IO.File.ReadAllText(M.Env.Folder & FileName)
+            Assert.Contains("<html>", Html)
+            Assert.Contains("Half price in May", Html)
+
+            Dim Doc As New CDocument(CLng(M.Value("Select DocId from Documents")), "Spring offer", FileName, "E")
+            Assert.True(Doc.EmailDocument("carl@example.com"))
+            Assert.Contains("Subject: Spring offer", Server.Message)
+            Assert.Contains("Half price in May", Server.Message)
+            Assert.Contains("studio@example.com", Server.Message)
+            Assert.Empty(M.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PostcardsAreKeptAsRichTextAndEditedUnderTheirFileName()
+        Using M As New ManageEnv
+            M.LoggedIn()
+            AddDocument("P", "Welcome", "Welcome to the studio")
+            Dim FileName = CStr(M.Value("Select FileName from Documents where DocType = 'P'"))
+            Assert.StartsWith("{\rtf", IO.File.ReadAllText(M.Env.Folder & FileName))
+
+            Dim F = AddDocument("P", "Welcome back", Nothing, FileName)
+            Assert.Equal(1, CInt(M.Value("Select Count(*) from Documents")))
+            Assert.Equal("Welcome back", M.Value("Select DocName from Documents where FileName = '" & FileName & "'"))
+            Assert.Contains("Welcome to the studio", IO.File.ReadAllText(M.Env.Folder & FileName))
+
+            ' No name, no document.
+            AddDocument("E", "", "Text")
+            Assert.Contains("A Name must be entered.", M.Messages)
+            Assert.Equal(1, CInt(M.Value("Select Count(*) from Documents")))
+        End Using
+    End Sub
+
+End Class
