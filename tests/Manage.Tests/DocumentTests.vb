@@ -8,6 +8,7 @@ Public Class DocumentTests
 
     ''' <summary>An SMTP server on this machine that takes one message and keeps it.</summary>
     Private Class FakeSmtp
+        Implements IDisposable
         Public ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
         Public Message As String = ""
         Private ReadOnly Worker As Threading.Thread
@@ -46,6 +47,10 @@ Public Class DocumentTests
                     End If
                 Loop
             End Using
+            Listener.Stop()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
             Listener.Stop()
         End Sub
     End Class
