@@ -74,13 +74,15 @@ Public Class ReportTests
 
     <Fact>
     Public Sub SalesLeaveVoidInvoicesOutAndAddUpByProductAndTrainer()
+        ' Dora's purchase is on a void invoice; her membership fee (added when the window opened) counts.
         Dim S = Text(Run("rptSalesItem"))
         Assert.Contains("Personal Training x10", S)
-        Assert.DoesNotContain("Dora Doe", S)
-        Assert.Contains(Format(472.5, "currency"), S)
+        Assert.Contains("Gold fee for", S)
+        Assert.DoesNotContain(Format(100, "currency"), S)
+        Assert.Contains(Format(532.5, "currency"), S)
         S = Text(Run("rptSalesTrainer"))
         Assert.Contains("Ann Admin", S)
-        Assert.Contains(Format(472.5, "currency"), S)
+        Assert.Contains(Format(532.5, "currency"), S)
     End Sub
 
     <Fact>
