@@ -63,6 +63,27 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub TheFacilityPageShowsTheDefaultLogoAndOpensTheLogoList()
+        ' FmLogos (linked from 004_Fitness3) keeps a logo as "name|stem" and its picture as stem.cmp.
+        Using B As New Bitmap(40, 20)
+            B.Save(M.Env.Folder & "studio.cmp", Imaging.ImageFormat.Png)
+        End Using
+        M.Exec("Insert into ListCode (ListCode, Code, LanguageCode, Description, [Default], Locked) Values (30, 0, 0, 'Studio|studio', -1, 0)")
+        Dim Opened As Boolean = False
+        M.OnForm("FmLogos") = Sub(F)
+                                  Opened = CType(F, FmLogos).LBLogos.Items.Contains("Studio (Default)")
+                                  F.Close()
+                              End Sub
+        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+        FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(2)
+        Assert.True(FMain.ImLogo.Visible)
+        Assert.Equal(40, FMain.ImLogo.Image.Width)
+        FMain.PBLogos.PerformClick()
+        Assert.True(Opened)
+        Assert.Empty(M.Errors)
+    End Sub
+
+    <Fact>
     Public Sub LogsOffAndLogsInAgainIntoANewMainWindow()
         Dim First = FMain
         FMain.ABLogoff.PerformClick()
