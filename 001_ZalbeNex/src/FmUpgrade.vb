@@ -36,6 +36,33 @@ Public Class FmUpgrade
     Dim DBSource As New OleDbConnection
     Dim DBTarget As New OleDbConnection
     Dim Trans As OleDbTransaction
+    ' The first ClientId appended by the current UpdateDB: the practitioner remap touches only the
+    ' clients appended from the source, not the target's own.
+    Dim NewClients As Int32
+    ' The Manage tables whose rows name a client.
+    ReadOnly ManageClientTables() As String = {"AppointmentClients", "AppointmentStatus", "Invoices", "Payments", "Purchases"}
+
+    ' Points the target rows of T whose column C holds Old at NewValue, inside Trans.
+    Private Sub Repoint(ByVal T As String, ByVal C As String, ByVal NewValue As Object, ByVal Old As Object)
+        Dim Cmd As New OleDbCommand("Update " & T & " Set " & C & " = ? where " & C & " = ?", DBTarget, Trans)
+        Cmd.Parameters.AddWithValue(C, NewValue)
+        Cmd.Parameters.AddWithValue("Old", Old)
+        Cmd.ExecuteNonQuery()
+    End Sub
+    ' Mono runs each of the suite's programs as process "mono": they are found by the assembly named
+    ' on the command line (/proc/<id>/cmdline) as well as by process name.
+    Private Function GetProcessesByName(ByVal Name As String) As Process()
+        Dim Found As New List(Of Process)(Process.GetProcessesByName(Name))
+        For Each P As Process In Process.GetProcesses()
+            Try
+                For Each A As String In IO.File.ReadAllText("/proc/" & P.Id & "/cmdline").Split(ChrW(0))
+                    If String.Compare(IO.Path.GetFileName(A), Name & ".exe", True) = 0 Then Found.Add(P)
+                Next
+            Catch
+            End Try
+        Next
+        Return Found.ToArray
+    End Function
     ''' <summary>
     ''' Returns True if any of the suite's processes is running. Any error while listing processes
     ''' is treated as none running.
@@ -44,32 +71,32 @@ Public Class FmUpgrade
         Try
             Dim P() As Process
 
-            P = Process.GetProcessesByName("Manage")
+            P = GetProcessesByName("Manage")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro4")
+            P = GetProcessesByName("Expro4")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Fitness")
+            P = GetProcessesByName("Fitness")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Fitness3")
+            P = GetProcessesByName("Fitness3")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro5")
+            P = GetProcessesByName("Expro5")
             If P.Length > 0 Then
                 Return True
             End If
 
-            P = Process.GetProcessesByName("Expro6")
+            P = GetProcessesByName("Expro6")
             If P.Length > 0 Then
                 Return True
             End If
@@ -205,8 +232,8 @@ Public Class FmUpgrade
     ''' <summary>
     ''' Appends the source rows of T to the target with fresh keys in Key1, then points the child
     ''' rows at the new keys. V3 True applies the rules for merging Manage into a V3 Maker database:
-    ''' the duplicate-client check and ClientLists copy for clients, and the AppointmentStaff and
-    ''' PractitionerHours updates for practitioners.
+    ''' the duplicate-client check, ClientLists copy and Manage client-table updates for clients, and
+    ''' the AppointmentStaff, PractitionerHours and Appointments owner updates for practitioners.
     ''' </summary>
     Private Sub AppendTable(ByVal T As String, ByVal Key1 As String, Optional ByVal Key2 As String = "", Optional ByVal Key3 As String = "", Optional ByVal V3 As Boolean = False)
         Dim NewKey As Int32
@@ -223,6 +250,7 @@ Public Class FmUpgrade
             ' New keys start one above the target's current maximum, so appended rows never reuse
             ' a target key.
             NewKey = RS.Fields(0).Value + 1
+            If T.ToUpper = "CLIENT" Then NewClients = NewKey
             RS.Close()
         Catch ex As Exception
             MsgBox("Unable to get max key for " & T & " Error: " & ex.Message)
@@ -285,7 +313,7 @@ Public Class FmUpgrade
 
             If T.ToUpper = "CLIENT" And V3 Then
 
-                ' In this path, ClientLists is the only child table carried over.
+                ' ClientLists rows come from the source with their client.
                 TCmd = "Select * from ClientLists where ClientId = " & RS.Fields("ClientId").Value.ToString()
                 RSDup.Open(TCmd, DBSource)
                 While Not RSDup.EOF
@@ -315,6 +343,16 @@ Public Class FmUpgrade
                     RSDup.MoveNext()
                 End While
                 RSDup.Close()
+                ' The Manage rows ReplaceTable copied still carry the source's ClientId: they follow
+                ' their client to its new key, negated until the loop ends as below.
+                Try
+                    For Each C As String In ManageClientTables
+                        Repoint(C, "ClientId", (NewKey - 1) * -1, RS.Fields("ClientId").Value)
+                    Next
+                Catch ex As Exception
+                    MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
+                    End
+                End Try
             ElseIf T.ToUpper = "CLIENT" Then
                 Try
                     ' The moved client's child rows were copied into the target by ReplaceTable
@@ -356,9 +394,9 @@ Public Class FmUpgrade
                 End Try
             ElseIf T.ToUpper = "PRACTITIONER" Then
                 Try
-                    ' Client rows that point at the source practitioner code are moved to the
-                    ' negated new code. This is the same negate-then-flip scheme used for clients.
-                    TCmd = "Update Client Set Practitioner_Code = " & (NewKey - 1) * -1 & " where Practitioner_Code = "
+                    ' Appended client rows that point at the source practitioner code are moved to
+                    ' the negated new code. This is the same negate-then-flip scheme used for clients.
+                    TCmd = "Update Client Set Practitioner_Code = " & (NewKey - 1) * -1 & " where ClientId >= " & NewClients & " and Practitioner_Code = "
                     TCmd = TCmd & RS.Fields("Practitioner_Code").Value.ToString()
                     DBCmd.Execute(TCmd, Trans)
                     If V3 Then
@@ -368,6 +406,7 @@ Public Class FmUpgrade
                         TCmd = "Update PractitionerHours Set PractitionerCode = " & (NewKey - 1) * -1 & " where PractitionerCode = "
                         TCmd = TCmd & RS.Fields("Practitioner_Code").Value.ToString()
                         DBCmd.Execute(TCmd, Trans)
+                        Repoint("Appointments", "OwnerKey", CStr((NewKey - 1) * -1), RS.Fields("Practitioner_Code").Value.ToString())
                     End If
                 Catch ex As Exception
                     MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
@@ -403,6 +442,10 @@ MoveNext:
                 MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
                 End
             End Try
+        ElseIf T.ToUpper = "CLIENT" Then
+            For Each C As String In ManageClientTables
+                DBCmd.Execute("Update " & C & " Set ClientId = ClientId * -1 where ClientId < 0 ", Trans)
+            Next
         ElseIf T.ToUpper = "PRACTITIONER" Then
             Try
                 ' Flips the negated codes back to positive. Values of exactly -1 are left out by
@@ -414,6 +457,7 @@ MoveNext:
                     DBCmd.Execute(TCmd, Trans)
                     TCmd = "Update PractitionerHours Set PractitionerCode = PractitionerCode * -1 where PractitionerCode < -1"
                     DBCmd.Execute(TCmd, Trans)
+                    DBCmd.Execute("Update Appointments Set OwnerKey = Mid(OwnerKey, 2) where OwnerKey Like '-%' and OwnerKey <> '-1'", Trans)
                 End If
             Catch ex As Exception
                 MsgBox("Unable to update sub records for " & T & " Error: " & ex.Message)
@@ -511,7 +555,7 @@ Merge:
         ' RS is short of EOF only when the loop left through Exit While after a merge.
         If Not RS.EOF Then GoTo Merge
         TCmd = "Select Practitioner_Code from Practitioner where Practitioner_Code > 1 "
-        TCmd = TCmd & "and DeleteFlag = False and not PractitionerType is Null "
+        TCmd = TCmd & "and DeleteFlag = False and not PractitionerType is Null and FrontOfficeFlag = False "
         RS.Open(TCmd, DBTarget)
 
         ' There are more active practitioners than licences. FmUsers is given the target
@@ -535,6 +579,7 @@ Merge:
     ''' program before the commit.
     ''' </summary>
     Private Sub UpdateDB(ByVal S As String, ByVal T As String, ByVal ConvertVal As String)
+        NewClients = Int32.MaxValue
 
         Try
             DBSource.Close()
@@ -1266,10 +1311,13 @@ Merge:
                 ManageSection = "ManagementMaker"
             End If
         End If
-        ' Upper-cased so the path comparisons in Timer1_Elapsed and UpdateDB ignore case.
-        ManageDBPath = ManageDBPath.ToUpper
-        MakerDBPath = MakerDBPath.ToUpper
-        MakerDB3Path = MakerDB3Path.ToUpper
-        ExerciseDBPath = ExerciseDBPath.ToUpper
+        ' Upper-cased so the path comparisons in Timer1_Elapsed and UpdateDB ignore case, where the
+        ' file system does (Windows); elsewhere case tells folders apart and the paths stay as found.
+        If IO.Path.DirectorySeparatorChar = "\"c Then
+            ManageDBPath = ManageDBPath.ToUpper
+            MakerDBPath = MakerDBPath.ToUpper
+            MakerDB3Path = MakerDB3Path.ToUpper
+            ExerciseDBPath = ExerciseDBPath.ToUpper
+        End If
     End Sub
 End Class

@@ -23,9 +23,18 @@ Namespace Infragistics.Win
                 mDisplayText = value
             End Set
         End Property
+        Friend Owner As ValueListItemsCollection
+        Private mCheck As CheckState
         Public Property CheckState As CheckState
-        Public Property Tag As Object
-        Public Property Appearance As Appearance
+            Get
+                Return mCheck
+            End Get
+            Set(value As CheckState)
+                mCheck = value
+                If Owner IsNot Nothing Then Owner.OnItemChanged()
+            End Set
+        End Property
+
         Public Overrides Function ToString() As String
             Return DisplayText
         End Function
@@ -41,12 +50,16 @@ Namespace Infragistics.Win
             Return Add(New ValueListItem(dataValue, displayText))
         End Function
         Public Function Add(item As ValueListItem) As ValueListItem
+            item.Owner = Me
             List.Add(item)
             Return item
         End Function
+        Friend Sub OnItemChanged()
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
         Public Sub AddRange(items() As ValueListItem)
             For Each i As ValueListItem In items
-                List.Add(i)
+                Add(i)
             Next
         End Sub
         Public Sub Remove(item As ValueListItem)
@@ -80,8 +93,6 @@ Namespace Infragistics.Win
             Me.Key = key
         End Sub
         Public Property Key As String
-        Public Property SortStyle As ValueListSortStyle
-        Public Property DisplayStyle As ValueListDisplayStyle
         Public ReadOnly Property ValueListItems As ValueListItemsCollection
             Get
                 Return mItems
@@ -96,19 +107,7 @@ Namespace Infragistics.Win
         End Function
     End Class
 
-    Public Enum ValueListSortStyle
-        None = 0
-        Ascending = 1
-        Descending = 2
-    End Enum
 
-    Public Enum ValueListDisplayStyle
-        [Default] = 0
-        DisplayText = 1
-        DataValue = 2
-        Picture = 3
-        DisplayTextAndPicture = 4
-    End Enum
 
     ''' <summary>Base of the editors a grid column edits its cells with.</summary>
     Public MustInherit Class EmbeddableEditorBase
@@ -118,11 +117,6 @@ Namespace Infragistics.Win
     Public Class EditorWithMask
         Inherits EmbeddableEditorBase
         Public Property SpinIncrement As Object = 1
-        Public Property InputMask As String
-    End Class
-
-    Public Class EditorWithText
-        Inherits EmbeddableEditorBase
     End Class
 
 End Namespace

@@ -112,14 +112,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 SetApp("TemplateAddRow", value)
             End Set
         End Property
-        Public Property RowAlternateAppearance As Appearance
-            Get
-                Return App("RowAlternate")
-            End Get
-            Set(value As Appearance)
-                SetApp("RowAlternate", value)
-            End Set
-        End Property
 
         Private mAllowAddNew As AllowAddNew
         Public Property AllowAddNew As AllowAddNew
@@ -180,6 +172,29 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Prompt As String
     End Class
 
+    ''' <summary>A column scroll region (one region is all the grid shows).</summary>
+    Public Class ColScrollRegion
+        Public Sub New(position As Integer)
+            Me.Position = position
+        End Sub
+        Public Property Position As Integer
+    End Class
+    Public Class ColScrollRegionsCollection
+        Inherits CollectionBase
+        Public Function Add(region As ColScrollRegion) As Integer
+            Return List.Add(region)
+        End Function
+    End Class
+
+    <TypeConverter(GetType(ExpandableObjectConverter))>
+    Public Class CardSettings
+        Public Property AutoFit As Boolean
+    End Class
+    <TypeConverter(GetType(ExpandableObjectConverter))>
+    Public Class RowLayoutColumnInfo
+        Public Property PreferredCellSize As Size
+    End Class
+
     ''' <summary>The designer's bands, handed to the layout before any data is bound.</summary>
     Public Class BandsSerializer
         Private ReadOnly mLayout As UltraGridLayout
@@ -198,7 +213,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly mBands As BandsCollection
         Private ReadOnly mOverride As New UltraGridOverride
         Private mAppearance As New Appearance
-        Private ReadOnly mAppearances As New AppearancesCollection
         Private ReadOnly mGroupByBox As New GroupByBox
         Private ReadOnly mSerializer As BandsSerializer
         Private mUIElement As UltraGridUIElement
@@ -244,16 +258,13 @@ Namespace Infragistics.Win.UltraWinGrid
                 Changed()
             End Set
         End Property
-        Public ReadOnly Property Appearances As AppearancesCollection
-            Get
-                Return mAppearances
-            End Get
-        End Property
         Public ReadOnly Property GroupByBox As GroupByBox
             Get
                 Return mGroupByBox
             End Get
         End Property
+        Public ReadOnly Property ColScrollRegions As New ColScrollRegionsCollection
+        Public Property CaptionAppearance As Appearance = New Appearance
         Public ReadOnly Property Rows As RowsCollection
             Get
                 Return mGrid.Rows
@@ -292,8 +303,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub New(layout As UltraGridLayout)
             mLayout = layout
         End Sub
+        ''' <summary>Adds a band; a top band (parent -1) takes the place of the one made before any was given.</summary>
         Friend Sub AddBand(band As UltraGridBand)
             band.mLayout = mLayout
+            If band.mParentIndex < 0 AndAlso mList.Count > 0 Then
+                band.mIndex = 0
+                mList(0) = band
+                Return
+            End If
             band.mIndex = mList.Count
             mList.Add(band)
         End Sub
@@ -378,7 +395,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
         ''' <summary>How deep the band sits (0 for the top band).</summary>
-        Public ReadOnly Property HierarchicalLevel As Integer
+        Friend ReadOnly Property HierarchicalLevel As Integer
             Get
                 Dim n As Integer = 0
                 Dim b As UltraGridBand = ParentBand
@@ -434,6 +451,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Indentation As Integer = -1
         Public Property Expandable As Boolean = True
         Public Property RowLayoutStyle As RowLayoutStyle
+        Public ReadOnly Property CardSettings As New CardSettings
 
         ''' <summary>Drops the band's columns and settings (the next binding makes the bound columns again).</summary>
         Public Sub Reset()
@@ -600,6 +618,9 @@ Namespace Infragistics.Win.UltraWinGrid
             mKey = key
             mHeader = New ColumnHeader(Me)
         End Sub
+        Public Sub New(key As String, index As Integer)
+            Me.New(key)
+        End Sub
         Public Sub New(key As String, index As Integer, valueList As Object, sortIndex As Integer, sortIndicator As SortIndicator, descending As Boolean)
             Me.New(key)
             mSortIndicator = sortIndicator
@@ -721,9 +742,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property MinValue As Object
         Public Property MaxValue As Object
         Public Property Nullable As Nullable
-        Public Property AutoEdit As Boolean = True
         Public Property MaxLength As Integer
-        Public Property CellMultiLine As DefaultableBoolean
+        Public ReadOnly Property RowLayoutColumnInfo As New RowLayoutColumnInfo
+        ''' <summary>A calculation formula (no calc manager is on the forms, so it is only kept).</summary>
+        Public Property Formula As String
         Private mSortIndicator As SortIndicator
         Public Property SortIndicator As SortIndicator
             Get
