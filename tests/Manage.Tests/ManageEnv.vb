@@ -12,8 +12,6 @@ Public NotInheritable Class ManageEnv
     ''' <summary>Exceptions the program's handlers threw (Module1 shows these in a message box).</summary>
     Public ReadOnly Errors As New List(Of Exception)
     Private ReadOnly Answerer As New Timer With {.Interval = 50}
-    ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
-    Public Answer As String = "OK"
     ''' <summary>What to do with the program's other modal forms, by form class name.</summary>
     Public ReadOnly OnForm As New Dictionary(Of String, Action(Of Form))
 
@@ -75,7 +73,7 @@ Public NotInheritable Class ManageEnv
         Errors.Add(e.Exception)
     End Sub
 
-    ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
+    ' Message boxes (MsgBox) are modal forms: each is answered OK (or closed) and its text kept.
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If OnForm.ContainsKey(F.GetType().Name) AndAlso F.Visible AndAlso F.Tag Is Nothing Then
@@ -89,7 +87,7 @@ Public NotInheritable Class ManageEnv
                 Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
                 Messages.Add(If(Msg, Text))
                 For Each B As Button In F.Controls.OfType(Of Button)()
-                    If B.Text.Replace("&", "") = Answer Then
+                    If B.Text.Replace("&", "") = "OK" Then
                         Dim Button = B
                         F.BeginInvoke(Sub() Button.PerformClick())
                         Return
@@ -99,20 +97,6 @@ Public NotInheritable Class ManageEnv
             End If
         Next
     End Sub
-
-    ''' <summary>A Friend member of a form (a control or field) by name.</summary>
-    Public Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
-        Dim T = O.GetType()
-        Dim Flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-        Dim P = T.GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(O)
-        Return T.GetField(Name, Flags).GetValue(O)
-    End Function
-
-    ''' <summary>Calls a private handler or method of O.</summary>
-    Public Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return O.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(O, Args)
-    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
