@@ -84,6 +84,22 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DoubleClickingAClientEmailOpensItsEditor()
+        M.Exec("Insert into ClientLists (ClientId, ListId, ListType, Value1, Value2) Values (2, 1, 'E', 'carl@example.com', 'Home')")
+        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(1)
+        Client.GetClient(2)
+        Client.PopulateClientScreen(FMain)
+        Dim Shown As String = Nothing
+        M.OnForm("FmInput") = Sub(F)
+                                  Dim I = CType(F, FmInput)
+                                  Shown = I.ScreenType & " " & I.EnVal1.Text
+                                  F.Close()
+                              End Sub
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(FMain.GRClientEmail, New Object() {EventArgs.Empty})
+        Assert.Equal("E carl@example.com", Shown)
+    End Sub
+
+    <Fact>
     Public Sub LogsOffAndLogsInAgainIntoANewMainWindow()
         Dim First = FMain
         FMain.ABLogoff.PerformClick()
