@@ -234,7 +234,7 @@ Partial Public Class FmMain
 
         ' A date node in Previous Program search copies the whole program or category instead of
         ' one exercise.
-        If IsDate(TRExercise.ActiveNode.Text) Or (IsDate(TRExercise.ActiveNode.Text.Substring(1)) And CMSearch.SelectedIndex = 1) Then
+        If IsDate(TRExercise.ActiveNode.Text) Or (IsDate(TRExercise.ActiveNode.Key.Substring(1)) And CMSearch.SelectedIndex = 1) Then
             PBCopy_Click(PBCopy, New System.EventArgs())
 
             Exit Sub
