@@ -31,7 +31,7 @@ Partial Friend Class FmAddFood
     ''' The screen is saved before it is cleared, so edits are kept. If ValidScreen fails, nothing
     ''' is saved or moved.
     ''' </summary>
-    Private Sub PBPrev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBPrev_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBPrev.Click
         Dim RSF As CADORecordset = New CADORecordset
         Dim SQLStr As String
 

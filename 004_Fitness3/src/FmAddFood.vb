@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class FmAddFood
     Inherits System.Windows.Forms.Form
 
-    Private Sub FmAddFood_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub FmAddFood_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim SQL As String
         SQL = "Select GroupId, Description from FoodGroups order by Description "
         DsCategories.Open(SQL, DB)
@@ -122,7 +122,7 @@ Partial Friend Class FmAddFood
         GetFoodInfo = True
     End Function
 
-    Private Sub GRAmount_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GRAmount_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRAmount.AfterRowActivate
         RefreshAmounts()
     End Sub
 
@@ -206,7 +206,7 @@ Partial Friend Class FmAddFood
         GRNutInfo.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
         SyncList = True
     End Function
-    Private Sub EnCalorie_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnCalorie_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnCalorie.ValueChanged
         ' With no units defined, a nonzero entry is forced back to 0 and the user is asked to add
         ' a unit. Setting it to 0 fires this handler again, but that pass does nothing because the
         ' value is then 0.
@@ -218,7 +218,7 @@ Partial Friend Class FmAddFood
             SyncList(208, EnCalorie.Value)
         End If
     End Sub
-    Private Sub EnCarb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnCarb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnCarb.ValueChanged
         If Weights.Count = 0 And EnCarb.Value <> 0 Then
             EnCarb.Value = 0
             NeedsUnits()
@@ -227,7 +227,7 @@ Partial Friend Class FmAddFood
             SyncList(205, EnCarb.Value)
         End If
     End Sub
-    Private Sub EnCholesterol_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnCholesterol_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnCholesterol.ValueChanged
         If Weights.Count = 0 And EnCholesterol.Value <> 0 Then
             EnCholesterol.Value = 0
             NeedsUnits()
@@ -236,7 +236,7 @@ Partial Friend Class FmAddFood
             SyncList(601, EnCholesterol.Value)
         End If
     End Sub
-    Private Sub Enfat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Enfat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enfat.ValueChanged
         If Weights.Count = 0 And EnFat.Value <> 0 Then
             EnFat.Value = 0
             NeedsUnits()
@@ -245,7 +245,7 @@ Partial Friend Class FmAddFood
             SyncList(204, EnFat.Value)
         End If
     End Sub
-    Private Sub EnFiber_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnFiber_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnFiber.ValueChanged
         If Weights.Count = 0 And EnFiber.Value <> 0 Then
             EnFiber.Value = 0
             NeedsUnits()
@@ -254,10 +254,10 @@ Partial Friend Class FmAddFood
             SyncList(291, EnFiber.Value)
         End If
     End Sub
-    Private Sub EnName_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub EnName_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnName.TextChanged
         Changed = True
     End Sub
-    Private Sub EnProtein_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnProtein_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnProtein.ValueChanged
         If Weights.Count = 0 And EnProtein.Value <> 0 Then
             EnProtein.Value = 0
             NeedsUnits()
@@ -266,7 +266,7 @@ Partial Friend Class FmAddFood
             SyncList(203, EnProtein.Value)
         End If
     End Sub
-    Private Sub EnSat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnSat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnSat.ValueChanged
         If Weights.Count = 0 And EnSat.Value <> 0 Then
             EnSat.Value = 0
             NeedsUnits()
@@ -275,7 +275,7 @@ Partial Friend Class FmAddFood
             SyncList(606, EnSat.Value)
         End If
     End Sub
-    Private Sub EnSodium_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnSodium_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnSodium.ValueChanged
         If Weights.Count = 0 And EnSodium.Value <> 0 Then
             EnSodium.Value = 0
             NeedsUnits()
@@ -284,11 +284,11 @@ Partial Friend Class FmAddFood
             SyncList(307, EnSodium.Value)
         End If
     End Sub
-    Private Sub EnWeight_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub EnWeight_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnWeight.TextChanged
         Changed = True
     End Sub
 
-    Private Sub FmAddFood_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FmAddFood_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim GotoComment As Short
         If Changed Then
             GotoComment = MsgBox("Nutritional information has been changed. Do you wish to save the changes?", MsgBoxStyle.YesNoCancel, Security.Title)
@@ -306,7 +306,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBAddInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddInfo.Click
         Dim MyFood As FmNutInfo
         Dim Nut As CNutInfo
         Dim A As CADORecordset
@@ -337,7 +337,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBAddInfo_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddInfo_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddInfo.Enter
         ' With no nutrients in the list, the user is prompted to add a unit first.
         If Nuts.Count = 0 Then
             NeedsUnits()
@@ -345,7 +345,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBEditInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBEditInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBEditInfo.Click
         Dim A As CNutInfo
         Dim MyForm As FmNutInfo
         MyForm = New FmNutInfo
@@ -370,7 +370,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBDeleteInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBDeleteInfo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBDeleteInfo.Click
         Dim A As CNutInfo
         Dim Ans As Short
         If GRNutInfo.ActiveRow Is Nothing Then
@@ -386,7 +386,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBAddUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBAddUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBAddUnit.Click
         Dim Wt As CWeight
         Dim Mine As FmInput
         Mine = New FmInput
@@ -414,7 +414,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBEditUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBEditUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBEditUnit.Click
         Dim Wt As CWeight
         Dim Mine As FmInput
         Mine = New FmInput
@@ -444,7 +444,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBDeleteUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBDeleteUnit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBDeleteUnit.Click
         Dim Wt As CWeight
         Dim Ans As Short
         If GRAmount.ActiveRow Is Nothing Then
@@ -470,7 +470,7 @@ Partial Friend Class FmAddFood
         End If
     End Sub
 
-    Private Sub PBOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PBOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBOk.Click
         If Not ValidScreen() Then Exit Sub
         ' Save happens before Close, so FormClosing runs after the save.
         SaveFood()
