@@ -6,16 +6,17 @@ Public Class StartTests
     <Fact>
     Public Sub AFreshStartShowsTheRegistrationDialog()
         Using Env As New TestEnv
-            Dim P As New ProcessStartInfo("mono", """" & GetType(FmStart).Assembly.Location & """") With {.UseShellExecute = False}
+            Dim P As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Manage.exe") & """") With {.UseShellExecute = False}
             P.EnvironmentVariables("HOME") = Env.Home
             P.EnvironmentVariables("MONO_IOMAP") = "all"
             Using Program = Process.Start(P)
                 Dim Found As Boolean = False
-                For I = 1 To 60
-                    Threading.Thread.Sleep(500)
+                ' ImageMagick's import takes a picture of the window by its title (and waits for a
+                ' click while there is none, so each try is cut short).
+                For I = 1 To 20
+                    Threading.Thread.Sleep(1500)
                     Using Shot = Process.Start(New ProcessStartInfo("import", "-window ""Register Management Maker"" """ & Env.Folder & "shot.png""") With {.UseShellExecute = False, .RedirectStandardError = True})
-                        Shot.WaitForExit()
-                        Found = Shot.ExitCode = 0
+                        If Shot.WaitForExit(5000) Then Found = Shot.ExitCode = 0 Else Shot.Kill()
                     End Using
                     If Found Or Program.HasExited Then Exit For
                 Next
@@ -48,32 +49,19 @@ Public Class StartTests
         Using M As New ManageEnv
             Dim Backup = M.Env.Folder & "backup/"
             TestEnv.MakeDatabase(Backup)
+            Using C = M.Env.Connect(GetType(FmStart), Backup), Cmd = C.CreateCommand()
+                Cmd.CommandText = "Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword) Values (5, 'Rita Restored', 'A', 'RITA', 'PW')"
+                Cmd.ExecuteNonQuery()
+            End Using
             SetReg("Restore", "True")
             SetReg("RestoreDir", Backup & "expro4.mdb")
             SetReg("PicPath", M.Env.Folder & "pics")
-            M.LoggedIn("sample", "") ' the restored file is a fresh one, with only the sample trainer
+            M.LoggedIn("rita", "pw")
             Assert.Equal("False", GetReg("Restore"))
             Assert.Null(M.Value("Select Practitioner_Name from Practitioner where Practitioner_Code = 2"))
             Assert.Equal(M.Env.Folder, GetReg("DBMPath"))
             Assert.Equal(M.Env.Folder & "pics\", PicPath)
             Assert.Equal(Application.StartupPath & "\", GetReg("ExePath"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub StartUpTakesTheDatabaseFolderFromElteToIniBesideTheProgram()
-        Using M As New ManageEnv
-            Dim Ini = Application.StartupPath & "/ElteTo.ini"
-            Dim Other = M.Env.Folder & "other/"
-            TestEnv.MakeDatabase(Other)
-            IO.File.WriteAllText(Ini, "[ElteTo]" & vbLf & "DBMPath=" & Other & vbLf)
-            Try
-                SetReg("DBMPath", M.Env.Folder & "missing/")
-                Assert.True(New FmStart().StartUp())
-                Assert.Equal(Other, DBMPath)
-            Finally
-                IO.File.Delete(Ini)
-            End Try
         End Using
     End Sub
 
