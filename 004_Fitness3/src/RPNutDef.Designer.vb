@@ -86,7 +86,7 @@ Partial Public Class RPNutDef
         Me.LTitle.Style = "font-size: 15.75pt; font-weight: bold; text-align: center"
         Me.LTitle.Text = "Nutrient Details"
         Me.LTitle.Top = 0.011!
-        Me.LTitle.Width = 4.591!
+        Me.LTitle.Width = 4.411!
         '
         'Label2
         '

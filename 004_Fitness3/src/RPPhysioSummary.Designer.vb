@@ -30,14 +30,14 @@ Partial Public Class RPPhysioSummary
         Me.Label3 = New DataDynamics.ActiveReports.Label
         Me.EnPage = New DataDynamics.ActiveReports.TextBox
         Me.EnDate = New DataDynamics.ActiveReports.TextBox
+        Me.ReportHeader1 = New DataDynamics.ActiveReports.ReportHeader
+        Me.EnIntro = New DataDynamics.ActiveReports.TextBox
         Me.Label4 = New DataDynamics.ActiveReports.Label
         Me.Label5 = New DataDynamics.ActiveReports.Label
         Me.Label6 = New DataDynamics.ActiveReports.Label
         Me.LHNorm = New DataDynamics.ActiveReports.Label
         Me.LHRating = New DataDynamics.ActiveReports.Label
         Me.Line1 = New DataDynamics.ActiveReports.Line
-        Me.ReportHeader1 = New DataDynamics.ActiveReports.ReportHeader
-        Me.EnIntro = New DataDynamics.ActiveReports.TextBox
         Me.Detail1 = New DataDynamics.ActiveReports.Detail
         Me.EnTest = New DataDynamics.ActiveReports.TextBox
         Me.EnDateDone = New DataDynamics.ActiveReports.TextBox
@@ -57,12 +57,12 @@ Partial Public Class RPPhysioSummary
         CType(Me.Label3, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnPage, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EnIntro, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LHNorm, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LHRating, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.EnIntro, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnTest, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnDateDone, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EnResult, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -77,8 +77,8 @@ Partial Public Class RPPhysioSummary
         '
         'PageHeader1
         '
-        Me.PageHeader1.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.ImLogo, Me.LTitle, Me.Label2, Me.Label3, Me.EnPage, Me.EnDate, Me.Label4, Me.Label5, Me.Label6, Me.LHNorm, Me.LHRating, Me.Line1})
-        Me.PageHeader1.Height = 1.15!
+        Me.PageHeader1.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.ImLogo, Me.LTitle, Me.Label2, Me.Label3, Me.EnPage, Me.EnDate})
+        Me.PageHeader1.Height = 0.9!
         Me.PageHeader1.Name = "PageHeader1"
         '
         'ImLogo
@@ -100,7 +100,7 @@ Partial Public Class RPPhysioSummary
         Me.LTitle.Style = "font-size: 15.75pt; font-weight: bold; text-align: center"
         Me.LTitle.Text = "Protocol Summary"
         Me.LTitle.Top = 0.011!
-        Me.LTitle.Width = 4.591!
+        Me.LTitle.Width = 4.411!
         '
         'Label2
         '
@@ -142,78 +142,10 @@ Partial Public Class RPPhysioSummary
         Me.EnDate.Top = 0.188!
         Me.EnDate.Width = 0.771!
         '
-        'Label4
-        '
-        Me.Label4.Height = 0.2!
-        Me.Label4.HyperLink = Nothing
-        Me.Label4.Left = 0!
-        Me.Label4.Name = "Label4"
-        Me.Label4.Style = "font-weight: bold"
-        Me.Label4.Text = "Test"
-        Me.Label4.Top = 0.92!
-        Me.Label4.Width = 2.9!
-        '
-        'Label5
-        '
-        Me.Label5.Height = 0.2!
-        Me.Label5.HyperLink = Nothing
-        Me.Label5.Left = 2.95!
-        Me.Label5.Name = "Label5"
-        Me.Label5.Style = "font-weight: bold"
-        Me.Label5.Text = "Date"
-        Me.Label5.Top = 0.92!
-        Me.Label5.Width = 0.9!
-        '
-        'Label6
-        '
-        Me.Label6.Height = 0.2!
-        Me.Label6.HyperLink = Nothing
-        Me.Label6.Left = 3.9!
-        Me.Label6.Name = "Label6"
-        Me.Label6.Style = "font-weight: bold"
-        Me.Label6.Text = "Result"
-        Me.Label6.Top = 0.92!
-        Me.Label6.Width = 1.7!
-        '
-        'LHNorm
-        '
-        Me.LHNorm.Height = 0.2!
-        Me.LHNorm.HyperLink = Nothing
-        Me.LHNorm.Left = 5.65!
-        Me.LHNorm.Name = "LHNorm"
-        Me.LHNorm.Style = "font-weight: bold; text-align: right"
-        Me.LHNorm.Text = "Norm (50%)"
-        Me.LHNorm.Top = 0.92!
-        Me.LHNorm.Width = 1.0!
-        '
-        'LHRating
-        '
-        Me.LHRating.Height = 0.2!
-        Me.LHRating.HyperLink = Nothing
-        Me.LHRating.Left = 6.75!
-        Me.LHRating.Name = "LHRating"
-        Me.LHRating.Style = "font-weight: bold; text-align: right"
-        Me.LHRating.Text = "Percentile"
-        Me.LHRating.Top = 0.92!
-        Me.LHRating.Width = 1.25!
-        '
-        'Line1
-        '
-        Me.Line1.Height = 0!
-        Me.Line1.Left = 0!
-        Me.Line1.LineWeight = 1!
-        Me.Line1.Name = "Line1"
-        Me.Line1.Top = 1.13!
-        Me.Line1.Width = 8.0!
-        Me.Line1.X1 = 0!
-        Me.Line1.X2 = 8.0!
-        Me.Line1.Y1 = 1.13!
-        Me.Line1.Y2 = 1.13!
-        '
         'ReportHeader1
         '
-        Me.ReportHeader1.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.EnIntro})
-        Me.ReportHeader1.Height = 0.3!
+        Me.ReportHeader1.Controls.AddRange(New DataDynamics.ActiveReports.ARControl() {Me.EnIntro, Me.Label4, Me.Label5, Me.Label6, Me.LHNorm, Me.LHRating, Me.Line1})
+        Me.ReportHeader1.Height = 0.6!
         Me.ReportHeader1.Name = "ReportHeader1"
         '
         'EnIntro
@@ -224,6 +156,74 @@ Partial Public Class RPPhysioSummary
         Me.EnIntro.Text = ""
         Me.EnIntro.Top = 0.05!
         Me.EnIntro.Width = 8.0!
+        '
+        'Label4
+        '
+        Me.Label4.Height = 0.2!
+        Me.Label4.HyperLink = Nothing
+        Me.Label4.Left = 0!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "font-weight: bold"
+        Me.Label4.Text = "Test"
+        Me.Label4.Top = 0.35!
+        Me.Label4.Width = 2.9!
+        '
+        'Label5
+        '
+        Me.Label5.Height = 0.2!
+        Me.Label5.HyperLink = Nothing
+        Me.Label5.Left = 2.95!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "font-weight: bold"
+        Me.Label5.Text = "Date"
+        Me.Label5.Top = 0.35!
+        Me.Label5.Width = 0.9!
+        '
+        'Label6
+        '
+        Me.Label6.Height = 0.2!
+        Me.Label6.HyperLink = Nothing
+        Me.Label6.Left = 3.9!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "font-weight: bold"
+        Me.Label6.Text = "Result"
+        Me.Label6.Top = 0.35!
+        Me.Label6.Width = 1.7!
+        '
+        'LHNorm
+        '
+        Me.LHNorm.Height = 0.2!
+        Me.LHNorm.HyperLink = Nothing
+        Me.LHNorm.Left = 5.65!
+        Me.LHNorm.Name = "LHNorm"
+        Me.LHNorm.Style = "font-weight: bold; text-align: right"
+        Me.LHNorm.Text = "Norm (50%)"
+        Me.LHNorm.Top = 0.35!
+        Me.LHNorm.Width = 1.0!
+        '
+        'LHRating
+        '
+        Me.LHRating.Height = 0.2!
+        Me.LHRating.HyperLink = Nothing
+        Me.LHRating.Left = 6.75!
+        Me.LHRating.Name = "LHRating"
+        Me.LHRating.Style = "font-weight: bold; text-align: right"
+        Me.LHRating.Text = "Percentile"
+        Me.LHRating.Top = 0.35!
+        Me.LHRating.Width = 1.25!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0!
+        Me.Line1.Left = 0!
+        Me.Line1.LineWeight = 1!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.56!
+        Me.Line1.Width = 8.0!
+        Me.Line1.X1 = 0!
+        Me.Line1.X2 = 8.0!
+        Me.Line1.Y1 = 0.56!
+        Me.Line1.Y2 = 0.56!
         '
         'Detail1
         '
@@ -362,12 +362,12 @@ Partial Public Class RPPhysioSummary
         CType(Me.Label3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnPage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EnIntro, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LHNorm, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LHRating, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.EnIntro, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnTest, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnDateDone, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EnResult, System.ComponentModel.ISupportInitialize).EndInit()
@@ -387,13 +387,13 @@ Partial Public Class RPPhysioSummary
     Private WithEvents Label3 As DataDynamics.ActiveReports.Label
     Private WithEvents EnPage As DataDynamics.ActiveReports.TextBox
     Private WithEvents EnDate As DataDynamics.ActiveReports.TextBox
+    Private WithEvents EnIntro As DataDynamics.ActiveReports.TextBox
     Private WithEvents Label4 As DataDynamics.ActiveReports.Label
     Private WithEvents Label5 As DataDynamics.ActiveReports.Label
     Private WithEvents Label6 As DataDynamics.ActiveReports.Label
     Private WithEvents LHNorm As DataDynamics.ActiveReports.Label
     Private WithEvents LHRating As DataDynamics.ActiveReports.Label
     Private WithEvents Line1 As DataDynamics.ActiveReports.Line
-    Private WithEvents EnIntro As DataDynamics.ActiveReports.TextBox
     Private WithEvents EnTest As DataDynamics.ActiveReports.TextBox
     Private WithEvents EnDateDone As DataDynamics.ActiveReports.TextBox
     Private WithEvents EnResult As DataDynamics.ActiveReports.TextBox

@@ -51,16 +51,16 @@ Public Class RPPhysioSummary
             EnPage.Text = rptSettings.Page.ToString
         End If
         LTitle.Text = If(Protocol Is Nothing, "Protocol Summary", Protocol("Description") & "") & " For " & rptSettings.Client.Name
-        ' Norm columns only for the normative and age summaries.
-        LHNorm.Visible = ReportType() = "V" Or ReportType() = "A"
-        LHRating.Visible = LHNorm.Visible
-        LHRating.Text = IIf(ReportType() = "A", "Age Group", "Percentile")
         ImLogo.Image = rptSettings.GetLogoImage
     End Sub
 
     Private Sub ReportHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader1.Format
+        ' The protocol's description, then the column captions; norm columns only for the
+        ' normative and age summaries.
         EnIntro.Text = If(Protocol Is Nothing, "", Protocol("Description2") & "")
-        ReportHeader1.Visible = EnIntro.Text.Length > 0
+        LHNorm.Visible = ReportType() = "V" Or ReportType() = "A"
+        LHRating.Visible = LHNorm.Visible
+        LHRating.Text = IIf(ReportType() = "A", "Age Group", "Percentile")
     End Sub
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
