@@ -1,15 +1,35 @@
 Module Module1
 
 
-    Public Declare Function GetDeviceCaps Lib "gdi32.dll" (ByVal hDc As IntPtr, ByVal funct As Integer) As Integer
+    ' gdi32's printer device context, which Mono can't call: CreateDC names a printer, and
+    ' GetDeviceCaps answers from its default page at 100 pixels per inch (sizes in millimetres).
+    Private DCPrinters As New List(Of System.Drawing.Printing.PrinterSettings)
+    Public Function GetDeviceCaps(ByVal hDc As IntPtr, ByVal funct As Integer) As Integer
+        Dim S = DCPrinters(hDc.ToInt32() - 1).DefaultPageSettings
+        Dim W = S.PaperSize.Width - 2 * S.HardMarginX, H = S.PaperSize.Height - 2 * S.HardMarginY
+        Select Case funct
+            Case PHYSICALOFFSETX : Return CInt(S.HardMarginX)
+            Case PHYSICALOFFSETY : Return CInt(S.HardMarginY)
+            Case HORZRES : Return CInt(W)
+            Case VERTRES : Return CInt(H)
+            Case HORZSIZE : Return CInt(W * 0.254)
+            Case VERTSIZE : Return CInt(H * 0.254)
+        End Select
+        Return 0
+    End Function
     Public Const PHYSICALOFFSETX As Integer = 112
     Public Const PHYSICALOFFSETY As Integer = 113
     Public Const HORZRES As Integer = 8
     Public Const VERTRES As Integer = 10
     Public Const HORZSIZE As Integer = 4
     Public Const VERTSIZE As Integer = 6
-    Declare Auto Function CreateDC Lib "gdi32" (ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
-    Public Declare Function DeleteDC Lib "gdi32.dll" (ByRef hDC As IntPtr) As Boolean
+    Public Function CreateDC(ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
+        DCPrinters.Add(New System.Drawing.Printing.PrinterSettings With {.PrinterName = lpDeviceName})
+        Return New IntPtr(DCPrinters.Count)
+    End Function
+    Public Function DeleteDC(ByRef hDC As IntPtr) As Boolean
+        Return True
+    End Function
 
     Public Const NMPLUSTITLE As String = "Nutrition Maker Plus V3"
     Public Const NMFOCUSTITLE As String = "Nutrition Maker Focus V3"

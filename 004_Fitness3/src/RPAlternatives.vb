@@ -28,6 +28,7 @@ Public Class RPAlternatives
 
             DsExercises = New CADORecordset
             DsExercises.Open(SQLQ, DB)
+            eArgs.EOF = DsExercises.EOF
         Else
             ' Guarded so MoveNext is never called past the end.
             If Not DsExercises.EOF Then DsExercises.MoveNext()

@@ -1,7 +1,27 @@
 Module Pic
-    Public Declare Function GetDeviceCaps Lib "gdi32.dll" (ByVal hDc As IntPtr, ByVal funct As Integer) As Integer
-    Public Declare Auto Function CreateDC Lib "gdi32" (ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
-    Public Declare Function DeleteDC Lib "gdi32.dll" (ByRef hDC As IntPtr) As Boolean
+    ' gdi32's printer device context, which Mono can't call: CreateDC names a printer, and
+    ' GetDeviceCaps answers from its default page at 100 pixels per inch (sizes in millimetres).
+    Private DCPrinters As New List(Of System.Drawing.Printing.PrinterSettings)
+    Public Function GetDeviceCaps(ByVal hDc As IntPtr, ByVal funct As Integer) As Integer
+        Dim S = DCPrinters(hDc.ToInt32() - 1).DefaultPageSettings
+        Dim W = S.PaperSize.Width - 2 * S.HardMarginX, H = S.PaperSize.Height - 2 * S.HardMarginY
+        Select Case funct
+            Case PHYSICALOFFSETX : Return CInt(S.HardMarginX)
+            Case PHYSICALOFFSETY : Return CInt(S.HardMarginY)
+            Case HORZRES : Return CInt(W)
+            Case VERTRES : Return CInt(H)
+            Case HORZSIZE : Return CInt(W * 0.254)
+            Case VERTSIZE : Return CInt(H * 0.254)
+        End Select
+        Return 0
+    End Function
+    Public Function CreateDC(ByVal lpDriverName As String, ByVal lpDeviceName As String, ByVal lpOutput As String, ByVal lpInitData As IntPtr) As IntPtr
+        DCPrinters.Add(New System.Drawing.Printing.PrinterSettings With {.PrinterName = lpDeviceName})
+        Return New IntPtr(DCPrinters.Count)
+    End Function
+    Public Function DeleteDC(ByRef hDC As IntPtr) As Boolean
+        Return True
+    End Function
 
     ' kernel32's GetPrivateProfileStringA, which Mono can't call: copies the value of lpKeyName in
     ' section [lpApplicationName] of the INI file lpFileName (or lpDefault) into lpReturnedString,
