@@ -236,7 +236,7 @@ Partial Friend Class FmAddFood
             SyncList(601, EnCholesterol.Value)
         End If
     End Sub
-    Private Sub Enfat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnFat.ValueChanged
+    Private Sub Enfat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enfat.ValueChanged
         If Weights.Count = 0 And EnFat.Value <> 0 Then
             EnFat.Value = 0
             NeedsUnits()

@@ -1,146 +1,149 @@
 ''' <summary>
-''' Summary of the test protocol rptSettings.ProtocolId(ProtocolIdx) for the client: each of its
-''' tests (in TestOrder) with the latest result in the dates, the goal, the percentile among the
-''' norms of the client's age band and whether the goal is met. The protocol's custom result whose
-''' value (CustomVal) is the highest not above the tests' average percentile is shown, then the
-''' protocol's encouragement (PlusDescription) when every goal set is met, else NegDescription.
+''' Summary of one test protocol for the client: each test of the protocol (TestProtocolTests, in
+''' TestOrder) with the client's latest result between StartDate and EndDate. CReport sets
+''' rptSettings; the protocol is rptSettings.ProtocolId(ProtocolIdx). The protocol's ReportType picks
+''' the extra columns: V the 50% norm for the client's age and gender and the percentile reached, A
+''' the norm and the age group whose 50% norm is nearest to the result, S the results alone.
 ''' </summary>
 Public Class RPPhysioSummary
+
     Public rptSettings As CReport
-    Private ProtocolId As Short
-    Private Protocol As DataRow = Nothing
-    Private Tests As DataTable = Nothing
-    Private Row As Integer = -1
-    Private PercentSum As Double, PercentCount As Integer
-    Private AllMet As Boolean = True, AnyGoal As Boolean = False
+    Private Protocol As DataRow
+    Private DsTests As DataTable
+    Private Idx As Integer = -1
+    ''' <summary>
+    ''' Counts of performed tests with norms, and of those that reached their 50% norm, for the
+    ''' closing text.
+    ''' </summary>
+    Private Rated As Integer = 0
+    Private Reached As Integer = 0
 
     Private Sub RPPhysioSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        Dim T As DataTable
-        rptSettings.GetMargins(Document.Printer.PrinterSettings, Me.PageSettings)
-        ProtocolId = rptSettings.ProtocolId(rptSettings.ProtocolIdx)
-        T = DBTable("Select Description, Description2, PlusDescription, NegDescription from TestProtocols where ProtocolId = ?", ProtocolId)
-        If T.Rows.Count > 0 Then Protocol = T.Rows(0)
-        Tests = DBTable("Select Tests.TestId, Tests.TestCode, Tests.Description, Tests.TestDirectionUp, A.Description as Units, A.SubList from " & _
-            "(TestProtocolTests inner join Tests on Tests.TestId = TestProtocolTests.TestId and Tests.TestCode = TestProtocolTests.TestCode) " & _
-            "left join ListCode A on A.ListCode = 2 and A.Code = Tests.UnitId where ProtocolId = ? order by TestOrder", ProtocolId)
+        rptSettings.GetMargins(Me.Document.Printer.PrinterSettings, Me.PageSettings)
     End Sub
 
     Private Sub RPPhysioSummary_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
-        Row += 1
-        eArgs.EOF = Row > 0 And Row >= Tests.Rows.Count
+        If DsTests Is Nothing Then
+            Dim ProtocolId As Integer = rptSettings.ProtocolId(rptSettings.ProtocolIdx)
+            Dim T As DataTable = DBTable("Select Description, ReportType, Description2, NegDescription, PlusDescription from TestProtocols where ProtocolId = ?", ProtocolId)
+            If T.Rows.Count > 0 Then Protocol = T.Rows(0)
+            DsTests = DBTable("Select TestProtocolTests.TestId, TestProtocolTests.TestCode, Description, TestDirectionUp, UnitId from TestProtocolTests, Tests " & _
+                "where TestProtocolTests.TestId = Tests.TestId and TestProtocolTests.TestCode = Tests.TestCode and ProtocolId = ? order by TestOrder", ProtocolId)
+        End If
+        Idx += 1
+        ' A protocol with no tests still formats the detail once, for the "none" row.
+        eArgs.EOF = Idx >= DsTests.Rows.Count
+    End Sub
+
+    Private Function ReportType() As String
+        If Protocol Is Nothing Then Return "S"
+        Return Protocol("ReportType") & ""
+    End Function
+
+    Private Sub PageHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader1.Format
+        EnDate.Text = Format(Date.Now, "short date")
+        ' A Page of -1 uses this report's own page number; any other value is a running count
+        ' that goes up by one each time the header prints.
+        If rptSettings.Page = -1 Then
+            EnPage.Text = Me.PageNumber.ToString
+        Else
+            rptSettings.Page += CShort(1)
+            EnPage.Text = rptSettings.Page.ToString
+        End If
+        LTitle.Text = If(Protocol Is Nothing, "Protocol Summary", Protocol("Description") & "") & " For " & rptSettings.Client.Name
+        ImLogo.Image = rptSettings.GetLogoImage
     End Sub
 
     Private Sub ReportHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportHeader1.Format
-        EnProtocolText.Text = If(Protocol Is Nothing, "", Protocol("Description2") & "")
-    End Sub
-
-    Private Sub PageHeader1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader1.Format
-        EnDate.Text = Format(Now, "short date")
-        ' A Page of -1 numbers this report's own pages; otherwise the count runs on from the
-        ' reports before it in a book.
-        If rptSettings.Page = -1 Then
-            EnPage.Text = PageNumber.ToString
-        Else
-            rptSettings.Page += 1
-            EnPage.Text = rptSettings.Page.ToString
-        End If
-        ImLogo.Image = rptSettings.GetLogoImage()
-        LTitle.Text = If(Protocol Is Nothing, "Protocol Summary", Protocol("Description") & "")
-        EnClient.Text = rptSettings.Client.Name
-        EnId.Text = rptSettings.Client.ClientPTId
+        ' The protocol's description, then the column captions; norm columns only for the
+        ' normative and age summaries.
+        EnIntro.Text = If(Protocol Is Nothing, "", Protocol("Description2") & "")
+        LHNorm.Visible = ReportType() = "V" Or ReportType() = "A"
+        LHRating.Visible = LHNorm.Visible
+        LHRating.Text = IIf(ReportType() = "A", "Age Group", "Percentile")
     End Sub
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
-        Dim T As DataRow, R As DataRow, Results As DataTable, Units As String, Conversion As Double = 1, P As Short
-        Dim Higher As Boolean
-        EnDate2.Text = "" : EnResult.Text = "" : EnGoal.Text = "" : EnPercentile.Text = "" : EnMet.Text = ""
-        If Row >= Tests.Rows.Count Then
-            EnTest.Text = "No Tests in the Protocol"
+        EnNorm.Text = ""
+        EnRating.Text = ""
+        If Idx >= DsTests.Rows.Count Then
+            EnTest.Text = "No tests in this protocol."
+            EnDateDone.Text = ""
+            EnResult.Text = ""
             Exit Sub
         End If
-        T = Tests.Rows(Row)
+        Dim T As DataRow = DsTests.Rows(Idx)
         EnTest.Text = T("Description") & ""
-        Results = DBTable("Select Value, Value2, Goal, Goal2, CreateDate, TestUnitsCode from ClientTests where ClientId = ? and TestId = ? and TestCode = ? and " & _
-            "CreateDate >= ? and CreateDate < ? order by CreateDate desc", rptSettings.Client.ClientId, T("TestId"), T("TestCode"), _
+
+        ' The latest result in the report's date range, the end date included.
+        Dim R As DataTable = DBTable("Select Value, CreateDate from ClientTests where ClientId = ? and TestId = ? and TestCode = ? " & _
+            "and CreateDate >= ? and CreateDate < ? order by CreateDate desc", rptSettings.Client.ClientId, T("TestId"), T("TestCode"), _
             rptSettings.StartDate.Date, rptSettings.EndDate.Date.AddDays(1))
-        If Results.Rows.Count = 0 Then
-            EnResult.Text = "Not tested"
+        If R.Rows.Count = 0 OrElse IsDBNull(R.Rows(0)("Value")) Then
+            EnDateDone.Text = ""
+            EnResult.Text = "Not performed"
             Exit Sub
         End If
-        R = Results.Rows(0)
-        Units = T("Units") & ""
-        ' A result entered in another unit of the test's list (TestUnitsCode) is compared with the
-        ' norms, which are in the base unit, through that unit's Conversion, as RPTest does.
-        If Val(T("SubList") & "") > 0 Then
-            For Each U As DataRow In DBTable("Select Code, Description, Conversion, [Default] from ListCode where ListCode = ?", T("SubList")).Rows
-                If U("Code") = R("TestUnitsCode") OrElse (R("TestUnitsCode") = -1 AndAlso Not IsDBNull(U("Default")) AndAlso CBool(U("Default"))) Then
-                    Units = U("Description") & ""
-                    If Val(U("Conversion") & "") > 0 Then Conversion = 1 / Val(U("Conversion") & "")
-                    Exit For
-                End If
-            Next
-        End If
-        Higher = Not IsDBNull(T("TestDirectionUp")) AndAlso CBool(T("TestDirectionUp"))
-        EnDate2.Text = Format(R("CreateDate"), "short date")
-        EnResult.Text = R("Value") & If(IsDBNull(R("Value2")), "", "/" & R("Value2")) & " " & Units
-        If Not IsDBNull(R("Goal")) Then
-            AnyGoal = True
-            EnGoal.Text = R("Goal") & If(IsDBNull(R("Goal2")), "", "/" & R("Goal2"))
-            If If(Higher, R("Value") >= R("Goal"), R("Value") <= R("Goal")) Then
-                EnMet.Text = "Yes"
-            Else
-                EnMet.Text = "No"
-                AllMet = False
+        Dim Value As Double = CDbl(R.Rows(0)("Value"))
+        EnDateDone.Text = Format(CDate(R.Rows(0)("CreateDate")), "short date")
+        Dim U As DataTable = DBTable("Select Description from ListCode where ListCode = 2 and Code = ?", T("UnitId"))
+        EnResult.Text = Math.Round(Value, 2).ToString & IIf(U.Rows.Count > 0, " " & U.Rows(0)("Description"), "")
+
+        If ReportType() <> "V" And ReportType() <> "A" Then Exit Sub
+        Dim Up As Boolean = CBool(T("TestDirectionUp"))
+        Dim Column As String = IIf(rptSettings.Client.Gender.ToUpper = "M", "MaleValue", "FemaleValue")
+        Dim ClientAge As Integer = Age(rptSettings.Client.DOB)
+        Dim N As DataTable = DBTable("Select StartAge, EndAge, Percent, MaleValue, FemaleValue from TestNorms where TestId = ? and TestCode = ? " & _
+            "order by StartAge, Percent", T("TestId"), T("TestCode"))
+        Dim Norm As Object = Nothing, Best As Object = Nothing, Lowest As Object = Nothing
+        Dim AgeGroup As String = "", Nearest As Double = Double.MaxValue
+        For Each Row As DataRow In N.Rows
+            If IsDBNull(Row(Column)) Then Continue For
+            Dim V As Double = CDbl(Row(Column))
+            If CInt(Row("Percent")) = 50 And Math.Abs(V - Value) < Nearest Then
+                Nearest = Math.Abs(V - Value)
+                AgeGroup = Row("StartAge").ToString & " - " & Row("EndAge").ToString
             End If
+            If CInt(Row("StartAge")) <= ClientAge And CInt(Row("EndAge")) >= ClientAge Then
+                If CInt(Row("Percent")) = 50 Then Norm = V
+                If Lowest Is Nothing Then Lowest = Row("Percent")
+                ' The highest percentile whose norm the result reaches, higher or lower being
+                ' better as the test says.
+                If (Up And Value >= V) Or (Not Up And Value <= V) Then Best = Row("Percent")
+            End If
+        Next
+        If Norm Is Nothing Then
+            EnNorm.Text = "No norm"
+            Exit Sub
         End If
-        P = Percentile(T("TestId"), T("TestCode"), R("Value"), Conversion, Higher)
-        If P >= 0 Then
-            EnPercentile.Text = P.ToString
-            PercentSum += P
-            PercentCount += 1
+        EnNorm.Text = Math.Round(CDbl(Norm), 2).ToString
+        Rated += 1
+        If (Up And Value >= CDbl(Norm)) Or (Not Up And Value <= CDbl(Norm)) Then Reached += 1
+        If ReportType() = "A" Then
+            EnRating.Text = AgeGroup
+        ElseIf Best Is Nothing Then
+            EnRating.Text = "below " & Lowest.ToString & "%"
+        Else
+            EnRating.Text = Best.ToString & "%"
         End If
     End Sub
 
-    ''' <summary>
-    ''' The highest norm percentile the value reaches in the client's age band (norms scaled by
-    ''' Conversion), 10 when it reaches none, -1 with fewer than two norms.
-    ''' </summary>
-    Private Function Percentile(ByVal TestId As Short, ByVal TestCode As String, ByVal Value As Double, ByVal Conversion As Double, ByVal Higher As Boolean) As Short
-        Dim Age As Short = Common.Age(rptSettings.Client.DOB), Norm As Double
-        Dim Norms As DataTable = DBTable("Select MaleValue, FemaleValue, Percent from TestNorms where TestId = ? and TestCode = ? and StartAge <= ? and EndAge >= ? order by Percent", _
-            TestId, TestCode, Age, Age)
-        If Norms.Rows.Count < 2 Then Return -1
-        Percentile = 10
-        For Each N As DataRow In Norms.Rows
-            Norm = Val(N(If(rptSettings.Client.Gender = "M", "MaleValue", "FemaleValue")) & "") * Conversion
-            If If(Higher, Value < Norm, Value > Norm) Then Exit For
-            Percentile = N("Percent")
-        Next
-    End Function
-
     Private Sub ReportFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportFooter1.Format
-        Dim Custom As DataTable
-        LCustom.Visible = False
-        EnCustom.Visible = False
-        If PercentCount > 0 Then
-            Custom = DBTable("Select CustomName, Description from TestProtocolCustom where ProtocolId = ? and CustomVal <= ? order by CustomVal desc", ProtocolId, PercentSum / PercentCount)
-            If Custom.Rows.Count > 0 Then
-                LCustom.Text = Custom.Rows(0)("CustomName") & ""
-                EnCustom.Text = Custom.Rows(0)("Description") & ""
-                LCustom.Visible = True
-                EnCustom.Visible = True
-            End If
-        End If
-        If Protocol Is Nothing OrElse Not AnyGoal Then
-            LSummary.Visible = False
-            EnSummary.Visible = False
+        ' Every rated test at or better than its norm earns the protocol's praise, otherwise its
+        ' encouragement.
+        If Protocol Is Nothing Or Rated = 0 Then
+            EnSummary.Text = ""
+        ElseIf Reached = Rated Then
+            EnSummary.Text = Protocol("PlusDescription") & ""
         Else
-            EnSummary.Text = Protocol(If(AllMet, "PlusDescription", "NegDescription")) & ""
+            EnSummary.Text = Protocol("NegDescription") & ""
         End If
+        ReportFooter1.Visible = EnSummary.Text.Length > 0
     End Sub
 
     Private Sub PageFooter1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter1.Format
         LFacility.Text = GetReg("Facility", "")
         EnProvidedBy.Text = Security.Practitioner
     End Sub
+
 End Class

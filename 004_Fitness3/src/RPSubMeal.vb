@@ -1,25 +1,33 @@
 ''' <summary>
-''' Sub-report listing the ingredients of the recipe Meal (Meal.Foods): amount as a fraction, unit
-''' and the common name, else the name.
+''' Sub-report of RPNutEntree: the ingredients of one recipe. The caller sets Meal (the recipe as a
+''' CFood) before the report runs; each Detail row is one entry of Meal.Foods.
 ''' </summary>
 Public Class RPSubMeal
-    Public Meal As CFood
-    Private Row As Integer = -1
+
+    Public Meal As CFood = Nothing
+    ''' <summary>
+    ''' Index of the ingredient the current Detail row prints; -1 before the first fetch.
+    ''' </summary>
+    Private i As Integer = -1
 
     Private Sub RPSubMeal_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
-        Row += 1
-        eArgs.EOF = Meal Is Nothing OrElse Row >= Meal.Foods.Count
+        i += 1
+        ' A recipe with no ingredients still formats the detail once, for the "none" row.
+        eArgs.EOF = Meal Is Nothing OrElse i >= Meal.Foods.Count
     End Sub
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
-        Dim F As CFood
-        If Meal Is Nothing OrElse Row >= Meal.Foods.Count Then
+        If Meal Is Nothing OrElse i >= Meal.Foods.Count Then
+            EnAmount.Text = ""
+            EnUnits.Text = ""
             EnName.Text = "No Ingredients"
             Exit Sub
         End If
-        F = Meal.Foods(Row)
+        Dim F As CFood = Meal.Foods(i)
         EnAmount.Text = NumtoFrac(F.Amount)
         EnUnits.Text = F.WeightDescription
-        EnName.Text = If(F.Common.Length = 0, F.Description, F.Common)
+        ' The common name is used whenever it is not empty.
+        EnName.Text = IIf(F.Common Is Nothing OrElse F.Common.Length = 0, F.Description, F.Common)
     End Sub
+
 End Class
