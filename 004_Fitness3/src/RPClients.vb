@@ -14,8 +14,8 @@ Public Class RPClients
 
     Private Sub RPClients_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         If Clients Is Nothing Then
-            Clients = DBTable("Select Client.Name, ClientPTId, Gender, DOB, StartDate, Practitioner_Name from Client left join Practitioner on " & _
-                "Practitioner.Practitioner_Code = Client.Practitioner_Code where Status = ? and (ClientId > 1 or ?) order by Client.Name", _
+            Clients = DBTable("Select Client.Name, Client.ClientPTId, Client.Gender, Client.DOB, Client.StartDate, Practitioner_Name from Client left join Practitioner on " & _
+                "Practitioner.Practitioner_Code = Client.Practitioner_Code where Client.Status = ? and (Client.ClientId > 1 or ?) order by Client.Name", _
                 If(RptSettings.Inactive, "I", "A"), Security.Demo)
         End If
         Row += 1

@@ -12,7 +12,7 @@ Public Class RPGroupList
 
     Private Sub RPGroupList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         If Clients Is Nothing Then
-            Clients = DBTable("Select Client.Name, ClientPTId, Gender, DOB, Practitioner_Name from Client left join Practitioner on " & _
+            Clients = DBTable("Select Client.Name, Client.ClientPTId, Client.Gender, Client.DOB, Practitioner_Name from Client left join Practitioner on " & _
                 "Practitioner.Practitioner_Code = Client.Practitioner_Code where " & RptSettings.GetGroupSQLCriteria() & " order by Client.Name")
         End If
         Row += 1
