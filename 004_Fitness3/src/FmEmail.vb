@@ -30,7 +30,7 @@ Friend Class FmEmail
 		If ClientEmail <> "" Then LBTo.Items.Add(ClientEmail)
 		
 		' The stored CC address is added again on every load.
-		If Len(GetReg("CC", "")) > 0 Then LBCC.Items.Add(GetReg("CC", ""))
+		If Len(GetReg("CCAddress", "")) > 0 Then LBCC.Items.Add(GetReg("CCAddress", ""))
 	End Sub
 	
 	Private Sub PBBCC_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBBCC.Click
@@ -62,7 +62,7 @@ Friend Class FmEmail
             MsgBox("You must enter a valid To email address.", MsgBoxStyle.OkOnly, Security.Title)
         Else
             ' A missing mail server setting only warns; answering Yes still sends.
-            If GetReg("EMailServer", "") = "" Then
+            If GetReg("EmailServer", "") = "" Then
                 If MsgBox("You have not specified a mail server. If you wish to continue the program will attempt to email the program.  Many email services will block the message because a server has not been specified. Do you wish to continue?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.No Then Exit Sub
             End If
 

@@ -158,17 +158,17 @@ Partial Public Class FmMain
             Rp.StartAge = EnAStartAge.Value
             Rp.EndAge = EnAEndAge.Value
             Drow = CType(CmACategory1.SelectedItem, DataRowView)
-            Rp.ACategoryId1 = Drow("Code")
+            Rp.CategoryId1 = Drow("Code")
             Drow = CType(CmACategory2.SelectedItem, DataRowView)
-            Rp.ACategoryId2 = Drow("Code")
+            Rp.CategoryId2 = Drow("Code")
             Drow = CType(CmACategory3.SelectedItem, DataRowView)
-            Rp.ACategoryId3 = Drow("Code")
+            Rp.CategoryId3 = Drow("Code")
             Drow = CType(CmACategory4.SelectedItem, DataRowView)
-            Rp.ACategoryId4 = Drow("Code")
+            Rp.CategoryId4 = Drow("Code")
             Drow = CType(CmACategory5.SelectedItem, DataRowView)
-            Rp.ACategoryId5 = Drow("Code")
+            Rp.CategoryId5 = Drow("Code")
             Drow = CType(CmACategory6.SelectedItem, DataRowView)
-            Rp.ACategoryId6 = Drow("Code")
+            Rp.CategoryId6 = Drow("Code")
             ' The A-to-B dates replace the report range set earlier, and the gender and age values
             ' above replace any set by the group block. Every report built from this Rp uses these
             ' values when an A-to-B report is ticked.

@@ -4,6 +4,12 @@ Imports DataDynamics.ActiveReports.Document
 Public Class RPSubList
     Public Type As String
     Public ClientId As Long
+    ''' <summary>
+    ''' For Type "Tests" or "Exers" (004's RPGoals): the query whose first column is listed, and
+    ''' the width of the subreport it prints in.
+    ''' </summary>
+    Public SQLQ As String
+    Public Width As Single
     Private DsItems As CADORecordset
     ''' <summary>
     ''' The first call opens the query and each later call moves one row ahead. Returning EOF ends
@@ -14,7 +20,9 @@ Public Class RPSubList
             DsItems = New CADORecordset
 
             Dim sSQL As String
-            If Type = "P" Then
+            If Type = "Tests" Or Type = "Exers" Then
+                sSQL = SQLQ
+            ElseIf Type = "P" Then
                 sSQL = "Select Value1, Value2, ListId, ClientId from ClientLists where ListType = 'P' and ClientId = " & ClientId
 
             ElseIf Type = "E" Then
@@ -39,6 +47,13 @@ Public Class RPSubList
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         If DsItems.EOF = True Then Exit Sub
+        If Type = "Tests" Or Type = "Exers" Then
+            Me.En1.Text = DsItems.Fields(0).value & ""
+            If Width > 0 Then Me.En1.Width = Width
+            Me.En2.Visible = False
+            Me.En3.Visible = False
+            Exit Sub
+        End If
         Me.En1.Text = DsItems.Fields("Value1").value
         Me.En2.Text = DsItems.Fields("Value2").value
         ' En3 stays blank unless the kind is 'D'.

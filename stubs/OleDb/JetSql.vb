@@ -58,8 +58,10 @@ Namespace Global.System.Data.OleDb
 
         Public Function Sql() As String
             Dim sb As New StringBuilder
-            For Each t In Toks
-                sb.Append(t.Text)
+            For i = 0 To Toks.Count - 1
+                sb.Append(Toks(i).Text)
+                ' Jet reads "46and" as a number and a word; SQLite needs the space.
+                If Toks(i).Kind = K.Num AndAlso i + 1 < Toks.Count AndAlso Toks(i + 1).Kind = K.Ident Then sb.Append(" ")
             Next
             Return sb.ToString()
         End Function
