@@ -387,6 +387,8 @@ Namespace DataDynamics.ActiveReports
                 Loop While moved
                 If cut <= 0.001F Then
                     If Not empty Then NewPage() : Continue Do
+                    ' A page with no room for its body: the band goes on it as it is.
+                    If avail <= 0.001F Then Put(band, _y) : _y += band.Height : Return
                     cut = avail
                 End If
                 Dim head As New Band With {.Height = cut, .Fill = band.Fill}, rest As New Band With {.Height = band.Height - cut, .Fill = band.Fill}
