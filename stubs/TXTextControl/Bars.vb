@@ -50,7 +50,12 @@ Namespace TXTextControl
         Private Sub ShowSelection()
             If Tx Is Nothing Then Return
             Updating = True
-            Dim F As Font = If(Tx.SelectionFont, Tx.Font)
+            Dim F As Font = Tx.Font
+            ' Mono's RichTextBox fails to give the font of a caret placed after the last line.
+            Try
+                F = If(Tx.SelectionFont, Tx.Font)
+            Catch ex As NullReferenceException
+            End Try
             FontBox.SelectedItem = F.Name
             SizeBox.Text = CStr(F.SizeInPoints)
             For Each B As ToolStripButton In Styles.Keys
