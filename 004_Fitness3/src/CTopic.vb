@@ -74,9 +74,9 @@ Public Class CTopic
 
         Do
             SS = Mid$(Str, X, 1)
-            If SS <> "\" Then FName = SS & FName
+            If SS <> "\" And SS <> "/" Then FName = SS & FName
             X = X - 1
-        Loop Until X = 0 Or SS = "\"
+        Loop Until X = 0 Or SS = "\" Or SS = "/"
 
         e.Image.FileName = PicPath & FName
         PicCounter = PicCounter + 1

@@ -75,10 +75,10 @@ Public Class FmLogos
 
                 'Remove leading path from selecetd file name for the logo
                 ipos = Len(.FileName) - 1
-                ' Walks back from the last character to the last "\" to get the file name, e.g.
+                ' Walks back from the last character to the last "\" or "/" to get the file name, e.g.
                 ' "C:\Pics\club.jpg" gives "club.jpg". It stops at index 0 without reading that
                 ' character.
-                Do Until .FileName.Substring(ipos, 1) = "\"
+                Do Until .FileName.Substring(ipos, 1) = "\" Or .FileName.Substring(ipos, 1) = "/"
                     Stz = .FileName.Substring(ipos, 1) + Stz
                     ipos = ipos - 1
                     If ipos = 0 Then Exit Do

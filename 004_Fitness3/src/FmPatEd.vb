@@ -284,9 +284,9 @@ Friend Class FmPatEd
 
         Do
             Ct = Mid(FD, ich, 1)
-            If Not (Ct = "\") Then TH = Ct & TH
+            If Not (Ct = "\" Or Ct = "/") Then TH = Ct & TH
             ich -= 1
-        Loop While Not (ich = 0 Or Ct = "\")
+        Loop While Not (ich = 0 Or Ct = "\" Or Ct = "/")
 
         e.Image.FileName = PicPath + TH
 
