@@ -58,7 +58,7 @@ Public Class CTopic
     End Sub
 
     ''' <summary>
-    ''' Keeps only the text after the last backslash and puts PicPath in front. For example,
+    ''' Keeps only the text after the last backslash (or slash) and puts PicPath in front. For example,
     ''' "C:\a\logo.bmp" becomes PicPath &amp; "logo.bmp". An empty name makes Mid$ fail, and the
     ''' handler then leaves the name unchanged.
     ''' </summary>
