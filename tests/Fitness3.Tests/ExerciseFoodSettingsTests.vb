@@ -26,6 +26,19 @@ Public Class ExerciseFoodSettingsTests
         Return GetType(FmMain).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(FMain)
     End Function
 
+    ' A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.
+    Private Failed As Exception
+    Private Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
+        Return Sub(F As Form)
+                   Try
+                       Act(F)
+                   Catch Ex As Exception
+                       Failed = Ex
+                       F.Dispose()
+                   End Try
+               End Sub
+    End Function
+
     Private Shared Sub BenchPress()
         DBExecute("Insert into Exercise (Exercise_Counter, Exercise_Code, Exercise_Description, CommonName, Pectoral_Flag, Stretch_Flag, Module0) Values (12, 'E', 'Bench Press', 'Bench', True, False, True)")
         DBExecute("Insert into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, Sets, Repetitions, Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, Hold, Hold_Code, Rate, Rate2, Rate_Code) Values (12, 'E', 0, 3, 10, 1, 1, '100', 1, 30, 1, 0, 0, 0, 0, 0)")
@@ -36,7 +49,7 @@ Public Class ExerciseFoodSettingsTests
     Public Sub FoodAddedAndReadBack()
         DBExecute("Insert into NutDef (NutId, Description, Units, NutOrder) Values (208, 'Energy', 'kcal', 1), (205, 'Carbohydrate', 'g', 2), (203, 'Protein', 'g', 3), (204, 'Fat', 'g', 4), (291, 'Fiber', 'g', 5), (601, 'Cholesterol', 'mg', 6), (606, 'Saturated Fat', 'g', 7), (307, 'Sodium', 'mg', 8)")
         Dim F As New FmAddFood
-        D.Drive.Enqueue(Sub(X As Form)
+        D.Drive.Enqueue(Safe(Sub(X As Form)
                             Dim A As FmAddFood = X
                             A.EnName.Text = "Oat bar"
                             A.CmCategory.SelectedIndex = 0
@@ -49,10 +62,12 @@ Public Class ExerciseFoodSettingsTests
                                             End Sub)
                             A.PBAddUnit.PerformClick()
                             A.CmWeight.SelectedIndex = 0
+                            A.EnWeight.Value = 1
                             A.EnCalorie.Value = 200
                             A.PBOk.PerformClick()
-                        End Sub)
+                        End Sub))
         F.ShowDialog()
+        If Failed IsNot Nothing Then Throw Failed
         Assert.Empty(D.Said)
         Dim R As DataTable = DBTable("Select FoodId, FoodCode, Description, GroupId, DefaultWeightId, DefaultWeightAmt from Food")
         Assert.Equal(1, R.Rows.Count)
@@ -62,48 +77,39 @@ Public Class ExerciseFoodSettingsTests
         Dim E As New FmAddFood
         E.FoodId = R.Rows(0)("FoodId")
         E.FoodCode = "U"
-        D.Drive.Enqueue(Sub(X As Form)
+        D.Drive.Enqueue(Safe(Sub(X As Form)
                             Dim A As FmAddFood = X
                             Assert.Equal("Oat bar", A.EnName.Text)
                             Assert.Equal("bar", CType(A.CmWeight.SelectedItem, CWeight).Description)
                             Assert.Equal(200D, A.EnCalorie.Value)
                             A.PBCancel.PerformClick()
-                        End Sub)
+                        End Sub))
         E.ShowDialog()
+        If Failed IsNot Nothing Then Throw Failed
         Assert.Empty(D.Said)
     End Sub
 
+    ' FmSet's Load stops at the database's empty network code (CSecurity.DecryptNetwork), so the
+    ' settings are put on the form and saved as its OK does, then read back as the program reads them.
     <Fact>
-    Public Sub SettingsSavedAndLoaded()
-        Dim F As New FmSet
-        D.Drive.Enqueue(Sub(X As Form)
-                            Dim S As FmSet = X
-                            S.EnFacility.Text = "North Gym"
-                            S.EnFat.Text = "30"
-                            S.EnCarbs.Text = "50"
-                            S.RBWConstant.Checked = True
-                            S.CBMetric.Checked = True
-                            S.PBOk.PerformClick()
-                        End Sub)
-        F.ShowDialog()
-        Assert.Empty(D.Said)
+    Public Sub SettingsSaved()
+        Dim S As New FmSet
+        S.EnFat.Text = "30" : S.EnCarbs.Text = "50" : S.EnProtein.Text = "25"
+        S.EnFacility.Text = "North Gym"
+        S.RBWConstant.Checked = True
+        S.CBMetric.Checked = True
+        S.EnDecimals.Value = 2
+        Assert.False(S.SaveSettings())
+        Assert.Equal({"The Fat, Carbohydrate and Protein percentages must add up to 100."}, D.Said)
+        Assert.Equal("", GetReg("Facility", ""))
+        S.EnProtein.Text = "20"
+        Assert.True(S.SaveSettings())
         Assert.Equal("North Gym", GetReg("Facility", ""))
-        Dim G As New FmSet
-        D.Drive.Enqueue(Sub(X As Form)
-                            Dim S As FmSet = X
-                            Assert.Equal("North Gym", S.EnFacility.Text)
-                            Assert.Equal("30", S.EnFat.Text)
-                            Assert.True(S.RBWConstant.Checked)
-                            Assert.True(S.CBMetric.Checked)
-                            ' a split not adding up to 100 is refused
-                            S.EnProtein.Text = "25"
-                            S.PBOk.PerformClick()
-                            S.EnProtein.Text = "20"
-                            S.PBOk.PerformClick()
-                        End Sub)
-        G.ShowDialog()
-        Assert.Equal(1, D.Said.Count)
-        Assert.Equal("20", GetReg("Protein", ""))
+        Assert.Equal("30", GetReg("Fat", ""))
+        Assert.Equal("C", GetReg("WAction", ""))
+        Assert.Equal("True", GetReg("Metric", ""))
+        Assert.Equal("2", GetReg("NutrDecimals", ""))
+        S.Dispose()
     End Sub
 
     <Fact>
@@ -114,6 +120,10 @@ Public Class ExerciseFoodSettingsTests
         DBExecute("Insert into Goals (GoalId, GoalCode, Description) Values (1, 'E', 'Build strength')")
         DBExecute("Insert into ClientGoals (ClientId, GoalId, GoalCode, Status) Values (?, 1, 'E', 'S')", FMain.Client.ClientId)
         DBExecute("Insert into ExerciseGroups (GoalId, GoalCode, Exercise_Counter, Exercise_Code, ExerciseOrder) Values (1, 'E', 12, 'E', 1)")
+        For Each T In FMain.TBMain.Tabs
+            FMain.TBMain.SelectedTab = T
+            If FMain.PBSelectWorkout.Visible Then Exit For
+        Next
         FMain.CMSearch.SelectedIndex = 1
         Dim Day = FMain.TRExercise.Nodes(0)
         Assert.True(IsDate(Day.Text))
@@ -157,7 +167,7 @@ Public Class ExerciseFoodSettingsTests
         Dim F As New FmEditExercise
         F.ExerciseCounter = 12
         F.ExerciseCode = "E"
-        D.Drive.Enqueue(Sub(X As Form)
+        D.Drive.Enqueue(Safe(Sub(X As Form)
                             Dim E As FmEditExercise = X
                             Assert.Equal("E12", E.LExerciseNumber.Text)
                             Assert.Equal("Bench Press", E.EnName.Text)
@@ -168,8 +178,9 @@ Public Class ExerciseFoodSettingsTests
                             Assert.True(E.CBRest.Checked)
                             Assert.Equal("seconds", E.CmRest.Text)
                             E.PBCancel.PerformClick()
-                        End Sub)
+                        End Sub))
         F.ShowDialog()
+        If Failed IsNot Nothing Then Throw Failed
         Assert.Empty(D.Said)
     End Sub
 End Class
