@@ -63,6 +63,7 @@ Public Class ExerciseFoodSettingsTests
                             A.PBAddUnit.PerformClick()
                             A.CmWeight.SelectedIndex = 0
                             A.EnWeight.Value = 1
+                            A.GRAmount.ActiveRow = A.GRAmount.Rows(0)
                             A.EnCalorie.Value = 200
                             A.PBOk.PerformClick()
                         End Sub))
@@ -74,6 +75,8 @@ Public Class ExerciseFoodSettingsTests
         Assert.Equal("U", R.Rows(0)("FoodCode"))
         Assert.Equal("Oat bar", R.Rows(0)("Description"))
         Assert.Equal(100, CInt(R.Rows(0)("GroupId")))
+        ' 200 for the 50 gram unit is stored per 100 grams
+        Assert.Equal(400.0, CDbl(DBTable("Select [Value] from FoodNutDef where NutId = 208").Rows(0)(0)))
         Dim E As New FmAddFood
         E.FoodId = R.Rows(0)("FoodId")
         E.FoodCode = "U"
@@ -81,6 +84,7 @@ Public Class ExerciseFoodSettingsTests
                             Dim A As FmAddFood = X
                             Assert.Equal("Oat bar", A.EnName.Text)
                             Assert.Equal("bar", CType(A.CmWeight.SelectedItem, CWeight).Description)
+                            A.GRAmount.ActiveRow = A.GRAmount.Rows(0)
                             Assert.Equal(200D, A.EnCalorie.Value)
                             A.PBCancel.PerformClick()
                         End Sub))
@@ -117,6 +121,7 @@ Public Class ExerciseFoodSettingsTests
         BenchPress()
         DBExecute("Insert into History (History_Key, ClientId, [Date]) Values (1, ?, ?)", FMain.Client.ClientId, New Date(2024, 3, 4))
         DBExecute("Insert into History_Detail (History_Key, Program, ProgramOrder, Exercise_Counter, Exercise_Code, Sets, Repetitions) Values (1, 'M', 1, 12, 'E', 3, 10)")
+        DBExecute("Update History_Detail set Repetition_Units = 'repetitions', Times_Units = 'times a day', Weight = '100', Weight_Units = 'lbs', Hold = 0, Hold_Units = '', Rest = 30, Rest_Units = 'seconds', Rate = 0, Rate2 = 0, Rate_Units = '', ASets = 0, ARepetitions = 0, AWeight = '0', AHold = 0, ARest = 0, ARate = 0, ARate2 = 0")
         DBExecute("Insert into Goals (GoalId, GoalCode, Description) Values (1, 'E', 'Build strength')")
         DBExecute("Insert into ClientGoals (ClientId, GoalId, GoalCode, Status) Values (?, 1, 'E', 'S')", FMain.Client.ClientId)
         DBExecute("Insert into ExerciseGroups (GoalId, GoalCode, Exercise_Counter, Exercise_Code, ExerciseOrder) Values (1, 'E', 12, 'E', 1)")
