@@ -616,6 +616,7 @@ Badval:
 
         Dim TempS As String
         TempS = Decrypt(HexBin(S))
+        If TempS = "" Then Exit Function
         If TempS.Length < 6 Then DecryptNetwork = CInt(TempS) : Exit Function
         If TempS.Substring(0, 5) <> SerialNumber Then DecryptNetwork = False : Exit Function
         If TempS.Substring(5, 1) <> "Z" Then DecryptNetwork = False : Exit Function
