@@ -117,6 +117,8 @@ Namespace Infragistics.Win.UltraWinSchedule
                 nv = If(TypeOf v Is Date, CDate(v).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), v.ToString())
             ElseIf col.DataType Is GetType(Object) Then
                 nv = v
+            ElseIf col.DataType Is GetType(Guid) Then
+                nv = If(TypeOf v Is Guid, v, New Guid(v.ToString()))
             Else
                 nv = Convert.ChangeType(If(TypeOf v Is Guid, v.ToString(), v), col.DataType, Globalization.CultureInfo.InvariantCulture)
             End If

@@ -772,10 +772,18 @@ Namespace Infragistics.Win.UltraWinSchedule
             Return result
         End Function
 
+        ''' <summary>The time slot at the point, also beneath an appointment drawn over it.</summary>
         Public Function GetTimeSlotFromPoint(ByVal pt As Point) As TimeSlot
             Dim el As UIElement = ElementAt(pt)
             If el Is Nothing Then Return Nothing
-            Return CType(el.GetContext(GetType(TimeSlot), True), TimeSlot)
+            Dim slot As TimeSlot = CType(el.GetContext(GetType(TimeSlot), True), TimeSlot)
+            While slot Is Nothing AndAlso el IsNot Nothing
+                For i As Integer = 0 To el.ChildElements.Count - 1
+                    If TypeOf el.ChildElements(i) Is DayView.TimeSlotUIElement AndAlso el.ChildElements(i).Rect.Contains(pt) Then Return CType(el.ChildElements(i).GetContext(GetType(TimeSlot), False), TimeSlot)
+                Next
+                el = el.Parent
+            End While
+            Return slot
         End Function
 
         Public Function GetVisibleDayFromPoint(ByVal pt As Point) As Day

@@ -1,0 +1,45 @@
+' Drives the program's own modal forms from a test: each queued action runs once, in order, on the
+' next shown form of its type (ShowDialog runs a message loop, so the timer ticks inside it).
+Public NotInheritable Class Dialogs
+    Implements IDisposable
+
+    Private ReadOnly Queue As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Ticker As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        AddHandler Ticker.Tick, AddressOf Tick
+        Ticker.Start()
+    End Sub
+
+    Public Sub [On](Of T As Form)(ByVal Act As Action(Of T))
+        Queue.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(F) Act(CType(F, T))))
+    End Sub
+
+    ''' <summary>Actions whose form has not shown yet.</summary>
+    Public ReadOnly Property Pending As Integer
+        Get
+            Return Queue.Count
+        End Get
+    End Property
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        If Queue.Count = 0 Then Return
+        Dim K = Queue(0)
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If F.GetType() Is K.Key AndAlso F.Visible AndAlso Seen.Add(F) Then
+                Queue.RemoveAt(0)
+                ' Run from the message loop, not inside Tick: a timer doesn't tick again while its
+                ' handler runs, and the action may open the next dialog.
+                F.BeginInvoke(K.Value, F)
+                Return
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ticker.Stop()
+        Ticker.Dispose()
+    End Sub
+
+End Class
