@@ -31,15 +31,29 @@ Public NotInheritable Class Dialogs
                 Queue.RemoveAt(0)
                 ' Run from the message loop, not inside Tick: a timer doesn't tick again while its
                 ' handler runs, and the action may open the next dialog.
-                F.BeginInvoke(K.Value, F)
+                F.BeginInvoke(New Action(Sub() Run(K.Value, F)))
                 Return
             End If
         Next
     End Sub
 
+    ' A failing action closes its form (a modal left open would block the test) and fails the
+    ' test when the driver is disposed.
+    Private Failure As Exception
+
+    Private Sub Run(ByVal Act As Action(Of Form), ByVal F As Form)
+        Try
+            Act(F)
+        Catch ex As Exception
+            If Failure Is Nothing Then Failure = ex
+            F.Close()
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Stop()
         Ticker.Dispose()
+        If Failure IsNot Nothing Then Throw New InvalidOperationException("a dialog's action failed", Failure)
     End Sub
 
 End Class

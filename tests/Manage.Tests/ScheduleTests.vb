@@ -35,8 +35,11 @@ Public Class ScheduleTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Drive.Dispose()
-        M.Dispose()
+        Try
+            Drive.Dispose()
+        Finally
+            M.Dispose()
+        End Try
     End Sub
 
     Private Shared Sub Show(ByVal D As Date)
