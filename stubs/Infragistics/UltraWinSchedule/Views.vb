@@ -411,6 +411,8 @@ Namespace Infragistics.Win.UltraWinSchedule
             If e.Button = MouseButtons.Left AndAlso el.OnClick() Then Return
             Dim a As Appointment = CType(el.GetContext(GetType(Appointment), True), Appointment)
             If a IsNot Nothing Then
+                ' Where the appointment is drawn, read before a change of selection redraws the view.
+                Dim r As Rectangle = ElementRect(a)
                 If Not _info.SelectedAppointments.Contains(a) Then
                     If (ModifierKeys And Keys.Control) = 0 Then _info.SelectedAppointments.Clear()
                     _info.SelectedAppointments.Add(a)
@@ -418,7 +420,6 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If e.Button = MouseButtons.Left Then
                     _dragAppt = a
                     _dragFrom = e.Location
-                    Dim r As Rectangle = ElementRect(a)
                     _dragMode = 1
                     If SupportsResize AndAlso Not r.IsEmpty Then
                         If e.Y >= r.Bottom - 5 Then _dragMode = 2 Else If e.Y <= r.Top + 4 Then _dragMode = 3
