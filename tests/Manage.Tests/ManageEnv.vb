@@ -12,8 +12,6 @@ Public NotInheritable Class ManageEnv
     ''' <summary>Exceptions the program's handlers threw (Module1 shows these in a message box).</summary>
     Public ReadOnly Errors As New List(Of Exception)
     Private ReadOnly Answerer As New Timer With {.Interval = 50}
-    ''' <summary>The button the next message boxes are answered with (its text, e.g. "Yes").</summary>
-    Public Answer As String = "OK"
     ''' <summary>What to do with the program's other modal forms, by form class name.</summary>
     Public ReadOnly OnForm As New Dictionary(Of String, Action(Of Form))
 
@@ -25,6 +23,8 @@ Public NotInheritable Class ManageEnv
         SetReg("CheckUpdate", "False")
         If DB.State = ConnectionState.Open Then DB.Close()
         DB = CType(Activator.CreateInstance(DB.GetType()), Object)
+        ' What an earlier test's run left in the globals a fresh start has unset.
+        Staffs = Nothing : Items = Nothing : FMain = Nothing : FStart = Nothing : DsHours = Nothing
         Exec("Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, PractitionerPassword, Question, Visible, CalendarColor, StartDate) " &
              "Values (2, 'Ann Admin', 'A', 'ADMIN', 'SECRET', 'Favourite colour', -1, -16776961, #01/01/2000#)")
         AddHandler Answerer.Tick, AddressOf AnswerMessageBoxes
@@ -73,44 +73,36 @@ Public NotInheritable Class ManageEnv
         Errors.Add(e.Exception)
     End Sub
 
-    ' Message boxes (MsgBox) are modal forms: each is answered with Answer and its text kept.
+    ' Message boxes (MsgBox) are modal forms: each is answered OK (or closed) and its text kept.
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If OnForm.ContainsKey(F.GetType().Name) AndAlso F.Visible AndAlso F.Tag Is Nothing Then
                 F.Tag = "answered"
-                OnForm(F.GetType().Name)(F)
-            ElseIf F.GetType().Name = "MessageBoxForm" Then
+                Dim Form = F
+                ' Run after this tick, so that the timer goes on answering what the action opens.
+                F.BeginInvoke(Sub() OnForm(Form.GetType().Name)(Form))
+            ElseIf F.GetType().Name = "MessageBoxForm" AndAlso F.Tag Is Nothing Then
+                F.Tag = "answered"
                 Dim Text = String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text))
                 Dim Msg = CStr(F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(F))
                 Messages.Add(If(Msg, Text))
                 For Each B As Button In F.Controls.OfType(Of Button)()
-                    If B.Text.Replace("&", "") = Answer Then B.PerformClick() : Return
+                    If B.Text.Replace("&", "") = "OK" Then
+                        Dim Button = B
+                        F.BeginInvoke(Sub() Button.PerformClick())
+                        Return
+                    End If
                 Next
                 F.Close()
             End If
         Next
     End Sub
 
-    ''' <summary>A Friend member of a form (a control or field) by name.</summary>
-    Public Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
-        Dim T = O.GetType()
-        Dim Flags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-        Dim P = T.GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(O)
-        Return T.GetField(Name, Flags).GetValue(O)
-    End Function
-
-    ''' <summary>Calls a private handler or method of O.</summary>
-    Public Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return O.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(O, Args)
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
         RemoveHandler Application.ThreadException, AddressOf Failed
         Try
             If FMain IsNot Nothing AndAlso Not FMain.IsDisposed Then
-                Member(FMain, "LogoffFlag")
                 FMain.GetType().GetField("LogoffFlag", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(FMain, True)
                 FMain.Close()
             End If

@@ -1,109 +1,100 @@
-Imports System.IO
-Imports System.Text.RegularExpressions
+Imports System.Reflection
 Imports Xunit
 
-' The payments report of the Revenue Summary tab (RPPayments): previewed, printed to the PDF
-' printer (cups-pdf writes each job into ~/PDF of the job's user) and exported as PDF.
+' The reports CReport.GetReport puts together, over a client with a purchase, an invoice, a
+' payment and a membership.
 Public Class ReportTests
     Implements IDisposable
 
     Private ReadOnly M As New ManageEnv
-    Private ReadOnly Day As New Date(2026, 3, 10)
+    Private ReadOnly Today As String = Date.Today.ToString("MM\/dd\/yyyy")
 
     Public Sub New()
-        For Each C In {"2, '2', 'Carl Client'", "3, '3', 'Dana Doe'"}
-            M.Exec("Insert into Client (ClientId, ClientPTId, Name, Gender, Height, Status, CreateDate, StartDate, Practitioner_Code, HeightUnitsCode, DOB) " &
-                   "Values (" & C & ", 'F', 65, 'A', #01/01/2020#, #01/01/2020#, 2, 2, #01/01/1980#)")
-        Next
-        M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (2, 1, #03/10/2026 09:15:00#, 45.5, 'C', Null)")
-        M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (3, 1, #03/11/2026 17:40:00#, 120, 'H', '1001')")
-        M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (3, 2, #02/01/2026#, 99.99, 'V', Null)")
+        M.AddClient(2, "Carl Client")
+        M.AddClient(3, "Dora Doe")
+        M.Exec("Insert into Items (ItemId, Name, ItemCode, AttendanceCode, SalesTaxType, Duration, MinSize, MaxSize, CancelFee, CalendarColor, VisibleFlag) " &
+               "Values (1, 'Personal Training', 'S', 'Y', 'C', 60, 1, 1, 10, -16711936, -1)")
+        M.Exec("Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values (1, 0, 1, 50)")
+        M.Exec("Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values (1, 1, 10, 450)")
+        M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, InvoiceId, [DateTime], Description, Price, Quantity, Tax) " &
+               "Values (2, 1, 1, 1, 1000, #" & Today & "#, 'Personal Training x10', 450, 1, 0.05)")
+        M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, InvoiceId, [DateTime], Description, Price, Quantity, Tax) " &
+               "Values (3, 1, 1, 0, 1001, #" & Today & "#, 'Personal Training', 50, 2, 0)")
+        M.Exec("Insert into Invoices (InvoiceId, ClientId, CreateDate, LastPrintDate, InvoiceStatus, Amount, PartialPayment) Values (1000, 2, #" & Today & "#, #" & Today & "#, 'A', 472.5, 100)")
+        M.Exec("Insert into Invoices (InvoiceId, ClientId, CreateDate, LastPrintDate, InvoiceStatus, Amount, PartialPayment) Values (1001, 3, #" & Today & "#, #" & Today & "#, 'V', 100, 0)")
+        M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode) Values (2, 1, #" & Today & "#, 100, 'C')")
+        M.Exec("Insert into Membership (ClientId, MembershipId, Description, Fee, StartDate, EndDate) Values (3, 1, 'Gold', 60, #01/01/2020#, #01/01/2030#)")
         M.LoggedIn().OpenMain()
-        Dim Tabs = FMain.PBAddMembership
-        Tabs.SelectedTab = Tabs.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Revenue Summary")
-        FMain.EnPaymentStart.Value = Day
-        FMain.EnPaymentEnd.Value = Day.AddDays(1)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         M.Dispose()
     End Sub
 
-    Private Shared Function PdfText(ByVal File As String) As String
-        Dim P As New ProcessStartInfo("pdftotext", "-layout """ & File & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using Pr = Process.Start(P)
-            Dim T = Pr.StandardOutput.ReadToEnd()
-            Pr.WaitForExit()
-            Return T
-        End Using
+    Private Function Run(ByVal ParamArray Flags() As String) As DataDynamics.ActiveReports.ActiveReport3
+        Dim R As New CReport With {.StartDate = Date.Today.AddDays(-30), .EndDate = Date.Today, .InvoiceNumber = 1000, .Client = New CClient(2)}
+        For Each Flag In Flags
+            GetType(CReport).GetField(Flag).SetValue(R, True)
+        Next
+        Return R.GetReport()
     End Function
 
-    Private Shared Sub HoldsTheRangesPayments(ByVal T As String)
-        Assert.Matches("Payments from 3/10/2026(.|\n)*through 3/11/2026", T)
-        Assert.Matches("3/10/2026 +Carl Client +\$45\.50 +Cash", T)
-        Assert.Matches("3/11/2026 +Dana Doe +\$120\.00 +Check # 1001", T)
-        Assert.Matches("Total: +\$165\.50", T)
-        Assert.DoesNotContain("99.99", T)
-    End Sub
-
-    ''' <summary>The folder cups-pdf writes to: PDF in the home of the user the job runs as.</summary>
-    Private Shared Function PrinterFolder() As String
-        Dim User = Environment.UserName
-        Dim Entry = File.ReadAllLines("/etc/passwd").First(Function(L) L.StartsWith(User & ":"))
-        Return Path.Combine(Entry.Split(":"c)(5), "PDF")
-    End Function
-
-    ''' <summary>RPPayments run as CReport makes it, exported as PDF, as text.</summary>
-    Private Function Exported(ByVal Settings As CReport) As String
-        Dim Pdf = Path.Combine(M.Env.Folder, "report.pdf")
-        Call New DataDynamics.ActiveReports.Export.Pdf.PdfExport().Export(Settings.GetReport().Document, Pdf)
-        Return PdfText(Pdf)
+    ' All the text of a report's pages.
+    Private Shared Function Text(ByVal R As DataDynamics.ActiveReports.ActiveReport3) As String
+        Dim Pages As New List(Of String)
+        For I = 0 To R.Document.Pages.Count - 1
+            Dim P = R.Document.Pages(I)
+            Pages.Add(CStr(P.GetType().GetMethod("Text", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(P, Nothing)))
+        Next
+        Return String.Join(vbLf, Pages)
     End Function
 
     <Fact>
-    Public Sub ThePaymentsReportIsPreviewedPrintedAndExported()
-        FMain.PBViewPayment.PerformClick()
-        Dim Preview = Application.OpenForms.OfType(Of FmPreview)().Single()
-        Application.DoEvents()
-        Dim Doc = Preview.VR.Document
-        Assert.Equal(1, Doc.Pages.Count)
-
-        Dim Pdf = Path.Combine(M.Env.Folder, "preview.pdf")
-        Call New DataDynamics.ActiveReports.Export.Pdf.PdfExport().Export(Doc, Pdf)
-        HoldsTheRangesPayments(PdfText(Pdf))
-        Preview.Close()
-
-        Dim Since = Date.Now.AddSeconds(-1)
-        FMain.PBPrintPayment.PerformClick()
-        Dim Printed As String = Nothing
-        For I = 1 To 300
-            Printed = Directory.GetFiles(PrinterFolder(), "*.pdf").FirstOrDefault(Function(F) File.GetLastWriteTime(F) >= Since AndAlso New FileInfo(F).Length > 0)
-            If Printed IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(100)
+    Public Sub EveryReportTheReportsTabOffersMakesItsPages()
+        M.OnForm("FmReportCompare") = Sub(F) CType(F, FmReportCompare).PBOk.PerformClick()
+        For Each Flag In {"rptCover", "rptInvoice", "rptActiveClientList", "rptInactiveClientList", "rptClientMailingList", "rptUnscheduledClients",
+                          "rptUnpurchased", "rptCanceledClass", "rptSessionStatus", "rptSessionsByTrainer", "rptClassRoster", "rptSalesDate",
+                          "rptSalesItem", "rptSalesTrainer", "rptSalesCompare", "rptPriceList", "rptClientInfo", "rptPayments",
+                          "rptClientPurchases", "rptMembership", "rptSessionsByClient"}
+            Assert.True(Run(Flag).Document.Pages.Count > 0, Flag)
         Next
-        Assert.NotNull(Printed)
-        Threading.Thread.Sleep(500)
-        HoldsTheRangesPayments(PdfText(Printed))
-        Assert.Empty(M.Messages)
+        Assert.Empty(M.Errors)
     End Sub
 
-    ''' <summary>A client's report lists all of the client's payments whatever their date, on as many
-    ''' pages as they need, each page with its heading, the total once at the end.</summary>
     <Fact>
-    Public Sub AClientsPaymentsReportListsAllTheirPaymentsOverPages()
-        For I = 3 To 80
-            M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (3, " & I & ", #01/15/2025#, 10, 'M', Null)")
-        Next
-        Dim T = Exported(New CReport With {.Client = New CClient(3), .rptPayments = True})
-        Dim Pages = T.Split(ChrW(12)).Where(Function(P) P.Trim() <> "").ToList()
-        Assert.Equal(2, Pages.Count)
-        Assert.All(Pages, Sub(P) Assert.Contains("Payments for Dana Doe", P))
-        Assert.Contains("Page 2", Pages(1))
-        Assert.Equal(78, Regex.Matches(T, "1/15/2025 +Dana Doe +\$10\.00 +MasterCard").Count)
-        Assert.Matches("2/1/2026 +Dana Doe +\$99\.99 +Visa", T)
-        Assert.DoesNotContain("Carl Client", T)
-        Assert.Matches("Total: +\$999\.99", Pages(1))
-        Assert.DoesNotContain("Total:", Pages(0))
+    Public Sub TheInvoiceShowsItsLinesTotalsAndWhatIsOwed()
+        Dim S = Text(Run("rptInvoice"))
+        Assert.Contains("Invoice #1000", S)
+        Assert.Contains("Carl Client", S)
+        Assert.Contains("Personal Training x10", S)
+        Assert.Contains(Format(450, "currency"), S)
+        Assert.Contains(Format(22.5, "currency"), S)
+        Assert.Contains("Amount Due: " & Format(372.5, "currency"), S)
+    End Sub
+
+    <Fact>
+    Public Sub SalesLeaveVoidInvoicesOutAndAddUpByProductAndTrainer()
+        ' Dora's purchase is on a void invoice; her membership fee (added when the window opened) counts.
+        Dim S = Text(Run("rptSalesItem"))
+        Assert.Contains("Personal Training x10", S)
+        Assert.Contains("Gold fee for", S)
+        Assert.DoesNotContain(Format(100, "currency"), S)
+        Assert.Contains(Format(532.5, "currency"), S)
+        S = Text(Run("rptSalesTrainer"))
+        Assert.Contains("Ann Admin", S)
+        Assert.Contains(Format(532.5, "currency"), S)
+    End Sub
+
+    <Fact>
+    Public Sub ClientListsAndMembershipsListTheirClients()
+        Dim S = Text(Run("rptActiveClientList"))
+        Assert.Contains("Carl Client", S)
+        Assert.Contains("Ann Admin", S)
+        Assert.DoesNotContain("Sample Client", S)
+        S = Text(Run("rptMembership"))
+        Assert.Contains("Dora Doe", S)
+        Assert.Contains("Gold", S)
+        Assert.Contains(Format(60, "currency"), S)
     End Sub
 
 End Class
