@@ -50,6 +50,24 @@ Public NotInheritable Class Dialogs
         End Try
     End Sub
 
+    ''' <summary>Calls a control's protected handler (OnMouseDown, OnKeyDown, ...) as its window
+    ''' messages do.</summary>
+    Public Shared Sub Raise(ByVal C As Control, ByVal Name As String, ByVal E As EventArgs)
+        C.GetType().GetMethod(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(C, {E})
+    End Sub
+
+    ''' <summary>For ManageEnv.OnForm("MessageBoxForm"): keeps the text in M.Messages, as ManageEnv
+    ''' does, and presses the named button, else OK (ManageEnv itself presses OK).</summary>
+    Public Shared Function Answer(ByVal M As ManageEnv, ByVal Button As String) As Action(Of Form)
+        Return Sub(F)
+                   M.Messages.Add(CStr(F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
+                   Dim Buttons = F.Controls.OfType(Of Button)().ToList()
+                   If Buttons.Count = 0 Then F.Close() : Return
+                   Dim Pick = If(Buttons.FirstOrDefault(Function(B) B.Text.Replace("&", "") = Button), Buttons.First(Function(B) B.Text.Replace("&", "") = "OK"))
+                   Pick.PerformClick()
+               End Sub
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Stop()
         Ticker.Dispose()

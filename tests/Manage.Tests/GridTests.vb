@@ -50,9 +50,9 @@ Public Class GridTests
     Private Shared Sub DoubleClickRow(ByVal G As DataGridView, ByVal Row As Integer)
         Dim R = G.GetCellDisplayRectangle(0, Row, False)
         Dim P As New MouseEventArgs(MouseButtons.Left, 1, R.X + 5, R.Y + R.Height \ 2, 0)
-        ManageEnv.Run(G, "OnMouseDown", P)
-        ManageEnv.Run(G, "OnMouseUp", P)
-        ManageEnv.Run(G, "OnDoubleClick", EventArgs.Empty)
+        Dialogs.Raise(G, "OnMouseDown", P)
+        Dialogs.Raise(G, "OnMouseUp", P)
+        Dialogs.Raise(G, "OnDoubleClick", EventArgs.Empty)
         Application.DoEvents()
     End Sub
 

@@ -92,7 +92,7 @@ Public Class MailTests
         FMain.RBClientEmails.Checked = True
         FMain.RBSendAll.Checked = True
         FMain.CmSendAll.SelectedIndex = 0
-        M.Answer = "Yes"
+        M.OnForm("MessageBoxForm") = Dialogs.Answer(M, "Yes")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -98,14 +98,14 @@ Public Class ScheduleJobTests
     End Function
 
     Private Shared Sub Mouse(ByVal V As Control, ByVal What As String, ByVal P As Point)
-        ManageEnv.Run(V, What, New MouseEventArgs(MouseButtons.Left, 1, P.X, P.Y, 0))
+        Dialogs.Raise(V, What, New MouseEventArgs(MouseButtons.Left, 1, P.X, P.Y, 0))
     End Sub
 
     Private Shared Sub DoubleClick(ByVal V As Control, ByVal P As Point)
         Cursor.Position = V.PointToScreen(P)
         Mouse(V, "OnMouseDown", P)
         Mouse(V, "OnMouseUp", P)
-        ManageEnv.Run(V, "OnDoubleClick", EventArgs.Empty)
+        Dialogs.Raise(V, "OnDoubleClick", EventArgs.Empty)
         Application.DoEvents()
     End Sub
 
@@ -117,7 +117,7 @@ Public Class ScheduleJobTests
     End Sub
 
     Private Shared Sub Press(ByVal V As Control, ByVal K As Keys)
-        ManageEnv.Run(V, "OnKeyDown", New KeyEventArgs(K))
+        Dialogs.Raise(V, "OnKeyDown", New KeyEventArgs(K))
         Application.DoEvents()
     End Sub
 
@@ -168,7 +168,7 @@ Public Class ScheduleJobTests
 
         ' The 10:00 appointment dragged to 12:00, the 16:00 one deleted.
         Drag(FMain.DDay, AppointmentAt(FMain.DDay, At(Monday.AddHours(10))), SlotAt(TimeSpan.FromHours(12)))
-        M.Answer = "Yes"
+        M.OnForm("MessageBoxForm") = Dialogs.Answer(M, "Yes")
         Mouse(FMain.DDay, "OnMouseDown", AppointmentAt(FMain.DDay, At(Monday.AddHours(16))))
         Press(FMain.DDay, Keys.Delete)
 
