@@ -291,4 +291,21 @@ Public Class ScheduleJobTests
         Assert.Equal(Monday.AddHours(15.5), Longer.EndDateTime)
     End Sub
 
+    ''' <summary>A series is counted against the sessions the client bought: Mondays and Thursdays
+    ''' until the third Thursday make six, three more than bought, and the user is told so.</summary>
+    <Fact>
+    Public Sub ASeriesBeyondTheSessionsBoughtTellsHowManyAreShort()
+        M.Exec("Update ItemPrices set Price = 50 where ItemId = 1")
+        M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, [DateTime], Description, Price, Quantity, Tax) Values (2, 1, 1, 0, #01/01/2026#, 'Personal Session', 50, 3, 0)")
+        M.OnForm("MessageBoxForm") = Dialogs.Answer(M, "No")
+        Book(TimeSpan.FromHours(7), "Personal Session", Sub(F)
+                                                            F.CBMonday.Checked = True
+                                                            F.CBThursday.Checked = True
+                                                            F.GRangeLimit.Value = "End by"
+                                                            F.CmEndDateRange.Value = Monday.AddDays(17)
+                                                        End Sub)
+        Assert.Equal({"Carl Client is scheduled for more sessions than purchased. The client is short 3 sessions. Would the client like to purchase more sessions?"}, M.Messages)
+        Assert.Equal(6, FMain.DInfo.GetAppointmentsInRange(Monday, Monday.AddMonths(2)).Count)
+    End Sub
+
 End Class
