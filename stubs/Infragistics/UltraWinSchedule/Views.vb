@@ -411,6 +411,8 @@ Namespace Infragistics.Win.UltraWinSchedule
             If e.Button = MouseButtons.Left AndAlso el.OnClick() Then Return
             Dim a As Appointment = CType(el.GetContext(GetType(Appointment), True), Appointment)
             If a IsNot Nothing Then
+                ' Where the appointment is drawn, read before a change of selection redraws the view.
+                Dim r As Rectangle = ElementRect(a)
                 If Not _info.SelectedAppointments.Contains(a) Then
                     If (ModifierKeys And Keys.Control) = 0 Then _info.SelectedAppointments.Clear()
                     _info.SelectedAppointments.Add(a)
@@ -418,7 +420,6 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If e.Button = MouseButtons.Left Then
                     _dragAppt = a
                     _dragFrom = e.Location
-                    Dim r As Rectangle = ElementRect(a)
                     _dragMode = 1
                     If SupportsResize AndAlso Not r.IsEmpty Then
                         If e.Y >= r.Bottom - 5 Then _dragMode = 2 Else If e.Y <= r.Top + 4 Then _dragMode = 3
@@ -772,10 +773,18 @@ Namespace Infragistics.Win.UltraWinSchedule
             Return result
         End Function
 
+        ''' <summary>The time slot at the point, also beneath an appointment drawn over it.</summary>
         Public Function GetTimeSlotFromPoint(ByVal pt As Point) As TimeSlot
             Dim el As UIElement = ElementAt(pt)
             If el Is Nothing Then Return Nothing
-            Return CType(el.GetContext(GetType(TimeSlot), True), TimeSlot)
+            Dim slot As TimeSlot = CType(el.GetContext(GetType(TimeSlot), True), TimeSlot)
+            While slot Is Nothing AndAlso el IsNot Nothing
+                For i As Integer = 0 To el.ChildElements.Count - 1
+                    If TypeOf el.ChildElements(i) Is DayView.TimeSlotUIElement AndAlso el.ChildElements(i).Rect.Contains(pt) Then Return CType(el.ChildElements(i).GetContext(GetType(TimeSlot), False), TimeSlot)
+                Next
+                el = el.Parent
+            End While
+            Return slot
         End Function
 
         Public Function GetVisibleDayFromPoint(ByVal pt As Point) As Day
