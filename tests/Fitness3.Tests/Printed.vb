@@ -4,10 +4,14 @@ Imports System.IO
 Friend Module Printed
     Private Const Inst As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
-    ''' <summary>Answers a save-file dialog with the given path.</summary>
+    ''' <summary>Answers a save-file dialog with the given path. The dialog is first taken to the
+    ''' path's folder: Mono opens it in the folder it last used (kept in ~/.mono/mwf_config,
+    ''' so perhaps a removed one) and refuses the answer while that folder is missing.</summary>
     Function SaveAs(ByVal FileName As String) As Action(Of Form)
         Return Sub(F As Form)
                    Dim Owner As Object = F.GetType.GetField("owner", Inst).GetValue(F)
+                   Dim View As Object = GetType(FileDialog).GetField("mwfFileView", Inst).GetValue(Owner)
+                   View.GetType.GetMethod("ChangeDirectory", {GetType(Object), GetType(String)}).Invoke(View, {Nothing, Path.GetDirectoryName(FileName)})
                    CType(GetType(FileDialog).GetField("fileNameComboBox", Inst).GetValue(Owner), ComboBox).Text = FileName
                    CType(GetType(FileDialog).GetField("openSaveButton", Inst).GetValue(Owner), Button).PerformClick()
                End Sub
