@@ -7,13 +7,10 @@ Public Class FmStart
 
     Private Sub FmStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FStart = Me
-        ' Module1.Main starts with no Security: the licence is checked and the program set up here.
-        ' A start that is already past the check (the tests set up the state it leaves) goes on
-        ' from there.
-        If Security Is Nothing Then
-            CheckLicence()
-            If Not StartUp() Then End
-        End If
+        ' Module1.Main starts with no Security: the licence is checked here. A start that is
+        ' already past the check (with the state it leaves) goes on from there.
+        If Security Is Nothing Then CheckLicence()
+        If Not StartUp() Then End
         RefreshScreen()
     End Sub
 
