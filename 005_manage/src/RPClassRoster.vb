@@ -24,7 +24,7 @@ Public Class RPClassRoster
         End If
 
         For Each A As CAppointment In Classes
-            Name = IIf(A.SessionName = "", A.Subject, A.SessionName) & " - " & Format(A.StartDateTime, "ddd, short date") & " " & Format(A.StartDateTime, "short time")
+            Name = IIf(A.SessionName = "", A.Subject, A.SessionName) & " - " & Format(A.StartDateTime, "ddd") & ", " & Format(A.StartDateTime, "short date") & " " & Format(A.StartDateTime, "short time")
             N = 0
             For Each C As CClient In A.Clients
                 If A.IsInClass(C) Then
