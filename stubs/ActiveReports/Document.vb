@@ -84,7 +84,8 @@ Namespace DataDynamics.ActiveReports.Document
         Public Property PaperKind As PaperKind = PaperKind.Custom
 
         Private Function PaperFor(ByVal p As Page) As PaperSize
-            If PaperKind <> PaperKind.Custom Then
+            ' (Mono lists no paper sizes for some printers, cups-pdf's among them.)
+            If PaperKind <> PaperKind.Custom AndAlso PrinterSettings.PaperSizes IsNot Nothing Then
                 For Each s As PaperSize In PrinterSettings.PaperSizes
                     If s.Kind = PaperKind Then Return s
                 Next
