@@ -117,9 +117,11 @@ Namespace Infragistics.Win.UltraWinSchedule
         Calendar = 3
     End Enum
 
+    ''' <summary>A weekly print: the hours of each day per staff member (0, as the weekly schedule by
+    ''' staff member asks with its hours), or the days side by side (1).</summary>
     Public Enum WeeklyLayoutStyle
-        FitToWidth = 0
-        WorkingHourDays = 1
+        WorkingHourDays = 0
+        FitToWidth = 1
     End Enum
 
 End Namespace

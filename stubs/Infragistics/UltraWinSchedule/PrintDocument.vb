@@ -1,8 +1,9 @@
 ' Stand-in for Infragistics.Win.UltraWinSchedule.UltraSchedulePrintDocument: prints the schedule
 ' of a calendar info through the standard PrintDocument (so through the system printer): a day
-' page per day (Daily), a week page per week (Weekly) or a month page per month (Monthly and
-' Calendar), each drawn by the matching view with the document's draw and creation filters, under
-' a header (PageHeaderPrinting lets the code draw it) and over a footer.
+' page per day (Daily), a week page per week (Weekly: per staff member with the hours of each day,
+' or the days side by side) or a month page per month (Monthly and Calendar), each drawn by the
+' matching view with the document's draw and creation filters, under a header (PageHeaderPrinting
+' lets the code draw it) and over a footer.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports Infragistics.Win.Printing
@@ -13,6 +14,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Inherits PrintDocument
 
         Private _pages As List(Of List(Of Date))
+        Private _owners As List(Of Owner)
         Private _page As Integer
         Private _printing As Boolean
 
@@ -120,6 +122,18 @@ Namespace Infragistics.Win.UltraWinSchedule
         Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
             _printing = True
             _pages = Pages()
+            _owners = New List(Of Owner)()
+            ' By staff member: each week once per shown owner.
+            If PrintStyle = SchedulePrintStyle.Weekly AndAlso WeeklyLayoutStyle = WeeklyLayoutStyle.WorkingHourDays AndAlso CalendarInfo IsNot Nothing Then
+                Dim weeks As List(Of List(Of Date)) = _pages
+                _pages = New List(Of List(Of Date))()
+                For Each w As List(Of Date) In weeks
+                    For Each o As Owner In CalendarInfo.Owners.Shown()
+                        _pages.Add(w)
+                        _owners.Add(o)
+                    Next
+                Next
+            End If
             _page = 0
             MyBase.OnBeginPrint(e)
         End Sub
@@ -134,40 +148,47 @@ Namespace Infragistics.Win.UltraWinSchedule
             If e.Cancel Then Return
             Dim g As Graphics = e.Graphics
             Dim area As Rectangle = e.MarginBounds
-            ' header
+            ' Mono's printer surface places and sizes text as if its units were points: texts are
+            ' drawn scaled to make up for it (not on a preview's picture).
+            Dim textScale As Single = If(Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintController.IsPreview, 0.72F, 1.0F)
+            ' header and footer, whose texts the header handler and DrawTexts draw
+            Dim saved As Drawing2D.GraphicsState = g.Save()
+            g.ScaleTransform(textScale, textScale)
             Dim section As PageSection = Header.Copy()
             Dim headRect As New Rectangle(area.X, area.Y + section.Margins.Top, area.Width, Math.Max(0, section.Height - section.Margins.Top - section.Margins.Bottom))
             RaiseEvent PageHeaderPrinting(Me, New HeaderFooterPrintingEventArgs(Me, g, section, headRect, e.PageSettings))
             section.DrawTexts(g, headRect)
             Dim footRect As New Rectangle(area.X, area.Bottom - Footer.Height, area.Width, Footer.Height)
             Footer.Copy().DrawTexts(g, footRect)
+            g.Restore(saved)
             Dim body As New Rectangle(area.X, area.Y + section.Height + 4, area.Width, Math.Max(10, footRect.Y - area.Y - section.Height - 8))
-            If CalendarInfo IsNot Nothing AndAlso _pages.Count > 0 Then RenderPage(g, body, _pages(_page))
+            If CalendarInfo IsNot Nothing AndAlso _pages.Count > 0 Then RenderPage(g, body, _pages(_page), If(_page < _owners.Count, _owners(_page), Nothing), textScale)
             _page += 1
             e.HasMorePages = _page < _pages.Count
         End Sub
 
-        Private Sub RenderPage(ByVal g As Graphics, ByVal body As Rectangle, ByVal dates As List(Of Date))
+        Private Sub RenderPage(ByVal g As Graphics, ByVal body As Rectangle, ByVal dates As List(Of Date), ByVal owner As Owner, ByVal textScale As Single)
             Dim view As UltraScheduleControlBase
-            Select Case PrintStyle
-                Case SchedulePrintStyle.Daily
-                    Dim dv As New UltraDayView()
-                    If TemplateDayView IsNot Nothing Then dv.TimeSlotInterval = TemplateDayView.TimeSlotInterval : dv.GroupingStyle = TemplateDayView.GroupingStyle
-                    Dim first As Integer = CInt(StartTime.TotalMinutes) \ dv.SlotMinutes
-                    Dim last As Integer = CInt(Math.Ceiling(EndTime.TotalMinutes / dv.SlotMinutes))
-                    If last <= first Then last = dv.TimeSlots.Count
-                    dv.PrintSlots = Tuple.Create(Math.Max(0, first), Math.Min(dv.TimeSlots.Count, last))
-                    view = dv
-                Case SchedulePrintStyle.Weekly
-                    view = New UltraWeekView()
-                Case Else
-                    view = New UltraMonthViewSingle()
-            End Select
+            If PrintStyle = SchedulePrintStyle.Daily OrElse owner IsNot Nothing Then
+                ' the hours of each day, per owner
+                Dim dv As New UltraDayView()
+                If TemplateDayView IsNot Nothing Then dv.TimeSlotInterval = TemplateDayView.TimeSlotInterval : dv.GroupingStyle = TemplateDayView.GroupingStyle
+                Dim first As Integer = CInt(StartTime.TotalMinutes) \ dv.SlotMinutes
+                Dim last As Integer = CInt(Math.Ceiling(EndTime.TotalMinutes / dv.SlotMinutes))
+                If last <= first Then last = dv.TimeSlots.Count
+                dv.PrintSlots = Tuple.Create(Math.Max(0, first), Math.Min(dv.TimeSlots.Count, last))
+                view = dv
+            Else
+                ' the days side by side (a week or a month), their appointments as in the month view
+                view = New UltraMonthViewSingle()
+            End If
             Try
                 view.CalendarInfo = CalendarInfo
                 view.CalendarLook = CalendarLook
                 view.CreationFilter = CreationFilter
                 view.PrintDates = dates
+                view.TextScale = textScale
+                view.PrintOwner = owner
                 view.BackColor = Color.White
                 view.Render(g, body, DrawFilter)
             Finally
@@ -196,7 +217,8 @@ Namespace Infragistics.Win.Printing
         End Function
 
         Friend Sub DrawTexts(ByVal g As Graphics, ByVal r As Rectangle)
-            Using f As New StringFormat With {.LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter}
+            ' NoClip: Mono's printer surface clips a text drawn into a rectangle away.
+            Using f As New StringFormat With {.LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoClip}
                 f.Alignment = StringAlignment.Near
                 If Not String.IsNullOrEmpty(TextLeft) Then g.DrawString(TextLeft, Font, Brushes.Black, r, f)
                 f.Alignment = StringAlignment.Center

@@ -146,7 +146,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Sub
 
         Friend Function AddText(ByVal text As String, ByVal r As Rectangle) As TextUIElement
-            Dim t As New TextUIElement(Me, text)
+            Dim t As New ScheduleText(Me, text)
             t.Rect = r
             Add(t)
             Return t
@@ -251,6 +251,10 @@ Namespace Infragistics.Win.UltraWinSchedule
         Private _dragging As Boolean
         ''' <summary>Dates a print page shows instead of the active ones (Nothing on screen).</summary>
         Friend PrintDates As List(Of Date)
+        ''' <summary>The scale a print page draws texts at (see UltraSchedulePrintDocument.OnPrintPage).</summary>
+        Friend TextScale As Single = 1
+        ''' <summary>The one owner a print page shows (Nothing: the shown owners).</summary>
+        Friend PrintOwner As Owner
 
         Public Property CalendarLook As UltraCalendarLook
         Public Property DrawFilter As IUIElementDrawFilter
@@ -298,6 +302,7 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Friend Function ShownOwners() As List(Of Owner)
             If _info Is Nothing Then Return New List(Of Owner)()
+            If PrintOwner IsNot Nothing Then Return New List(Of Owner) From {PrintOwner}
             Return _info.Owners.Shown()
         End Function
 
@@ -671,6 +676,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             root.ChildElements.Add(head)
             Dim caption As String = LongDate(dates(0))
             If dates.Count > 1 Then caption &= " - " & LongDate(dates(dates.Count - 1))
+            If PrintOwner IsNot Nothing Then caption = PrintOwner.Name & ": " & caption
             head.Add(New CenterText(head, caption, New Rectangle(r.X + 90, r.Y, Math.Max(0, r.Width - 180), HeadHeight), True))
 
             Dim cols As List(Of KeyValuePair(Of Date, Owner)) = Columns()
@@ -686,7 +692,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             For i As Integer = 0 To visible - 1
                 Dim s As TimeSlot = _slots(first + i)
                 If s.StartTime.Minute = 0 OrElse slotH >= 14 Then
-                    Dim t As New TextUIElement(ruler, s.StartTime.ToString(If(s.StartTime.Minute = 0, "h tt", "h:mm")))
+                    Dim t As New ScheduleText(ruler, s.StartTime.ToString(If(s.StartTime.Minute = 0, "h tt", "h:mm")))
                     t.Rect = New Rectangle(r.X + 2, gridTop + i * slotH, RulerWidth - 4, slotH)
                     ruler.Add(t)
                 End If
@@ -701,7 +707,7 @@ Namespace Infragistics.Win.UltraWinSchedule
                 oh.Border = Color.Gray
                 root.ChildElements.Add(oh)
                 Dim label As String = If(o Is Nothing, "", o.Name)
-                If dates.Count > 1 Then label = d.ToString("ddd d") & If(label = "", "", " - " & label)
+                If dates.Count > 1 Then label = d.ToString("ddd d") & If(label = "" OrElse PrintOwner IsNot Nothing, "", " - " & label)
                 oh.Add(New CenterText(oh, label, oh.Rect, False))
 
                 Dim col As New ScheduleUIElement(root, d, o, CalendarInfoDay(d))
@@ -1129,19 +1135,41 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Sub
 
         Protected Overrides Sub DrawForeground(ByRef p As UIElementDrawParams)
-            Dim f As Font = If(p.Font, System.Windows.Forms.Control.DefaultFont)
             Dim fore As Color = SystemColors.ControlText
             Dim parentEl As ScheduleUIElement = TryCast(Parent, ScheduleUIElement)
             If parentEl IsNot Nothing AndAlso Not parentEl.Fore.IsEmpty Then fore = parentEl.Fore
-            Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.SingleLine
-            flags = flags Or If(_align = ContentAlignment.MiddleRight, TextFormatFlags.Right, TextFormatFlags.HorizontalCenter)
-            If _bold Then
-                Using bf As New Font(f, FontStyle.Bold)
-                    TextRenderer.DrawText(p.Graphics, _text, bf, Rect, fore, flags)
-                End Using
-            Else
-                TextRenderer.DrawText(p.Graphics, _text, f, Rect, fore, flags)
-            End If
+            DrawLabel(p, _text, _bold, Rect, fore, If(_align = ContentAlignment.MiddleRight, StringAlignment.Far, StringAlignment.Center))
+        End Sub
+
+        ''' <summary>One line of text, cut with an ellipsis, vertically centred in r. Drawn with
+        ''' Graphics.DrawString: TextRenderer writes nothing on a printer's Graphics.</summary>
+        Friend Shared Sub DrawLabel(ByRef p As UIElementDrawParams, ByVal text As String, ByVal bold As Boolean, ByVal r As Rectangle, ByVal fore As Color, ByVal align As StringAlignment)
+            Dim f As Font = If(p.Font, System.Windows.Forms.Control.DefaultFont)
+            Dim view As UltraScheduleControlBase = TryCast(p.Element.Control, UltraScheduleControlBase)
+            Dim g As Graphics = p.Graphics
+            Dim saved As Drawing2D.GraphicsState = g.Save()
+            g.IntersectClip(r)
+            If view IsNot Nothing AndAlso view.TextScale <> 1 Then g.ScaleTransform(view.TextScale, view.TextScale)
+            Using bf As New Font(f, If(bold, FontStyle.Bold, f.Style)), b As New SolidBrush(fore),
+                  sf As New StringFormat With {.Alignment = align, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter,
+                                               .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
+                g.DrawString(text, bf, b, r, sf)
+            End Using
+            g.Restore(saved)
+        End Sub
+    End Class
+
+    ''' <summary>A text element of the schedule (the creation filter sees a TextUIElement).</summary>
+    Friend Class ScheduleText
+        Inherits TextUIElement
+
+        Public Sub New(ByVal parent As UIElement, ByVal text As String)
+            MyBase.New(parent, text)
+        End Sub
+
+        Protected Overrides Sub DrawForeground(ByRef p As UIElementDrawParams)
+            Dim fore As Color = If(p.AppearanceData.ForeColor.IsEmpty, SystemColors.ControlText, p.AppearanceData.ForeColor)
+            CenterText.DrawLabel(p, Text, p.AppearanceData.FontBold, Rect, fore, StringAlignment.Near)
         End Sub
     End Class
 

@@ -28,6 +28,9 @@ Namespace Infragistics.Win.Printing
             Return ShowDialog(Nothing)
         End Function
         Public Function ShowDialog(owner As IWin32Window) As DialogResult
+            ' Mono's preview leaves its own controller on the document: its Print and the next
+            ' preview get the document's own back.
+            Dim controller As PrintController = Document?.PrintController
             Using f As New Form With {.Text = Text, .Size = New Size(800, 600), .StartPosition = FormStartPosition.CenterParent, .ShowInTaskbar = False}
                 Dim pc As New PrintPreviewControl With {.Dock = DockStyle.Fill, .Document = Document, .Zoom = 0.75}
                 Dim bar As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden}
@@ -37,7 +40,10 @@ Namespace Infragistics.Win.Printing
                                              RaiseEvent Printing(Me, pe)
                                              If pe.Cancel OrElse Document Is Nothing Then Return
                                              Using pd As New PrintDialog With {.Document = Document, .UseEXDialog = True}
-                                                 If pd.ShowDialog(f) = DialogResult.OK Then Document.Print()
+                                                 If pd.ShowDialog(f) = DialogResult.OK Then
+                                                     Document.PrintController = controller
+                                                     Document.Print()
+                                                 End If
                                              End Using
                                          End Sub
                 Dim closeB As New ToolStripButton("Close")
@@ -46,7 +52,11 @@ Namespace Infragistics.Win.Printing
                 bar.Items.Add(closeB)
                 f.Controls.Add(pc)
                 f.Controls.Add(bar)
-                Return If(owner Is Nothing, f.ShowDialog(), f.ShowDialog(owner))
+                Try
+                    Return If(owner Is Nothing, f.ShowDialog(), f.ShowDialog(owner))
+                Finally
+                    If Document IsNot Nothing Then Document.PrintController = controller
+                End Try
             End Using
         End Function
     End Class
