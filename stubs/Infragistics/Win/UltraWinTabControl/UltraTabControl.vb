@@ -185,9 +185,11 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Sub RemoveAt(index As Integer)
             Remove(mList(index))
         End Sub
+        ''' <summary>Removes every tab; the selection goes with them without an event.</summary>
         Public Sub Clear()
             For Each t As UltraTab In mList.ToList()
-                Remove(t)
+                mList.Remove(t)
+                mOwner.TabRemoved(t, True)
             Next
         End Sub
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -403,12 +405,16 @@ Namespace Infragistics.Win.UltraWinTabControl
             Return True
         End Function
 
+        ''' <summary>A tab added to a control with none selected becomes the selected one (SelectedTabChanged).</summary>
         Friend Sub TabAdded(tab As UltraTab)
             If tab.TabPage IsNot Nothing AndAlso tab.TabPage.Parent IsNot Me Then Controls.Add(tab.TabPage)
-            If mSelected Is Nothing AndAlso tab.Visible Then mSelected = tab
+            Dim selects As Boolean = mSelected Is Nothing AndAlso tab.Visible
+            If selects Then mSelected = tab
             Relayout()
+            If selects AndAlso Not mInit Then RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(tab, Nothing))
         End Sub
-        Friend Sub TabRemoved(tab As UltraTab)
+        ''' <summary>Removing the selected tab selects the first other one (SelectedTabChanged unless quiet).</summary>
+        Friend Sub TabRemoved(tab As UltraTab, Optional quiet As Boolean = False)
             If tab.TabPage IsNot Nothing AndAlso tab.TabPage.Parent Is Me Then
                 If mShared IsNot Nothing Then
                     For Each c As Control In mShared.Shared_
@@ -418,8 +424,10 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Controls.Remove(tab.TabPage)
             End If
             tab.mOwner = Nothing
-            If mSelected Is tab Then mSelected = mTabs.Cast(Of UltraTab).FirstOrDefault(Function(t) t.Visible)
+            Dim selects As Boolean = mSelected Is tab
+            If selects Then mSelected = mTabs.Cast(Of UltraTab).FirstOrDefault(Function(t) t.Visible)
             Relayout()
+            If selects AndAlso Not quiet AndAlso Not mInit Then RaiseEvent SelectedTabChanged(Me, New SelectedTabChangedEventArgs(mSelected, tab))
         End Sub
 
         Private ReadOnly Property IsLeft As Boolean
