@@ -139,9 +139,18 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>The properties of a list's objects (ITypedList, typed indexer or first object).</summary>
         Friend Shared Function ItemProperties(list As Object, accessors() As PropertyDescriptor) As PropertyDescriptorCollection
             If list Is Nothing Then Return Nothing
-            If TypeOf list Is ITypedList Then Return CType(list, ITypedList).GetItemProperties(accessors)
+            Dim listType As Type = list.GetType()
+            If TypeOf list Is ITypedList Then
+                Dim typed As PropertyDescriptorCollection = CType(list, ITypedList).GetItemProperties(accessors)
+                ' A typed list that hands a nested list's type to Mono's ListBindingHelper gets System.Type's
+                ' own properties back: that list type's items are meant.
+                If accessors Is Nothing OrElse accessors.Length = 0 OrElse typed Is Nothing OrElse typed.Count = 0 OrElse
+                    Not GetType(Reflection.MemberInfo).IsAssignableFrom(typed(0).ComponentType) Then Return typed
+                listType = accessors(accessors.Length - 1).PropertyType
+                list = Nothing
+            End If
             Dim browsable() As Attribute = {New BrowsableAttribute(True)}
-            Dim idx As Reflection.PropertyInfo = list.GetType().GetProperties().FirstOrDefault(
+            Dim idx As Reflection.PropertyInfo = listType.GetProperties().FirstOrDefault(
                 Function(p) p.Name = "Item" AndAlso p.GetIndexParameters().Length = 1 AndAlso p.PropertyType IsNot GetType(Object))
             If idx IsNot Nothing Then Return TypeDescriptor.GetProperties(idx.PropertyType, browsable)
             If TypeOf list Is IList AndAlso CType(list, IList).Count > 0 AndAlso CType(list, IList)(0) IsNot Nothing Then
@@ -200,7 +209,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 ' The child objects' properties: through the typed list, else from a parent object's child list.
                 Dim childList As IList = Nothing
                 Dim childProps As PropertyDescriptorCollection = Nothing
-                If TypeOf list Is ITypedList Then childProps = CType(list, ITypedList).GetItemProperties(sub_chain.ToArray())
+                If TypeOf list Is ITypedList Then childProps = ItemProperties(list, sub_chain.ToArray())
                 If list IsNot Nothing Then
                     For Each o As Object In list
                         Dim v As Object = Nothing
