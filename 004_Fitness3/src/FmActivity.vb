@@ -13,7 +13,8 @@ Friend Class FmActivity
 
 	Private Shared ReadOnly Levels() As String = {"Sleeping", "Sitting", "Light Activity", "Moderate Activity", "Heavy Activity", "Intense Activity"}
 	Private Days As New DataTable
-	Private Loading As Boolean
+	' Set until the Load has built the table: the designer's EnDays.Minimum already raises ValueChanged.
+	Private Loading As Boolean = True
 
 	Private Sub FmActivity_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim R As DataRow, D As Integer

@@ -58,7 +58,7 @@ Friend Class FmGoals
 			DsGoals.MoveNext()
 		Loop 
 		TRGoals.ActiveNode = FindNode(TRGoals.Nodes, SaveGoal)
-		TRGoals.ActiveNode.Selected = True
+		If Not TRGoals.ActiveNode Is Nothing Then TRGoals.ActiveNode.Selected = True
 		
 		Return True
 		
