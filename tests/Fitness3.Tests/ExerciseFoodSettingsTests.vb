@@ -47,7 +47,6 @@ Public Class ExerciseFoodSettingsTests
 
     <Fact>
     Public Sub FoodAddedAndReadBack()
-        DBExecute("Insert into NutDef (NutId, Description, Units, NutOrder) Values (208, 'Energy', 'kcal', 1), (205, 'Carbohydrate', 'g', 2), (203, 'Protein', 'g', 3), (204, 'Fat', 'g', 4), (291, 'Fiber', 'g', 5), (601, 'Cholesterol', 'mg', 6), (606, 'Saturated Fat', 'g', 7), (307, 'Sodium', 'mg', 8)")
         Dim F As New FmAddFood
         D.Drive.Enqueue(Safe(Sub(X As Form)
                             Dim A As FmAddFood = X

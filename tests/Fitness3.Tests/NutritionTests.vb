@@ -1,0 +1,227 @@
+' Issue 19: weights and their units, diet history and meal plans, foods and nutrient defaults, the
+' custom activity level and goals, each through the forms from the main window.
+Public Class NutritionTests
+    Implements IDisposable
+    Private ReadOnly Env As New TestEnv
+    Private ReadOnly D As New Dialogs
+
+    Public Sub New()
+        Licensed(0, 15, 17, 18)
+        Settings(Env)
+        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
+        Start()
+        D.Drive.Enqueue(NewClient("Ann Smith"))
+        FMain.PBAdd.PerformClick()
+        Pump(Function() Not FMain.NoClient)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        D.Dispose()
+        Finish()
+        Env.Dispose()
+    End Sub
+
+    ' A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.
+    Private Failed As Exception
+    Private Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
+        Return Sub(F As Form)
+                   Try
+                       Act(F)
+                   Catch Ex As Exception
+                       Failed = Ex
+                       F.Dispose()
+                   End Try
+               End Sub
+    End Function
+
+    ' Two user foods (per 100 g: 208 kcal, 204 fat, 205 carbs, 203 protein) and a recipe of one bowl
+    ' holding 2 cups of the second.
+    Private Shared Sub Foods()
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False), (2, 'U', 100, 'Milk', '', 'Milk', 1, 1, False)")
+        DBExecute("Insert into FoodWeight (FoodId, FoodCode, WeightId, Amount, Description, Grams) Values (1, 'U', 1, 1, 'medium', 200), (2, 'U', 1, 1, 'cup', 250)")
+        DBExecute("Insert into FoodNutDef (FoodId, FoodCode, NutId, [Value]) Values (1, 'U', 208, 50), (1, 'U', 205, 14), (2, 'U', 208, 60), (2, 'U', 204, 3), (2, 'U', 203, 3.2)")
+        DBExecute("Insert into Meal (MealId, MealCode, Description, WeightUnits, Recipie, Tip, Amount, Serving, ServingUnits) Values (1, 'U', 'Porridge', 'bowl', '', '', 1, 1, 'bowl')")
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (0, '', 0, 0, 'Z', 1, 'U', 2, 'U', 1, 2, 0)")
+    End Sub
+
+    Private Shared Function Texts(ByVal Rows As Infragistics.Win.UltraWinGrid.RowsCollection, ByVal Key As String) As String()
+        Return Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(R) R.Cells(Key).Text).ToArray()
+    End Function
+
+    ' A weight in lbs and a later one in kg (the forms store the unit list's index) show with their
+    ' units, and the latest, in kg, is what the recommendation is worked from.
+    <Fact>
+    Public Sub WeightsInLbsAndKgShowWithTheirUnits()
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(4)
+        Application.DoEvents()
+        FMain.RBActivityModerate.Checked = True
+        FMain.RBLoseAmount.Checked = True
+        For Each W As String() In {New String() {"180", "0", "-14"}, New String() {"80", "1", "0"}}
+            D.Drive.Enqueue(Safe(Sub(X As Form)
+                                     Dim A As FmAddWeight = X
+                                     A.EnWeight.Text = W(0)
+                                     A.EnTarget.Text = W(0)
+                                     A.CmWeight.SelectedIndex = CInt(W(1))
+                                     A.CmDate.Value = Date.Today.AddDays(CInt(W(2)))
+                                     A.PBOk.PerformClick()
+                                 End Sub))
+            FMain.PBAddWeight.PerformClick()
+            If Failed IsNot Nothing Then Throw Failed
+        Next
+        Assert.Equal({"lbs", "kg"}, Texts(FMain.GRWeight.Rows, "Description"))
+        Assert.Contains("current weight of 176.4 lbs", FMain.LRecom5.Text)
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' A diet history with two foods and a recipe on its first day and a food on an added day is
+    ' saved and reopened with its days, meals and totals (the client's targets from the default
+    ' group); a template made in Add/Edit Meal Plans is selected for the client on the Meal Plan tab.
+    <Fact>
+    Public Sub DietHistoryAndMealPlansKeepTheirFoods()
+        Foods()
+        Dim Breakfast As String() = Nothing, Tabs As Integer, Cal As String = Nothing, Fiber As String = Nothing, FiberColor As Color
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Dim P As FmAddPlan = X
+                                 P.PBSearch.PerformClick()
+                                 For I As Integer = 0 To 1
+                                     P.LBFoods.SelectedIndex = I
+                                     P.PBSelect.PerformClick()
+                                 Next
+                                 P.RBDish.Checked = True
+                                 P.LBDishes.SelectedIndex = 0
+                                 P.PBSelect.PerformClick()
+                                 P.PBAddDay.PerformClick()
+                                 P.RBFood.Checked = True
+                                 P.LBFoods.SelectedIndex = 0
+                                 P.PBSelect.PerformClick()
+                                 P.PBOk.PerformClick()
+                             End Sub))
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
+        Application.DoEvents()
+        FMain.PBHisAddPlan.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal(4, DBTable("Select * from PlanFood where PlanCode = 'H' and ClientId = ?", FMain.Client.ClientId).Rows.Count)
+
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Dim P As FmAddPlan = X
+                                 Tabs = P.TBDays.Tabs.Count
+                                 Breakfast = Texts(P.GRPlan.Rows(0).ChildBands(0).Rows, "GRDescription")
+                                 P.RBPlan.Checked = True
+                                 Cal = P.LCal.Text
+                                 Fiber = P.LFiber.Text
+                                 FiberColor = P.LFiber.ForeColor
+                                 P.PBCancel.PerformClick()
+                             End Sub))
+        FMain.GRHistoryList.ActiveRow = FMain.GRHistoryList.Rows(0)
+        FMain.PBHisEditPlan.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal(2, Tabs)
+        Assert.Equal({"Apple", "Milk", "Porridge"}, Breakfast)
+        ' Day 1: 100 + 150 + 300 kcal, day 2: 100 kcal; the plan shows their average.
+        Assert.Equal("325 kcal", Cal)
+        Assert.Equal("0 (38) g", Fiber)
+        Assert.Equal(Color.Red, FiberColor)
+
+        D.Drive.Enqueue(Safe(Sub(L As Form)
+                                 D.Drive.Enqueue(Safe(Sub(X As Form)
+                                                          Dim P As FmAddPlan = X
+                                                          P.EnPlan.Text = "Milk Day"
+                                                          P.PBSearch.PerformClick()
+                                                          P.LBFoods.SelectedIndex = 1
+                                                          P.PBSelect.PerformClick()
+                                                          P.PBOk.PerformClick()
+                                                      End Sub))
+                                 CType(L, FmPlanList).PBAddPlan.PerformClick()
+                                 L.Close()
+                             End Sub))
+        FMain.ABMealPlans.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+        Application.DoEvents()
+        FMain.LBPlans.SelectedItem = "Milk Day"
+        D.Drive.Enqueue(Sub(I As Form) I.AcceptButton.PerformClick())
+        FMain.PBSelectPlan.PerformClick()
+        Assert.Equal({"Milk"}, Texts(FMain.GRPlan.Rows(0).ChildBands(0).Rows, "GRDescription"))
+        Assert.Equal("150 kcal", FMain.LPlanCal.Text)
+        Assert.Equal(1, DBTable("Select * from PlanFood where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows.Count)
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' A food's nutrients show for its unit, and an edit is saved per 100 g.
+    <Fact>
+    Public Sub FoodNutrientsAreEditedAndSaved()
+        Foods()
+        Dim Shown As Decimal
+        Dim F As New FmAddFood With {.FoodId = 1, .FoodCode = "U"}
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Dim A As FmAddFood = X
+                                 A.GRAmount.ActiveRow = A.GRAmount.Rows(0)
+                                 Shown = A.EnCalorie.Value
+                                 A.EnCalorie.Value = 120
+                                 A.PBOk.PerformClick()
+                             End Sub))
+        F.ShowDialog(FMain)
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal(100D, Shown)
+        Assert.Equal(60.0, CDbl(DBTable("Select [Value] from FoodNutDef where FoodId = 1 and FoodCode = 'U' and NutId = 208").Rows(0)(0)))
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' Nutrition Defaults opens on the shipped population group; a changed target is saved.
+    <Fact>
+    Public Sub NutritionDefaultsOpenAndSave()
+        Dim Group As String = Nothing, Nuts As String() = Nothing
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Dim N As FmNutParams = X
+                                 Group = N.CmGroup.Text
+                                 Nuts = Texts(N.GRNut.Rows, "Description")
+                                 N.GRNut.Rows(3).Cells("Plus").Value = 2000
+                                 N.GRNut.Rows(3).Update()
+                                 N.PBOk.PerformClick()
+                             End Sub))
+        FMain.ABNutDefaults.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal("Male (19 - 50 years old) ", Group)
+        Assert.Equal({"Fiber", "Saturated Fat", "Cholesterol", "Sodium"}, Nuts)
+        Assert.Equal({"Do you wish to save before exiting?"}, D.Said)
+        Assert.Equal(2000.0, CDbl(DBTable("Select Plus from NutParams where ClientId = 0 and Id = 1 and NutId = 307").Rows(0)(0)))
+    End Sub
+
+    ' The custom activity level opens, takes two days of hours and becomes the client's level.
+    <Fact>
+    Public Sub CustomActivityLevelIsSaved()
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(4)
+        Application.DoEvents()
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Dim A As FmActivity = X
+                                 A.EnDays.Value = 2
+                                 For Each R As Infragistics.Win.UltraWinGrid.UltraGridRow In A.GRActivity.Rows
+                                     R.Cells("Sleeping").Value = 8
+                                     R.Cells("Sitting").Value = 16
+                                     R.Update()
+                                 Next
+                                 A.PBOk.PerformClick()
+                             End Sub))
+        FMain.PBCustomActivity.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Empty(D.Said)
+        Assert.Equal(12, DBTable("Select * from ClientActivity where ClientId = ?", FMain.Client.ClientId).Rows.Count)
+        Assert.Equal("C", DBTable("Select ActivityLevelCode from Client where ClientId = ?", FMain.Client.ClientId).Rows(0)(0))
+        Assert.StartsWith("Using Custom Activity Level.", FMain.LActivity.Text)
+    End Sub
+
+    ' Add/Edit Goals opens with the goals listed and none active.
+    <Fact>
+    Public Sub GoalsOpenCleanly()
+        DBExecute("Insert into Goals (GoalId, GoalCode, Description, Deleted, [Module]) Values (1, 'U', 'Lose weight', False, 0)")
+        Dim Goals As Integer
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                                 Goals = CType(X, FmGoals).TRGoals.Nodes.Count
+                                 X.Close()
+                             End Sub))
+        FMain.ABGoals.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal(1, Goals)
+        Assert.Empty(D.Said)
+    End Sub
+End Class
