@@ -3,6 +3,7 @@
 ' selected tab's page with the shared controls page's controls on it. Selecting a tab (click or
 ' SelectedTab) raises ActiveTabChanging (cancelable), then ActiveTabChanged and SelectedTabChanged.
 ' A tab's Text is kept as set ("&&" draws one "&"). Each tab is an element the creation filter sees.
+' Tabs that don't fit the strip scroll with two buttons at its end.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
@@ -309,6 +310,9 @@ Namespace Infragistics.Win.UltraWinTabControl
         Private mShared As UltraTabSharedControlsPage
         Private ReadOnly mMargins As New UltraWinTabs.Margins
         Private mStrip As Rectangle
+        Private mScroll As Rectangle
+        Private mFirst As Integer
+        Private mMore As Boolean
         Private mInit As Boolean
 
         Public Sub New()
@@ -429,12 +433,8 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Property
         Private ReadOnly Property IsVerticalText As Boolean
             Get
-                Return TextOrientation = UltraWinTabs.TextOrientation.VerticalLeftFacing OrElse TextOrientation = UltraWinTabs.TextOrientation.VerticalRightFacing
-            End Get
-        End Property
-        Private ReadOnly Property ShowsStrip As Boolean
-            Get
-                Return Style <> UltraTabControlStyle.Wizard
+                ' Tabs on the left with no text orientation set read vertically (their pages start 24 px in).
+                Return TextOrientation = UltraWinTabs.TextOrientation.VerticalLeftFacing OrElse TextOrientation = UltraWinTabs.TextOrientation.VerticalRightFacing OrElse (TextOrientation = 0 AndAlso IsLeft)
             End Get
         End Property
 
@@ -449,7 +449,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         Private Sub LayoutTabs()
             Dim root As New ControlUIElementBase(Me)
             Dim visible As List(Of UltraTab) = mTabs.Cast(Of UltraTab).Where(Function(t) t.Visible).ToList()
-            If Not ShowsStrip OrElse visible.Count = 0 Then
+            If visible.Count = 0 Then
                 mStrip = Rectangle.Empty
                 Return
             End If
@@ -457,7 +457,7 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Dim f As Font = Font
                 If IsLeft Then
                     Dim w As Integer = If(TabSize.Width > 0, TabSize.Width, Math.Min(160, visible.Max(Function(t) TextRenderer.MeasureText(g, t.Text, f).Width) + 16))
-                    If IsVerticalText AndAlso TabSize.Width = 0 Then w = f.Height + 12
+                    If IsVerticalText AndAlso TabSize.Width = 0 Then w = f.Height + 7
                     Dim y As Integer = 2
                     For Each t As UltraTab In visible
                         Dim h As Integer
@@ -485,6 +485,21 @@ Namespace Infragistics.Win.UltraWinTabControl
                     mStrip = New Rectangle(0, 0, Width, h + 4)
                 End If
             End Using
+            ' Tabs that don't fit scroll: two buttons at the strip's end move the first tab shown.
+            Dim room As Integer = If(IsLeft, Height, Width)
+            Dim last As Rectangle = visible(visible.Count - 1).Bounds
+            mScroll = Rectangle.Empty
+            If If(IsLeft, last.Bottom, last.Right) > room Then
+                mScroll = If(IsLeft, New Rectangle(0, Height - 34, mStrip.Width, 34), New Rectangle(Width - 36, 0, 36, mStrip.Height))
+                mFirst = Math.Min(mFirst, visible.Count - 1)
+                Dim off As Integer = If(IsLeft, visible(mFirst).Bounds.Y, visible(mFirst).Bounds.X) - 2
+                For Each t As UltraTab In visible
+                    t.Bounds.Offset(If(IsLeft, 0, -off), If(IsLeft, -off, 0))
+                Next
+                mMore = If(IsLeft, last.Bottom - off > mScroll.Top, last.Right - off > mScroll.Left)
+            Else
+                mFirst = 0
+            End If
             For Each t As UltraTab In visible
                 Dim el As New UltraWinTabs.TabItemUIElement(root, t, t.Text) With {.Rect = t.Bounds}
                 root.ChildElements.Add(el)
@@ -548,6 +563,13 @@ Namespace Infragistics.Win.UltraWinTabControl
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
             If e.Button <> MouseButtons.Left Then Return
+            If mScroll.Contains(e.Location) Then
+                Dim back As Boolean = If(IsLeft, e.Y < mScroll.Top + 17, e.X < mScroll.Left + 18)
+                If back AndAlso mFirst > 0 Then mFirst -= 1
+                If Not back AndAlso mMore Then mFirst += 1
+                Relayout()
+                Return
+            End If
             For Each t As UltraTab In mTabs
                 If t.Visible AndAlso t.Enabled AndAlso t.Bounds.Contains(e.Location) Then
                     SelectTab(t)
@@ -597,6 +619,11 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Dim fore As Color = If(app.ForeColor.IsEmpty, If(Appearance.ForeColor.IsEmpty, SystemColors.ControlText, Appearance.ForeColor), app.ForeColor)
                 DrawCaption(g, t, r, fore, sel)
             Next
+            If mScroll.IsEmpty Then Return
+            Dim a As Rectangle = If(IsLeft, New Rectangle(mScroll.X, mScroll.Y, mScroll.Width, 17), New Rectangle(mScroll.X, mScroll.Y, 18, mScroll.Height))
+            Dim z As Rectangle = If(IsLeft, New Rectangle(mScroll.X, mScroll.Y + 17, mScroll.Width, 17), New Rectangle(mScroll.X + 18, mScroll.Y, 18, mScroll.Height))
+            ControlPaint.DrawScrollButton(g, a, If(IsLeft, ScrollButton.Up, ScrollButton.Left), If(mFirst > 0, ButtonState.Normal, ButtonState.Inactive))
+            ControlPaint.DrawScrollButton(g, z, If(IsLeft, ScrollButton.Down, ScrollButton.Right), If(mMore, ButtonState.Normal, ButtonState.Inactive))
         End Sub
 
         Private Sub DrawCaption(g As Graphics, t As UltraTab, r As Rectangle, fore As Color, sel As Boolean)
