@@ -20,13 +20,13 @@ Friend Module Behind
     End Sub
 
     ''' <summary>Registry settings the start reads: the database (and pictures) folder, no update
-    ''' check; the icon the nutrition titles load from the pictures folder.</summary>
+    ''' check; the pictures folder holds the placeholders that ship beside Fitness3.exe.</summary>
     Sub Settings(ByVal Env As TestEnv)
         SaveSetting(FMTITLE, FmStart.REGSECTION, "DBMPath", Env.Folder)
         SaveSetting(FMTITLE, FmStart.REGSECTION, "CheckUpdate", "False")
-        Using Ico As New IO.FileStream(Env.Folder & "NM.ico", IO.FileMode.Create)
-            SystemIcons.Application.Save(Ico)
-        End Using
+        For Each F As String In {"NM.ico", "MM32.ico", "BLANK.cmp"}
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, F), Env.Folder & F)
+        Next
     End Sub
 
     ' Exceptions an event handler of the program let through (a run would show them).
