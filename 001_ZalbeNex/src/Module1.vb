@@ -89,7 +89,9 @@ Module Module1
 
         Temp = Decrypt(HexBin(S))
 
-        If Temp = "" Then
+        If S = "" Then
+            DecryptNetwork = 1
+        ElseIf Temp = "" Then
             DecryptNetwork = 0
         ElseIf Temp.Length < 6 Then
             DecryptNetwork = CInt(Temp)
