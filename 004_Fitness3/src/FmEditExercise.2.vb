@@ -32,6 +32,21 @@ Partial Friend Class FmEditExercise
             AddHandler Ctl.CheckedChanged, AddressOf CB_CheckedChanged
         Next
 
+        ' The settings' boxes enable their fields; they, the names and the settings mark a change.
+        AddHandler CBUse.CheckedChanged, AddressOf CBUse_CheckedChanged
+        AddHandler CBRest.CheckedChanged, AddressOf CBRest_CheckedChanged
+        AddHandler CBHold.CheckedChanged, AddressOf CBHold_CheckedChanged
+        AddHandler CBRate.CheckedChanged, AddressOf CBRate_CheckedChanged
+        For Each Ctl As CheckBox In New CheckBox() {CBUse, CBRest, CBHold, CBRate}
+            AddHandler Ctl.CheckedChanged, AddressOf CB_CheckedChanged
+        Next
+        For Each Ctl As Control In New Control() {EnName, EnCName, EnUse, CmWeight, CmRest, CmHold, CmRate, CmRepetitions, CmTimes}
+            AddHandler Ctl.TextChanged, AddressOf CB_CheckedChanged
+        Next
+        For Each Ctl As NumericUpDown In New NumericUpDown() {EnSets, EnRepetitions, EnRest, EnHold, EnRate1, EnRate2}
+            AddHandler Ctl.ValueChanged, AddressOf CB_CheckedChanged
+        Next
+
     End Sub
 
     ''' <summary>

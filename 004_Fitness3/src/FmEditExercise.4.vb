@@ -48,6 +48,11 @@ Partial Friend Class FmEditExercise
                 EnRate2.Value = Num(R("Rate2"))
                 CmRate.Text = ListText(DsTime, R("Rate_Code"))
             End If
+            ' The boxes' handlers are joined after loading: the checked ones' fields are enabled here.
+            CBUse_CheckedChanged(CBUse, EventArgs.Empty)
+            CBRest_CheckedChanged(CBRest, EventArgs.Empty)
+            CBHold_CheckedChanged(CBHold, EventArgs.Empty)
+            CBRate_CheckedChanged(CBRate, EventArgs.Empty)
         End If
 
         T = DBTable("Select Picture, Alignment from Picture where Exercise_Counter = ? and Exercise_Code = ? and Picture_Seq = 0", ExerciseCounter, ExerciseCode)
@@ -76,6 +81,28 @@ Partial Friend Class FmEditExercise
 
     Private Sub CB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Changed = True
+    End Sub
+
+    ' Each settings box enables the fields it governs.
+    Private Sub CBUse_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        EnUse.Enabled = CBUse.Checked
+        CmWeight.Enabled = CBUse.Checked
+    End Sub
+
+    Private Sub CBRest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        EnRest.Enabled = CBRest.Checked
+        CmRest.Enabled = CBRest.Checked
+    End Sub
+
+    Private Sub CBHold_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        EnHold.Enabled = CBHold.Checked
+        CmHold.Enabled = CBHold.Checked
+    End Sub
+
+    Private Sub CBRate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        EnRate1.Enabled = CBRate.Checked
+        EnRate2.Enabled = CBRate.Checked
+        CmRate.Enabled = CBRate.Checked
     End Sub
 
 End Class
