@@ -278,6 +278,13 @@ Namespace Infragistics.Win.UltraWinGrid
                 RaiseEvent BeforeRowUpdate(Me, e)
                 If e.Cancel Then Return False
             End If
+            EndRowEdit(r)
+            If EventsOn Then RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
+            ' What AfterRowUpdate writes into the row is committed with it.
+            EndRowEdit(r)
+            Return True
+        End Function
+        Private Sub EndRowEdit(r As UltraGridRow)
             If r.DataChanged AndAlso TypeOf r.ListObject Is IEditableObject Then
                 mAddingNew = True
                 Try
@@ -287,9 +294,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End Try
             End If
             r.DataChanged = False
-            If EventsOn Then RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
-            Return True
-        End Function
+        End Sub
 
 
         Public Property ActiveRow As UltraGridRow
@@ -761,7 +766,10 @@ Namespace Infragistics.Win.UltraWinGrid
             fresh.DefaultCellStyle = vr.DefaultCellStyle.Clone()
             vr.DefaultCellStyle = New DataGridViewCellStyle
             BeginInvoke(New MethodInvoker(Sub()
-                                              If vr.Index >= 0 Then MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
+                                              If vr.Index < 0 Then Return
+                                              MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
+                                              ' Mono keeps the current cell's address apart from the cell: a line put above moves the cell, not the address.
+                                              If CurrentCell IsNot Nothing Then SetCurrentCellAddressCore(CurrentCell.ColumnIndex, CurrentCell.RowIndex, False, False, False)
                                           End Sub))
             Return r
         End Function
@@ -798,13 +806,24 @@ Namespace Infragistics.Win.UltraWinGrid
                 mKeyRaised = Keys.None
                 Return
             End If
-            OnKeyDown(e)
+            RaiseKeyDown(e)
         End Sub
         Private mKeyRaised As Keys = Keys.None
+        Private mRaisingKey As Boolean
+        ''' <summary>Raises KeyDown; DataGridView.OnKeyDown then asks ProcessDataGridViewKey, which leaves the key to the caller.</summary>
+        Private Sub RaiseKeyDown(e As KeyEventArgs)
+            mRaisingKey = True
+            Try
+                OnKeyDown(e)
+            Finally
+                mRaisingKey = False
+            End Try
+        End Sub
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If mRaisingKey OrElse e.Handled Then Return e.Handled
             mKeyRaised = Keys.None
             If IsCurrentCellInEditMode Then
-                OnKeyDown(e)
+                RaiseKeyDown(e)
                 If e.Handled Then Return True
                 If MyBase.ProcessDataGridViewKey(e) Then Return True
                 mKeyRaised = e.KeyData
@@ -877,8 +896,9 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnCellEnter(e)
             If mBuilding Then Return
             Dim r As UltraGridRow = RowAt(e.RowIndex)
+            ' Another line (the add line too) takes the changes of the row left.
+            If r IsNot mActiveRow AndAlso mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged AndAlso Not mAddingNew Then UpdateRow(mActiveRow)
             If r IsNot Nothing AndAlso r IsNot mActiveRow Then
-                If mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged AndAlso Not mAddingNew Then UpdateRow(mActiveRow)
                 mActiveRow = r
                 mActiveCell = Nothing
                 If EventsOn Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
@@ -1101,7 +1121,7 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class CellUIElement
         Inherits UIElement
         Friend Sub New(parent As UIElement, cell As UltraGridCell)
-            MyBase.New(parent, cell, cell.Column, cell.Column.Header)
+            MyBase.New(parent, cell, cell.Column)
         End Sub
     End Class
 
