@@ -346,7 +346,7 @@ Public Class CExercise
             ' A null or zero ASets means no actual values were recorded for that history row, so
             ' the planned Sets through Rate2 are shown. Any nonzero ASets switches every value to
             ' its A column.
-            If IsDBNull(rs.Fields.Item("ASets").Value) Or rs.Fields.Item("ASets").Value = 0 Then
+            If IsDBNull(rs.Fields.Item("ASets").Value) OrElse rs.Fields.Item("ASets").Value = 0 Then
                 'The workout was done on a previous day just display the settings for that day.
                 Sets = rs.Fields.Item("Sets").Value
                 Repetitions = rs.Fields.Item("Repetitions").Value
