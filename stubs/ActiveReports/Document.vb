@@ -74,8 +74,7 @@ Namespace DataDynamics.ActiveReports.Document
         Friend Sub Run(ByVal doc As Document, ByVal first As Integer, ByVal last As Integer)
             _doc = doc : _next = first : _last = last
             DocumentName = doc.Name
-            Dim p = doc.Pages(first)
-            DefaultPageSettings.PaperSize = PaperFor(p)
+            Lay(DefaultPageSettings, doc.Pages(first))
             PrintController = New StandardPrintController
             Print()
         End Sub
@@ -90,16 +89,21 @@ Namespace DataDynamics.ActiveReports.Document
                     If s.Kind = PaperKind Then Return s
                 Next
             End If
-            ' Paper of the page's own size (hundredths of an inch, as for portrait).
-            Return New PaperSize("Custom", CInt(Math.Min(p.Width, p.Height) * 100), CInt(Math.Max(p.Width, p.Height) * 100))
+            ' Paper of the page's own size as it lies (hundredths of an inch).
+            Return New PaperSize("Custom", CInt(p.Width * 100), CInt(p.Height * 100))
         End Function
+
+        ''' <summary>A page's paper, turned when it doesn't lie the page's way (Mono's printing surface
+        ''' takes the paper as it lies; a turned one only when PageSettings.Landscape says so).</summary>
+        Private Sub Lay(ByVal ps As System.Drawing.Printing.PageSettings, ByVal p As Page)
+            ps.PaperSize = PaperFor(p)
+            ps.Landscape = (p.Width > p.Height) <> (ps.PaperSize.Width > ps.PaperSize.Height)
+        End Sub
 
         Protected Overrides Sub OnQueryPageSettings(ByVal e As QueryPageSettingsEventArgs)
             MyBase.OnQueryPageSettings(e)
             If _doc IsNot Nothing AndAlso _next <= _last Then
-                Dim p = _doc.Pages(_next)
-                e.PageSettings.Landscape = (p.Orientation = PageOrientation.Landscape)
-                e.PageSettings.PaperSize = PaperFor(p)
+                Lay(e.PageSettings, _doc.Pages(_next))
             End If
         End Sub
 
