@@ -93,7 +93,7 @@ Namespace C1.Win.C1TrueDBGrid
     ''' <summary>A column of the data: the current row's value, caption and number format.</summary>
     Public Class C1DataColumn
         Friend ReadOnly Grid As C1TrueDBGrid
-        Friend ReadOnly Column As DataGridViewColumn
+        Friend Column As DataGridViewColumn
         Public Property NumberFormat As String = ""
         Private Sort As SortDirEnum
 
@@ -176,7 +176,7 @@ Namespace C1.Win.C1TrueDBGrid
 
     ''' <summary>How a column shows in the split.</summary>
     Public Class C1DisplayColumn
-        Private ReadOnly Column As DataGridViewColumn
+        Friend Column As DataGridViewColumn
         Friend Fetch As Boolean
 
         Friend Sub New(ByVal column As DataGridViewColumn)
@@ -535,6 +535,33 @@ Namespace C1.Win.C1TrueDBGrid
             Selected.List.Sort()
         End Sub
 
+        ''' <summary>Mono binds the columns again when the grid's handle is made or its binding
+        ''' context changes: the new columns take over what was set on the old ones (hidden columns,
+        ''' widths, captions, formats, styles).</summary>
+        Private Sub KeepColumns(ByVal Bind As Action)
+            Dim Old As New List(Of DataGridViewColumn)(MyBase.Columns.Cast(Of DataGridViewColumn)())
+            Dim OldData As New Dictionary(Of DataGridViewColumn, C1DataColumn)(Data)
+            Dim OldDisplay As New Dictionary(Of DataGridViewColumn, C1DisplayColumn)(Display)
+            Bind()
+            For Each O As DataGridViewColumn In Old
+                If MyBase.Columns.Contains(O) OrElse O.DataPropertyName = "" Then Continue For
+                Dim N As DataGridViewColumn = MyBase.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(C) C.DataPropertyName = O.DataPropertyName AndAlso Not Old.Contains(C))
+                If N Is Nothing Then Continue For
+                N.Visible = O.Visible : N.Width = O.Width : N.HeaderText = O.HeaderText : N.ReadOnly = O.ReadOnly : N.SortMode = O.SortMode
+                N.DefaultCellStyle = O.DefaultCellStyle : N.HeaderCell.Style = O.HeaderCell.Style
+                If OldData.ContainsKey(O) Then Data(N) = OldData(O) : Data(N).Column = N
+                If OldDisplay.ContainsKey(O) Then Display(N) = OldDisplay(O) : Display(N).Column = N
+            Next
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            KeepColumns(Sub() MyBase.OnHandleCreated(e))
+        End Sub
+
+        Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
+            KeepColumns(Sub() MyBase.OnBindingContextChanged(e))
+        End Sub
+
         Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
             MyBase.OnDataBindingComplete(e)
             Selected.List.Clear()
@@ -643,8 +670,9 @@ Namespace C1.Win.C1TrueDBGrid
                 Return RowTemplate.Height
             End Get
             Set(ByVal value As Integer)
-                ' Mono's cells draw no text that doesn't fit their height.
-                RowTemplate.Height = Math.Max(value, Font.Height + 5)
+                ' Mono's cells draw no text that doesn't fit their height (at the top of a grid
+                ' without column headings, a row of Font.Height + 5 shows none).
+                RowTemplate.Height = Math.Max(value, Font.Height + 6)
             End Set
         End Property
 
