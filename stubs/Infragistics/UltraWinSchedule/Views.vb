@@ -970,13 +970,16 @@ Namespace Infragistics.Win.UltraWinSchedule
                 de.Add(num)
                 num.Add(New CenterText(num, If(d.Day = 1 OrElse i = 0, d.ToString("MMM d"), d.Day.ToString()), num.Rect, d = Date.Today, ContentAlignment.MiddleRight))
                 Dim y As Integer = cell.Y + 18
-                For Each a As Appointment In AppointmentsIn(d, d.AddDays(1).AddTicks(-1), Nothing)
-                    If y + 15 > cell.Bottom Then Exit For
+                ' On a printed page each appointment's text has up to four lines, as the day has room.
+                Dim appts As List(Of Appointment) = AppointmentsIn(d, d.AddDays(1).AddTicks(-1), Nothing)
+                Dim h As Integer = If(PrintDates Is Nothing, 15, Math.Max(15, Math.Min(60, (cell.Height - 20) \ Math.Max(1, appts.Count) - 1)))
+                For Each a As Appointment In appts
+                    If y + h > cell.Bottom Then Exit For
                     Dim ae As New MonthViewSingle.SingleDayAppointmentUIElement(de, a)
-                    ae.Rect = New Rectangle(cell.X + 2, y, cell.Width - 4, 15)
+                    ae.Rect = New Rectangle(cell.X + 2, y, cell.Width - 4, h)
                     de.Add(ae)
                     ae.Build(a.StartDateTime.ToShortTimeString() & " " & a.Subject)
-                    y += 16
+                    y += h + 1
                 Next
             Next
         End Sub
@@ -1141,8 +1144,9 @@ Namespace Infragistics.Win.UltraWinSchedule
             DrawLabel(p, _text, _bold, Rect, fore, If(_align = ContentAlignment.MiddleRight, StringAlignment.Far, StringAlignment.Center))
         End Sub
 
-        ''' <summary>One line of text, cut with an ellipsis, vertically centred in r. Drawn with
-        ''' Graphics.DrawString: TextRenderer writes nothing on a printer's Graphics.</summary>
+        ''' <summary>Text vertically centred in r, on one line cut with an ellipsis unless r holds
+        ''' more lines. Drawn with Graphics.DrawString: TextRenderer writes nothing on a printer's
+        ''' Graphics.</summary>
         Friend Shared Sub DrawLabel(ByRef p As UIElementDrawParams, ByVal text As String, ByVal bold As Boolean, ByVal r As Rectangle, ByVal fore As Color, ByVal align As StringAlignment)
             Dim f As Font = If(p.Font, System.Windows.Forms.Control.DefaultFont)
             Dim view As UltraScheduleControlBase = TryCast(p.Element.Control, UltraScheduleControlBase)
@@ -1152,7 +1156,7 @@ Namespace Infragistics.Win.UltraWinSchedule
             If view IsNot Nothing AndAlso view.TextScale <> 1 Then g.ScaleTransform(view.TextScale, view.TextScale)
             Using bf As New Font(f, If(bold, FontStyle.Bold, f.Style)), b As New SolidBrush(fore),
                   sf As New StringFormat With {.Alignment = align, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter,
-                                               .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
+                                               .FormatFlags = If(r.Height < 2 * bf.Height, StringFormatFlags.NoWrap, 0) Or StringFormatFlags.NoClip}
                 g.DrawString(text, bf, b, r, sf)
             End Using
             g.Restore(saved)
