@@ -46,13 +46,6 @@ Public Class PaymentsReportTests
         Assert.DoesNotContain("99.99", T)
     End Sub
 
-    ''' <summary>The folder cups-pdf writes to: PDF in the home of the user the job runs as.</summary>
-    Private Shared Function PrinterFolder() As String
-        Dim User = Environment.UserName
-        Dim Entry = File.ReadAllLines("/etc/passwd").First(Function(L) L.StartsWith(User & ":"))
-        Return Path.Combine(Entry.Split(":"c)(5), "PDF")
-    End Function
-
     ''' <summary>RPPayments run as CReport makes it, exported as PDF, as text.</summary>
     Private Function Exported(ByVal Settings As CReport) As String
         Dim Pdf = Path.Combine(M.Env.Folder, "report.pdf")
@@ -75,15 +68,7 @@ Public Class PaymentsReportTests
 
         Dim Since = Date.Now.AddSeconds(-1)
         FMain.PBPrintPayment.PerformClick()
-        Dim Printed As String = Nothing
-        For I = 1 To 300
-            Printed = Directory.GetFiles(PrinterFolder(), "*.pdf").FirstOrDefault(Function(F) File.GetLastWriteTime(F) >= Since AndAlso New FileInfo(F).Length > 0)
-            If Printed IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.NotNull(Printed)
-        Threading.Thread.Sleep(500)
-        HoldsTheRangesPayments(PdfText(Printed))
+        HoldsTheRangesPayments(PrintedText(Since))
         Assert.Empty(M.Messages)
     End Sub
 
