@@ -375,9 +375,9 @@ Partial Public Class FmMain
                 ' is initialized.
                 SQL += Replace(Convert.ToString(.Cells("FormCode").Value), "'", "''") & "', True, #" & IIf(IsDBNull(.Cells("GivenDate").Value), "1/1/1900", _
                 .Cells("GivenDate").Value) & "#, "
-                ' The cell text True or False goes straight into the statement as a boolean
-                ' literal.
-                SQL = SQL & .Cells("Complete").Text & ")"
+                ' Complete goes into the statement as a boolean literal: False unless its cell
+                ' says True (a form never given has no Complete yet).
+                SQL = SQL & (.Cells("Complete").Text = "True").ToString & ")"
                 DC.Execute(SQL)
             End If
         End With
@@ -385,7 +385,7 @@ Partial Public Class FmMain
 
     Private Sub GRForms_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles GRForms.BeforeCellActivate
         ' GivenDate can only be edited once Complete is checked.
-        If e.Cell.Column.Key = "GivenDate" And e.Cell.Row.Cells("Complete").Value = False Then
+        If e.Cell.Column.Key = "GivenDate" AndAlso e.Cell.Row.Cells("Complete").Text <> "True" Then
             e.Cancel = True
         End If
     End Sub

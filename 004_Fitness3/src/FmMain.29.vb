@@ -28,7 +28,7 @@ Partial Public Class FmMain
         Dim Row As System.Data.DataRowView
         Row = e.Cell.Row.ListObject
         ' Marking a form Complete also marks it Given, so a completed form is never left ungiven.
-        If e.Cell.Column.Key = "Complete" And e.Cell.Text = "True" And e.Cell.Row.Cells("Given").Text = "False" Then
+        If e.Cell.Column.Key = "Complete" And e.Cell.Text = "True" And e.Cell.Row.Cells("Given").Text <> "True" Then
             Row("Given") = True
         End If
         ' GivenDate follows Complete on this grid: checking it stamps today's date and unchecking
@@ -85,6 +85,8 @@ Partial Public Class FmMain
         Else
             mail.FormId = GRForms.ActiveRow.Cells("FormId").Value
             mail.FormCode = GRForms.ActiveRow.Cells("FormCode").Value
+            mail.FromEmail = GetReg("EmailFrom", "")
+            mail.ClientEmail = Client.GetEmail()
             mail.ShowDialog(Me)
         End If
 
@@ -200,8 +202,9 @@ Partial Public Class FmMain
             ' writes a date literal. GRTopics_InitializeRow turns that placeholder back into an
             ' empty cell.
             Sql += Replace(row.Cells("FormCode").Value & "", "'", "''") & "', True, #" & IIf(IsDBNull(row.Cells("GivenDate").Value), "1/1/1900", row.Cells("GivenDate").Value) & "#, "
-            ' The checkbox text "True" or "False" is written as the SQL boolean literal.
-            Sql = Sql & row.Cells("Complete").Text & ")"
+            ' Complete is written as the SQL boolean literal: False unless its cell says True (a
+            ' topic never given has no Complete).
+            Sql = Sql & (row.Cells("Complete").Text = "True").ToString & ")"
             DC.Execute(Sql)
         End If
 
@@ -217,6 +220,8 @@ Partial Public Class FmMain
         Else
             mail.FormId = GRTopics.ActiveRow.Cells("FormId").Value
             mail.FormCode = GRTopics.ActiveRow.Cells("FormCode").Value
+            mail.FromEmail = GetReg("EmailFrom", "")
+            mail.ClientEmail = Client.GetEmail()
             mail.ShowDialog(Me)
         End If
 
@@ -292,7 +297,7 @@ Partial Public Class FmMain
     Private Sub GRTopics_BeforeCellActivate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CancelableCellEventArgs) Handles GRTopics.BeforeCellActivate
 
         ' The date can only be edited once the handout is marked Given.
-        If e.Cell.Column.Key = "GivenDate" And e.Cell.Row.Cells("Given").Value = False Then
+        If e.Cell.Column.Key = "GivenDate" AndAlso e.Cell.Row.Cells("Given").Text <> "True" Then
             e.Cancel = True
         End If
 

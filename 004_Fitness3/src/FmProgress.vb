@@ -4,8 +4,9 @@ Imports System.Net.Mail
 ''' <summary>
 ''' Sends the form or topic FormId/FormCode by email: prints it to a PDF file (CTopic.Print) and
 ''' mails it as an attachment from, to, cc and bcc the addresses and with the subject of
-''' ParentForm, through the mail server of the settings (EmailServer; EmailAuth with EmailUser and
-''' EmailPassword). CancelFlag is cleared once the message is sent; Cancel stops the sending.
+''' ParentForm, through the mail server of the settings (EmailServer, host[:port]; EmailAuth with
+''' EmailUser and EmailPassword). CancelFlag is cleared once the message is sent; Cancel stops the
+''' sending.
 ''' </summary>
 Friend Class FmProgress
 	Inherits System.Windows.Forms.Form
@@ -42,7 +43,8 @@ Friend Class FmProgress
 			Message.Subject = If(ParentForm.EnSubject.Text.Trim = "", Topic.Description, ParentForm.EnSubject.Text)
 			Message.Body = Topic.Description & " is attached."
 			Message.Attachments.Add(New Attachment(FileName, "application/pdf"))
-			Client = New SmtpClient(GetReg("EmailServer", "localhost"))
+			Dim Server() As String = GetReg("EmailServer", "localhost").Split(":"c)
+			Client = New SmtpClient(Server(0), If(Server.Length > 1, CInt(Server(1)), 25))
 			If GetReg("EmailAuth", "False") = "True" Then Client.Credentials = New Net.NetworkCredential(GetReg("EmailUser", ""), GetReg("EmailPassword", ""))
 			LMessage.Text = "Sending " & Topic.Description & "..."
 			Client.SendAsync(Message, Nothing)

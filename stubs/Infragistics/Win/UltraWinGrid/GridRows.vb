@@ -152,6 +152,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return
             End If
             Load(True)
+            ' A reload that drops the active row's object (a refill, a delete) leaves no row active.
+            If mGrid.ActiveRow IsNot Nothing AndAlso mGrid.ActiveRow.ParentCollection Is Me AndAlso Not mRows.Contains(mGrid.ActiveRow) Then mGrid.ActiveRow = Nothing
             mGrid.InvalidateView()
         End Sub
 

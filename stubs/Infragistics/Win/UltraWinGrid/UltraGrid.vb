@@ -908,6 +908,11 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             If r.DataChanged Then UpdateRow(r)
         End Sub
+        ''' <summary>Leaving the grid ends the active row's edit too, unless the form set another UpdateMode.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            If Not mBuilding AndAlso Not mAddingNew AndAlso CInt(UpdateMode) = 0 AndAlso mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged Then UpdateRow(mActiveRow)
+        End Sub
 
         ''' <summary>A check box toggled by click or space: CellChange, then the value goes to the object.</summary>
         Private Sub CheckToggled()
