@@ -499,7 +499,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim v As Object = c.Value
             Dim cell As DataGridViewCell
             If st = ColumnStyle.Button Then
-                cell = New DataGridViewButtonCell With {.Value = UltraGrid.FormatValue(v, Nothing), .FlatStyle = FlatStyle.Popup}
+                cell = New DataGridViewButtonCell With {.Value = UltraGrid.FormatValue(v, Nothing), .FlatStyle = FlatStyle.Flat}
             ElseIf st = ColumnStyle.CheckBox OrElse st = ColumnStyle.TriStateCheckBox OrElse (st = ColumnStyle.Default AndAlso vl Is Nothing AndAlso t Is GetType(Boolean)) Then
                 cell = New DataGridViewCheckBoxCell With {.Value = ToBool(v)}
             ElseIf GetType(Image).IsAssignableFrom(t) OrElse st = ColumnStyle.Image OrElse TypeOf v Is Image Then
