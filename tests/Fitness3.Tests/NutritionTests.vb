@@ -79,7 +79,7 @@ Public Class NutritionTests
     <Fact>
     Public Sub DietHistoryAndMealPlansKeepTheirFoods()
         Foods()
-        Dim Breakfast As String() = Nothing, Tabs As Integer, Cal As String = Nothing, Fiber As String = Nothing, FiberColor As Color
+        Dim Breakfast As String() = Nothing, Shown As String() = Nothing, Tabs As Integer, Cal As String = Nothing, Fiber As String = Nothing, FiberColor As Color
         D.Drive.Enqueue(Safe(Sub(X As Form)
                                  Dim P As FmAddPlan = X
                                  P.PBSearch.PerformClick()
@@ -106,6 +106,8 @@ Public Class NutritionTests
                                  Dim P As FmAddPlan = X
                                  Tabs = P.TBDays.Tabs.Count
                                  Breakfast = Texts(P.GRPlan.Rows(0).ChildBands(0).Rows, "GRDescription")
+                                 Application.DoEvents()
+                                 Shown = CType(P.GRPlan, DataGridView).Rows.Cast(Of DataGridViewRow).SelectMany(Function(R) R.Cells.Cast(Of DataGridViewCell)).Select(Function(C) CStr(C.Value & "")).ToArray()
                                  P.RBPlan.Checked = True
                                  Cal = P.LCal.Text
                                  Fiber = P.LFiber.Text
@@ -117,6 +119,7 @@ Public Class NutritionTests
         If Failed IsNot Nothing Then Throw Failed
         Assert.Equal(2, Tabs)
         Assert.Equal({"Apple", "Milk", "Porridge"}, Breakfast)
+        Assert.Contains("Porridge", Shown)
         ' Day 1: 100 + 150 + 300 kcal, day 2: 100 kcal; the plan shows their average.
         Assert.Equal("325 kcal", Cal)
         Assert.Equal("0 (38) g", Fiber)

@@ -109,7 +109,7 @@ Public Class OwnJobTests
         D.Drive.Enqueue(Sub(X As Form)
                             Dim C As FmCalculator = X
                             C.EnField0.Text = "70"
-                            C.CmUnits0.SelectedValue = 2S
+                            C.CmUnits0.SelectedValue = 1S
                             C.EnField1.Text = "70"
                             C.CmUnits1.SelectedValue = 2S
                             C.PBCalcExit.PerformClick()
@@ -118,7 +118,7 @@ Public Class OwnJobTests
         Assert.False(F.CancelFlag)
         Assert.Equal(Math.Round(703 * 70 * 2.2046 / 4900, 2), F.Answer)
         Assert.Equal(70.0, T.F0.Value)
-        Assert.Equal(2S, T.F0Code.Value)
+        Assert.Equal(1S, T.F0Code.Value)
         Assert.False(T.F2.HasValue)
         Dim I As New Bitmap(F.Width, F.Height)
     End Sub
