@@ -504,7 +504,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim v As Object = c.Value
             Dim cell As DataGridViewCell
             If st = ColumnStyle.Button Then
-                cell = New DataGridViewButtonCell With {.Value = UltraGrid.FormatValue(v, Nothing), .FlatStyle = FlatStyle.Popup}
+                cell = New DataGridViewButtonCell With {.Value = UltraGrid.FormatValue(v, Nothing), .FlatStyle = FlatStyle.Flat}
             ElseIf st = ColumnStyle.CheckBox OrElse st = ColumnStyle.TriStateCheckBox OrElse (st = ColumnStyle.Default AndAlso vl Is Nothing AndAlso t Is GetType(Boolean)) Then
                 cell = New DataGridViewCheckBoxCell With {.Value = ToBool(v)}
             ElseIf GetType(Image).IsAssignableFrom(t) OrElse st = ColumnStyle.Image OrElse TypeOf v Is Image Then
@@ -936,6 +936,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             If r.DataChanged Then UpdateRow(r)
+        End Sub
+        ''' <summary>Leaving the grid ends the active row's edit too, unless the form set another UpdateMode.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            If Not mBuilding AndAlso Not mAddingNew AndAlso CInt(UpdateMode) = 0 AndAlso mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged Then UpdateRow(mActiveRow)
         End Sub
 
         ''' <summary>A check box toggled by click or space: CellChange, then the value goes to the object.</summary>
