@@ -58,9 +58,15 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' Jet names a column that stands twice "Table.Column", the table by its alias; a table
-        ' joined twice gives its aliases in FROM order.
+        ' joined twice gives its aliases in FROM order. A column of one table selected twice
+        ' keeps its name.
         Private Sub Qualify(ByVal dup As List(Of String), ByVal j As JetSql)
             Dim from = j.FromTables()
+            dup = dup.Where(Function(d)
+                                Dim tables = Enumerable.Range(0, Names.Length).Where(Function(i) String.Equals(Names(i), d, StringComparison.OrdinalIgnoreCase)).
+                                    Select(Function(i) TryCast(Schema.Rows(i)("BaseTableName"), String)).Distinct(StringComparer.OrdinalIgnoreCase).ToList()
+                                Return tables.Count > 1 OrElse from.Where(Function(f) String.Equals(f.Key, tables(0), StringComparison.OrdinalIgnoreCase)).Count() > 1
+                            End Function).ToList()
             Dim used As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
             For i = 0 To Names.Length - 1
                 If Not dup.Contains(Names(i), StringComparer.OrdinalIgnoreCase) Then Continue For

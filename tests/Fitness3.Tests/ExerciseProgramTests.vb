@@ -16,9 +16,10 @@ Public Class ExerciseProgramTests
         Pump(Function() Not FMain.NoClient)
     End Sub
 
+    ' The main window asks whether to save a changed program as it closes: D answers it.
     Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
         Finish()
+        D.Dispose()
         Env.Dispose()
     End Sub
 
@@ -74,9 +75,9 @@ Public Class ExerciseProgramTests
         D.Drive.Enqueue(Safe(Sub(X As Form)
                             Dim N As FmNorms = X
                             Dim G = N.GRNorms
-                            For Each Line In {"20 29 25 200 180", "20 29 50 180 160", "20 29 75 160 140"}
+                            For Each Norm In {"20 29 25 200 180", "20 29 50 180 160", "20 29 75 160 140"}
                                 Click(G, 0, 0)
-                                For Each V In Line.Split(" "c)
+                                For Each V In Norm.Split(" "c)
                                     Type(G, V)
                                     Key(G, Keys.Tab)
                                 Next
@@ -89,5 +90,67 @@ Public Class ExerciseProgramTests
         Dim R As DataTable = DBTable("Select StartAge, EndAge, Percent, MaleValue, FemaleValue from TestNorms where TestId = 2 and TestCode = 'E' order by Percent")
         Assert.Equal({"20 29 25 200 180", "20 29 50 180 160", "20 29 75 160 140"},
                      R.Rows.Cast(Of DataRow).Select(Function(W) String.Join(" ", W.ItemArray.Select(Function(V) CDbl(V).ToString()))).ToArray())
+    End Sub
+
+    ' A private field of the main window.
+    Private Shared Function Field(ByVal Name As String) As Object
+        Return GetType(FmMain).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(FMain)
+    End Function
+
+    ' Bench Press given to the client on 4 Mar 2024 (its actual values never recorded), then
+    ' chosen from that previous program into a new one.
+    Private Sub BenchFromPreviousProgram()
+        DBExecute("Insert into Exercise (Exercise_Counter, Exercise_Code, Exercise_Description, CommonName, Pectoral_Flag, Stretch_Flag, Module0) Values (12, 'E', 'Bench Press', 'Bench', True, False, True)")
+        DBExecute("Insert into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, Sets, Repetitions, Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, Hold, Hold_Code, Rate, Rate2, Rate_Code) Values (12, 'E', 0, 3, 10, 1, 1, '100', 1, 30, 1, 0, 0, 0, 0, 0)")
+        DBExecute("Insert into Picture (Exercise_Counter, Exercise_Code, Picture_Seq, Picture, Alignment) Values (12, 'E', 0, 'Blank', 'S')")
+        DBExecute("Insert into History (History_Key, ClientId, [Date]) Values (1, ?, ?)", FMain.Client.ClientId, New Date(2024, 3, 4))
+        DBExecute("Insert into History_Detail (History_Key, Program, ProgramOrder, Exercise_Counter, Exercise_Code, Sets, Repetitions, Repetition_Units, Times_Units, Weight, Weight_Units, Hold, Hold_Units, Rest, Rest_Units, Rate, Rate2, Rate_Units) Values (1, 'M', 1, 12, 'E', 3, 10, 'repetitions', 'times a day', '100', 'lbs', 0, '', 30, 'seconds', 0, 0, '')")
+        FMain.PBTasksNewExer.PerformClick()
+        FMain.CMSearch.SelectedIndex = 1
+        FMain.TRExercise.ActiveNode = FMain.TRExercise.Nodes(0).Nodes(0).Nodes(0)
+        FMain.PBSelectWorkout.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SecondProgramSaved()
+        BenchFromPreviousProgram()
+        Assert.Equal("E12", FMain.TRWorkout.Nodes(0).Key)
+        FMain.PBNext.PerformClick()
+        FMain.PBSave.PerformClick()
+        Assert.Empty(D.Said)
+        Assert.Equal(2, CInt(DBTable("Select Count(*) from History where ClientId = ?", FMain.Client.ClientId).Rows(0)(0)))
+        Dim R As DataTable = DBTable("Select Exercise_Counter, Exercise_Code, Sets, Repetitions from History_Detail where History_Key = 2")
+        Assert.Equal("12 E 3 10", String.Join(" ", R.Rows(0).ItemArray))
+    End Sub
+
+    ' The settings grid's line of the exercise, as DataGridView shows it.
+    Private Shared Function Line(ByVal G As DataGridView) As DataGridViewRow
+        Return G.Rows.Cast(Of DataGridViewRow).First(Function(R) TypeOf R.Tag Is Infragistics.Win.UltraWinGrid.UltraGridRow AndAlso TypeOf CType(R.Tag, Infragistics.Win.UltraWinGrid.UltraGridRow).ListObject Is CExercise)
+    End Function
+    Private Shared Function Texts(ByVal R As DataGridViewRow) As String
+        Return String.Join("|", R.Cells.Cast(Of DataGridViewCell).Take(4).Select(Function(C) Convert.ToString(C.FormattedValue)))
+    End Function
+
+    <Fact>
+    Public Sub SettingsEditedByClickAndKeys()
+        BenchFromPreviousProgram()
+        FMain.PBNext.PerformClick()
+        Pump(Function() CType(FMain.GRExercises, DataGridView).Rows.Count > 0)
+        Dim G As DataGridView = FMain.GRExercises
+        Assert.Equal("Bench|3|10|repetitions", Texts(Line(G)))
+        Click(G, 1, Line(G).Index)
+        Type(G, "15")
+        Key(G, Keys.Tab)
+        Application.DoEvents()
+        Dim Ex As CExercise = CType(Line(G).Tag, Infragistics.Win.UltraWinGrid.UltraGridRow).ListObject
+        Assert.Equal(15S, Ex.Sets)
+        Assert.Equal("Bench|15|10|repetitions", Texts(Line(G)))
+        D.Drive.Enqueue(Safe(Sub(X As Form) CType(X, FmPyramids).PBOk.PerformClick()))
+        FMain.PBPyramid.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        Application.DoEvents()
+        Assert.True(Ex.HasPyramids)
+        Assert.Equal("Bench|PYR|PYR|repetitions", Texts(Line(G)))
+        Assert.Empty(D.Said)
     End Sub
 End Class

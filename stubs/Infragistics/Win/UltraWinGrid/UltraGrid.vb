@@ -586,7 +586,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim nc As DataGridViewCell = MakeCell(c)
                 If retype OrElse nc.GetType() IsNot vc.GetType() Then
-                    c.Row.ViewRow.Cells(vc.ColumnIndex) = nc
+                    PutCell(c.Row.ViewRow, vc.ColumnIndex, nc)
                 Else
                     vc.Value = nc.Value
                     vc.ReadOnly = nc.ReadOnly
@@ -594,6 +594,20 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             Finally
                 mSettingDisplay = False
+            End Try
+        End Sub
+        ''' <summary>Puts a new cell in a line's slot (Mono's Cells(i) = cell inserts it beside the old one).</summary>
+        Private Sub PutCell(vr As DataGridViewRow, i As Integer, cell As DataGridViewCell)
+            Dim wasCurrent As Boolean = vr.Cells(i) Is CurrentCell
+            vr.Cells.RemoveAt(i)
+            vr.Cells.Insert(i, cell)
+            If Not wasCurrent Then Return
+            Dim was As Boolean = mBuilding
+            mBuilding = True
+            Try
+                CurrentCell = cell
+            Finally
+                mBuilding = was
             End Try
         End Sub
         Private Sub RetypeCurrent(c As UltraGridCell)
@@ -608,7 +622,7 @@ Namespace Infragistics.Win.UltraWinGrid
             mSettingDisplay = True
             mBuilding = True
             Try
-                c.Row.ViewRow.Cells(vc.ColumnIndex) = MakeCell(c)
+                PutCell(c.Row.ViewRow, vc.ColumnIndex, MakeCell(c))
                 If wasCurrent Then CurrentCell = c.Row.ViewRow.Cells(vc.ColumnIndex)
             Finally
                 mSettingDisplay = False
