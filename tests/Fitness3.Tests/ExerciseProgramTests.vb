@@ -100,15 +100,18 @@ Public Class ExerciseProgramTests
     ' Bench Press given to the client on 4 Mar 2024 (its actual values never recorded), then
     ' chosen from that previous program into a new one.
     Private Sub BenchFromPreviousProgram()
+        BenchGivenBefore()
+        FMain.PBTasksNewExer.PerformClick()
+        FMain.CMSearch.SelectedIndex = 1
+        FMain.TRExercise.ActiveNode = FMain.TRExercise.Nodes(0).Nodes(0).Nodes(0)
+        FMain.PBSelectWorkout.PerformClick()
+    End Sub
+    Private Sub BenchGivenBefore()
         DBExecute("Insert into Exercise (Exercise_Counter, Exercise_Code, Exercise_Description, CommonName, Pectoral_Flag, Stretch_Flag, Module0) Values (12, 'E', 'Bench Press', 'Bench', True, False, True)")
         DBExecute("Insert into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, Sets, Repetitions, Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, Hold, Hold_Code, Rate, Rate2, Rate_Code) Values (12, 'E', 0, 3, 10, 1, 1, '100', 1, 30, 1, 0, 0, 0, 0, 0)")
         DBExecute("Insert into Picture (Exercise_Counter, Exercise_Code, Picture_Seq, Picture, Alignment) Values (12, 'E', 0, 'Blank', 'S')")
         DBExecute("Insert into History (History_Key, ClientId, [Date]) Values (1, ?, ?)", FMain.Client.ClientId, New Date(2024, 3, 4))
         DBExecute("Insert into History_Detail (History_Key, Program, ProgramOrder, Exercise_Counter, Exercise_Code, Sets, Repetitions, Repetition_Units, Times_Units, Weight, Weight_Units, Hold, Hold_Units, Rest, Rest_Units, Rate, Rate2, Rate_Units) Values (1, 'M', 1, 12, 'E', 3, 10, 'repetitions', 'times a day', '100', 'lbs', 0, '', 30, 'seconds', 0, 0, '')")
-        FMain.PBTasksNewExer.PerformClick()
-        FMain.CMSearch.SelectedIndex = 1
-        FMain.TRExercise.ActiveNode = FMain.TRExercise.Nodes(0).Nodes(0).Nodes(0)
-        FMain.PBSelectWorkout.PerformClick()
     End Sub
 
     <Fact>
@@ -152,5 +155,46 @@ Public Class ExerciseProgramTests
         Assert.True(Ex.HasPyramids)
         Assert.Equal("Bench|PYR|PYR|repetitions", Texts(Line(G)))
         Assert.Empty(D.Said)
+    End Sub
+
+    <Fact>
+    Public Sub ExerciseResultsSavedAndShownAgain()
+        BenchGivenBefore()
+        FMain.PBTasksRecordExercise.PerformClick()
+        Dim N = FMain.TRRExercise.Nodes(0).Nodes(0).Nodes(0)
+        Assert.Equal("A1ME12", N.Key)
+        FMain.TRRExercise.ActiveNode = N
+        N.Selected = True
+        FMain.EnSets.Value = 3
+        FMain.EnReps.Value = 8
+        FMain.EnUse.Text = "90"
+        FMain.PBSaveResults.PerformClick()
+        Assert.Equal({"Data entry for this Exercise Program has been completed."}, D.Said)
+        Assert.Equal("3 8 90", String.Join(" ", DBTable("Select ASets, ARepetitions, AWeight from History_Detail where History_Key = 1").Rows(0).ItemArray))
+        N = FMain.TRRExercise.Nodes(0).Nodes(0).Nodes(0)
+        FMain.TRRExercise.ActiveNode = N
+        N.Selected = True
+        Assert.Equal(3D, FMain.EnSets.Value)
+        Assert.Equal(8D, FMain.EnReps.Value)
+        Assert.Equal("90", FMain.EnUse.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StandardProtocolEdited()
+        Dim F As New FmAddProtocol With {.ProtocolId = 1}
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                            Dim A As FmAddProtocol = X
+                            Assert.Equal("Standard", A.EnName.Text)
+                            Assert.True(A.RBAllTests.Checked)
+                            A.TRTests.ActiveNode = A.TRTests.Nodes(0).Nodes(0)
+                            A.PBRight.PerformClick()
+                            A.EnDescription.Text = "Your results"
+                            A.PBOk.PerformClick()
+                        End Sub))
+        F.ShowDialog()
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Empty(D.Said)
+        Assert.Equal("Standard S Your results", String.Join(" ", DBTable("Select Description, ReportType, Description2 from TestProtocols where ProtocolId = 1").Rows(0).ItemArray))
+        Assert.Equal(1, DBTable("Select TestId from TestProtocolTests where ProtocolId = 1").Rows.Count)
     End Sub
 End Class
