@@ -197,4 +197,22 @@ Public Class ExerciseProgramTests
         Assert.Equal("Standard S Your results", String.Join(" ", DBTable("Select Description, ReportType, Description2 from TestProtocols where ProtocolId = 1").Rows(0).ItemArray))
         Assert.Equal(1, DBTable("Select TestId from TestProtocolTests where ProtocolId = 1").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub ResultsGroupExpands()
+        DBExecute("Insert into ClientTests (ClientId, TestId, TestCode, [Key], CreateDate, [Value], Value2, Goal, Goal2, TestDirectionUp, TestUnitsCode) Values (?, 53, 'E', 1, ?, 120, 80, 130, 85, False, -1)", FMain.Client.ClientId, Date.Today)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(8)
+        FMain.TBTests.SelectedTab = FMain.TBTests.Tabs(1)
+        Dim G As DataGridView = FMain.GRTests
+        Pump(Function() G.Rows.Count > 0)
+        Assert.Equal(1, G.Rows.Count)
+        Dim R As Rectangle = G.GetCellDisplayRectangle(-1, 0, False)
+        Dim Lp As New IntPtr((R.X + 10) Or ((R.Y + R.Height \ 2) << 16))
+        For Each Msg As Integer In {&H201, &H202}
+            Dim Args() As Object = {Message.Create(G.Handle, Msg, New IntPtr(If(Msg = &H201, 1, 0)), Lp)}
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, Args)
+        Next
+        Pump(Function() G.Rows.Count > 1)
+        Assert.Contains("120/80", G.Rows.Cast(Of DataGridViewRow).Last.Cells.Cast(Of DataGridViewCell).Select(Function(C) Convert.ToString(C.Value)))
+    End Sub
 End Class

@@ -972,10 +972,12 @@ Namespace Infragistics.Win.UltraWinGrid
             If r IsNot Nothing AndAlso EventsOn Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(r))
         End Sub
 
-        ''' <summary>A click on a row's selector opens or closes its child rows.</summary>
-        Protected Overrides Sub OnRowHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
-            MyBase.OnRowHeaderMouseClick(e)
-            Dim r As UltraGridRow = RowAt(e.RowIndex)
+        ''' <summary>A click on a row's selector opens or closes its child rows (Mono's DataGridView raises no RowHeaderMouseClick).</summary>
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            Dim h As HitTestInfo = HitTest(e.X, e.Y)
+            If h.Type <> DataGridViewHitTestType.RowHeader Then Return
+            Dim r As UltraGridRow = RowAt(h.RowIndex)
             If r IsNot Nothing AndAlso r.ChildBands.Count > 0 Then r.Expanded = Not r.Expanded
         End Sub
 
