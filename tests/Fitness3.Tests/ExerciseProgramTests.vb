@@ -215,4 +215,44 @@ Public Class ExerciseProgramTests
         Pump(Function() G.Rows.Count > 1)
         Assert.Contains("120/80", G.Rows.Cast(Of DataGridViewRow).Last.Cells.Cast(Of DataGridViewCell).Select(Function(C) Convert.ToString(C.Value)))
     End Sub
+
+    <Fact>
+    Public Sub CalculatorsComputeOnShippedDatabase()
+        Dim Answer As String = ""
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                            Dim M As FmMETCalc = X
+                            M.EnWeight.Text = "150"
+                            M.CmWeightUnits.SelectedIndex = 0
+                            M.CBActivity0.Checked = True
+                            M.CmActivity0.SelectedItem = "Running, 6 mph"
+                            M.EnTime0.Value = 30
+                            M.CmTimeUnits0.SelectedIndex = 1
+                            M.EnWeek0.Value = 1
+                            M.PBCalculate.PerformClick()
+                            Answer = M.LAnswer.Text
+                            M.Close()
+                        End Sub))
+        FMain.ABMetCalc.PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        ' 10 METs x 3.5 x 68.04 kg / 200 x 30 minutes
+        Assert.Equal("357.2 kcals", Answer)
+        Dim General = CType(FMain.ABCalculators.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = "General"), ToolStripMenuItem)
+        D.Drive.Enqueue(Safe(Sub(X As Form)
+                            Dim C As FmCalculator = X
+                            Dim Area = C.GCalc.ClientArea.Controls
+                            Area("EnField0").Text = "80"
+                            CType(Area("CmUnits0"), ComboBox).Text = "kg"
+                            Area("EnField1").Text = "180"
+                            CType(Area("CmUnits1"), ComboBox).Text = "Centimeters"
+                            C.RBMale.Checked = True
+                            C.PBCalculate.PerformClick()
+                            Answer = C.LAnswer.Text
+                            C.Close()
+                        End Sub))
+        General.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = "Lean Body Mass").PerformClick()
+        If Failed IsNot Nothing Then Throw Failed
+        ' 0.407 x 80 kg + 0.267 x 180 cm - 19.2 = 61.42 kg
+        Assert.Equal("135.41 lbs", Answer)
+        Assert.Empty(D.Said)
+    End Sub
 End Class
