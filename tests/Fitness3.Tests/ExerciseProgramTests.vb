@@ -124,6 +124,17 @@ Public Class ExerciseProgramTests
         Assert.Equal(2, CInt(DBTable("Select Count(*) from History where ClientId = ?", FMain.Client.ClientId).Rows(0)(0)))
         Dim R As DataTable = DBTable("Select Exercise_Counter, Exercise_Code, Sets, Repetitions from History_Detail where History_Key = 2")
         Assert.Equal("12 E 3 10", String.Join(" ", R.Rows(0).ItemArray))
+        ' results recorded for it (as Record Exercise Results writes them), then a third program
+        DBExecute("Update History_Detail Set ASets = 12, ARepetitions = 8, AWeight = '95' where History_Key = 2")
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(9)
+        FMain.CMSearch.SelectedIndex = 1
+        FMain.TRExercise.ActiveNode = FMain.TRExercise.Nodes(0).Nodes(0).Nodes(0)
+        FMain.PBSelectWorkout.PerformClick()
+        FMain.PBNext.PerformClick()
+        FMain.PBSave.PerformClick()
+        Assert.Empty(D.Said)
+        R = DBTable("Select Sets, Repetitions, Weight from History_Detail where History_Key = 3")
+        Assert.Equal("12 8 95", String.Join(" ", R.Rows(0).ItemArray))
     End Sub
 
     ' The settings grid's line of the exercise, as DataGridView shows it.
