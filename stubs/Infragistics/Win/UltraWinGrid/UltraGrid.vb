@@ -595,7 +595,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim nc As DataGridViewCell = MakeCell(c)
                 If retype OrElse nc.GetType() IsNot vc.GetType() Then
-                    c.Row.ViewRow.Cells(vc.ColumnIndex) = nc
+                    PutCell(c.Row.ViewRow, vc.ColumnIndex, nc)
                 Else
                     vc.Value = nc.Value
                     vc.ReadOnly = nc.ReadOnly
@@ -603,6 +603,20 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             Finally
                 mSettingDisplay = False
+            End Try
+        End Sub
+        ''' <summary>Puts a new cell in a line's slot (Mono's Cells(i) = cell inserts it beside the old one).</summary>
+        Private Sub PutCell(vr As DataGridViewRow, i As Integer, cell As DataGridViewCell)
+            Dim wasCurrent As Boolean = vr.Cells(i) Is CurrentCell
+            vr.Cells.RemoveAt(i)
+            vr.Cells.Insert(i, cell)
+            If Not wasCurrent Then Return
+            Dim was As Boolean = mBuilding
+            mBuilding = True
+            Try
+                CurrentCell = cell
+            Finally
+                mBuilding = was
             End Try
         End Sub
         Private Sub RetypeCurrent(c As UltraGridCell)
@@ -617,7 +631,7 @@ Namespace Infragistics.Win.UltraWinGrid
             mSettingDisplay = True
             mBuilding = True
             Try
-                c.Row.ViewRow.Cells(vc.ColumnIndex) = MakeCell(c)
+                PutCell(c.Row.ViewRow, vc.ColumnIndex, MakeCell(c))
                 If wasCurrent Then CurrentCell = c.Row.ViewRow.Cells(vc.ColumnIndex)
             Finally
                 mSettingDisplay = False
@@ -972,10 +986,12 @@ Namespace Infragistics.Win.UltraWinGrid
             If r IsNot Nothing AndAlso EventsOn Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(r))
         End Sub
 
-        ''' <summary>A click on a row's selector opens or closes its child rows.</summary>
-        Protected Overrides Sub OnRowHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
-            MyBase.OnRowHeaderMouseClick(e)
-            Dim r As UltraGridRow = RowAt(e.RowIndex)
+        ''' <summary>A click on a row's selector opens or closes its child rows (Mono's DataGridView raises no RowHeaderMouseClick).</summary>
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            Dim h As HitTestInfo = HitTest(e.X, e.Y)
+            If h.Type <> DataGridViewHitTestType.RowHeader Then Return
+            Dim r As UltraGridRow = RowAt(h.RowIndex)
             If r IsNot Nothing AndAlso r.ChildBands.Count > 0 Then r.Expanded = Not r.Expanded
         End Sub
 
