@@ -167,11 +167,11 @@ Partial Public Class FmMain
             U = U & CStr(R.Fields("Repetitions").Value)
             EnSets.Enabled = True : EnSets.ForeColor = Color.Black
             If IsDBNull(R.Fields("ASets").Value) Then
-                EnSets.Text = R.Fields("Sets").Value
+                EnSets.Value = R.Fields("Sets").Value
             Else
                 ' An actual value of 0 is treated as not recorded, so the prescribed value is
                 ' shown instead.
-                EnSets.Text = IIf(R.Fields("ASets").Value = 0, R.Fields("Sets").Value, R.Fields("ASets").Value)
+                EnSets.Value = IIf(R.Fields("ASets").Value = 0, R.Fields("Sets").Value, R.Fields("ASets").Value)
             End If
             If IsDBNull(R.Fields("ARepetitions").Value) Then
                 EnReps.Value = R.Fields("Repetitions").Value

@@ -176,7 +176,7 @@ Public Class ExerciseProgramTests
         Assert.Equal("A1ME12", N.Key)
         FMain.TRRExercise.ActiveNode = N
         N.Selected = True
-        FMain.EnSets.Value = 3
+        ' Sets left as shown (the planned 3): that is what is saved
         FMain.EnReps.Value = 8
         FMain.EnUse.Text = "90"
         FMain.PBSaveResults.PerformClick()
