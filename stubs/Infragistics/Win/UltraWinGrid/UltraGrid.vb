@@ -287,6 +287,13 @@ Namespace Infragistics.Win.UltraWinGrid
                 RaiseEvent BeforeRowUpdate(Me, e)
                 If e.Cancel Then Return False
             End If
+            EndRowEdit(r)
+            If EventsOn Then RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
+            ' What AfterRowUpdate writes into the row is committed with it.
+            EndRowEdit(r)
+            Return True
+        End Function
+        Private Sub EndRowEdit(r As UltraGridRow)
             If r.DataChanged AndAlso TypeOf r.ListObject Is IEditableObject Then
                 mAddingNew = True
                 Try
@@ -296,9 +303,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End Try
             End If
             r.DataChanged = False
-            If EventsOn Then RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
-            Return True
-        End Function
+        End Sub
 
 
         Public Property ActiveRow As UltraGridRow
@@ -590,7 +595,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Try
                 Dim nc As DataGridViewCell = MakeCell(c)
                 If retype OrElse nc.GetType() IsNot vc.GetType() Then
-                    c.Row.ViewRow.Cells(vc.ColumnIndex) = nc
+                    PutCell(c.Row.ViewRow, vc.ColumnIndex, nc)
                 Else
                     vc.Value = nc.Value
                     vc.ReadOnly = nc.ReadOnly
@@ -598,6 +603,20 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             Finally
                 mSettingDisplay = False
+            End Try
+        End Sub
+        ''' <summary>Puts a new cell in a line's slot (Mono's Cells(i) = cell inserts it beside the old one).</summary>
+        Private Sub PutCell(vr As DataGridViewRow, i As Integer, cell As DataGridViewCell)
+            Dim wasCurrent As Boolean = vr.Cells(i) Is CurrentCell
+            vr.Cells.RemoveAt(i)
+            vr.Cells.Insert(i, cell)
+            If Not wasCurrent Then Return
+            Dim was As Boolean = mBuilding
+            mBuilding = True
+            Try
+                CurrentCell = cell
+            Finally
+                mBuilding = was
             End Try
         End Sub
         Private Sub RetypeCurrent(c As UltraGridCell)
@@ -612,7 +631,7 @@ Namespace Infragistics.Win.UltraWinGrid
             mSettingDisplay = True
             mBuilding = True
             Try
-                c.Row.ViewRow.Cells(vc.ColumnIndex) = MakeCell(c)
+                PutCell(c.Row.ViewRow, vc.ColumnIndex, MakeCell(c))
                 If wasCurrent Then CurrentCell = c.Row.ViewRow.Cells(vc.ColumnIndex)
             Finally
                 mSettingDisplay = False
@@ -770,7 +789,10 @@ Namespace Infragistics.Win.UltraWinGrid
             fresh.DefaultCellStyle = vr.DefaultCellStyle.Clone()
             vr.DefaultCellStyle = New DataGridViewCellStyle
             BeginInvoke(New MethodInvoker(Sub()
-                                              If vr.Index >= 0 Then MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
+                                              If vr.Index < 0 Then Return
+                                              MyBase.Rows.Insert(If(EffectiveAddNew(rc.Band) = AllowAddNew.FixedAddRowOnTop, vr.Index, vr.Index + 1), fresh)
+                                              ' Mono keeps the current cell's address apart from the cell: a line put above moves the cell, not the address.
+                                              If CurrentCell IsNot Nothing Then SetCurrentCellAddressCore(CurrentCell.ColumnIndex, CurrentCell.RowIndex, False, False, False)
                                           End Sub))
             Return r
         End Function
@@ -807,13 +829,24 @@ Namespace Infragistics.Win.UltraWinGrid
                 mKeyRaised = Keys.None
                 Return
             End If
-            OnKeyDown(e)
+            RaiseKeyDown(e)
         End Sub
         Private mKeyRaised As Keys = Keys.None
+        Private mRaisingKey As Boolean
+        ''' <summary>Raises KeyDown; DataGridView.OnKeyDown then asks ProcessDataGridViewKey, which leaves the key to the caller.</summary>
+        Private Sub RaiseKeyDown(e As KeyEventArgs)
+            mRaisingKey = True
+            Try
+                OnKeyDown(e)
+            Finally
+                mRaisingKey = False
+            End Try
+        End Sub
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If mRaisingKey OrElse e.Handled Then Return e.Handled
             mKeyRaised = Keys.None
             If IsCurrentCellInEditMode Then
-                OnKeyDown(e)
+                RaiseKeyDown(e)
                 If e.Handled Then Return True
                 If MyBase.ProcessDataGridViewKey(e) Then Return True
                 mKeyRaised = e.KeyData
@@ -886,8 +919,9 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.OnCellEnter(e)
             If mBuilding Then Return
             Dim r As UltraGridRow = RowAt(e.RowIndex)
+            ' Another line (the add line too) takes the changes of the row left.
+            If r IsNot mActiveRow AndAlso mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged AndAlso Not mAddingNew Then UpdateRow(mActiveRow)
             If r IsNot Nothing AndAlso r IsNot mActiveRow Then
-                If mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged AndAlso Not mAddingNew Then UpdateRow(mActiveRow)
                 mActiveRow = r
                 mActiveCell = Nothing
                 If EventsOn Then RaiseEvent AfterRowActivate(Me, EventArgs.Empty)
@@ -916,6 +950,11 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             If r.DataChanged Then UpdateRow(r)
+        End Sub
+        ''' <summary>Leaving the grid ends the active row's edit too, unless the form set another UpdateMode.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            If Not mBuilding AndAlso Not mAddingNew AndAlso CInt(UpdateMode) = 0 AndAlso mActiveRow IsNot Nothing AndAlso mActiveRow.DataChanged Then UpdateRow(mActiveRow)
         End Sub
 
         ''' <summary>A check box toggled by click or space: CellChange, then the value goes to the object.</summary>
@@ -947,10 +986,12 @@ Namespace Infragistics.Win.UltraWinGrid
             If r IsNot Nothing AndAlso EventsOn Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(r))
         End Sub
 
-        ''' <summary>A click on a row's selector opens or closes its child rows.</summary>
-        Protected Overrides Sub OnRowHeaderMouseClick(e As DataGridViewCellMouseEventArgs)
-            MyBase.OnRowHeaderMouseClick(e)
-            Dim r As UltraGridRow = RowAt(e.RowIndex)
+        ''' <summary>A click on a row's selector opens or closes its child rows (Mono's DataGridView raises no RowHeaderMouseClick).</summary>
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            Dim h As HitTestInfo = HitTest(e.X, e.Y)
+            If h.Type <> DataGridViewHitTestType.RowHeader Then Return
+            Dim r As UltraGridRow = RowAt(h.RowIndex)
             If r IsNot Nothing AndAlso r.ChildBands.Count > 0 Then r.Expanded = Not r.Expanded
         End Sub
 
@@ -1110,7 +1151,7 @@ Namespace Infragistics.Win.UltraWinGrid
     Public Class CellUIElement
         Inherits UIElement
         Friend Sub New(parent As UIElement, cell As UltraGridCell)
-            MyBase.New(parent, cell, cell.Column, cell.Column.Header)
+            MyBase.New(parent, cell, cell.Column)
         End Sub
     End Class
 
