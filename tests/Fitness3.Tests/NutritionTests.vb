@@ -150,7 +150,7 @@ Public Class NutritionTests
         Assert.Empty(D.Said)
     End Sub
 
-    ' A food's nutrients show for its unit, and an edit is saved per 100 g.
+    ' A food's nutrients show for its first unit as it opens, and an edit is saved per 100 g.
     <Fact>
     Public Sub FoodNutrientsAreEditedAndSaved()
         Foods()
@@ -158,7 +158,6 @@ Public Class NutritionTests
         Dim F As New FmAddFood With {.FoodId = 1, .FoodCode = "U"}
         D.Drive.Enqueue(Safe(Sub(X As Form)
                                  Dim A As FmAddFood = X
-                                 A.GRAmount.ActiveRow = A.GRAmount.Rows(0)
                                  Shown = A.EnCalorie.Value
                                  A.EnCalorie.Value = 120
                                  A.PBOk.PerformClick()

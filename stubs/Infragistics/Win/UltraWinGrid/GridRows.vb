@@ -151,7 +151,10 @@ Namespace Infragistics.Win.UltraWinGrid
                 Load(False)
                 Return
             End If
+            Dim wasEmpty As Boolean = mRows.Count = 0
             Load(True)
+            ' The first object added to an empty top list becomes the active row (the list's current position).
+            If wasEmpty AndAlso mParent Is Nothing AndAlso e.ListChangedType = ListChangedType.ItemAdded Then mGrid.ActivateFirst()
             ' A reload that drops the active row's object (a refill, a delete) leaves no row active.
             If mGrid.ActiveRow IsNot Nothing AndAlso mGrid.ActiveRow.ParentCollection Is Me AndAlso Not mRows.Contains(mGrid.ActiveRow) Then mGrid.ActiveRow = Nothing
             mGrid.InvalidateView()

@@ -195,6 +195,11 @@ Namespace Infragistics.Win.UltraWinGrid
             InvalidateView()
         End Sub
 
+        ''' <summary>Makes the first top row active when none is.</summary>
+        Friend Sub ActivateFirst()
+            If mActiveRow Is Nothing AndAlso mRows IsNot Nothing AndAlso mRows.Count > 0 Then ActiveRow = mRows(0)
+        End Sub
+
         Private Sub BindChildBands(parent As UltraGridBand, list As IList, chain As List(Of PropertyDescriptor), ByRef count As Integer, hideNew As Boolean)
             If parent.HierarchicalLevel + 1 >= mLayout.MaxBandDepth Then Return
             Dim props As PropertyDescriptorCollection = ItemProperties(list, If(chain.Count = 0, Nothing, chain.ToArray()))
