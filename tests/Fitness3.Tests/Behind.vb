@@ -88,6 +88,18 @@ Friend Module Behind
         Return S
     End Function
 
+    ''' <summary>A licensed copy with modules 0, 15, 17, 18 on Env's database: the first user Pat Lee
+    ''' made, the main window shown and the client Ann Smith added.</summary>
+    Sub StartWithClient(ByVal Env As TestEnv, ByVal D As Dialogs)
+        Licensed(0, 15, 17, 18)
+        Settings(Env)
+        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
+        Start()
+        D.Drive.Enqueue(NewClient("Ann Smith"))
+        FMain.PBAdd.PerformClick()
+        Pump(Function() Not FMain.NoClient)
+    End Sub
+
     ''' <summary>Closes what a test opened without ending the process (FmMain ends it unless it logs
     ''' out) and the database.</summary>
     Sub Finish()

@@ -24,6 +24,19 @@ Friend Class Dialogs
         Next
     End Sub
 
+    ''' <summary>A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.</summary>
+    Public Failed As Exception
+    Public Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
+        Return Sub(F As Form)
+                   Try
+                       Act(F)
+                   Catch Ex As Exception
+                       Failed = Ex
+                       F.Dispose()
+                   End Try
+               End Sub
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Tick.Dispose()
     End Sub

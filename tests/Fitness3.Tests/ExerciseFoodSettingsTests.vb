@@ -6,13 +6,7 @@ Public Class ExerciseFoodSettingsTests
     Private ReadOnly D As New Dialogs
 
     Public Sub New()
-        Licensed(0, 15, 17, 18)
-        Settings(Env)
-        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
-        Start()
-        D.Drive.Enqueue(NewClient("Ann Smith"))
-        FMain.PBAdd.PerformClick()
-        Pump(Function() Not FMain.NoClient)
+        StartWithClient(Env, D)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -26,19 +20,6 @@ Public Class ExerciseFoodSettingsTests
         Return GetType(FmMain).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(FMain)
     End Function
 
-    ' A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.
-    Private Failed As Exception
-    Private Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
-        Return Sub(F As Form)
-                   Try
-                       Act(F)
-                   Catch Ex As Exception
-                       Failed = Ex
-                       F.Dispose()
-                   End Try
-               End Sub
-    End Function
-
     Private Shared Sub BenchPress()
         DBExecute("Insert into Exercise (Exercise_Counter, Exercise_Code, Exercise_Description, CommonName, Pectoral_Flag, Stretch_Flag, Module0) Values (12, 'E', 'Bench Press', 'Bench', True, False, True)")
         DBExecute("Insert into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, Sets, Repetitions, Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, Hold, Hold_Code, Rate, Rate2, Rate_Code) Values (12, 'E', 0, 3, 10, 1, 1, '100', 1, 30, 1, 0, 0, 0, 0, 0)")
@@ -48,7 +29,7 @@ Public Class ExerciseFoodSettingsTests
     <Fact>
     Public Sub FoodAddedAndReadBack()
         Dim F As New FmAddFood
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim A As FmAddFood = X
                             A.EnName.Text = "Oat bar"
                             A.CmCategory.SelectedIndex = 0
@@ -67,7 +48,7 @@ Public Class ExerciseFoodSettingsTests
                             A.PBOk.PerformClick()
                         End Sub))
         F.ShowDialog()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
         Dim R As DataTable = DBTable("Select FoodId, FoodCode, Description, GroupId, DefaultWeightId, DefaultWeightAmt from Food")
         Assert.Equal(1, R.Rows.Count)
@@ -79,7 +60,7 @@ Public Class ExerciseFoodSettingsTests
         Dim E As New FmAddFood
         E.FoodId = R.Rows(0)("FoodId")
         E.FoodCode = "U"
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim A As FmAddFood = X
                             Assert.Equal("Oat bar", A.EnName.Text)
                             Assert.Equal("bar", CType(A.CmWeight.SelectedItem, CWeight).Description)
@@ -88,7 +69,7 @@ Public Class ExerciseFoodSettingsTests
                             A.PBCancel.PerformClick()
                         End Sub))
         E.ShowDialog()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
     End Sub
 
@@ -171,7 +152,7 @@ Public Class ExerciseFoodSettingsTests
         Dim F As New FmEditExercise
         F.ExerciseCounter = 12
         F.ExerciseCode = "E"
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim E As FmEditExercise = X
                             Assert.Equal("E12", E.LExerciseNumber.Text)
                             Assert.Equal("Bench Press", E.EnName.Text)
@@ -184,7 +165,7 @@ Public Class ExerciseFoodSettingsTests
                             E.PBCancel.PerformClick()
                         End Sub))
         F.ShowDialog()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
     End Sub
 End Class

@@ -7,13 +7,7 @@ Public Class ExerciseProgramTests
     Private ReadOnly D As New Dialogs
 
     Public Sub New()
-        Licensed(0, 15, 17, 18)
-        Settings(Env)
-        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
-        Start()
-        D.Drive.Enqueue(NewClient("Ann Smith"))
-        FMain.PBAdd.PerformClick()
-        Pump(Function() Not FMain.NoClient)
+        StartWithClient(Env, D)
     End Sub
 
     ' The main window asks whether to save a changed program as it closes: D answers it.
@@ -22,19 +16,6 @@ Public Class ExerciseProgramTests
         D.Dispose()
         Env.Dispose()
     End Sub
-
-    ' A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.
-    Private Failed As Exception
-    Private Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
-        Return Sub(F As Form)
-                   Try
-                       Act(F)
-                   Catch Ex As Exception
-                       Failed = Ex
-                       F.Dispose()
-                   End Try
-               End Sub
-    End Function
 
     ' Keys as the message loop hands them on: WM_KEYDOWN (after PreProcessMessage), WM_CHAR for a
     ' character, to the grid's editor while it edits, else to the grid.
@@ -72,7 +53,7 @@ Public Class ExerciseProgramTests
     <Fact>
     Public Sub NormsTypedAndSaved()
         Dim F As New FmNorms With {.TestId = 2, .TestCode = "E", .TestName = "Weight"}
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim N As FmNorms = X
                             Dim G = N.GRNorms
                             For Each Norm In {"20 29 25 200 180", "20 29 50 180 160", "20 29 75 160 140"}
@@ -85,7 +66,7 @@ Public Class ExerciseProgramTests
                             N.PBOk.PerformClick()
                         End Sub))
         F.ShowDialog()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
         Dim R As DataTable = DBTable("Select StartAge, EndAge, Percent, MaleValue, FemaleValue from TestNorms where TestId = 2 and TestCode = 'E' order by Percent")
         Assert.Equal({"20 29 25 200 180", "20 29 50 180 160", "20 29 75 160 140"},
@@ -159,9 +140,9 @@ Public Class ExerciseProgramTests
         Dim Ex As CExercise = CType(Line(G).Tag, Infragistics.Win.UltraWinGrid.UltraGridRow).ListObject
         Assert.Equal(15S, Ex.Sets)
         Assert.Equal("Bench|15|10|repetitions", Texts(Line(G)))
-        D.Drive.Enqueue(Safe(Sub(X As Form) CType(X, FmPyramids).PBOk.PerformClick()))
+        D.Drive.Enqueue(D.Safe(Sub(X As Form) CType(X, FmPyramids).PBOk.PerformClick()))
         FMain.PBPyramid.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Application.DoEvents()
         Assert.True(Ex.HasPyramids)
         Assert.Equal("Bench|PYR|PYR|repetitions", Texts(Line(G)))
@@ -193,7 +174,7 @@ Public Class ExerciseProgramTests
     <Fact>
     Public Sub StandardProtocolEdited()
         Dim F As New FmAddProtocol With {.ProtocolId = 1}
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim A As FmAddProtocol = X
                             Assert.Equal("Standard", A.EnName.Text)
                             Assert.True(A.RBAllTests.Checked)
@@ -203,7 +184,7 @@ Public Class ExerciseProgramTests
                             A.PBOk.PerformClick()
                         End Sub))
         F.ShowDialog()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
         Assert.Equal("Standard S Your results", String.Join(" ", DBTable("Select Description, ReportType, Description2 from TestProtocols where ProtocolId = 1").Rows(0).ItemArray))
         Assert.Equal(1, DBTable("Select TestId from TestProtocolTests where ProtocolId = 1").Rows.Count)
@@ -230,7 +211,7 @@ Public Class ExerciseProgramTests
     <Fact>
     Public Sub CalculatorsComputeOnShippedDatabase()
         Dim Answer As String = ""
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim M As FmMETCalc = X
                             M.EnWeight.Text = "150"
                             M.CmWeightUnits.SelectedIndex = 0
@@ -244,11 +225,11 @@ Public Class ExerciseProgramTests
                             M.Close()
                         End Sub))
         FMain.ABMetCalc.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         ' 10 METs x 3.5 x 68.04 kg / 200 x 30 minutes
         Assert.Equal("357.2 kcals", Answer)
         Dim General = CType(FMain.ABCalculators.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = "General"), ToolStripMenuItem)
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                             Dim C As FmCalculator = X
                             Dim Area = C.GCalc.ClientArea.Controls
                             Area("EnField0").Text = "80"
@@ -261,7 +242,7 @@ Public Class ExerciseProgramTests
                             C.Close()
                         End Sub))
         General.DropDownItems.Cast(Of ToolStripItem).First(Function(I) I.Text = "Lean Body Mass").PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         ' 0.407 x 80 kg + 0.267 x 180 cm - 19.2 = 61.42 kg
         Assert.Equal("135.41 lbs", Answer)
         Assert.Empty(D.Said)

@@ -6,13 +6,7 @@ Public Class MainWindowTests
     Private ReadOnly D As New Dialogs
 
     Public Sub New()
-        Licensed(0, 15, 17, 18)
-        Settings(Env)
-        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
-        Start()
-        D.Drive.Enqueue(NewClient("Ann Smith"))
-        FMain.PBAdd.PerformClick()
-        Pump(Function() Not FMain.NoClient)
+        StartWithClient(Env, D)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -6,13 +6,7 @@ Public Class NutritionTests
     Private ReadOnly D As New Dialogs
 
     Public Sub New()
-        Licensed(0, 15, 17, 18)
-        Settings(Env)
-        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
-        Start()
-        D.Drive.Enqueue(NewClient("Ann Smith"))
-        FMain.PBAdd.PerformClick()
-        Pump(Function() Not FMain.NoClient)
+        StartWithClient(Env, D)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -20,19 +14,6 @@ Public Class NutritionTests
         Finish()
         Env.Dispose()
     End Sub
-
-    ' A drive whose failure closes the dialog (kept in Failed) rather than leaving it open.
-    Private Failed As Exception
-    Private Function Safe(ByVal Act As Action(Of Form)) As Action(Of Form)
-        Return Sub(F As Form)
-                   Try
-                       Act(F)
-                   Catch Ex As Exception
-                       Failed = Ex
-                       F.Dispose()
-                   End Try
-               End Sub
-    End Function
 
     ' Two user foods (per 100 g: 208 kcal, 204 fat, 205 carbs, 203 protein) and a recipe of one bowl
     ' holding 2 cups of the second.
@@ -57,7 +38,7 @@ Public Class NutritionTests
         FMain.RBActivityModerate.Checked = True
         FMain.RBLoseAmount.Checked = True
         For Each W As String() In {New String() {"180", "0", "-14"}, New String() {"80", "1", "0"}}
-            D.Drive.Enqueue(Safe(Sub(X As Form)
+            D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                      Dim A As FmAddWeight = X
                                      A.EnWeight.Text = W(0)
                                      A.EnTarget.Text = W(0)
@@ -66,7 +47,7 @@ Public Class NutritionTests
                                      A.PBOk.PerformClick()
                                  End Sub))
             FMain.PBAddWeight.PerformClick()
-            If Failed IsNot Nothing Then Throw Failed
+            If D.Failed IsNot Nothing Then Throw D.Failed
         Next
         Assert.Equal({"lbs", "kg"}, Texts(FMain.GRWeight.Rows, "Description"))
         Assert.Contains("current weight of 176.4 lbs", FMain.LRecom5.Text)
@@ -80,7 +61,7 @@ Public Class NutritionTests
     Public Sub DietHistoryAndMealPlansKeepTheirFoods()
         Foods()
         Dim Breakfast As String() = Nothing, Shown As String() = Nothing, Tabs As Integer, Cal As String = Nothing, Fiber As String = Nothing, FiberColor As Color
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Dim P As FmAddPlan = X
                                  P.PBSearch.PerformClick()
                                  For I As Integer = 0 To 1
@@ -99,10 +80,10 @@ Public Class NutritionTests
         FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
         Application.DoEvents()
         FMain.PBHisAddPlan.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal(4, DBTable("Select * from PlanFood where PlanCode = 'H' and ClientId = ?", FMain.Client.ClientId).Rows.Count)
 
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Dim P As FmAddPlan = X
                                  Tabs = P.TBDays.Tabs.Count
                                  Breakfast = Texts(P.GRPlan.Rows(0).ChildBands(0).Rows, "GRDescription")
@@ -116,7 +97,7 @@ Public Class NutritionTests
                              End Sub))
         FMain.GRHistoryList.ActiveRow = FMain.GRHistoryList.Rows(0)
         FMain.PBHisEditPlan.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal(2, Tabs)
         Assert.Equal({"Apple", "Milk", "Porridge"}, Breakfast)
         Assert.Contains("Porridge", Shown)
@@ -125,8 +106,8 @@ Public Class NutritionTests
         Assert.Equal("0 (38) g", Fiber)
         Assert.Equal(Color.Red, FiberColor)
 
-        D.Drive.Enqueue(Safe(Sub(L As Form)
-                                 D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(L As Form)
+                                 D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                                           Dim P As FmAddPlan = X
                                                           P.EnPlan.Text = "Milk Day"
                                                           P.PBSearch.PerformClick()
@@ -138,7 +119,7 @@ Public Class NutritionTests
                                  L.Close()
                              End Sub))
         FMain.ABMealPlans.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
         Application.DoEvents()
         FMain.LBPlans.SelectedItem = "Milk Day"
@@ -156,14 +137,14 @@ Public Class NutritionTests
         Foods()
         Dim Shown As Decimal
         Dim F As New FmAddFood With {.FoodId = 1, .FoodCode = "U"}
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Dim A As FmAddFood = X
                                  Shown = A.EnCalorie.Value
                                  A.EnCalorie.Value = 120
                                  A.PBOk.PerformClick()
                              End Sub))
         F.ShowDialog(FMain)
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal(100D, Shown)
         Assert.Equal(60.0, CDbl(DBTable("Select [Value] from FoodNutDef where FoodId = 1 and FoodCode = 'U' and NutId = 208").Rows(0)(0)))
         Assert.Empty(D.Said)
@@ -173,7 +154,7 @@ Public Class NutritionTests
     <Fact>
     Public Sub NutritionDefaultsOpenAndSave()
         Dim Group As String = Nothing, Nuts As String() = Nothing
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Dim N As FmNutParams = X
                                  Group = N.CmGroup.Text
                                  Nuts = Texts(N.GRNut.Rows, "Description")
@@ -182,7 +163,7 @@ Public Class NutritionTests
                                  N.PBOk.PerformClick()
                              End Sub))
         FMain.ABNutDefaults.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal("Male (19 - 50 years old) ", Group)
         Assert.Equal({"Fiber", "Saturated Fat", "Cholesterol", "Sodium"}, Nuts)
         Assert.Equal({"Do you wish to save before exiting?"}, D.Said)
@@ -194,7 +175,7 @@ Public Class NutritionTests
     Public Sub CustomActivityLevelIsSaved()
         FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(4)
         Application.DoEvents()
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Dim A As FmActivity = X
                                  A.EnDays.Value = 2
                                  For Each R As Infragistics.Win.UltraWinGrid.UltraGridRow In A.GRActivity.Rows
@@ -205,7 +186,7 @@ Public Class NutritionTests
                                  A.PBOk.PerformClick()
                              End Sub))
         FMain.PBCustomActivity.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Empty(D.Said)
         Assert.Equal(12, DBTable("Select * from ClientActivity where ClientId = ?", FMain.Client.ClientId).Rows.Count)
         Assert.Equal("C", DBTable("Select ActivityLevelCode from Client where ClientId = ?", FMain.Client.ClientId).Rows(0)(0))
@@ -217,12 +198,12 @@ Public Class NutritionTests
     Public Sub GoalsOpenCleanly()
         DBExecute("Insert into Goals (GoalId, GoalCode, Description, Deleted, [Module]) Values (1, 'U', 'Lose weight', False, 0)")
         Dim Goals As Integer
-        D.Drive.Enqueue(Safe(Sub(X As Form)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
                                  Goals = CType(X, FmGoals).TRGoals.Nodes.Count
                                  X.Close()
                              End Sub))
         FMain.ABGoals.PerformClick()
-        If Failed IsNot Nothing Then Throw Failed
+        If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal(1, Goals)
         Assert.Empty(D.Said)
     End Sub
