@@ -3,8 +3,8 @@ Partial Public Class FmActivityLog
     Private Sub FmActivityLog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Day of month backed off to the 1st, so the start date defaults to the first of this
         ' month; on the 17th it moves back 16 days.
-        EnStart.Text = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, Now(), FirstDayOfWeek.Sunday) * -1 + 1, Now())
-        EnEnd.Text = Now()
+        EnStart.Value = DateAdd(DateInterval.Day, DatePart(DateInterval.Day, Now(), FirstDayOfWeek.Sunday) * -1 + 1, Now())
+        EnEnd.Value = Now()
     End Sub
 
     Private Sub PBDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBDone.Click

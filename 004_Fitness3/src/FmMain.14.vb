@@ -42,7 +42,7 @@ Partial Public Class FmMain
                     If CShort(DsPlans.Fields("Description").Value.substring(0, 4)) >= CShort(LRecom0.Text.Substring(0, 4)) Then
                         ' Step back from the first plan at or above the recommended prefix and
                         ' list the earlier plans that share one prefix, then step forward again.
-                        If Not DsPlans.BOF Then
+                        If DsPlans.RowValue > 0 Then
                             i = 0
                             DsPlans.MovePrevious()
                             If DsPlans.BOF Then DsPlans.MoveNext()
