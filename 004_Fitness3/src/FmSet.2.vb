@@ -264,10 +264,10 @@ Partial Friend Class FmSet
         EnRepetitions.Text = GetReg(S, Value)
 
         S = "WPercent" : Value = "25"
-        EnWeightPercent.Text = GetReg(S, Value)
+        EnWeightPercent.Value = GetReg(S, Value)
 
         S = "RPercent" : Value = "0"
-        EnRepPercent.Text = GetReg(S, Value)
+        EnRepPercent.Value = GetReg(S, Value)
 
         Value = "RAction" : S = "C"
         Select Case GetReg(Value, S)

@@ -119,7 +119,7 @@ Public Class FmItems
         If Not (Item Is Nothing) Then
             EnName.Text = Item.Name
             EnFee.Text = Item.CancelFee
-            EnDuration.Text = Item.Duration
+            EnDuration.Value = Item.Duration
             CmColor.Value = Item.CalendarColor
             If Item.ItemCode = "S" Then
                 RBSession.Checked = True

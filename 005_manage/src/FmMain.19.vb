@@ -170,7 +170,7 @@ DONE:
                                 DR("Time") = Format(App1.StartDateTime, "hh:mm tt")
                                 DR("Session Name") = App1.SessionName
                                 DR("Status") = App1.AppointmentStatusText(Client.ClientId)
-                                DR("DateSort") = Format(App1.StartDateTime, "yyyyMMddhhmm")
+                                DR("DateSort") = Format(App1.StartDateTime, "yyyyMMddHHmm")
                                 GRClientScheduleGridData.Rows.Add(DR)
                                 ' Rows.Find only works when the summary table has Session Name as
                                 ' its primary key.
