@@ -291,6 +291,7 @@ Partial Public Class FmMain
 			RS1.MoveNext()
 		End While
 		RS1.Close()
+		RS2.Close()
 
 		' This pass must run after the item pass. It finds each item code through the
 		' AppointmentData rows that pass inserts.

@@ -226,11 +226,17 @@ Namespace Global.System.Data.OleDb
             Dim first = w(0)
             IsDdl = first = "ALTER" OrElse first = "DROP" OrElse first = "CREATE"
             If first = "SELECT" Then
-                Dim depth = 0, into = -1, from = -1
-                For n = 0 To sig.Count - 1
+                Dim depth = 0, into = -1, from = -1, item = If(w(1) = "DISTINCT" OrElse w(1) = "DISTINCTROW", 2, 1), expr = 1000
+                If w(item) = "TOP" Then item += If(w(item + 2) = "PERCENT", 3, 2)
+                For n = 0 To sig.Count
                     Dim x = w(n)
                     If x = "(" Then depth += 1
                     If x = ")" Then depth -= 1
+                    ' Jet names each select-list expression without an alias Expr1000, Expr1001, ... in order.
+                    If depth = 0 AndAlso into < 0 AndAlso n > item AndAlso (x = "," OrElse x = "INTO" OrElse x = "FROM" OrElse x = "") Then
+                        If Not Named(sig, item, n) Then Toks(sig(n - 1)).Text &= " AS Expr" & expr : expr += 1
+                        item = n + 1
+                    End If
                     If depth = 0 AndAlso x = "INTO" AndAlso into < 0 Then into = n
                     If depth = 0 AndAlso x = "FROM" Then from = n : Exit For
                 Next
@@ -280,6 +286,14 @@ Namespace Global.System.Data.OleDb
                 Next
             End If
         End Sub
+
+        ' A select-list item (tokens a to b-1) Jet names by itself: a column, T.Column, * or one with an alias.
+        Private Function Named(ByVal sig As List(Of Integer), ByVal a As Integer, ByVal b As Integer) As Boolean
+            Dim name = Function(i As Integer) Orig(sig(i)).Kind = K.Ident OrElse Orig(sig(i)).Kind = K.Bracket OrElse Orig(sig(i)).Text = "*"
+            If b - a = 1 Then Return name(a)
+            If b - a = 3 AndAlso Orig(sig(a + 1)).Text = "." Then Return name(a) AndAlso name(a + 2)
+            Return b - a > 2 AndAlso Orig(sig(b - 2)).Upper() = "AS"
+        End Function
 
         Private Function IsValue(ByVal i As Integer) As Boolean
             Return Orig(i).Kind = K.Str OrElse Orig(i).Kind = K.Param
