@@ -183,9 +183,9 @@ L0:
 
         If Not RS.EOF Then
             PName = RS.Fields("Description").Value
-            ' InStr is 1-based and Substring is 0-based, so one character after "|" is also
-            ' skipped. For example, "Logo| clinic" gives "clinic.cmp".
-            PName = PName.Substring(InStr(PName, "|") + 1) & ".cmp"
+            ' InStr is 1-based, so Substring(InStr) starts just after the "|". For example,
+            ' "Logo|clinic" gives "clinic.cmp".
+            PName = PName.Substring(InStr(PName, "|")) & ".cmp"
 
             Try
                 RI = CL.Load(PicPath & PName)

@@ -377,17 +377,54 @@ Namespace TXTextControl
                 AddHandler document.BeginPrint, Sub() Jobs(document) = New PrintJob
                 AddHandler document.PrintPage, AddressOf PrintPage
             End If
+            ' Mono sends a print to a file to the printer as well: such a print is only drawn.
+            If Mono AndAlso document.PrinterSettings.PrintToFile Then
+                document.PrintController = New PreviewPrintController
+            ElseIf Mono AndAlso Not document.PrintController.IsPreview AndAlso Not TypeOf document.PrintController Is PrinterScale Then
+                document.PrintController = New PrinterScale(document.PrintController)
+            End If
             document.Print()
         End Sub
+
+        ''' <summary>
+        ''' Mono's printer (not preview) Graphics places and sizes strings at 100/72 of what is
+        ''' asked and heeds only the transform for them, while pictures and lines follow the page
+        ''' unit: each page gets a 72/100 transform with points as unit, so all that the document's
+        ''' handlers draw lands where they ask.
+        ''' </summary>
+        Private Class PrinterScale
+            Inherits PrintController
+            Private ReadOnly Inner As PrintController
+
+            Public Sub New(ByVal Inner As PrintController)
+                Me.Inner = Inner
+            End Sub
+
+            Public Overrides Sub OnStartPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
+                Inner.OnStartPrint(document, e)
+            End Sub
+
+            Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+                Dim G As Graphics = Inner.OnStartPage(document, e)
+                G.PageUnit = GraphicsUnit.Point
+                G.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
+                Return G
+            End Function
+
+            Public Overrides Sub OnEndPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs)
+                Inner.OnEndPage(document, e)
+            End Sub
+
+            Public Overrides Sub OnEndPrint(ByVal document As PrintDocument, ByVal e As PrintEventArgs)
+                Inner.OnEndPrint(document, e)
+            End Sub
+        End Class
 
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             Dim Job As PrintJob = Jobs(CType(sender, PrintDocument))
             Dim Area As Rectangle = e.MarginBounds
             If Job.Lines Is Nothing Then Job.Lines = Layout(Measure, Area.Width)
             Dim Sink = TryCast(TryCast(e, IServiceProvider)?.GetService(GetType(Action(Of String, Font, Color, RectangleF))), Action(Of String, Font, Color, RectangleF))
-            ' Mono's printer (not preview) Graphics places and sizes strings at 100/72 of what is
-            ' asked, ignoring the transform: such strings are asked for at 72/100.
-            Dim Scaled As Boolean = Mono AndAlso Not TypeOf CType(sender, PrintDocument).PrintController Is PreviewPrintController
             Dim Y As Single = Area.Top
             Do While Job.Index < Job.Lines.Count
                 Dim L As Line = Job.Lines(Job.Index)
@@ -397,10 +434,6 @@ Namespace TXTextControl
                     Dim At As New PointF(Area.Left + L.X(I), Y + L.Ascent - P.Ascent)
                     If Sink IsNot Nothing Then
                         If P.Text.Trim() <> "" Then Sink(P.Text, P.Font, P.Color, New RectangleF(At, New SizeF(P.Width, L.Height)))
-                    ElseIf Scaled Then
-                        Using F As New Font(P.Font.FontFamily, P.Font.SizeInPoints * 0.72F, P.Font.Style), B As New SolidBrush(P.Color)
-                            e.Graphics.DrawString(P.Text, F, B, At.X * 0.72F, At.Y * 0.72F, Fmt)
-                        End Using
                     Else
                         Using B As New SolidBrush(P.Color)
                             e.Graphics.DrawString(P.Text, P.Font, B, At, Fmt)

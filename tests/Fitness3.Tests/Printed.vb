@@ -34,20 +34,27 @@ Friend Module Printed
         End Using
     End Function
 
-    ''' <summary>The text of the first PDF the printer writes from Since on (waits up to 30 s).</summary>
-    Function PrintedText(ByVal Since As Date) As String
+    ''' <summary>The first PDF the printer writes from Since on (waits up to Tenths tenths of a second); Nothing if none.</summary>
+    Function PrintedFile(ByVal Since As Date, Optional ByVal Tenths As Integer = 300) As String
         Dim User As String = Environment.UserName
         Dim Dir As String = Path.Combine(File.ReadAllLines("/etc/passwd").First(Function(L) L.StartsWith(User & ":")).Split(":"c)(5), "PDF")
-        For I As Integer = 1 To 300
+        For I As Integer = 1 To Tenths
             If Directory.Exists(Dir) Then
                 Dim F As String = Directory.GetFiles(Dir, "*.pdf").FirstOrDefault(Function(X) File.GetLastWriteTime(X) >= Since AndAlso New FileInfo(X).Length > 0)
                 If F IsNot Nothing Then
                     Threading.Thread.Sleep(500)
-                    Return PdfText(F)
+                    Return F
                 End If
             End If
             Threading.Thread.Sleep(100)
         Next
-        Throw New TimeoutException("nothing printed to " & Dir)
+        Return Nothing
+    End Function
+
+    ''' <summary>The text of the first PDF the printer writes from Since on (waits up to 30 s).</summary>
+    Function PrintedText(ByVal Since As Date) As String
+        Dim F As String = PrintedFile(Since)
+        If F Is Nothing Then Throw New TimeoutException("nothing printed to ~/PDF")
+        Return PdfText(F)
     End Function
 End Module
