@@ -55,6 +55,8 @@ Friend Class FmProgress
 	End Sub
 
 	Private Sub Client_SendCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles Client.SendCompleted
+		' Mono's MailMessage.Dispose leaves its attachments' files open (a second e-mail of the form could not rewrite it).
+		Message.Attachments.Dispose()
 		Message.Dispose()
 		If e.Error IsNot Nothing Then
 			MsgBox("The email could not be sent. " & e.Error.Message, MsgBoxStyle.OkOnly, Security.Title)
