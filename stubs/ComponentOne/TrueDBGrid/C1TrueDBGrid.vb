@@ -525,6 +525,17 @@ Namespace C1.Win.C1TrueDBGrid
             Quiet = False
         End Sub
 
+        ''' <summary>A click on a record selector makes its row the current row as well (Mono's
+        ''' DataGridView only selects it); the current column stays if shown, else the first one shown.</summary>
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Dim Hit As HitTestInfo = HitTest(e.X, e.Y)
+            If Hit.Type <> DataGridViewHitTestType.RowHeader Then Return
+            Dim C As DataGridViewColumn = If(CurrentCell IsNot Nothing AndAlso CurrentCell.OwningColumn.Visible, CurrentCell.OwningColumn,
+                MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(X) X.Visible).OrderBy(Function(X) X.DisplayIndex).FirstOrDefault())
+            If C IsNot Nothing Then SetCurrentCellAddressCore(C.Index, Hit.RowIndex, False, True, True)
+        End Sub
+
         Protected Overrides Sub OnSelectionChanged(ByVal e As EventArgs)
             MyBase.OnSelectionChanged(e)
             If Quiet Then Return
