@@ -300,7 +300,7 @@ Namespace Infragistics.Win.UltraWinEditors
         Implements ISupportInitialize
         Public Event ValueChanged As EventHandler
         Public Event EditorSpinButtonClick As SpinButtonClickEventHandler
-        Private ReadOnly mPicker As New DateTimePicker With {.Dock = DockStyle.Fill}
+        Private ReadOnly mPicker As New TypedPicker With {.Dock = DockStyle.Fill}
         Private ReadOnly mButtons As New EditorButtonsCollection
         Private mSpin As SpinBox
         Private mMask As String
@@ -398,6 +398,20 @@ Namespace Infragistics.Win.UltraWinEditors
             Controls.Add(mSpin)
             mPicker.BringToFront()
         End Sub
+
+        ''' <summary>Takes a typed date as the real editor does: Mono's picker selects no part when tabbed
+        ''' into (digits are lost) and drops a separator; here both go on to the next part.</summary>
+        Private Class TypedPicker
+            Inherits DateTimePicker
+            Protected Overrides Sub OnGotFocus(e As EventArgs)
+                MyBase.OnGotFocus(e)
+                OnKeyDown(New KeyEventArgs(Keys.Right))
+            End Sub
+            Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+                MyBase.OnKeyPress(e)
+                If "/-.:".IndexOf(e.KeyChar) >= 0 Then OnKeyDown(New KeyEventArgs(Keys.Right))
+            End Sub
+        End Class
 
         ''' <summary>An up and a down arrow; a click on either half raises Spin.</summary>
         Private Class SpinBox
