@@ -194,7 +194,7 @@ Namespace Infragistics.UltraChart.Resources.Appearance
             Return Not _excluded.Exists(Function(n) String.Equals(n, columnName, StringComparison.OrdinalIgnoreCase))
         End Function
 
-        ''' <summary>Labels for the included columns, in their order.</summary>
+        ''' <summary>Labels for the charted (numeric) columns, in their order.</summary>
         Public Sub SetColumnLabels(ByVal labels As String())
             ColumnLabels = New List(Of String)(If(labels, New String() {}))
             If Owner IsNot Nothing Then Owner.Invalidate()

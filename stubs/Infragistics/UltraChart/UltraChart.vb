@@ -109,7 +109,7 @@ Namespace Infragistics.Win.UltraWinChart
                     Dim v As Object = p.GetValue(items(0))
                     isNum = v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso IsNumericType(v.GetType())
                 End If
-                Dim label As String = If(i < Data.ColumnLabels.Count, Data.ColumnLabels(i), p.Name)
+                Dim label As String = If(numeric.Count < Data.ColumnLabels.Count, Data.ColumnLabels(numeric.Count), p.Name)
                 If isNum Then
                     numeric.Add(p)
                     t.ColumnLabels.Add(label)
