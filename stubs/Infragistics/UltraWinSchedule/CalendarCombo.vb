@@ -169,6 +169,9 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Private Sub DropDown(ByVal sender As Object, ByVal e As EventArgs)
             Dim cal As New MonthCalendar()
+            ' Mono draws the days with LineLimit in cells lower than libgdiplus's line, so it drew none.
+            Dim sf = TryCast(GetType(MonthCalendar).GetField("centered_format", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(cal), Drawing.StringFormat)
+            If sf IsNot Nothing Then sf.FormatFlags = sf.FormatFlags And Not Drawing.StringFormatFlags.LineLimit
             cal.MaxSelectionCount = 1
             If _value IsNot Nothing Then cal.SetDate(CDate(_value))
             Dim host As New ToolStripControlHost(cal)

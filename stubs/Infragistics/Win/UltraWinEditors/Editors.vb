@@ -403,13 +403,25 @@ Namespace Infragistics.Win.UltraWinEditors
         ''' into (digits are lost) and drops a separator; here both go on to the next part.</summary>
         Private Class TypedPicker
             Inherits DateTimePicker
+            Public Sub New()
+                ' Mono's drop-down calendar draws day names and numbers with LineLimit in cells lower than
+                ' libgdiplus's line (DejaVu Sans), so it drew none: the line limit goes.
+                Dim f = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim cal = GetType(DateTimePicker).GetField("month_calendar", f)?.GetValue(Me)
+                Dim sf = TryCast(GetType(MonthCalendar).GetField("centered_format", f)?.GetValue(cal), Drawing.StringFormat)
+                If sf IsNot Nothing Then sf.FormatFlags = sf.FormatFlags And Not Drawing.StringFormatFlags.LineLimit
+            End Sub
             Protected Overrides Sub OnGotFocus(e As EventArgs)
                 MyBase.OnGotFocus(e)
                 OnKeyDown(New KeyEventArgs(Keys.Right))
             End Sub
             Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
                 MyBase.OnKeyPress(e)
-                If "/-.:".IndexOf(e.KeyChar) >= 0 Then OnKeyDown(New KeyEventArgs(Keys.Right))
+                If "/-.: ".IndexOf(e.KeyChar) >= 0 Then OnKeyDown(New KeyEventArgs(Keys.Right))
+                ' Mono's picker takes no letter for AM/PM: A and P set the half of the day.
+                If Format <> DateTimePickerFormat.Custom OrElse Not CustomFormat.EndsWith("tt") Then Return
+                If Char.ToUpper(e.KeyChar) = "P"c AndAlso Value.Hour < 12 Then Value = Value.AddHours(12)
+                If Char.ToUpper(e.KeyChar) = "A"c AndAlso Value.Hour >= 12 Then Value = Value.AddHours(-12)
             End Sub
         End Class
 

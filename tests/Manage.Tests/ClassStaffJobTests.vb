@@ -1,0 +1,44 @@
+Imports Infragistics.Win.UltraWinEditors
+Imports Xunit
+
+' The date and time editors of Add/Edit Appointment and Class Schedule as a user works them.
+Public Class ClassStaffJobTests
+
+    <Fact>
+    Public Sub TheDateEditorsDropDownCalendarShowsItsDays()
+        Using E As New UltraDateTimeEditor With {.MaskInput = "{date}"}
+            Dim P = E.Controls.OfType(Of DateTimePicker)().First()
+            Dim Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim Cal = CType(GetType(DateTimePicker).GetField("month_calendar", Hidden).GetValue(P), MonthCalendar)
+            Using B As New Bitmap(Cal.Width, Cal.Height), G = Graphics.FromImage(B)
+                G.Clear(Color.White)
+                ' Mono's own drawing of the drop-down (what its Paint handler calls).
+                GetType(MonthCalendar).GetMethod("Draw", Hidden).Invoke(Cal, {New Rectangle(Point.Empty, Cal.Size), G})
+                ' Below the title bar: day names and numbers in dark text.
+                Dim Dark = 0
+                For Y = 40 To Cal.Height - 25
+                    For X = 0 To Cal.Width - 1
+                        If B.GetPixel(X, Y).GetBrightness() < 0.3 Then Dark += 1
+                    Next
+                Next
+                Assert.True(Dark > 400, Dark & " dark pixels")
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnAfternoonTimeTypedInTheTimeEditorIsTaken()
+        Using F As New Form, E As New UltraDateTimeEditor With {.MaskInput = "{time}"}
+            F.Controls.Add(E)
+            F.Show()
+            Application.DoEvents()
+            E.Value = #10:00:00 AM#
+            Dim P = E.Controls.OfType(Of DateTimePicker)().First()
+            For Each C In "6:30 PM"
+                Dialogs.Raise(P, "OnKeyPress", New KeyPressEventArgs(C))
+            Next
+            Assert.Equal(New TimeSpan(18, 30, 0), CDate(E.Value).TimeOfDay)
+        End Using
+    End Sub
+
+End Class
