@@ -152,7 +152,7 @@ Partial Public Class FmMain
 
     End Function
 
-    Private Sub PrintInvoice(ByVal INumber As Long, Optional ByVal Paid As Boolean = False, Optional ByVal Tendered As Double = -1)
+    Private Sub PrintInvoice(ByVal INumber As Long, Optional ByVal Paid As Boolean = False, Optional ByVal Tendered As Double = -1, Optional ByVal PaymentCode As String = "", Optional ByVal CheckNumber As String = "")
 
         '-Declares objects.
         Dim RPT As New CReport
@@ -179,6 +179,8 @@ Partial Public Class FmMain
         RPT.InvoiceNumber = INumber
         RPT.Paid = Paid
         RPT.Tendered = Tendered
+        RPT.PaymentCode = PaymentCode
+        RPT.CheckNumber = CheckNumber
 
         '-Gets the generated report and saves it to Sec.
         Sec = RPT.GetReport

@@ -96,7 +96,7 @@ Partial Public Class FmMain
                 Return
             Else
                 If Me.CBRegDup.Checked Then
-                    PrintInvoice(InvoiceId, True, CDbl(EnRegPaid.Value))
+                    PrintInvoice(InvoiceId, True, CDbl(EnRegPaid.Value), PmtCode, EnCheckNumber.Text)
                 End If
             End If
         End If
