@@ -99,7 +99,7 @@ Friend Class FmToDo
 				' descriptions, the earliest row in ListOrder is deleted.
 				DsToDo.MoveFirst()
 				
-				DsToDo.Find("Description = '" & LBToDo.SelectedItem & "'")
+				DsToDo.FindandMove("Description = '" & Replace(LBToDo.SelectedItem, "'", "''") & "'")
 				
 				sql = "Delete from ToDoList where ListId = " & DsToDo.Fields("ListId").Value
 				

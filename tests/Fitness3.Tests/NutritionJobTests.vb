@@ -1,0 +1,33 @@
+' Jobs of the nutrition, client and to-do parts worked from the main window of a fresh database.
+Public Class NutritionJobTests
+    Implements IDisposable
+    Private ReadOnly Env As New TestEnv
+    Private ReadOnly D As New Dialogs
+
+    Public Sub New()
+        StartWithClient(Env, D)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        D.Dispose()
+        Finish()
+        Env.Dispose()
+    End Sub
+
+    ' Remove in the To Do List deletes the selected task (not the first), one with a quote too.
+    <Fact>
+    Public Sub ToDoRemoveDeletesTheSelectedTask()
+        DBExecute("Insert into ToDoList (ListId, Practitioner_Code, Description, ListOrder) Values (1, ?, 'Buy food', 0), (2, ?, 'Call Ann''s mom', 1), (3, ?, 'Plan', 2)", Security.PractitionerCode, Security.PractitionerCode, Security.PractitionerCode)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim T As FmToDo = X
+                                 For Each I As Integer In {2, 1}
+                                     T.LBToDo.SelectedIndex = I
+                                     T.PBRemove.PerformClick()
+                                 Next
+                                 T.PBDone.PerformClick()
+                             End Sub))
+        Call New FmToDo().ShowDialog(FMain)
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal("Buy food", DBTable("Select Description from ToDoList").Rows.Cast(Of DataRow).Single()(0))
+    End Sub
+End Class
