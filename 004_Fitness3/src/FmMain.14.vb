@@ -45,7 +45,6 @@ Partial Public Class FmMain
                         If DsPlans.RowValue > 0 Then
                             i = 0
                             DsPlans.MovePrevious()
-                            If DsPlans.BOF Then DsPlans.MoveNext()
                             Do
                                 LBPlans.Items.Add(DsPlans.Fields("Description").Value)
                                 Plan = DsPlans.Fields("Description").Value.substring(0, 4)
