@@ -114,3 +114,22 @@ Friend Module Behind
         If DB.State <> ConnectionState.Closed Then DB.Close()
     End Sub
 End Module
+
+''' <summary>A test class whose each test begins with StartWithClient on its own database (Env), the
+''' dialogs answered by D, and ends with Finish while D still answers what the closing main window
+''' asks.</summary>
+Public MustInherit Class ClientTest
+    Implements IDisposable
+    Friend ReadOnly Env As New TestEnv
+    Friend ReadOnly D As New Dialogs
+
+    Protected Sub New()
+        StartWithClient(Env, D)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Finish()
+        D.Dispose()
+        Env.Dispose()
+    End Sub
+End Class

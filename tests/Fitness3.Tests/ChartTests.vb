@@ -1,19 +1,7 @@
 ' The client's weight chart of the Nutr. Info tab (ChWeight): the weights and goals put in are
 ' drawn as lines over a value axis the code rounds out to fives.
 Public Class ChartTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     Private Shared Function ChWeight() As Infragistics.Win.UltraWinChart.UltraChart
         Return CType(FMain.Controls.Find("ChWeight", True)(0), Infragistics.Win.UltraWinChart.UltraChart)

@@ -1,19 +1,10 @@
 ' The date pickers of the main window (UltraCalendarCombo): the client's date of birth typed into
 ' its picker on the Client Info tab is saved by the toolbar's Save.
 Public Class DateTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
+    Inherits ClientTest
 
     Public Sub New()
-        StartWithClient(Env, D)
         FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(1)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
     End Sub
 
     Private Shared Sub Save()

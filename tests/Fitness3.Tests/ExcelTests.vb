@@ -1,19 +1,7 @@
 Imports System.IO
 ' The clients exported to an Excel workbook from the main window's menu, and imported again.
 Public Class ExcelTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     <Fact>
     Public Sub ClientsAreExportedAndImportedAgain()

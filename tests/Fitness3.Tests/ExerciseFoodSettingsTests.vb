@@ -1,19 +1,7 @@
 ' Jobs of the parts 004 lacked: a food added through FmAddFood, the settings FmSet saves, the
 ' client's exercise tree and program, the physiologic-age chart, an exercise loaded for editing.
 Public Class ExerciseFoodSettingsTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' A private field of the main window.
     Private Shared Function Field(ByVal Name As String) As Object

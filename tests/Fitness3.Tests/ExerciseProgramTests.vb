@@ -2,20 +2,7 @@
 ' norms typed in FmNorms, the exercise program's settings grid, a second program, exercise
 ' results, the grouped test results, the Standard protocol and the shipped calculators.
 Public Class ExerciseProgramTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    ' The main window asks whether to save a changed program as it closes: D answers it.
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Finish()
-        D.Dispose()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' Keys as the message loop hands them on: WM_KEYDOWN (after PreProcessMessage), WM_CHAR for a
     ' character, to the grid's editor while it edits, else to the grid.

@@ -1,18 +1,6 @@
 ' Jobs of the fitness tabs as a user works them (Tests, Test Results, Goals, Medical, exercises).
 Public Class FitnessJobTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' The blood pressure chart of Test Results › Charts names its lines Systolic (Value) and
     ' Diastolic (Value2); the date column before them labels the points.

@@ -1,17 +1,12 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 ' Forms & Topics with a default logo set (Admin › Logos keeps "name|file stem", the picture as
 ' PicPath & stem & ".cmp"): a form and a topic printed hold the body, CTopic's header and footer
 ' and the logo; a form e-mailed to an SMTP listener on 127.0.0.1 carries its PDF, and nothing
 ' reaches the printer.
 Public Class FormTopicPrintTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
+    Inherits ClientTest
 
     Public Sub New()
-        StartWithClient(Env, D)
         File.WriteAllText(Env.Folder & "health.tx", "{\rtf1\ansi List any injuries.\par}")
         File.WriteAllText(Env.Folder & "stretch.tx", "{\rtf1\ansi Hold each stretch.\par}")
         Dim Sql As String = "Insert into Forms (FormId, FormCode, FormType, FormName, FormFile, NutFlag) Values (?, ?, ?, ?, ?, ?)"
@@ -23,12 +18,6 @@ Public Class FormTopicPrintTests
             B.Save(Env.Folder & "clinic.cmp", Imaging.ImageFormat.Png)
         End Using
         FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(13)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
     End Sub
 
     ''' <summary>Whether the page is navy at (0.5", 0.2"), inside the logo drawn at the top left.</summary>
@@ -65,30 +54,10 @@ Public Class FormTopicPrintTests
 
     <Fact>
     Public Sub AnEmailedFormCarriesItsPdfAndIsNotPrinted()
-        Dim Server As New TcpListener(IPAddress.Loopback, 0)
-        Server.Start()
-        SetReg("EmailServer", "127.0.0.1:" & CType(Server.LocalEndpoint, IPEndPoint).Port)
+        Dim Smtp As New SmtpListener
+        SetReg("EmailServer", "127.0.0.1:" & Smtp.Port)
         SetReg("EmailFrom", "pat@gym.example")
         DBExecute("Insert into ClientLists (ClientId, ListType, ListId, Value1) Values (?, 'E', 1, 'ann@client.example')", FMain.Client.ClientId)
-        Dim Data As New Text.StringBuilder
-        Dim Smtp As New Threading.Thread(Sub()
-                                             Using C = Server.AcceptTcpClient(), S = C.GetStream(), R As New StreamReader(S), W As New StreamWriter(S) With {.NewLine = vbCrLf, .AutoFlush = True}
-                                                 W.WriteLine("220 test")
-                                                 Dim L As String
-                                                 Do
-                                                     L = R.ReadLine()
-                                                     If L = "DATA" Then
-                                                         W.WriteLine("354 go on")
-                                                         Do Until L = "."
-                                                             L = R.ReadLine()
-                                                             Data.AppendLine(L)
-                                                         Loop
-                                                     End If
-                                                     W.WriteLine(If(L = "QUIT", "221 bye", "250 ok"))
-                                                 Loop Until L Is Nothing OrElse L = "QUIT"
-                                             End Using
-                                         End Sub) With {.IsBackground = True}
-        Smtp.Start()
         D.Drive.Enqueue(Sub(F As Form)
                             D.Drive.Enqueue(Sub(P As Form)
                                             End Sub)
@@ -98,10 +67,9 @@ Public Class FormTopicPrintTests
         Dim Since As Date = Now.AddSeconds(-1)
         FMain.GRForms.ActiveRow = FMain.GRForms.Rows(0)
         FMain.PBEmailForm.PerformClick()
-        Smtp.Join(10000)
-        Server.Stop()
+        Smtp.Dispose()
         ' The attachment: its base64 lines after its headers, up to the next boundary.
-        Dim Part As String = Data.ToString.Split({"application/pdf"}, StringSplitOptions.None)(1)
+        Dim Part As String = Smtp.Messages.Single().Data.Split({"application/pdf"}, StringSplitOptions.None)(1)
         Dim Pdf As String = Env.Folder & "mailed.pdf"
         File.WriteAllBytes(Pdf, Convert.FromBase64String(Part.Substring(Part.IndexOf(vbLf & vbLf)).Split("-"c)(0)))
         Assert.Contains("List any injuries.", PdfText(Pdf))

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 ' The client's Forms & Topics tab: a form never given marked complete and saved, a form e-mailed to
 ' an SMTP listener on 127.0.0.1 (the settings name it) from the sender the settings hold to the
 ' client's address, and View with no row chosen after the tab is entered again.
@@ -50,30 +48,10 @@ Public Class FormsTopicsTests
 
     <Fact>
     Public Sub AFormIsEmailedFromTheSenderToTheClient()
-        Dim Server As New TcpListener(IPAddress.Loopback, 0)
-        Server.Start()
-        SetReg("EmailServer", "127.0.0.1:" & CType(Server.LocalEndpoint, IPEndPoint).Port)
+        Dim Smtp As New SmtpListener
+        SetReg("EmailServer", "127.0.0.1:" & Smtp.Port)
         SetReg("EmailFrom", "pat@gym.example")
         DBExecute("Insert into ClientLists (ClientId, ListType, ListId, Value1) Values (?, 'E', 1, 'ann@client.example')", FMain.Client.ClientId)
-        Dim Envelope As New List(Of String)
-        Dim Smtp As New Threading.Thread(Sub()
-                                             Using C = Server.AcceptTcpClient(), S = C.GetStream(), R As New StreamReader(S), W As New StreamWriter(S) With {.NewLine = vbCrLf, .AutoFlush = True}
-                                                 W.WriteLine("220 test")
-                                                 Dim L As String = ""
-                                                 Do
-                                                     L = R.ReadLine()
-                                                     If L Is Nothing Then Exit Do
-                                                     If L.StartsWith("MAIL") OrElse L.StartsWith("RCPT") Then Envelope.Add(L)
-                                                     If L = "DATA" Then
-                                                         W.WriteLine("354 go on")
-                                                         Do Until R.ReadLine() = "."
-                                                         Loop
-                                                     End If
-                                                     W.WriteLine(If(L = "QUIT", "221 bye", "250 ok"))
-                                                 Loop While Not L = "QUIT"
-                                             End Using
-                                         End Sub) With {.IsBackground = True}
-        Smtp.Start()
         Dim Offered As String = Nothing
         D.Drive.Enqueue(Sub(F As Form)
                             Dim M As FmEmail = CType(F, FmEmail)
@@ -85,10 +63,10 @@ Public Class FormsTopicsTests
                         End Sub)
         FMain.GRForms.ActiveRow = FMain.GRForms.Rows(0)
         FMain.PBEmailForm.PerformClick()
-        Smtp.Join(10000)
-        Server.Stop()
+        Smtp.Dispose()
         Assert.Equal("pat@gym.example ann@client.example", Offered)
-        Assert.Equal({"MAIL FROM:<pat@gym.example>", "RCPT TO:<ann@client.example>"}, Envelope)
+        Dim Sent = Smtp.Messages.Single()
+        Assert.Equal({"<pat@gym.example>", "<ann@client.example>"}, {Sent.From, Sent.To.Single()})
         Assert.Empty(D.Said)
     End Sub
 

@@ -1,19 +1,7 @@
 ' The main window as the start opens it: its menus and toolbar tools joined to their handlers, its
 ' tabs with a client, and the client info saved by the toolbar's Save.
 Public Class MainWindowTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     Private Function ClientName(ByVal Id As Long) As String
         Return CStr(DBTable("Select Name from Client where ClientId = ?", Id).Rows(0)(0))

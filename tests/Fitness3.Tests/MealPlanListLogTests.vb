@@ -1,19 +1,7 @@
 ' Issue 26: the Meal Plan tab's Recommended view, editing shipped list entries (Admin › Maintain
 ' Lists) and the Audit Log, each from the main window of a fresh database.
 Public Class MealPlanListLogTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' One template just above the client's recommendation (the first row), then one below it too.
     <Fact>

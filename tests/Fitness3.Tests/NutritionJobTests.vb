@@ -1,18 +1,6 @@
 ' Jobs of the nutrition, client and to-do parts worked from the main window of a fresh database.
 Public Class NutritionJobTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' Remove in the To Do List deletes the selected task (not the first), one with a quote too.
     <Fact>

@@ -1,19 +1,7 @@
 ' Issue 19: weights and their units, diet history and meal plans, foods and nutrient defaults, the
 ' custom activity level and goals, each through the forms from the main window.
 Public Class NutritionTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     ' Two user foods (per 100 g: 208 kcal, 204 fat, 205 carbs, 203 protein) and a recipe of one bowl
     ' holding 2 cups of the second.

@@ -1,18 +1,6 @@
 ' Jobs of the classes and forms 004 lacked: performing a test, the calculator, pyramid sets, the reports they print.
 Public Class OwnJobTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
 
     <Fact>
     Public Sub Evaluator()
@@ -170,17 +158,7 @@ Public Class OwnJobTests
     End Sub
 End Class
 Public Class PyramidDialogTests
-    Implements IDisposable
-    Private ReadOnly Env As New TestEnv
-    Private ReadOnly D As New Dialogs
-    Public Sub New()
-        StartWithClient(Env, D)
-    End Sub
-    Public Sub Dispose() Implements IDisposable.Dispose
-        D.Dispose()
-        Finish()
-        Env.Dispose()
-    End Sub
+    Inherits ClientTest
     <Fact>
     Public Sub PyramidsDialog()
         DBExecute("Update ListCode set Conversion = 1 where ListCode = 8")

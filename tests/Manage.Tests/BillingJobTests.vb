@@ -2,18 +2,7 @@ Imports Xunit
 
 ' Billing jobs as a user works them.
 Public Class BillingJobTests
-    Implements IDisposable
-
-    Private ReadOnly M As New ManageEnv
-    Private ReadOnly Drive As New Dialogs
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Drive.Dispose()
-        Finally
-            M.Dispose()
-        End Try
-    End Sub
+    Inherits ManageTest
 
     ''' <summary>Cash Register with "Print Receipt in Duplicate": the printed copy names the tender
     ''' taken, as the previewed receipt does.</summary>

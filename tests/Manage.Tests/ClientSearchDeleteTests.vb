@@ -3,18 +3,7 @@ Imports Xunit
 ' Client Search › Delete takes the client whose record selector (the grey cell left of the row)
 ' was clicked: the click makes that row the grid's current row.
 Public Class ClientSearchDeleteTests
-    Implements IDisposable
-
-    Private ReadOnly M As New ManageEnv
-    Private ReadOnly Drive As New Dialogs
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Drive.Dispose()
-        Finally
-            M.Dispose()
-        End Try
-    End Sub
+    Inherits ManageTest
 
     <Fact>
     Public Sub DeleteTakesTheClientWhoseRecordSelectorWasClicked()

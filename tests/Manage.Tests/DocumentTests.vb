@@ -1,59 +1,8 @@
-Imports System.Net
-Imports System.Net.Sockets
 Imports Xunit
 
 ' Client communications: the documents FmAddDocument keeps and the e-mail CDocument sends through
 ' the server the E-mail Settings page saves.
 Public Class DocumentTests
-
-    ''' <summary>An SMTP server on this machine that takes one message and keeps it.</summary>
-    Private Class FakeSmtp
-        Implements IDisposable
-        Public ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
-        Public Message As String = ""
-        Private ReadOnly Worker As Threading.Thread
-
-        Public Sub New()
-            Listener.Start()
-            Worker = New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
-            Worker.Start()
-        End Sub
-
-        Public ReadOnly Property Port As Integer
-            Get
-                Return CType(Listener.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Private Sub Serve()
-            Using C = Listener.AcceptTcpClient(), S = C.GetStream(), R As New IO.StreamReader(S), W As New IO.StreamWriter(S) With {.AutoFlush = True, .NewLine = vbCrLf}
-                W.WriteLine("220 fake")
-                Do
-                    Dim Line = R.ReadLine()
-                    If Line Is Nothing Then Exit Do
-                    If Line.StartsWith("DATA") Then
-                        W.WriteLine("354 go on")
-                        Do
-                            Line = R.ReadLine()
-                            If Line = "." Or Line Is Nothing Then Exit Do
-                            Message &= Line & vbLf
-                        Loop
-                        W.WriteLine("250 kept")
-                    ElseIf Line.StartsWith("QUIT") Then
-                        W.WriteLine("221 bye")
-                        Exit Do
-                    Else
-                        W.WriteLine("250 OK")
-                    End If
-                Loop
-            End Using
-            Listener.Stop()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Listener.Stop()
-        End Sub
-    End Class
 
     Private Shared Function AddDocument(ByVal DocType As String, ByVal Name As String, ByVal Text As String, Optional ByVal FileName As String = "") As FmAddDocument
         Dim F As New FmAddDocument With {.DocType = DocType, .FileName = FileName}
@@ -66,7 +15,7 @@ Public Class DocumentTests
 
     <Fact>
     Public Sub EmailsAreKeptAsHtmlAndSentThroughTheServerTheSettingsPageSaves()
-        Using M As New ManageEnv, Server As New FakeSmtp
+        Using M As New ManageEnv, Server As New SmtpListener
             M.LoggedIn().OpenMain()
             FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
             FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(7)
@@ -84,9 +33,9 @@ Public Class DocumentTests
 
             Dim Doc As New CDocument(CLng(M.Value("Select DocId from Documents")), "Spring offer", FileName, "E")
             Assert.True(Doc.EmailDocument("carl@example.com"))
-            Assert.Contains("Subject: Spring offer", Server.Message)
-            Assert.Contains("Half price in May", Server.Message)
-            Assert.Contains("studio@example.com", Server.Message)
+            Assert.Contains("Subject: Spring offer", Server.Messages.Single().Data)
+            Assert.Contains("Half price in May", Server.Messages.Single().Data)
+            Assert.Contains("studio@example.com", Server.Messages.Single().Data)
             Assert.Empty(M.Messages)
         End Using
     End Sub

@@ -5,10 +5,7 @@ Imports Xunit
 ' a double-click on a row picks one; the client's phone grid shows their numbers and a double-click
 ' edits one.
 Public Class GridTests
-    Implements IDisposable
-
-    Private ReadOnly M As New ManageEnv
-    Private ReadOnly Drive As New Dialogs
+    Inherits ManageTest
 
     Public Sub New()
         Dim N = 2
@@ -23,14 +20,6 @@ Public Class GridTests
         Dim Tabs = FMain.PBAddMembership
         Tabs.SelectedTab = Tabs.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Clients")
         Application.DoEvents()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Drive.Dispose()
-        Finally
-            M.Dispose()
-        End Try
     End Sub
 
     ''' <summary>The rows as the grid shows them: each visible column's cell text.</summary>

@@ -114,3 +114,19 @@ Public NotInheritable Class ManageEnv
     End Sub
 
 End Class
+
+''' <summary>A test class with a fresh program of its own (M) and an answerer of its dialogs (Drive),
+''' after each test disposed: the answerer first, then the program.</summary>
+Public MustInherit Class ManageTest
+    Implements IDisposable
+    Protected ReadOnly M As New ManageEnv
+    Protected ReadOnly Drive As New Dialogs
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Drive.Dispose()
+        Finally
+            M.Dispose()
+        End Try
+    End Sub
+End Class

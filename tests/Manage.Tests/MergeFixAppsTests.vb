@@ -2,22 +2,11 @@ Imports Xunit
 
 ' Admin › Network & Licensing with the data tools shown (Alt+Z): Merge Clients and Fix Apps.
 Public Class MergeFixAppsTests
-    Implements IDisposable
-
-    Private ReadOnly M As New ManageEnv
-    Private ReadOnly Drive As New Dialogs
+    Inherits ManageTest
 
     Public Sub New()
         M.AddClient(2, "Carl Client")
         M.AddClient(3, "Sam Source")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Drive.Dispose()
-        Finally
-            M.Dispose()
-        End Try
     End Sub
 
     Private Sub OpenTools()

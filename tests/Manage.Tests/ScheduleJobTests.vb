@@ -5,11 +5,9 @@ Imports Xunit
 ' double-click on a time slot), dragged, deleted with the Delete key; what is saved comes back in a
 ' new main window.
 Public Class ScheduleJobTests
-    Implements IDisposable
+    Inherits ManageTest
 
-    Private ReadOnly M As New ManageEnv
     Private ReadOnly Start As FmStart
-    Private ReadOnly Drive As New Dialogs
     ''' <summary>A Monday a week or more ahead (nothing of it lies in the past).</summary>
     Private ReadOnly Monday As Date
     Private Const Ann = "2", Bob = "3"
@@ -37,14 +35,6 @@ Public Class ScheduleJobTests
         Start = M.LoggedIn()
         Start.OpenMain()
         Show(Monday)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Drive.Dispose()
-        Finally
-            M.Dispose()
-        End Try
     End Sub
 
     Private Shared Sub Show(ByVal D As Date)
