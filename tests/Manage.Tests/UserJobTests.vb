@@ -208,7 +208,7 @@ Public Class UserJobTests
 
     ''' <summary>Pixels of a cell that differ from the cell's own background (its text).</summary>
     Private Shared Function Inked(ByVal G As DataGridView, ByVal Row As Integer, ByVal Col As Integer) As Integer
-        Dim R = G.GetCellDisplayRectangle(Col, Row, False)
+        Dim R = Rectangle.Intersect(G.GetCellDisplayRectangle(Col, Row, False), G.ClientRectangle)
         Using B As New Bitmap(G.Width, G.Height)
             G.DrawToBitmap(B, New Rectangle(0, 0, G.Width, G.Height))
             Dim Back = B.GetPixel(R.Right - 3, R.Y + R.Height \ 2)
