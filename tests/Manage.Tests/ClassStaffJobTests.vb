@@ -27,17 +27,21 @@ Public Class ClassStaffJobTests
     End Sub
 
     <Fact>
-    Public Sub AnAfternoonTimeTypedInTheTimeEditorIsTaken()
+    Public Sub AnAfternoonTimeTypedInTheEmptyTimeEditorIsTakenInWholeMinutes()
         Using F As New Form, E As New UltraDateTimeEditor With {.MaskInput = "{time}"}
             F.Controls.Add(E)
             F.Show()
             Application.DoEvents()
-            E.Value = #10:00:00 AM#
+            ' As Add schedule has it: the designer's time (with seconds), then no time.
+            E.Value = #10:00:45 AM#
+            E.Value = Nothing
             Dim P = E.Controls.OfType(Of DateTimePicker)().First()
+            Assert.Equal("", P.Text.Trim())
             For Each C In "6:30 PM"
                 Dialogs.Raise(P, "OnKeyPress", New KeyPressEventArgs(C))
             Next
-            Assert.Equal(New TimeSpan(18, 30, 0), CDate(E.Value).TimeOfDay)
+            Assert.Equal("6:30 PM", P.Text)
+            Assert.Equal(Date.Today.Add(New TimeSpan(18, 30, 0)), CDate(E.Value))
         End Using
     End Sub
 

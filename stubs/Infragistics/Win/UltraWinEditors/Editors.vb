@@ -311,11 +311,13 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Sub New()
             Controls.Add(mPicker)
             Height = mPicker.PreferredHeight
-            mPicker.Format = DateTimePickerFormat.Short
+            mPicker.Format = DateTimePickerFormat.Custom
             AddHandler mPicker.ValueChanged, Sub(s, e)
                                                  If mShowing Then Return
                                                  Dim old As Date = If(TypeOf mValue Is Date, CDate(mValue), Date.Today)
-                                                 mValue = If(mTimeOnly, old.Date.Add(mPicker.Value.TimeOfDay), mPicker.Value)
+                                                 ' A time editor's mask has no seconds: the time taken is whole minutes.
+                                                 mValue = If(mTimeOnly, old.Date.AddHours(mPicker.Value.Hour).AddMinutes(mPicker.Value.Minute), mPicker.Value)
+                                                 If mPicker.CustomFormat = " " Then Show()
                                                  RaiseEvent ValueChanged(Me, EventArgs.Empty)
                                              End Sub
             AddHandler mButtons.Added, Sub(s, e) AddSpin()
@@ -342,12 +344,6 @@ Namespace Infragistics.Win.UltraWinEditors
                 mMask = value
                 Dim m As String = If(value, "").ToLowerInvariant()
                 mTimeOnly = m.Contains("{time}") OrElse (m.Contains("hh") AndAlso Not m.Contains("{date}") AndAlso Not m.Contains("mm/dd"))
-                If mTimeOnly Then
-                    mPicker.Format = DateTimePickerFormat.Custom
-                    mPicker.CustomFormat = "h:mm tt"
-                Else
-                    mPicker.Format = DateTimePickerFormat.Short
-                End If
                 Show()
             End Set
         End Property
@@ -375,6 +371,8 @@ Namespace Infragistics.Win.UltraWinEditors
             End Set
         End Property
         Private Shadows Sub Show()
+            ' An empty editor shows an empty box.
+            mPicker.CustomFormat = If(mValue Is Nothing, " ", If(mTimeOnly, "h:mm tt", CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern))
             If Not TypeOf mValue Is Date Then Return
             Dim d As Date = CDate(mValue)
             If d < mPicker.MinDate Then d = mPicker.MinDate.Date.Add(d.TimeOfDay)
@@ -416,6 +414,11 @@ Namespace Infragistics.Win.UltraWinEditors
                 OnKeyDown(New KeyEventArgs(Keys.Right))
             End Sub
             Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+                ' A digit typed into an empty box starts from the picker's own date or time, at its first part.
+                If CustomFormat = " " AndAlso Char.IsDigit(e.KeyChar) Then
+                    OnValueChanged(EventArgs.Empty)
+                    OnKeyDown(New KeyEventArgs(Keys.Right))
+                End If
                 MyBase.OnKeyPress(e)
                 If "/-.: ".IndexOf(e.KeyChar) >= 0 Then OnKeyDown(New KeyEventArgs(Keys.Right))
                 ' Mono's picker takes no letter for AM/PM: A and P set the half of the day.
