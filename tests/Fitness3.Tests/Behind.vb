@@ -100,6 +100,16 @@ Friend Module Behind
         Pump(Function() Not FMain.NoClient)
     End Sub
 
+    ''' <summary>E-mail settings naming a listener on 127.0.0.1 and the sender pat@gym.example, and an
+    ''' address (ann@client.example) for the loaded client.</summary>
+    Function EmailToClient() As SmtpListener
+        Dim Smtp As New SmtpListener
+        SetReg("EmailServer", "127.0.0.1:" & Smtp.Port)
+        SetReg("EmailFrom", "pat@gym.example")
+        DBExecute("Insert into ClientLists (ClientId, ListType, ListId, Value1) Values (?, 'E', 1, 'ann@client.example')", FMain.Client.ClientId)
+        Return Smtp
+    End Function
+
     ''' <summary>Closes what a test opened without ending the process (FmMain ends it unless it logs
     ''' out) and the database.</summary>
     Sub Finish()

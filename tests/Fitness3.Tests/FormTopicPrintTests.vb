@@ -54,10 +54,7 @@ Public Class FormTopicPrintTests
 
     <Fact>
     Public Sub AnEmailedFormCarriesItsPdfAndIsNotPrinted()
-        Dim Smtp As New SmtpListener
-        SetReg("EmailServer", "127.0.0.1:" & Smtp.Port)
-        SetReg("EmailFrom", "pat@gym.example")
-        DBExecute("Insert into ClientLists (ClientId, ListType, ListId, Value1) Values (?, 'E', 1, 'ann@client.example')", FMain.Client.ClientId)
+        Dim Smtp = EmailToClient()
         D.Drive.Enqueue(Sub(F As Form)
                             D.Drive.Enqueue(Sub(P As Form)
                                             End Sub)

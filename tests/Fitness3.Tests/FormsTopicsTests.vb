@@ -48,10 +48,7 @@ Public Class FormsTopicsTests
 
     <Fact>
     Public Sub AFormIsEmailedFromTheSenderToTheClient()
-        Dim Smtp As New SmtpListener
-        SetReg("EmailServer", "127.0.0.1:" & Smtp.Port)
-        SetReg("EmailFrom", "pat@gym.example")
-        DBExecute("Insert into ClientLists (ClientId, ListType, ListId, Value1) Values (?, 'E', 1, 'ann@client.example')", FMain.Client.ClientId)
+        Dim Smtp = EmailToClient()
         Dim Offered As String = Nothing
         D.Drive.Enqueue(Sub(F As Form)
                             Dim M As FmEmail = CType(F, FmEmail)

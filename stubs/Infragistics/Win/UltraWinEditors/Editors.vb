@@ -422,7 +422,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 MyBase.OnKeyPress(e)
                 If "/-.: ".IndexOf(e.KeyChar) >= 0 Then OnKeyDown(New KeyEventArgs(Keys.Right))
                 ' Mono's picker takes no letter for AM/PM: A and P set the half of the day.
-                If Format <> DateTimePickerFormat.Custom OrElse Not CustomFormat.EndsWith("tt") Then Return
+                If Not CustomFormat.EndsWith("tt") Then Return
                 If Char.ToUpper(e.KeyChar) = "P"c AndAlso Value.Hour < 12 Then Value = Value.AddHours(12)
                 If Char.ToUpper(e.KeyChar) = "A"c AndAlso Value.Hour >= 12 Then Value = Value.AddHours(-12)
             End Sub
