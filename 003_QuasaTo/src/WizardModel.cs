@@ -160,14 +160,14 @@ namespace QuasaTo
                     // plain ProgramFiles folder is used only when that path comes back empty.
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        // Unlike the product folder getters, no backslash is appended here. A
-                        // value of "[ProgramFilesFolder]Layout" becomes the x86 folder path with
-                        // "Layout" joined on directly, with nothing between them.
-                        layoutDir = layoutDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86));
+                        // As in the product folder getters, a backslash is appended here. A
+                        // value of "[ProgramFilesFolder]Layout" becomes the x86 folder path, then
+                        // "\", then "Layout".
+                        layoutDir = layoutDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        layoutDir = layoutDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles));
+                        layoutDir = layoutDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                     }
 
 
