@@ -280,7 +280,7 @@ namespace QuasaTo
                     // state goes back to PreApplyState so no error box is shown. Because State
                     // then equals PreApplyState, ApplyComplete leaves the state alone instead of
                     // setting Failed.
-                    if ((InstallationState.Applying == _wizardModel.State) && (1223 == e.ErrorCode))
+                    if ((InstallationState.Applying == _wizardModel.State) && ((int)Error.UserCancelled == e.ErrorCode))
                     {
                         _wizardModel.State = _wizardModel.PreApplyState; // suppress the UAC window so that we seem to go back whence we came...
                     }
