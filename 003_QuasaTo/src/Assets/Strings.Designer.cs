@@ -50,7 +50,7 @@ namespace QuasaTo.Assets {
         }
 
         /// <summary>
-        ///   Looks up a localized string similar to PLACEHOLDER.
+        ///   Looks up a localized string similar to The licence agreement for this software is not included in this build. Ask the publisher for it and read it before you accept its terms..
         /// </summary>
         public static string LicenseTxt {
             get {
