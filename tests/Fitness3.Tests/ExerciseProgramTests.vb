@@ -1,4 +1,4 @@
-' Jobs of issue 20, through the forms and FmMain with keys and clicks sent as window messages:
+' Exercise and testing jobs, through the forms and FmMain with keys and clicks sent as window messages:
 ' norms typed in FmNorms, the exercise program's settings grid, a second program, exercise
 ' results, the grouped test results, the Standard protocol and the shipped calculators.
 Public Class ExerciseProgramTests

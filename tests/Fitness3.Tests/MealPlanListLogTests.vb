@@ -1,4 +1,4 @@
-' Issue 26: the Meal Plan tab's Recommended view, editing shipped list entries (Admin › Maintain
+' The Meal Plan tab's Recommended view, editing shipped list entries (Admin › Maintain
 ' Lists) and the Audit Log, each from the main window of a fresh database.
 Public Class MealPlanListLogTests
     Inherits ClientTest

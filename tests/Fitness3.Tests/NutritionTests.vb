@@ -1,4 +1,4 @@
-' Issue 19: weights and their units, diet history and meal plans, foods and nutrient defaults, the
+' Weights and their units, diet history and meal plans, foods and nutrient defaults, the
 ' custom activity level and goals, each through the forms from the main window.
 Public Class NutritionTests
     Inherits ClientTest
