@@ -1,4 +1,0 @@
-Partial Public Class FmMain
-    Inherits System.Windows.Forms.Form
-
-End Class
