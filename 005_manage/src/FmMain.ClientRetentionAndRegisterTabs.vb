@@ -490,7 +490,7 @@ Partial Public Class FmMain
         ' ones stay. The format yields a literal such as #03/07/2024 02:05:09 PM#.
         sSql = "Delete from Purchases where InvoiceId is null and ClientId = "
         sSql = sSql & ClientReg.ClientId.ToString & " and DateTime > "
-        sSql = sSql & Format(PBAddMembership.Tabs(5).Tag, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+        sSql = sSql & Format(TBMain.Tabs(5).Tag, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
         DC.Execute(sSql)
         ClearRegister()
 

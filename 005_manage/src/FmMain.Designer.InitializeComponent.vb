@@ -575,7 +575,7 @@ Partial Public Class FmMain
         Me.MenuItem22 = New System.Windows.Forms.MenuItem
         Me.ABAbout = New System.Windows.Forms.MenuItem
         Me.Label1 = New System.Windows.Forms.Label
-        Me.PBAddMembership = New Infragistics.Win.UltraWinTabControl.UltraTabControl
+        Me.TBMain = New Infragistics.Win.UltraWinTabControl.UltraTabControl
         Me.UltraTabSharedControlsPage1 = New Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
         Me.INDoc = New Infragistics.Win.UltraWinSchedule.UltraSchedulePrintDocument(Me.components)
         Me.DInfoReport = New Infragistics.Win.UltraWinSchedule.UltraCalendarInfo(Me.components)
@@ -699,8 +699,8 @@ Partial Public Class FmMain
         Me.UltraTabPageControl9.SuspendLayout()
         CType(Me.TBAdmin, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TBAdmin.SuspendLayout()
-        CType(Me.PBAddMembership, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.PBAddMembership.SuspendLayout()
+        CType(Me.TBMain, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TBMain.SuspendLayout()
         Me.SuspendLayout()
         '
         'UltraTabPageControl1

@@ -588,28 +588,28 @@ Partial Public Class FmMain
         '
         Appearance40.BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(130, Byte), Integer))
         Appearance40.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(130, Byte), Integer))
-        Me.PBAddMembership.ActiveTabAppearance = Appearance40
+        Me.TBMain.ActiveTabAppearance = Appearance40
         Appearance41.BackColor = System.Drawing.Color.White
         Appearance41.BackColor2 = System.Drawing.Color.White
-        Me.PBAddMembership.Appearance = Appearance41
-        Me.PBAddMembership.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(73, Byte), Integer), CType(CType(117, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.PBAddMembership.Controls.Add(Me.TPSchedule)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabSharedControlsPage1)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl2)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl3)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl5)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl9)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl4)
-        Me.PBAddMembership.Controls.Add(Me.UltraTabPageControl17)
-        Me.PBAddMembership.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PBAddMembership.ImageTransparentColor = System.Drawing.Color.Empty
-        Me.PBAddMembership.Location = New System.Drawing.Point(0, 0)
-        Me.PBAddMembership.Name = "PBAddMembership"
-        Me.PBAddMembership.SharedControlsPage = Me.UltraTabSharedControlsPage1
-        Me.PBAddMembership.Size = New System.Drawing.Size(782, 552)
+        Me.TBMain.Appearance = Appearance41
+        Me.TBMain.BackColorInternal = System.Drawing.Color.FromArgb(CType(CType(73, Byte), Integer), CType(CType(117, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.TBMain.Controls.Add(Me.TPSchedule)
+        Me.TBMain.Controls.Add(Me.UltraTabSharedControlsPage1)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl2)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl3)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl5)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl9)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl4)
+        Me.TBMain.Controls.Add(Me.UltraTabPageControl17)
+        Me.TBMain.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TBMain.ImageTransparentColor = System.Drawing.Color.Empty
+        Me.TBMain.Location = New System.Drawing.Point(0, 0)
+        Me.TBMain.Name = "PBAddMembership"
+        Me.TBMain.SharedControlsPage = Me.UltraTabSharedControlsPage1
+        Me.TBMain.Size = New System.Drawing.Size(782, 552)
         Appearance42.ImageBackground = My.Resources.ManageRes.HeaderTile_Stripe
-        Me.PBAddMembership.TabHeaderAreaAppearance = Appearance42
-        Me.PBAddMembership.TabIndex = 0
+        Me.TBMain.TabHeaderAreaAppearance = Appearance42
+        Me.TBMain.TabIndex = 0
         UltraTab58.TabPage = Me.TPSchedule
         UltraTab58.Text = "Schedule"
         UltraTab59.TabPage = Me.UltraTabPageControl2
@@ -633,8 +633,8 @@ Partial Public Class FmMain
         UltraTab63.Text = "Cash Register"
         UltraTab64.TabPage = Me.UltraTabPageControl9
         UltraTab64.Text = "Admin"
-        Me.PBAddMembership.Tabs.AddRange(New Infragistics.Win.UltraWinTabControl.UltraTab() {UltraTab58, UltraTab59, UltraTab60, UltraTab61, UltraTab62, UltraTab63, UltraTab64})
-        Me.PBAddMembership.ViewStyle = Infragistics.Win.UltraWinTabControl.ViewStyle.Office2003
+        Me.TBMain.Tabs.AddRange(New Infragistics.Win.UltraWinTabControl.UltraTab() {UltraTab58, UltraTab59, UltraTab60, UltraTab61, UltraTab62, UltraTab63, UltraTab64})
+        Me.TBMain.ViewStyle = Infragistics.Win.UltraWinTabControl.ViewStyle.Office2003
         '
         'UltraTabSharedControlsPage1
         '
@@ -693,7 +693,7 @@ Partial Public Class FmMain
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(782, 552)
-        Me.Controls.Add(Me.PBAddMembership)
+        Me.Controls.Add(Me.TBMain)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Menu = Me.MainMenu1
         Me.MinimumSize = New System.Drawing.Size(790, 590)
@@ -827,8 +827,8 @@ Partial Public Class FmMain
         Me.UltraTabPageControl9.ResumeLayout(False)
         CType(Me.TBAdmin, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TBAdmin.ResumeLayout(False)
-        CType(Me.PBAddMembership, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.PBAddMembership.ResumeLayout(False)
+        CType(Me.TBMain, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TBMain.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

@@ -351,12 +351,12 @@ Partial Public Class FmMain
 
     End Sub
 
-    Private Sub TBMain_ActiveTabChanging(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.ActiveTabChangingEventArgs) Handles PBAddMembership.ActiveTabChanging
+    Private Sub TBMain_ActiveTabChanging(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.ActiveTabChangingEventArgs) Handles TBMain.ActiveTabChanging
 
         ' Pages are not saved on tab changes while OnStart is True.
         If OnStart Then Exit Sub
 
-        Select Case PBAddMembership.SelectedTab.Text
+        Select Case TBMain.SelectedTab.Text
 
             Case "Admin"
 
@@ -439,7 +439,7 @@ Partial Public Class FmMain
 
         ' Only Admin and Clients pages are saved here. Any other tab, including Cash Register,
         ' returns True without saving.
-        Select Case PBAddMembership.SelectedTab.Text
+        Select Case TBMain.SelectedTab.Text
 
             Case "Admin"
 

@@ -139,7 +139,7 @@ Partial Public Class FmMain
             Return
         End If
         ' Tab indexes follow the tab order set in the designer; moving a tab breaks these jumps.
-        PBAddMembership.SelectedTab = PBAddMembership.Tabs.Item(6)
+        TBMain.SelectedTab = TBMain.Tabs.Item(6)
         PBAddStaff_Click(Me, Nothing)
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class FmMain
         If Not SaveCurrentPage() Then
             Return
         End If
-        PBAddMembership.SelectedTab = PBAddMembership.Tabs.Item(6)
+        TBMain.SelectedTab = TBMain.Tabs.Item(6)
         TBAdmin.SelectedTab = TBAdmin.Tabs.Item(1)
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class FmMain
         If Not SaveCurrentPage() Then
             Return
         End If
-        PBAddMembership.SelectedTab = PBAddMembership.Tabs.Item(1)
+        TBMain.SelectedTab = TBMain.Tabs.Item(1)
         PBAddClient_Click(Me, Nothing)
     End Sub
 

@@ -74,7 +74,7 @@ Partial Public Class FmMain
             ApptType = DialogStatus.NEW_DLG
             App = New CAppointment(e.Appointment, ApptType)
             ' The current Client is attached only when both tab controls are on these tab indexes.
-            If (PBAddMembership.SelectedTab.Index = 1 And TBClient.SelectedTab.Index = 3) Then App.Clients.Add(Client)
+            If (TBMain.SelectedTab.Index = 1 And TBClient.SelectedTab.Index = 3) Then App.Clients.Add(Client)
             ' A new booking takes its ItemId from the first open FmItems form, if any.
             For It = 0 To Application.OpenForms.Count - 1
                 If Application.OpenForms.Item(It).Name = "FmItems" Then

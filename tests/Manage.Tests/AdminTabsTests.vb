@@ -21,7 +21,7 @@ Public Class AdminTabsTests
     ' sub-tab is opened by one of the clicks.
     <Fact>
     Public Sub EveryAdminSubTabOpensWithAClick()
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
         Application.DoEvents()
         Dim Admin As UltraTabControl = FMain.TBAdmin
         Dim Click = GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

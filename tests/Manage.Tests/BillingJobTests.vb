@@ -11,7 +11,7 @@ Public Class BillingJobTests
         M.AddClient(2, "Carl Client")
         M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, InvoiceId, [DateTime], Description, Price, Quantity, Tax) Values (2, 1, -1, -1, Null, #12/01/2026#, 'Towel rental', 4, 1, 0)")
         M.LoggedIn().OpenMain()
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(5)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
         Drive.On(Of FmClientSearch)(Sub(F)
                                         F.PBSearch.PerformClick()
                                         F.PBSelect.PerformClick()

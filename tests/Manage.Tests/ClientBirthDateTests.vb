@@ -7,7 +7,7 @@ Public Class ClientBirthDateTests
     Public Sub TheBirthDateTypedInAddClientIsStored()
         Using M As New ManageEnv, D As New Dialogs
             M.LoggedIn().OpenMain()
-            FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(1)
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(1)
             D.On(Of FmAddClient)(Sub(F)
                                      F.EnName.Text = "Jane Doe" : F.EnClientId.Text = "J100" : F.EnHeight.Text = "66"
                                      F.CmGender.SelectedIndex = 1 : F.CmClientTrainer.SelectedIndex = 0

@@ -10,7 +10,7 @@ Public Class ClientSearchDeleteTests
         M.AddClient(2, "Alice Apple")
         M.AddClient(3, "Bob Baker")
         M.LoggedIn().OpenMain()
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Clients")
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Clients")
         M.OnForm("MessageBoxForm") = Dialogs.Answer(M, "Yes")
         Drive.On(Of FmClientSearch)(Sub(F)
                                         Dim R = F.GRClients.GetRowDisplayRectangle(1, False)

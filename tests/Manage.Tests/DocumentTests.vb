@@ -17,7 +17,7 @@ Public Class DocumentTests
     Public Sub EmailsAreKeptAsHtmlAndSentThroughTheServerTheSettingsPageSaves()
         Using M As New ManageEnv, Server As New SmtpListener
             M.LoggedIn().OpenMain()
-            FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
             FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(7)
             FMain.EnServer.Text = "127.0.0.1:" & Server.Port
             FMain.EnEmailFrom.Text = "studio@example.com"

@@ -17,7 +17,7 @@ Public Class GridTests
         M.Exec("Insert into ClientLists (ClientId, ListType, ListId, Value1, Value2) Values (3, 'P', 1, '555-0101', 'Home')")
         M.Exec("Insert into ClientLists (ClientId, ListType, ListId, Value1, Value2) Values (3, 'P', 2, '555-0199', 'Work')")
         M.LoggedIn().OpenMain()
-        Dim Tabs = FMain.PBAddMembership
+        Dim Tabs = FMain.TBMain
         Tabs.SelectedTab = Tabs.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Clients")
         Application.DoEvents()
     End Sub

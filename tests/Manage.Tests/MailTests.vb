@@ -24,7 +24,7 @@ Public Class MailTests
             N += 1
         Next
         M.LoggedIn().OpenMain()
-        Dim Tabs = FMain.PBAddMembership
+        Dim Tabs = FMain.TBMain
         Tabs.SelectedTab = Tabs.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text.Replace("&&", "&") = "Reports & Client Retention")
         FMain.RBClientEmails.Checked = True
         FMain.RBSendAll.Checked = True

@@ -22,7 +22,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub MovesThroughEveryTabAndInnerTab()
-        Dim Main = FMain.PBAddMembership
+        Dim Main = FMain.TBMain
         Client.GetClient(2)
         Client.PopulateClientScreen(FMain)
         For I = 1 To Main.Tabs.Count - 1
@@ -74,7 +74,7 @@ Public Class MainWindowTests
                                   Opened = CType(F, FmLogos).LBLogos.Items.Contains("Studio (Default)")
                                   F.Close()
                               End Sub
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
         FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(2)
         Assert.True(FMain.ImLogo.Visible)
         Assert.Equal(40, FMain.ImLogo.Image.Width)
@@ -86,7 +86,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub DoubleClickingAClientEmailOpensItsEditor()
         M.Exec("Insert into ClientLists (ClientId, ListId, ListType, Value1, Value2) Values (2, 1, 'E', 'carl@example.com', 'Home')")
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(1)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(1)
         Client.GetClient(2)
         Client.PopulateClientScreen(FMain)
         Dim Shown As String = Nothing

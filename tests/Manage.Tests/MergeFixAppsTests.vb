@@ -11,7 +11,7 @@ Public Class MergeFixAppsTests
 
     Private Sub OpenTools()
         M.LoggedIn().OpenMain()
-        FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
         FMain.TBAdmin.SelectedTab = FMain.UltraTabPageControl14.Tab
         Dialogs.Raise(FMain.TBAdmin, "OnKeyDown", New KeyEventArgs(Keys.Alt Or Keys.Z))
         Application.DoEvents()

@@ -19,7 +19,7 @@ Public Class PaymentsReportTests
         M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (3, 1, #03/11/2026 17:40:00#, 120, 'H', '1001')")
         M.Exec("Insert into Payments (ClientId, PaymentId, PaymentDate, Amount, PaymentCode, CheckNumber) Values (3, 2, #02/01/2026#, 99.99, 'V', Null)")
         M.LoggedIn().OpenMain()
-        Dim Tabs = FMain.PBAddMembership
+        Dim Tabs = FMain.TBMain
         Tabs.SelectedTab = Tabs.Tabs.Cast(Of Infragistics.Win.UltraWinTabControl.UltraTab).First(Function(T) T.Text = "Revenue Summary")
         FMain.EnPaymentStart.Value = Day
         FMain.EnPaymentEnd.Value = Day.AddDays(1)

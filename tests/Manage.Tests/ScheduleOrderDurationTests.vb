@@ -23,7 +23,7 @@ Public Class ScheduleOrderDurationTests
                 M.Exec("Insert into AppointmentClients (DataKey, ClientId, StartDate, EndDate) Values ('" & H & "', 2, #01/01/2000#, #01/01/2099#)")
             Next
             M.LoggedIn().OpenMain()
-            FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(1)
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(1)
             Client.GetClient(2)
             Client.PopulateClientScreen(FMain)
             FMain.CmClientStart.Value = Day
@@ -40,7 +40,7 @@ Public Class ScheduleOrderDurationTests
         Using M As New ManageEnv, D As New Dialogs
             AddSession(M)
             M.LoggedIn().OpenMain()
-            FMain.PBAddMembership.SelectedTab = FMain.PBAddMembership.Tabs(6)
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
             FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(1)
             D.On(Of FmItems)(Sub(F)
                                  F.EnName.Text = "Personal Session 1h"

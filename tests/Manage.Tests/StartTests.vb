@@ -37,7 +37,7 @@ Public Class StartTests
             Application.DoEvents()
             Assert.True(FMain.Visible)
             Assert.False(F.Visible)
-            Assert.Equal(0, FMain.PBAddMembership.SelectedTab.Index)
+            Assert.Equal(0, FMain.TBMain.SelectedTab.Index)
             Assert.Equal(GetReg("NetworkCode"), M.Value("Select NetworkCode from ManageNetwork where WSFlag = True"))
             Assert.Empty(M.Messages)
             Assert.Empty(M.Errors)

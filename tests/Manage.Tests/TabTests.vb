@@ -26,7 +26,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub StaffStayOutOfAdminTabsAndClientTabsWaitForAClient()
-        Dim Main = FMain.PBAddMembership
+        Dim Main = FMain.TBMain
         For Each Name In {"Batch Invoicing", "Revenue Summary", "Admin"}
             Main.SelectedTab = Tab(Main, Name)
             Assert.Equal("Schedule", Main.SelectedTab.Text)

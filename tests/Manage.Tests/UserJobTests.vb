@@ -37,7 +37,7 @@ Public Class UserJobTests
     End Function
 
     Private Shared Sub Open(ByVal Tab As String)
-        Dim Tabs = FMain.PBAddMembership
+        Dim Tabs = FMain.TBMain
         Tabs.SelectedTab = Tabs.Tabs.Cast(Of UltraTab).First(Function(T) T.Text.Replace("&&", "&") = Tab)
         Application.DoEvents()
     End Sub
