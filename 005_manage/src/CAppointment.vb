@@ -507,7 +507,7 @@ Done:
         Else
             Clients.GetClientFromId(ClientId).AppStatusId = SId
             Clients.GetClientFromId(ClientId).SetFee(SId, ItemId)
-            If SId = 2 Then
+            If SId = FAppointmentStatusEnum.UNSCHEDULED Then
                 If A.Subject.Contains("CANCELED") = False Then
                     CancelAppointment()
                 End If

@@ -894,7 +894,7 @@ NextAppt:
 
         I = Items.GetItem(ItemId)
 
-        If StatusId = 4 Then
+        If StatusId = FAppointmentStatusEnum.CLIENTCANCELED Then
             Fee = I.CancelFee
             D = "Cancel Fee for " & I.Name
             ' PurchaseId is numbered per client as the maximum plus one, starting at 1 when the
