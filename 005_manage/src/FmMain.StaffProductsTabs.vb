@@ -321,24 +321,24 @@ Partial Public Class FmMain
     End Sub
 
     Private Sub PBAddWorkHours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBAddWorkHours.Click
-        Dim Gridpopulate As CStaff
+        Dim SelectedStaff As CStaff
         Dim FForm As FmWorkHours
         FForm = New FmWorkHours
         'Type this as a cstaff but actually pass in a custom control item which represents a staff type
-        Gridpopulate = CmStaff.SelectedItem
-        FForm.PractitionerCode = Gridpopulate.Id
+        SelectedStaff = CmStaff.SelectedItem
+        FForm.PractitionerCode = SelectedStaff.Id
         ' A new entry; the dialog clears CancelFlag only when it saves.
         FForm.HourId = -1
         FForm.CancelFlag = True
         FForm.ShowDialog(Me)
         ' The grid is reloaded only when the dialog was not cancelled.
         If FForm.CancelFlag = False Then
-            Gridpopulate.PopulateWorkHours(GRWorkHours)
+            SelectedStaff.PopulateWorkHours(GRWorkHours)
         End If
     End Sub
 
     Private Sub PBEditWorkHours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBEditWorkHours.Click
-        Dim Gridpopulate As CStaff
+        Dim SelectedStaff As CStaff
         Dim FForm As FmWorkHours
         FForm = New FmWorkHours
         ' Row -1 means no row is selected. An empty grid is refused as well.
@@ -347,21 +347,21 @@ Partial Public Class FmMain
             Exit Sub
         End If
         'Type this as a cstaff but actually pass in a custom control item which represents a staff type
-        Gridpopulate = CmStaff.SelectedItem
-        FForm.PractitionerCode = Gridpopulate.Id
+        SelectedStaff = CmStaff.SelectedItem
+        FForm.PractitionerCode = SelectedStaff.Id
         ' Column 0 of the work-hours grid holds the hour id the dialog edits.
         FForm.HourId = CLng(GRWorkHours.Columns(0).Value)
         FForm.CancelFlag = True
         FForm.ShowDialog(Me)
         If FForm.CancelFlag = False Then
-            Gridpopulate.PopulateWorkHours(GRWorkHours)
+            SelectedStaff.PopulateWorkHours(GRWorkHours)
         End If
     End Sub
 
 
     Private Sub PBDeleteWorkHours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBDeleteWorkHours.Click
         Dim SQL As String
-        Dim Gridpopulate As CStaff
+        Dim SelectedStaff As CStaff
         'Type this as a cstaff but actually pass in a custom control item which represents a staff type
         If GRWorkHours.Row = -1 Or GRWorkHours.Splits(0).Rows.Count = 0 Then
             MsgBox("A time slot must be selected in order to delete.", vbOKOnly, Security.Title)
@@ -376,15 +376,15 @@ Partial Public Class FmMain
             MsgBox("A time slot must be selected in order to delete.", vbOKOnly, Security.Title)
             Exit Sub
         End If
-        Gridpopulate = CmStaff.SelectedItem
+        SelectedStaff = CmStaff.SelectedItem
         ' Work hours are matched by practitioner and exact start and end times, not by row id.
         ' Every row with those same times for this staff member is removed. The # delimiters mark
         ' the values as date literals.
-        SQL = "Delete from PractitionerHours where PractitionerCode = " & Gridpopulate.Id.ToString
+        SQL = "Delete from PractitionerHours where PractitionerCode = " & SelectedStaff.Id.ToString
         SQL += " and StartHour = #" & GRWorkHours.Columns(4).Value & "# and EndHour = #"
         SQL += GRWorkHours.Columns(5).Value & "# "
         DC.Execute(SQL)
-        Gridpopulate.PopulateWorkHours(GRWorkHours)
+        SelectedStaff.PopulateWorkHours(GRWorkHours)
     End Sub
 
     Private Sub PBStaffHelp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBStaffHelp2.Click
