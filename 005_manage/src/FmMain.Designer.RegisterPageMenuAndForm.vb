@@ -584,7 +584,7 @@ Partial Public Class FmMain
         Me.Label1.Size = New System.Drawing.Size(100, 23)
         Me.Label1.TabIndex = 0
         '
-        'PBAddMembership
+        'TBMain
         '
         Appearance40.BackColor = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(130, Byte), Integer))
         Appearance40.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(248, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(130, Byte), Integer))
@@ -604,7 +604,7 @@ Partial Public Class FmMain
         Me.TBMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TBMain.ImageTransparentColor = System.Drawing.Color.Empty
         Me.TBMain.Location = New System.Drawing.Point(0, 0)
-        Me.TBMain.Name = "PBAddMembership"
+        Me.TBMain.Name = "TBMain"
         Me.TBMain.SharedControlsPage = Me.UltraTabSharedControlsPage1
         Me.TBMain.Size = New System.Drawing.Size(782, 552)
         Appearance42.ImageBackground = My.Resources.ManageRes.HeaderTile_Stripe
