@@ -58,7 +58,7 @@ Public Class CChTests
             'Let's split the filter value in its elements:
             val = filterClause.Split(New Char() {","})
             For i = 0 To val.Length - 1
-                'Fix for Bug 3771: exit the loop if the arry element is empty.
+                'Exit the loop if the array element is empty.
                 If val(i).Length = 0 Then
                     ' Tokens after the first empty one are ignored, so "HASNORMS,,TESTID=3"
                     ' applies no TestId.
