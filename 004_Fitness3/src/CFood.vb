@@ -587,35 +587,35 @@ Public Class CFood
 
         Do While Not R.EOF
             NutId = R.Fields("NutId").Value
-            If NutId = 203 Then
+            If NutId = MainNuts.Protein Then
                 Protein = (NewAmount * R.Fields(1).Value) / 100
                 ProteinFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 307 Then
+            ElseIf NutId = MainNuts.Sodium Then
                 Sodium = (NewAmount * R.Fields(1).Value) / 100
                 SodiumFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 606 Then
+            ElseIf NutId = MainNuts.SatFat Then
                 SatFat = (NewAmount * R.Fields(1).Value) / 100
                 SatFatFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 204 Then
+            ElseIf NutId = MainNuts.Fat Then
                 Fat = (NewAmount * R.Fields(1).Value) / 100
                 FatFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 291 Then
+            ElseIf NutId = MainNuts.Fiber Then
                 Fiber = (NewAmount * R.Fields(1).Value) / 100
                 FiberFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 205 Then
+            ElseIf NutId = MainNuts.Carbs Then
                 Carbs = (NewAmount * R.Fields(1).Value) / 100
                 CarbsFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 208 Then
+            ElseIf NutId = MainNuts.Calories Then
                 Calories = (NewAmount * R.Fields(1).Value) / 100
                 CaloriesFlag = True
                 GoTo NextRecord
-            ElseIf NutId = 601 Then
+            ElseIf NutId = MainNuts.Cholesterol Then
                 Cholesterol = (NewAmount * R.Fields(1).Value) / 100
                 CholesterolFlag = True
                 GoTo NextRecord

@@ -309,10 +309,10 @@ Public Class CNuts
 
         ' Macronutrient and calorie targets get a range of plus or minus 5 percent. For example,
         ' Fat 60 gives 57 to 63.
-        If Fat > 0 Then Add(204, Fat - (Fat * 0.05), Fat + (Fat * 0.05), Fat, "grams", "Fat", 0)
-        If Carbs > 0 Then Add(205, Carbs - (Carbs * 0.05), Carbs + (Carbs * 0.05), Carbs, "grams", "Carboyhydrates", 0)
-        If Protein > 0 Then Add(203, Protein - (Protein * 0.05), Protein + (Protein * 0.05), Protein, "grams", "Protein", 0)
-        If Calories > 0 Then Add(208, Calories - (Calories * 0.05), Calories + (Calories * 0.05), Calories, "kCal", "Calories", 0)
+        If Fat > 0 Then Add(MainNuts.Fat, Fat - (Fat * 0.05), Fat + (Fat * 0.05), Fat, "grams", "Fat", 0)
+        If Carbs > 0 Then Add(MainNuts.Carbs, Carbs - (Carbs * 0.05), Carbs + (Carbs * 0.05), Carbs, "grams", "Carboyhydrates", 0)
+        If Protein > 0 Then Add(MainNuts.Protein, Protein - (Protein * 0.05), Protein + (Protein * 0.05), Protein, "grams", "Protein", 0)
+        If Calories > 0 Then Add(MainNuts.Calories, Calories - (Calories * 0.05), Calories + (Calories * 0.05), Calories, "kCal", "Calories", 0)
 
     End Sub
 
@@ -399,27 +399,27 @@ Public Class CNuts
         End While
 
         If C.Fat > 0 Then
-            Nut = GetNut(204)
+            Nut = GetNut(MainNuts.Fat)
             If Not (Nut Is Nothing) Then
                 ' Same plus or minus 5 percent range as in Populate.
-                GetNut(204).Min = C.Fat - (C.Fat * 0.05)
-                GetNut(204).Max = C.Fat + (C.Fat * 0.05)
+                GetNut(MainNuts.Fat).Min = C.Fat - (C.Fat * 0.05)
+                GetNut(MainNuts.Fat).Max = C.Fat + (C.Fat * 0.05)
             End If
         End If
 
         If C.Carbs > 0 Then
-            Nut = GetNut(205)
+            Nut = GetNut(MainNuts.Carbs)
             If Not (Nut Is Nothing) Then
-                GetNut(205).Min = C.Carbs - (C.Carbs * 0.05)
-                GetNut(205).Max = C.Carbs + (C.Carbs * 0.05)
+                GetNut(MainNuts.Carbs).Min = C.Carbs - (C.Carbs * 0.05)
+                GetNut(MainNuts.Carbs).Max = C.Carbs + (C.Carbs * 0.05)
             End If
         End If
 
         If C.Protein > 0 Then
-            Nut = GetNut(203)
+            Nut = GetNut(MainNuts.Protein)
             If Not (Nut Is Nothing) Then
-                GetNut(203).Min = C.Protein - (C.Protein * 0.05)
-                GetNut(203).Max = C.Protein + (C.Protein * 0.05)
+                GetNut(MainNuts.Protein).Min = C.Protein - (C.Protein * 0.05)
+                GetNut(MainNuts.Protein).Max = C.Protein + (C.Protein * 0.05)
             End If
         End If
 

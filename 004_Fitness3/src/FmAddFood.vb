@@ -153,21 +153,21 @@ Partial Friend Class FmAddFood
             ' Each NutId listed here feeds one entry field. Nutrients not listed appear only in
             ' the grid.
             Select Case Mine.NutId
-                Case 203
+                Case MainNuts.Protein
                     EnProtein.Value = CDec(Mine.Value)
-                Case 204
+                Case MainNuts.Fat
                     Enfat.Value = CDec(Mine.Value)
-                Case 205
+                Case MainNuts.Carbs
                     EnCarb.Value = CDec(Mine.Value)
-                Case 208
+                Case MainNuts.Calories
                     EnCalorie.Value = CDec(Mine.Value)
-                Case 291
+                Case MainNuts.Fiber
                     EnFiber.Value = CDec(Mine.Value)
-                Case 307
+                Case MainNuts.Sodium
                     EnSodium.Value = CDec(Mine.Value)
-                Case 606
+                Case MainNuts.SatFat
                     EnSat.Value = CDec(Mine.Value)
-                Case 601
+                Case MainNuts.Cholesterol
                     EnCholesterol.Value = CDec(Mine.Value)
             End Select
         Next
@@ -215,7 +215,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(208, EnCalorie.Value)
+            SyncList(MainNuts.Calories, EnCalorie.Value)
         End If
     End Sub
     Private Sub EnCarb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnCarb.ValueChanged
@@ -224,7 +224,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(205, EnCarb.Value)
+            SyncList(MainNuts.Carbs, EnCarb.Value)
         End If
     End Sub
     Private Sub EnCholesterol_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnCholesterol.ValueChanged
@@ -233,7 +233,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(601, EnCholesterol.Value)
+            SyncList(MainNuts.Cholesterol, EnCholesterol.Value)
         End If
     End Sub
     Private Sub Enfat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enfat.ValueChanged
@@ -242,7 +242,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(204, EnFat.Value)
+            SyncList(MainNuts.Fat, EnFat.Value)
         End If
     End Sub
     Private Sub EnFiber_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnFiber.ValueChanged
@@ -251,7 +251,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(291, EnFiber.Value)
+            SyncList(MainNuts.Fiber, EnFiber.Value)
         End If
     End Sub
     Private Sub EnName_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnName.TextChanged
@@ -263,7 +263,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(203, EnProtein.Value)
+            SyncList(MainNuts.Protein, EnProtein.Value)
         End If
     End Sub
     Private Sub EnSat_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnSat.ValueChanged
@@ -272,7 +272,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(606, EnSat.Value)
+            SyncList(MainNuts.SatFat, EnSat.Value)
         End If
     End Sub
     Private Sub EnSodium_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnSodium.ValueChanged
@@ -281,7 +281,7 @@ Partial Friend Class FmAddFood
             NeedsUnits()
         ElseIf Weights.Count > 0 Then
             Changed = True
-            SyncList(307, EnSodium.Value)
+            SyncList(MainNuts.Sodium, EnSodium.Value)
         End If
     End Sub
     Private Sub EnWeight_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EnWeight.TextChanged
@@ -401,14 +401,14 @@ Partial Friend Class FmAddFood
             If Weights.Count = 1 Then
                 ' Adding the first unit seeds the eight nutrients behind the entry fields with 0,
                 ' so those fields have rows in the list to write to.
-                SyncList(208, 0)
-                SyncList(205, 0)
-                SyncList(203, 0)
-                SyncList(204, 0)
-                SyncList(291, 0)
-                SyncList(601, 0)
-                SyncList(606, 0)
-                SyncList(307, 0)
+                SyncList(MainNuts.Calories, 0)
+                SyncList(MainNuts.Carbs, 0)
+                SyncList(MainNuts.Protein, 0)
+                SyncList(MainNuts.Fat, 0)
+                SyncList(MainNuts.Fiber, 0)
+                SyncList(MainNuts.Cholesterol, 0)
+                SyncList(MainNuts.SatFat, 0)
+                SyncList(MainNuts.Sodium, 0)
             End If
             Changed = True
         End If

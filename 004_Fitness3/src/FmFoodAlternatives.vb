@@ -118,21 +118,21 @@ Public Class FmFoodAlternatives
                 Dim Alternative As CFood = GRFoods.ActiveRow.ListObject
                 ' Each call sets color, which the next line reads, so keep each ForeColor
                 ' assignment directly after its GetString call.
-                LCal.Text = nutType.GetString(208, color, Alternative.Calories, False, True)
+                LCal.Text = nutType.GetString(MainNuts.Calories, color, Alternative.Calories, False, True)
                 LCal.ForeColor = color
-                LFat.Text = nutType.GetString(204, color, Alternative.Fat, False, True)
+                LFat.Text = nutType.GetString(MainNuts.Fat, color, Alternative.Fat, False, True)
                 LFat.ForeColor = color
-                LProtein.Text = nutType.GetString(203, color, Alternative.Protein, False, True)
+                LProtein.Text = nutType.GetString(MainNuts.Protein, color, Alternative.Protein, False, True)
                 LProtein.ForeColor = color
-                LCarb.Text = nutType.GetString(205, color, Alternative.Carbs, False, True)
+                LCarb.Text = nutType.GetString(MainNuts.Carbs, color, Alternative.Carbs, False, True)
                 LCarb.ForeColor = color
-                LSatFat.Text = nutType.GetString(606, color, Alternative.SatFat, False, True)
+                LSatFat.Text = nutType.GetString(MainNuts.SatFat, color, Alternative.SatFat, False, True)
                 LSatFat.ForeColor = color
-                LChol.Text = nutType.GetString(601, color, Alternative.Cholesterol, False, True)
+                LChol.Text = nutType.GetString(MainNuts.Cholesterol, color, Alternative.Cholesterol, False, True)
                 LChol.ForeColor = color
-                LFiber.Text = nutType.GetString(291, color, Alternative.Fiber, False, True)
+                LFiber.Text = nutType.GetString(MainNuts.Fiber, color, Alternative.Fiber, False, True)
                 LFiber.ForeColor = color
-                LSodium.Text = nutType.GetString(307, color, Alternative.Sodium, False, True)
+                LSodium.Text = nutType.GetString(MainNuts.Sodium, color, Alternative.Sodium, False, True)
                 LSodium.ForeColor = color
             Else
                 ' With no active row there is nothing to compare, so each label shows a dash

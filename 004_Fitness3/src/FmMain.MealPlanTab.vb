@@ -220,56 +220,56 @@ Partial Public Class FmMain
         If Me.RBPlan.Checked = True Then
             ' Each label's colour is taken from Color right after the GetString call that produced
             ' its text. Reordering these pairs would give a label the wrong colour.
-            Me.LPlanCal.Text = Nut.GetString(208, Color, Plan.Calories, False, False)
+            Me.LPlanCal.Text = Nut.GetString(MainNuts.Calories, Color, Plan.Calories, False, False)
             Me.LPlanCal.ForeColor = Color
 
-            Me.LPlanFat.Text = Nut.GetString(204, Color, Plan.Fat, False, False)
+            Me.LPlanFat.Text = Nut.GetString(MainNuts.Fat, Color, Plan.Fat, False, False)
             Me.LPlanFat.ForeColor = Color
 
-            Me.LPlanProtein.Text = Nut.GetString(203, Color, Plan.Protein, False, False)
+            Me.LPlanProtein.Text = Nut.GetString(MainNuts.Protein, Color, Plan.Protein, False, False)
             Me.LPlanProtein.ForeColor = Color
 
-            Me.LPlanCarbs.Text = Nut.GetString(205, Color, Plan.Carbs, False, False)
+            Me.LPlanCarbs.Text = Nut.GetString(MainNuts.Carbs, Color, Plan.Carbs, False, False)
             Me.LPlanCarbs.ForeColor = Color
 
-            Me.LPlanSatFat.Text = Nut.GetString(606, Color, Plan.SatFat, False, False)
+            Me.LPlanSatFat.Text = Nut.GetString(MainNuts.SatFat, Color, Plan.SatFat, False, False)
             Me.LPlanSatFat.ForeColor = Color
 
-            Me.LPlanCholesterol.Text = Nut.GetString(601, Color, Plan.Cholesterol, False, False)
+            Me.LPlanCholesterol.Text = Nut.GetString(MainNuts.Cholesterol, Color, Plan.Cholesterol, False, False)
             Me.LPlanCholesterol.ForeColor = Color
 
-            Me.LPlanFiber.Text = Nut.GetString(291, Color, Plan.Fiber, False, False)
+            Me.LPlanFiber.Text = Nut.GetString(MainNuts.Fiber, Color, Plan.Fiber, False, False)
             Me.LPlanFiber.ForeColor = Color
 
-            Me.LPlanSodium.Text = Nut.GetString(307, Color, Plan.Sodium, False, False)
+            Me.LPlanSodium.Text = Nut.GetString(MainNuts.Sodium, Color, Plan.Sodium, False, False)
             Me.LPlanSodium.ForeColor = Color
 
 
         Else
 
             ' The same tab-to-day mapping applies: the selected tab index plus 1.
-            Me.LPlanCal.Text = Nut.GetString(208, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Calories, False, False)
+            Me.LPlanCal.Text = Nut.GetString(MainNuts.Calories, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Calories, False, False)
             Me.LPlanCal.ForeColor = Color
 
-            Me.LPlanFat.Text = Nut.GetString(204, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Fat, False, False)
+            Me.LPlanFat.Text = Nut.GetString(MainNuts.Fat, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Fat, False, False)
             Me.LPlanFat.ForeColor = Color
 
-            Me.LPlanProtein.Text = Nut.GetString(203, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Protein, False, False)
+            Me.LPlanProtein.Text = Nut.GetString(MainNuts.Protein, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Protein, False, False)
             Me.LPlanProtein.ForeColor = Color
 
-            Me.LPlanCarbs.Text = Nut.GetString(205, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Carbs, False, False)
+            Me.LPlanCarbs.Text = Nut.GetString(MainNuts.Carbs, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Carbs, False, False)
             Me.LPlanCarbs.ForeColor = Color
 
-            Me.LPlanSatFat.Text = Nut.GetString(606, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).SatFat, False, False)
+            Me.LPlanSatFat.Text = Nut.GetString(MainNuts.SatFat, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).SatFat, False, False)
             Me.LPlanSatFat.ForeColor = Color
 
-            Me.LPlanCholesterol.Text = Nut.GetString(601, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Cholesterol, False, False)
+            Me.LPlanCholesterol.Text = Nut.GetString(MainNuts.Cholesterol, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Cholesterol, False, False)
             Me.LPlanCholesterol.ForeColor = Color
 
-            Me.LPlanFiber.Text = Nut.GetString(291, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Fiber, False, False)
+            Me.LPlanFiber.Text = Nut.GetString(MainNuts.Fiber, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Fiber, False, False)
             Me.LPlanFiber.ForeColor = Color
 
-            Me.LPlanSodium.Text = Nut.GetString(307, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Sodium, False, False)
+            Me.LPlanSodium.Text = Nut.GetString(MainNuts.Sodium, Color, Plan.GetDay(CType(Me.TBPlanDays.SelectedTab.Index + 1, Int16)).Sodium, False, False)
             Me.LPlanSodium.ForeColor = Color
 
         End If

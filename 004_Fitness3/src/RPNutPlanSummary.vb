@@ -1044,19 +1044,19 @@ Public Class RPNutPlanSummary
         Else
             ' clr is reused for every nutrient, so each ForeColor assignment must come right after
             ' its own GetString call.
-            EnFat2.Text = Nuts.GetString(204, clr, Plan.Fat, True, False)
+            EnFat2.Text = Nuts.GetString(MainNuts.Fat, clr, Plan.Fat, True, False)
             EnFat2.ForeColor = clr
-            EnCarbs2.Text = Nuts.GetString(205, clr, Plan.Carbs, True, False)
+            EnCarbs2.Text = Nuts.GetString(MainNuts.Carbs, clr, Plan.Carbs, True, False)
             EnCarbs2.ForeColor = clr
-            EnProtein2.Text = Nuts.GetString(203, clr, Plan.Protein, True, False)
+            EnProtein2.Text = Nuts.GetString(MainNuts.Protein, clr, Plan.Protein, True, False)
             EnProtein2.ForeColor = clr
-            EnSatFat.Text = Nuts.GetString(606, clr, Plan.SatFat, True, False)
+            EnSatFat.Text = Nuts.GetString(MainNuts.SatFat, clr, Plan.SatFat, True, False)
             EnSatFat.ForeColor = clr
-            EnCholesterol.Text = Nuts.GetString(601, clr, Plan.Cholesterol, True, False)
+            EnCholesterol.Text = Nuts.GetString(MainNuts.Cholesterol, clr, Plan.Cholesterol, True, False)
             EnCholesterol.ForeColor = clr
-            EnFiber.Text = Nuts.GetString(291, clr, Plan.Fiber, True, False)
+            EnFiber.Text = Nuts.GetString(MainNuts.Fiber, clr, Plan.Fiber, True, False)
             EnFiber.ForeColor = clr
-            EnSodium.Text = Nuts.GetString(307, clr, Plan.Sodium, True, False)
+            EnSodium.Text = Nuts.GetString(MainNuts.Sodium, clr, Plan.Sodium, True, False)
             EnSodium.ForeColor = clr
 
         End If

@@ -86,10 +86,10 @@ Public Class RPSubDay
             Exit Sub
         End If
         ' With the client's targets a total outside its range is red, its target in brackets.
-        LTCalories.Text = DayTotal(208, PlanDay.Calories, "kCal", LTCalories)
-        LTFat.Text = DayTotal(204, PlanDay.Fat, "grams", LTFat)
-        LTCarbs.Text = DayTotal(205, PlanDay.Carbs, "grams", LTCarbs)
-        LTProtein.Text = DayTotal(203, PlanDay.Protein, "grams", LTProtein)
+        LTCalories.Text = DayTotal(MainNuts.Calories, PlanDay.Calories, "kCal", LTCalories)
+        LTFat.Text = DayTotal(MainNuts.Fat, PlanDay.Fat, "grams", LTFat)
+        LTCarbs.Text = DayTotal(MainNuts.Carbs, PlanDay.Carbs, "grams", LTCarbs)
+        LTProtein.Text = DayTotal(MainNuts.Protein, PlanDay.Protein, "grams", LTProtein)
     End Sub
 
     Private Function DayTotal(ByVal NutId As Short, ByVal Value As Double, ByVal Units As String, ByVal L As DataDynamics.ActiveReports.Label) As String
