@@ -19,14 +19,14 @@ End Enum
 ''' <summary>
 ''' NutDef.NutId of the nutrients the diet history totals show (CNuts.GetString).
 ''' </summary>
-Public Enum eUnit As Short
-    Pro = 203
+Public Enum DietHistoryNuts As Short
+    Protein = 203
     Fat = 204
     Carbs = 205
-    Kcal = 208
+    Calories = 208
     Fiber = 291
     Sodium = 307
-    Cho = 601
+    Cholesterol = 601
     SatFat = 606
 End Enum
 
