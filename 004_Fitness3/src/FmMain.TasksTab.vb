@@ -98,7 +98,7 @@ Partial Public Class FmMain
     End Sub
     Private Sub PBTasksPrintPhysio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBTasksPrintPhysio.Click
         Dim FmRPT As New FmReport
-        Dim FmCLSetting As New CReport
+        Dim RptSettings As New CReport
         If Security.GetModule(ModuleCode.FITNESS) = False Then
             MsgBox("The program must be upgraded to print fitness reports. Call " & _
                 GetReg("SupplierPhone", "(800)555-0100") & " to purchase.", MsgBoxStyle.OkOnly, Security.Title)
@@ -111,19 +111,19 @@ Partial Public Class FmMain
         ' The physiologic report also needs PhysioTests() to return True. The fitness booklet has
         ' no such step.
         If PhysioTests() = False Then Exit Sub
-        FmCLSetting.Client = Client
+        RptSettings.Client = Client
         ' The date range is taken as it stands in the report start and end editors, with no
         ' adjustment.
-        FmCLSetting.StartDate = EnReportStart.Value
-        FmCLSetting.EndDate = EnReportEnd.Value
-        FmCLSetting.RPPhysiologic = True
-        FmRPT.RptSettings = FmCLSetting
+        RptSettings.StartDate = EnReportStart.Value
+        RptSettings.EndDate = EnReportEnd.Value
+        RptSettings.RPPhysiologic = True
+        FmRPT.RptSettings = RptSettings
         ' Modal and owned by this form, so the handler waits until the report window closes.
         FmRPT.ShowDialog(Me)
     End Sub
     Private Sub PBTasksFitnessBook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBTasksFitnessBook.Click
         Dim FmRPT As New FmReport
-        Dim FmCLSetting As New CReport
+        Dim RptSettings As New CReport
         If Security.GetModule(ModuleCode.FITNESS) = False Then
             MsgBox("The program must be upgraded to print fitness reports. Call " & _
                 GetReg("SupplierPhone", "(800)555-0100") & " to purchase.", MsgBoxStyle.OkOnly, Security.Title)
@@ -133,16 +133,16 @@ Partial Public Class FmMain
             MsgBox("Search for an existing Client before printing a report.", MsgBoxStyle.OkOnly, Security.Title)
             Exit Sub
         End If
-        FmCLSetting.Client = Client
-        FmCLSetting.StartDate = EnReportStart.Value
-        FmCLSetting.EndDate = EnReportEnd.Value
-        FmCLSetting.RPFitnessBook = True
-        FmRPT.RptSettings = FmCLSetting
+        RptSettings.Client = Client
+        RptSettings.StartDate = EnReportStart.Value
+        RptSettings.EndDate = EnReportEnd.Value
+        RptSettings.RPFitnessBook = True
+        FmRPT.RptSettings = RptSettings
         FmRPT.ShowDialog(Me)
     End Sub
     Private Sub PBTasksNutrBook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBTasksNutrBook.Click
         Dim FmRPT As New FmReport
-        Dim FmCLSetting As New CReport
+        Dim RptSettings As New CReport
         If Security.GetModule(ModuleCode.NUTR) = False Then
             MsgBox("The program must be upgraded to print nutrition reports. Call " & _
                 GetReg("SupplierPhone", "(800)555-0100") & " to purchase.", MsgBoxStyle.OkOnly, Security.Title)
@@ -152,14 +152,14 @@ Partial Public Class FmMain
             MsgBox("Search for an existing Client before printing a report.", MsgBoxStyle.OkOnly, Security.Title)
             Exit Sub
         End If
-        FmCLSetting.Client = Client
-        FmCLSetting.StartDate = EnReportStart.Value
-        FmCLSetting.EndDate = EnReportEnd.Value
+        RptSettings.Client = Client
+        RptSettings.StartDate = EnReportStart.Value
+        RptSettings.EndDate = EnReportEnd.Value
         ' Only the nutrition booklet passes the practitioner as Trainer.
-        FmCLSetting.Trainer = Security.Practitioner
-        FmCLSetting.RPNutrBook = True
+        RptSettings.Trainer = Security.Practitioner
+        RptSettings.RPNutrBook = True
 
-        FmRPT.RptSettings = FmCLSetting
+        FmRPT.RptSettings = RptSettings
         FmRPT.ShowDialog(Me)
     End Sub
     Private Sub PBTasksReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBTasksReports.Click
