@@ -400,16 +400,16 @@ Partial Public Class FmMain
 
     Private Sub UpdateCustomStatus()
         Dim X As Control
-        Dim SC As Boolean
-        Dim Hav As Short
+        Dim Warning As Boolean
+        Dim Answered As Short
         Dim L As Label = Nothing
         Dim P As Panel
         Dim Y As System.Windows.Forms.RadioButton
-        Dim Ht As Double = 0
+        Dim QuestionCount As Double = 0
         Dim Incomplete As Boolean
 
-        SC = False
-        Hav = 0
+        Warning = False
+        Answered = 0
 
         For Each X In TPMedCustom.Controls
             If X.GetType.ToString = "System.Windows.Forms.Panel" Then
@@ -419,21 +419,21 @@ Partial Public Class FmMain
                     ' A panel Tag of "True" marks a question whose Yes raises the medical warning.
                     ' A Yes on any other question only counts as answered.
                     If (Y.Checked And Y.Text = "Yes") And P.Tag = "True" Then
-                        SC = True
-                        Hav += 1
+                        Warning = True
+                        Answered += 1
                     ElseIf Y.Checked Then
-                        Hav += 1
+                        Answered += 1
                     End If
-                    ' Each panel holds a Yes/No pair, and each button adds 0.5, so Ht equals the
-                    ' number of questions. Three answered questions give Ht = 3.0 and Hav = 3.
-                    Ht += 0.5
+                    ' Each panel holds a Yes/No pair, and each button adds 0.5, so QuestionCount equals the
+                    ' number of questions. Three answered questions give QuestionCount = 3.0 and Answered = 3.
+                    QuestionCount += 0.5
                 Next
             End If
         Next
 
-        ' With no question panels, Incomplete keeps its default of False and Hav = Ht = 0, so the
+        ' With no question panels, Incomplete keeps its default of False and Answered = QuestionCount = 0, so the
         ' tab reads complete with no warnings.
-        If Hav = Ht Then Incomplete = False
+        If Answered = QuestionCount Then Incomplete = False
         For Each X In TPMedCustom.Controls
             ' The warning label is found by name, and the code below assumes a control named
             ' "LCustom" exists on the tab.
@@ -451,7 +451,7 @@ Partial Public Class FmMain
         End If
         ' When a warning is raised on an incomplete form, the tab text stays "Incomplete" but the
         ' Tag is overwritten to "W", so the warning takes precedence in the Tag.
-        If SC Then
+        If Warning Then
             If Not Incomplete Then TBMedical.Tabs(3).Text = "Custom (Complete)"
             L.Text = "MEDICAL WARNING - Please have the Client consult a Doctor before working with the Client."
             L.ForeColor = System.Drawing.Color.Red
