@@ -17,21 +17,7 @@ Public Enum SecurityModuleEnum As Short
 End Enum
 
 ''' <summary>
-''' NutDef.NutId of the nutrients the diet history totals show (CNuts.GetString).
-''' </summary>
-Public Enum DietHistoryNuts As Short
-    Protein = 203
-    Fat = 204
-    Carbs = 205
-    Calories = 208
-    Fiber = 291
-    Sodium = 307
-    Cholesterol = 601
-    SatFat = 606
-End Enum
-
-''' <summary>
-''' NutDef.NutId of the nutrients the meal plan totals show (CNuts.GetString).
+''' NutDef.NutId of the nutrients the meal plan and diet history totals show (CNuts.GetString).
 ''' </summary>
 Public Enum MainNuts As Short
     Protein = 203

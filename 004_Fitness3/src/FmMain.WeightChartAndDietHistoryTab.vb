@@ -176,21 +176,21 @@ Partial Public Class FmMain
 			If RBHisPlan.Checked Then
 				' Color is reused for every nutrient. Keep each ForeColor assignment directly
 				' after its own GetString call.
-				LHisCal.Text = N.GetString(DietHistoryNuts.Calories, Color, PlanHistory.Calories, False, False)
+				LHisCal.Text = N.GetString(MainNuts.Calories, Color, PlanHistory.Calories, False, False)
 				LHisCal.ForeColor = Color
-				LHisFat.Text = N.GetString(DietHistoryNuts.Fat, Color, PlanHistory.Fat, False, False)
+				LHisFat.Text = N.GetString(MainNuts.Fat, Color, PlanHistory.Fat, False, False)
 				LHisFat.ForeColor = Color
-				LHisProtein.Text = N.GetString(DietHistoryNuts.Protein, Color, PlanHistory.Protein, False, False)
+				LHisProtein.Text = N.GetString(MainNuts.Protein, Color, PlanHistory.Protein, False, False)
 				LHisProtein.ForeColor = Color
-				LHisCarb.Text = N.GetString(DietHistoryNuts.Carbs, Color, PlanHistory.Carbs, False, False)
+				LHisCarb.Text = N.GetString(MainNuts.Carbs, Color, PlanHistory.Carbs, False, False)
 				LHisCarb.ForeColor = Color
-				LHisSatFat.Text = N.GetString(DietHistoryNuts.SatFat, Color, PlanHistory.SatFat, False, False)
+				LHisSatFat.Text = N.GetString(MainNuts.SatFat, Color, PlanHistory.SatFat, False, False)
 				LHisSatFat.ForeColor = Color
-				LHisChol.Text = N.GetString(DietHistoryNuts.Cholesterol, Color, PlanHistory.Cholesterol, False, False)
+				LHisChol.Text = N.GetString(MainNuts.Cholesterol, Color, PlanHistory.Cholesterol, False, False)
 				LHisChol.ForeColor = Color
-				LHisFiber.Text = N.GetString(DietHistoryNuts.Fiber, Color, PlanHistory.Fiber, False, False)
+				LHisFiber.Text = N.GetString(MainNuts.Fiber, Color, PlanHistory.Fiber, False, False)
 				LHisFiber.ForeColor = Color
-				LHisSodium.Text = N.GetString(DietHistoryNuts.Sodium, Color, PlanHistory.Sodium, False, False)
+				LHisSodium.Text = N.GetString(MainNuts.Sodium, Color, PlanHistory.Sodium, False, False)
 				LHisSodium.ForeColor = Color
 			Else
 				' Day mode needs a selected tab to read the day number from. If there are no tabs,
@@ -201,21 +201,21 @@ Partial Public Class FmMain
 				End If
 				
 				' Tab indexes start at 0 and plan days start at 1, so tab index 0 is day 1.
-				LHisCal.Text = N.GetString(DietHistoryNuts.Calories, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Calories, False, False)
+				LHisCal.Text = N.GetString(MainNuts.Calories, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Calories, False, False)
 				LHisCal.ForeColor = Color
-				LHisFat.Text = N.GetString(DietHistoryNuts.Fat, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Fat, False, False)
+				LHisFat.Text = N.GetString(MainNuts.Fat, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Fat, False, False)
 				LHisFat.ForeColor = Color
-				LHisProtein.Text = N.GetString(DietHistoryNuts.Protein, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Protein, False, False)
+				LHisProtein.Text = N.GetString(MainNuts.Protein, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Protein, False, False)
 				LHisProtein.ForeColor = Color
-				LHisCarb.Text = N.GetString(DietHistoryNuts.Carbs, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Carbs, False, False)
+				LHisCarb.Text = N.GetString(MainNuts.Carbs, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Carbs, False, False)
 				LHisCarb.ForeColor = Color
-				LHisSatFat.Text = N.GetString(DietHistoryNuts.SatFat, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).SatFat, False, False)
+				LHisSatFat.Text = N.GetString(MainNuts.SatFat, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).SatFat, False, False)
 				LHisSatFat.ForeColor = Color
-				LHisChol.Text = N.GetString(DietHistoryNuts.Cholesterol, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Cholesterol, False, False)
+				LHisChol.Text = N.GetString(MainNuts.Cholesterol, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Cholesterol, False, False)
 				LHisChol.ForeColor = Color
-				LHisFiber.Text = N.GetString(DietHistoryNuts.Fiber, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Fiber, False, False)
+				LHisFiber.Text = N.GetString(MainNuts.Fiber, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Fiber, False, False)
 				LHisFiber.ForeColor = Color
-				LHisSodium.Text = N.GetString(DietHistoryNuts.Sodium, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Sodium, False, False)
+				LHisSodium.Text = N.GetString(MainNuts.Sodium, Color, PlanHistory.GetDay(TBHistoryDays.SelectedTab.Index + 1).Sodium, False, False)
 				LHisSodium.ForeColor = Color
 			End If
 		End If
