@@ -17,21 +17,7 @@ Public Enum SecurityModuleEnum As Short
 End Enum
 
 ''' <summary>
-''' NutDef.NutId of the nutrients the diet history totals show (CNuts.GetString).
-''' </summary>
-Public Enum eUnit As Short
-    Pro = 203
-    Fat = 204
-    Carbs = 205
-    Kcal = 208
-    Fiber = 291
-    Sodium = 307
-    Cho = 601
-    SatFat = 606
-End Enum
-
-''' <summary>
-''' NutDef.NutId of the nutrients the meal plan totals show (CNuts.GetString).
+''' NutDef.NutId of the nutrients the meal plan and diet history totals show (CNuts.GetString).
 ''' </summary>
 Public Enum MainNuts As Short
     Protein = 203
