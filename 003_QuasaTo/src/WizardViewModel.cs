@@ -371,7 +371,7 @@ namespace QuasaTo
         private void ApplyComplete(object sender, ApplyCompleteEventArgs e)
         {
             _wizardModel.Result = e.Status;
-            _wizardModel.NeedsRestart = (e.Restart != ApplyRestart.None) ? true : false;
+            _wizardModel.NeedsRestart = e.Restart != ApplyRestart.None;
 
             if (Display.Full != _wizardModel.Command.Display)
             {
@@ -464,7 +464,7 @@ namespace QuasaTo
             this.UninstallEnabled = false;
 
             _wizardModel.Result = e.Status;
-            _wizardModel.NeedsRestart = (e.Restart != ApplyRestart.None) ? true : false;
+            _wizardModel.NeedsRestart = e.Restart != ApplyRestart.None;
 
             this.MoveToNextPage();
             this.OnPropertyChanged("Canceled");
