@@ -9,24 +9,32 @@ Public Class CADOCommand
     ''' UCase are left unchanged.
     ''' </summary>
     Function ConvertToSQL(ByVal S As String) As String
-        S = Replace(S, "#", "'")
-        S = Replace(S, "= True", "<> 0")
-        S = Replace(S, "=True", "<> 0")
-        S = Replace(S, "=False", "= 0")
-        S = Replace(S, "= False", "= 0")
-        S = Replace(S, "True", "-1")
-        S = Replace(S, "False", "0")
-        ConvertToSQL = S
+        ' Only text outside single-quoted literals is converted.
+        Dim Parts() As String = Split(S, "'")
+        For I As Integer = 0 To UBound(Parts) Step 2
+            Parts(I) = Replace(Parts(I), "#", "'")
+            Parts(I) = Replace(Parts(I), "= True", "<> 0")
+            Parts(I) = Replace(Parts(I), "=True", "<> 0")
+            Parts(I) = Replace(Parts(I), "=False", "= 0")
+            Parts(I) = Replace(Parts(I), "= False", "= 0")
+            Parts(I) = Replace(Parts(I), "True", "-1")
+            Parts(I) = Replace(Parts(I), "False", "0")
+        Next
+        ConvertToSQL = Join(Parts, "'")
     End Function
 
     Public Sub Execute(ByVal SQLQ As String)
         Try
             If GetReg("SQLServer", "False") = "True" Then SQLQ = ConvertToSQL(SQLQ)
-            ' DB must already be open; errors only reach the console and the caller is not told.
+            ' DB must already be open; errors are written to the console and passed on to the caller,
+            ' all but a missing table's: ReplaceTable empties and drops tables the target may lack.
             Command = New OleDbCommand(SQLQ, DB)
             Command.ExecuteNonQuery()
+        Catch ex As OleDbException When ex.ErrorCode = -2147217865
+            Console.WriteLine(ex.Message)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -36,8 +44,11 @@ Public Class CADOCommand
             ' Needed while the connection has a pending transaction.
             Command = New OleDbCommand(SQLQ, DB, Tran)
             Command.ExecuteNonQuery()
+        Catch ex As OleDbException When ex.ErrorCode = -2147217865
+            Console.WriteLine(ex.Message)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
