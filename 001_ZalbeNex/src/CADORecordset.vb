@@ -53,30 +53,35 @@ Public Class CADORecordset
 
     ''' <summary>
     ''' Order matters: the "= True"/"= False" forms must be replaced before bare True/False, or "=
-    ''' True" would become "= -1". This is plain text substitution over the whole statement, quoted
-    ''' values included.
+    ''' True" would become "= -1". This is plain text substitution over the statement, outside
+    ''' single-quoted values.
     ''' </summary>
     Function ConvertToSQL(ByVal S As String) As String
-        ' Turns Access date delimiters, as produced by CFields.ValueType, into string quotes.
-        S = Replace(S, "#", "'")
-        S = Replace(S, "= True", "<> 0")
-        S = Replace(S, "= true", "<> 0")
-        S = Replace(S, "=True", "<> 0")
-        S = Replace(S, "=true", "<> 0")
-        S = Replace(S, "=False", "= 0")
-        S = Replace(S, "=false", "= 0")
-        S = Replace(S, "= False", "= 0")
-        S = Replace(S, "= false", "= 0")
-        S = Replace(S, "True", "-1")
-        S = Replace(S, "true", "-1")
-        S = Replace(S, "False", "0")
-        S = Replace(S, "false", "0")
-        S = Replace(S, "Default ", "[Default] ")
-        S = Replace(S, "Default,", "[Default],")
-        S = Replace(S, "Union S", "Union All S")
-        S = Replace(S, "UCase", "Upper")
-        S = Replace(S, "Ucase", "Upper")
-        ConvertToSQL = S
+        Dim Parts() As String = Split(S, "'")
+        For i As Integer = 0 To UBound(Parts) Step 2
+            S = Parts(i)
+            ' Turns Access date delimiters, as produced by CFields.ValueType, into string quotes.
+            S = Replace(S, "#", "'")
+            S = Replace(S, "= True", "<> 0")
+            S = Replace(S, "= true", "<> 0")
+            S = Replace(S, "=True", "<> 0")
+            S = Replace(S, "=true", "<> 0")
+            S = Replace(S, "=False", "= 0")
+            S = Replace(S, "=false", "= 0")
+            S = Replace(S, "= False", "= 0")
+            S = Replace(S, "= false", "= 0")
+            S = Replace(S, "True", "-1")
+            S = Replace(S, "true", "-1")
+            S = Replace(S, "False", "0")
+            S = Replace(S, "false", "0")
+            S = Replace(S, "Default ", "[Default] ")
+            S = Replace(S, "Default,", "[Default],")
+            S = Replace(S, "Union S", "Union All S")
+            S = Replace(S, "UCase", "Upper")
+            S = Replace(S, "Ucase", "Upper")
+            Parts(i) = S
+        Next
+        ConvertToSQL = Join(Parts, "'")
     End Function
 
     Sub Open(ByVal SQL As String, ByRef DC As OleDbConnection)
@@ -88,8 +93,8 @@ Public Class CADORecordset
             If GetReg("SQLServer", "False") = "True" Then SQLQ = ConvertToSQL(SQLQ)
 
             DA = New OleDbDataAdapter(SQLQ, DC)
-            ' Clear drops rows but keeps columns from an earlier fill.
-            Ds.Clear()
+            ' Reset drops both rows and columns from an earlier fill.
+            Ds.Reset()
             DA.Fill(Ds)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
@@ -108,7 +113,7 @@ Public Class CADORecordset
             DA.SelectCommand.Connection = DC
             ' A command on a connection with a pending transaction must carry that transaction.
             DA.SelectCommand.Transaction = Trans
-            Ds.Clear()
+            Ds.Reset()
             DA.Fill(Ds)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
@@ -199,6 +204,8 @@ Public Class CADORecordset
             DA.Update(Ds)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            If DsRow IsNot Nothing AndAlso DsRow.Table Is Ds AndAlso DsRow.RowState = DataRowState.Added Then Ds.Rows.Remove(DsRow)
+            Throw
         End Try
     End Sub
 
@@ -215,6 +222,7 @@ Public Class CADORecordset
             DA.Update(Ds)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
