@@ -91,7 +91,7 @@ Public Class CAudit
 
         S = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= ? and CreateDate <= ? "
         If Not (UserId = "") Then S = S & "and UserId = ? "
-        If Not (Office = "") Then S = S & "and Office = ? "
+        If Not (Office = "") Then S = S & "and Office_Code = ? "
         S = S & " order by CreateDate DESC "
 
         Try
