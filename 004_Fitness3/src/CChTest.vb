@@ -136,7 +136,7 @@ Public Class CChTest
         AdoC.Open(St, Module1.DB)
         HasNorm = Not AdoC.EOF
         Has1Norm = (AdoC.RecordCount = 1)
-        If AdoC.EOF Then Exit Sub
+        If AdoC.EOF Then AdoC.Close() : Exit Sub
         While Not AdoC.EOF
             If AdoC.Fields("Percent").value = 50 Then Norm50 = AdoC.Fields(0).Value
             ' Takes the first norm the value does not pass. A strictly lower value steps back to
