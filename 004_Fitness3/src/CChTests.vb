@@ -114,6 +114,10 @@ Public Class CChTests
         Set(ByVal value As String)
             ' Setting the same value again does not refilter.
             If filterClause = value Then Exit Property
+            If Not String.IsNullOrEmpty(filterClause) Then
+                filterClause = ""
+                Me.DoFilter()
+            End If
             filterClause = value
             Me.DoFilter()
         End Set
@@ -244,7 +248,7 @@ Public Class CChTests
 
         rs.Open(s, DB)
 
-        If Not rs.EOF Then TestId = rs.Fields("TestId").value : lastCode = rs.Fields("TestCode").value : i = 0
+        If Not rs.EOF Then TestId = rs.Fields("TestId").value : lastCode = rs.Fields("TestCode").value : i = -1
 
         While Not rs.EOF
             Test = New CChTest(ClientId, rs.Fields("TestId").value, rs.Fields("TestCode").value, _
@@ -390,6 +394,8 @@ Public Class CChTests
         s = "Select Max(Code) from ListCode where ListCode = " & Test.SubList.ToString()
         rs.Open(s, DB)
         ' Max over no matching rows gives NULL, which is returned as 0.
-        If IsDBNull(rs.Fields(0).value) Then Return 0 Else Return rs.Fields(0).value
+        Dim v As Object = rs.Fields(0).value
+        rs.Close()
+        If IsDBNull(v) Then Return 0 Else Return v
     End Function
 End Class
