@@ -126,11 +126,15 @@ Public Class CClient
         Dim CA As New CADORecordset
 
         CA.Open("Select TargetWeightDate from Client where ClientId = " & ClientId.ToString, DB)
-        If Not CA.EOF Then
-            If Not IsDBNull(CA.Fields("TargetWeightDate").value) Then
-                Return CA.Fields(0).Value
+        Try
+            If Not CA.EOF Then
+                If Not IsDBNull(CA.Fields("TargetWeightDate").value) Then
+                    Return CA.Fields(0).Value
+                End If
             End If
-        End If
+        Finally
+            CA.Close()
+        End Try
 
         Return Nothing
 
@@ -145,11 +149,15 @@ Public Class CClient
         Dim CA As New CADORecordset
 
         CA.Open("Select TargetWeightAmount from Client where ClientId = " & ClientId.ToString, DB)
-        If Not CA.EOF Then
-            If Not IsDBNull(CA.Fields("TargetWeightAmount").value) Then
-                Return CA.Fields(0).Value
+        Try
+            If Not CA.EOF Then
+                If Not IsDBNull(CA.Fields("TargetWeightAmount").value) Then
+                    Return CA.Fields(0).Value
+                End If
             End If
-        End If
+        Finally
+            CA.Close()
+        End Try
 
         Return Nothing
 
@@ -162,11 +170,15 @@ Public Class CClient
         Dim CA As New CADORecordset
 
         CA.Open("Select ActivityLevelCode from Client where ClientId = " & ClientId.ToString, DB)
-        If CA.EOF Then
-            Return Nothing
-        End If
+        Try
+            If CA.EOF Then
+                Return Nothing
+            End If
 
-        Return CA.Fields(0).Value
+            Return CA.Fields(0).Value
+        Finally
+            CA.Close()
+        End Try
 
 
     End Function
@@ -257,10 +269,12 @@ Public Class CClient
             Sql &= "RMR, RMRCalories, TargetWeightAmount,Fat, Carbohydrates, Protein "
             Sql &= "from Client, Practitioner where Practitioner.Practitioner_Code = 1 "
             Sql &= "and ClientID = " & CId
+            CA.Close()
             CA.Open(Sql, DB)
             If CA.EOF Then
                 ' Neither query found the client. The object keeps the values Clear set, including
                 ' ClientId = -1, and no exception is raised.
+                CA.Close()
                 Exit Sub
             End If
         End If
@@ -380,7 +394,9 @@ Public Class CClient
 
             FS = New System.IO.FileStream(PicPath & "Face" & ClientId & ".jpg", System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
-            Fm.ImFace.Image = Drawing.Image.FromStream(FS)
+            Using Img As Drawing.Image = Drawing.Image.FromStream(FS)
+                Fm.ImFace.Image = New Drawing.Bitmap(Img)
+            End Using
             FS.Close()
         Else
 
@@ -393,7 +409,9 @@ Public Class CClient
             FS = New System.IO.FileStream(PicPath & "Before" & ClientId & ".jpg", System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
 
-            Fm.ImBefore.Image = Drawing.Image.FromStream(FS)
+            Using Img As Drawing.Image = Drawing.Image.FromStream(FS)
+                Fm.ImBefore.Image = New Drawing.Bitmap(Img)
+            End Using
 
             FS.Close()
         Else
@@ -406,7 +424,9 @@ Public Class CClient
 
             FS = New System.IO.FileStream(PicPath & "After" & ClientId & ".jpg", System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
-            Fm.ImAfter.Image = Drawing.Image.FromStream(FS)
+            Using Img As Drawing.Image = Drawing.Image.FromStream(FS)
+                Fm.ImAfter.Image = New Drawing.Bitmap(Img)
+            End Using
             FS.Close()
         Else
 
@@ -444,6 +464,7 @@ Public Class CClient
             GRClientPhoneGridData.Rows.Add(Row)
             CA.MoveNext()
         Loop
+        CA.Close()
 
         Fm.GRClientPhone.SetDataBinding(GRClientPhoneGridData, "", True)
 
@@ -476,6 +497,7 @@ Public Class CClient
             GRClientEmailGridData.Rows.Add(Row)
             CA.MoveNext()
         Loop
+        CA.Close()
 
         Fm.GRClientEmail.SetDataBinding(GRClientEmailGridData, "", False)
 
@@ -512,6 +534,7 @@ Public Class CClient
             GRClientDoctorGridData.Rows.Add(Row)
             CA.MoveNext()
         Loop
+        CA.Close()
 
         Fm.GRClientDoctors.SetDataBinding(GRClientDoctorGridData, "", False)
 
@@ -538,7 +561,11 @@ Public Class CClient
         ' DBNull from the picker becomes Nothing (1/1/0001), which Save rejects for DOB and Since.
         DOB = IIf(IsDBNull(Fm.CMClientDOB.Value), Nothing, Fm.CMClientDOB.Value)
         Gender = IIf(Fm.CmClientGender.SelectedIndex = 0, "M", "F")
-        Height = Fm.EnClientHeight.Text
+        If IsNumeric(Fm.EnClientHeight.Text) Then
+            Height = Fm.EnClientHeight.Text
+        Else
+            Height = Double.NaN
+        End If
         Before = IIf(IsDBNull(Fm.CmClientBefore.Value), Nothing, Fm.CmClientBefore.Value)
         After = IIf(IsDBNull(Fm.CmClientAfter.Value), Nothing, Fm.CmClientAfter.Value)
         ' The unit code is found by looking up the selected description in ListCode list 1, with
