@@ -366,7 +366,7 @@ Public Class CDay
     End Function
 
     ''' <summary>
-    ''' Edit, add and remove permissions all follow the one read-only flag set at construction.
+    ''' Edit and remove permissions follow the one read-only flag set at construction. Adding is never allowed.
     ''' </summary>
     ReadOnly Property AllowEdit() As Boolean Implements System.ComponentModel.IBindingList.AllowEdit
         Get
@@ -375,7 +375,7 @@ Public Class CDay
     End Property
     Public ReadOnly Property AllowNew() As Boolean Implements System.ComponentModel.IBindingList.AllowNew
         Get
-            Return DayReadOnly = False
+            Return False
         End Get
     End Property
 
