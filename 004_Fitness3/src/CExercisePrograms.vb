@@ -130,6 +130,7 @@ Public Class CExercisePrograms
         For Index = 0 To List.Count - 1
             Dim MyExercise As CExercise = List.Item(Index)
             If MyExercise.ExerciseCounter = ExerciseCounter And MyExercise.ExerciseCode = ExerciseCode Then
+                If Index = 0 Then Exit Sub
                 List.RemoveAt(Index)
                 List.Insert(Index - 1, MyExercise)
                 Exit Sub
@@ -144,6 +145,7 @@ Public Class CExercisePrograms
         For Index = 0 To List.Count - 1
             Dim MyExercise As CExercise = List.Item(Index)
             If MyExercise.ExerciseCounter = ExerciseCounter And MyExercise.ExerciseCode = ExerciseCode Then
+                If Index = List.Count - 1 Then Exit Sub
                 List.RemoveAt(Index)
                 List.Insert(Index + 1, MyExercise)
                 Exit Sub
