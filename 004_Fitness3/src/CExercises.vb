@@ -262,6 +262,7 @@ Public Class CExercises
         ' The header row and every group's detail rows share one transaction, so a prescription is
         ' committed whole. The audit entry follows only after the commit.
         Dim tr As OleDb.OleDbTransaction = DB.BeginTransaction
+        Try
         SQLS = "Insert into History (First_Name, Last_Name, Practitioner_Name, History_Key, [Date], [Language], "
         SQLS = SQLS & "ChartComment, GridStart, GridDays, Office_Code, ClientId) Values (' ', '" & DBQuote(CName)
         SQLS = SQLS & "', '" & DBQuote(PName) & "', " & HistoryKey.ToString
@@ -273,6 +274,12 @@ Public Class CExercises
         If PM IsNot Nothing Then PM.Save(HistoryKey, tr)
         If PD IsNot Nothing Then PD.Save(HistoryKey, tr)
         tr.Commit()
+        Catch
+            tr.Rollback()
+            Throw
+        Finally
+            tr.Dispose()
+        End Try
         Audit.Add(CId, "Add Exercise Program")
 
     End Sub
@@ -331,6 +338,7 @@ Public Class CExercises
             SQLS = SQLS & rs.Fields("History_Key").value.ToString
             ' The same recordset is reopened on the detail query once the key has been read from
             ' it.
+            rs.Close()
             rs.Open(SQLS, DB)
             Do While Not rs.EOF
                 ' Loaded exercises are added to whatever the groups already hold, and each one is
@@ -339,6 +347,7 @@ Public Class CExercises
                 rs.MoveNext()
             Loop
         End If
+        rs.Close()
 
     End Sub
 
