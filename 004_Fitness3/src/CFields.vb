@@ -31,7 +31,7 @@ Public Class CFields
                 If IsDBNull(Value) Then
                     Return "Null"
                 Else
-                    Return Value
+                    Return Convert.ToString(Value, System.Globalization.CultureInfo.InvariantCulture)
                 End If
             Case "System.DateTime"
                 If IsDBNull(Value) Then
