@@ -223,7 +223,10 @@ Public Class CFood
         R.Open(SQL, DB)
 
         ' With no matching row the object keeps its defaults and has no ingredients.
-        If R.EOF Then Exit Sub
+        If R.EOF Then
+            R.Close()
+            Exit Sub
+        End If
 
         Description = R.Fields("Description").value
         WeightDescription = "serving(s)"
@@ -339,7 +342,10 @@ Public Class CFood
 
         R.Open(SQL, DB)
 
-        If R.EOF Then Exit Sub
+        If R.EOF Then
+            R.Close()
+            Exit Sub
+        End If
 
         Description = R.Fields("Description").value
         WeightDescription = R.Fields("WeightUnits").value
@@ -1041,6 +1047,7 @@ NextRecord:
                     FormatWeightedValue()
                     MsgBox("Done setting up Alternative Foods - You will receive a message saying No Alternative Foods, please check again.", MsgBoxStyle.OkOnly, Fitness3.Security.Title)
                 End If
+                R.Close()
                 Exit Function
             End If
 
@@ -1071,12 +1078,13 @@ NextRecord:
                         Value = IIf(IsDBNull(R.Fields(1).Value), 0, R.Fields(1).Value)
                     End If
                     SQL = SQL & "and FoodId in (Select FoodId from FoodNutDef where NutId = " & R.Fields("NutId").value.ToString
-                    SQL = SQL & " and WeightedValue >= " & Value * LowRange
-                    SQL = SQL & " and WeightedValue <= " & Value * HighRange & " and FoodCode = '" & Groups(I) & "') "
+                    SQL = SQL & " and WeightedValue >= " & Str(Value * LowRange)
+                    SQL = SQL & " and WeightedValue <= " & Str(Value * HighRange) & " and FoodCode = '" & Groups(I) & "') "
                     R.MoveNext()
                 Loop
                 If I <> J - 1 Then SQL = SQL & "UNION ALL "
             Next I
+            R.MoveFirst()
 
             R2.Open(SQL, DB)
 
@@ -1129,7 +1137,7 @@ NextRecord:
             ' on) until its calories match this item's. The branch below stops once the amount
             ' crosses the target. Each step re-queries nutrient values through the GRAmount
             ' setter.
-            Do Until Food.Calories = Calories
+            Do Until Food.Calories = Calories Or Not Food.CaloriesFlag
 
                 If Food.Calories > Calories Then
                     Food.GRAmount = Food.GRAmount - 0.25
@@ -1168,6 +1176,7 @@ NextRecord:
             FoodCount = FoodCount + 1
         Loop
 
+        R2.Close()
         R.Close()
 
     End Function
