@@ -309,10 +309,13 @@ Implements ICloneable
                 SQL = "Select Description from PlanNotes where PlanId = " & PlanId.ToString & " and PlanCode = '" & Replace(PlanCode, "'", "''") & "' and ClientId = " & ClientId.ToString & " and Day = " & DayNumber.ToString
                 SQL = SQL & " and MealTimeCode = '" & Replace(MealTimeCode, "'", "''") & "' "
                 RS.Open(SQL, DB)
-                If Not RS.EOF Then
-                        Notes = RS.Fields("Description").value
-                End If
-                RS.Close()
+                Try
+                        If Not RS.EOF Then
+                                Notes = RS.Fields("Description").value
+                        End If
+                Finally
+                        RS.Close()
+                End Try
 
                 ' When Empty is True, only the notes are loaded and the meal starts with no foods.
                 If Not Empty Then
@@ -321,20 +324,21 @@ Implements ICloneable
                         SQL = SQL & "PlanId = " & PlanId.ToString & " and PlanCode = '" & Replace(PlanCode, "'", "''") & "' and ClientId = " & ClientId.ToString & " and Day = " & DayNumber.ToString & " and MealTimeCode = '"
                         SQL = SQL & Replace(MealTimeCode, "'", "''") & "' "
                         RS.Open(SQL, DB)
-
-                        Do While Not RS.EOF
-                                ' A row with FoodId 0 is a dish and is loaded by MealId and
-                                ' MealCode; any other row is a single food loaded by FoodId and
-                                ' FoodCode.
-                                If RS.Fields("FoodId").value = 0 Then
-                                        List.Add(New CFood(True, RS.Fields("MealId").value, RS.Fields("MealCode").value, PlanId, PlanCode, ClientId, DayNumber, MealTimeCode, False))
-                                Else
-                                        List.Add(New CFood(RS.Fields("FoodId").value, RS.Fields("FoodCode").value, PlanId, PlanCode, ClientId, DayNumber, MealTimeCode, False))
-                                End If
-                                RS.MoveNext()
-                        Loop
-
-                        RS.Close()
+                        Try
+                                Do While Not RS.EOF
+                                        ' A row with FoodId 0 is a dish and is loaded by MealId and
+                                        ' MealCode; any other row is a single food loaded by FoodId and
+                                        ' FoodCode.
+                                        If RS.Fields("FoodId").value = 0 Then
+                                                List.Add(New CFood(True, RS.Fields("MealId").value, RS.Fields("MealCode").value, PlanId, PlanCode, ClientId, DayNumber, MealTimeCode, False))
+                                        Else
+                                                List.Add(New CFood(RS.Fields("FoodId").value, RS.Fields("FoodCode").value, PlanId, PlanCode, ClientId, DayNumber, MealTimeCode, False))
+                                        End If
+                                        RS.MoveNext()
+                                Loop
+                        Finally
+                                RS.Close()
+                        End Try
 
                 End If
 
@@ -425,7 +429,9 @@ Implements ICloneable
                 For I As Int16 = 0 To M.List.Count - 1
                         ' Each item goes through Me.Add, so items whose FoodId and FoodCode are
                         ' already present are skipped without notice.
-                        Me.Add(M.List.Item(I).clone)
+                        If Me.Add(M.List.Item(I).clone) Then
+                                Add = True
+                        End If
                 Next
 
         End Function
