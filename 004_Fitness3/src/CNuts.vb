@@ -150,6 +150,7 @@ Public Class CNuts
                 Add(Result.Fields("NutId").value, Result.Fields("MinVal").value, Result.Fields("MaxVal").value, (Result.Fields("Value").value * WeightMulti) / 100, Result.Fields("Units").value, Result.Fields("Description").value, Result.Fields("NutOrder").value)
                 Result.MoveNext()
             End While
+            Result.Close()
         ElseIf MealId <> -1 Then
             ' A Servings value of -1 means one serving.
             AddMeal(MealId, MealCode, IIf(Servings = -1, 1, Servings))
@@ -159,7 +160,7 @@ Public Class CNuts
             SQL = SQL & "sum((PlanFood.Amount * (FoodWeight.Grams/FoodWeight.Amount))*FoodNutDef.Value)/100, "
             SQL = SQL & "0 as MinVal, 0 as MaxVal, NutOrder "
             SQL = SQL & "from PlanFood, FoodNutDef, NutDef, FoodWeight where PlanId = " & PlanId.ToString
-            SQL = SQL & " and MealCode = '" & Replace(PlanCode, "'", "''") & "' and MealTimeCode = '" & Replace(MealTimeCode, "'", "''") & "' and "
+            SQL = SQL & " and PlanCode = '" & Replace(PlanCode, "'", "''") & "' and MealTimeCode = '" & Replace(MealTimeCode, "'", "''") & "' and "
             SQL = SQL & "Day = " & DayNum.ToString & " and MealId = 0 and "
             SQL = SQL & "FoodNutDef.FoodId = PlanFood.FoodId and FoodNutDef.FoodCode = PlanFood.FoodCode and "
             SQL = SQL & "FoodNutDef.NutId = NutDef.NutId and PlanFood.FoodId = FoodWeight.FoodId and "
@@ -184,6 +185,7 @@ Public Class CNuts
                 AddMeal(Result.Fields("MealId").value, Result.Fields("MealCode").value, Result.Fields("Amount").value)
                 Result.MoveNext()
             End While
+            Result.Close()
 
         Else
 
@@ -223,6 +225,7 @@ Public Class CNuts
                     AddMeal(Result.Fields("MealId").value, Result.Fields("MealCode").value, Result.Fields("Amount").value)
                     Result.MoveNext()
                 End While
+                Result.Close()
             Else
 
                 ' The highest day number is taken as the plan's length. The plan is assumed to run
@@ -232,7 +235,10 @@ Public Class CNuts
 
                 If ClientId <> -1 Then SQL = SQL & "and ClientId = " & ClientId.ToString
                 Result.Open(SQL, DB)
-                If Result.EOF Then Exit Sub
+                If Result.EOF OrElse IsDBNull(Result.Fields(0).Value) Then
+                    Result.Close()
+                    Exit Sub
+                End If
 
                 MinDay = Result.Fields(0).Value
                 Result.Close()
@@ -270,6 +276,7 @@ Public Class CNuts
                     AddMeal(Result.Fields("MealId").value, Result.Fields("MealCode").value, Result.Fields("Amount").value / MinDay)
                     Result.MoveNext()
                 End While
+                Result.Close()
             End If
         End If
 
@@ -381,6 +388,7 @@ Public Class CNuts
         ' The defaults for age and gender are used only when the client has no monitored
         ' parameters.
         If Result.EOF Then
+            Result.Close()
 
             SQL = "Select NutId, Minus, Plus from NutParams where Monitor = True and "
             SQL = SQL & "ClientId = 0 and "
@@ -397,6 +405,8 @@ Public Class CNuts
             End If
             Result.MoveNext()
         End While
+
+        Result.Close()
 
         If C.Fat > 0 Then
             Nut = GetNut(MainNuts.Fat)
