@@ -95,7 +95,7 @@ Public Class CPyramid : Implements ICloneable
         SQLString = SQLString & HistoryKey.ToString & " and "
         SQLString = SQLString & "Exercise_Counter = " & ExerciseCounter.ToString & " and Exercise_Code = '"
         SQLString = SQLString & Replace(ExerciseCode, "'", "''") & "' and Program = '"
-        SQLString = SQLString & Replace(Program, "'", "''") & "' and Set = " & SetVal.ToString
+        SQLString = SQLString & Replace(Program, "'", "''") & "' and [Set] = " & SetVal.ToString
         SQLString = SQLString & " and ProgramOrder = " & POrder.ToString
 
         DC.Execute(SQLString)
