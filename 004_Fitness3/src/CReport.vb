@@ -692,7 +692,7 @@ Public Class CReport
             ' Tests are limited to the start and end dates, through 23:59:59 on the end date. They
             ' are also limited to tests listed for protocol 1 in TestProtocolTests. TestCode
             ' joined to TestId as text is compared so that both columns must match.
-            SQL = SQL & " and CreateDate >= #" & StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 00:00:01 AM# and "
+            SQL = SQL & " and CreateDate >= #" & StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and "
             SQL = SQL & " CreateDate <= #" & EndDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 23:59:59#"
             SQL = SQL & "and TestCode + cstr(TestId) in (Select TestCode + cstr(TestId) from TestProtocolTests where "
             SQL = SQL & "ProtocolId = 1) "
@@ -707,9 +707,11 @@ Public Class CReport
                     rs.MoveNext()
                 Loop
             End If
+            rs.Close()
         End If
         If RPFitnessBook Then
             Page = 0
+            Type = ""
             Dim coverReport As New RPCover
             coverReport.RptSettings = Me
             Call InsertPages(PageIdx, rpt, coverReport)
@@ -731,7 +733,7 @@ Public Class CReport
             Call InsertPages(PageIdx, rpt, clientGoalsReport)
             ' Tests
             SQL = "Select distinct TestId, TestCode from ClientTests where ClientId = " & Client.ClientId.ToString
-            SQL = SQL & " and CreateDate >= #" & StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 00:00:01 AM# and "
+            SQL = SQL & " and CreateDate >= #" & StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and "
             SQL = SQL & " CreateDate <= #" & EndDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 23:59:59#"
             rs.Open(SQL, DB)
             Do Until rs.EOF
@@ -748,6 +750,7 @@ Public Class CReport
                 End If
                 rs.MoveNext()
             Loop
+            rs.Close()
             ' Exercises
             Dim exercisesReport As New RPExercises
             exercisesReport.rptSettings = Me
@@ -802,6 +805,7 @@ Public Class CReport
                 rpEx.rptSettings = Me
                 Call InsertPages(PageIdx, rpt, rpEx)
             End If
+            rs.Close()
             ' Same for the plan with code C, which also prints an entree page for each of its
             ' meals with MealId above 0.
             SQL = "Select PlanId, PlanCode from Plan where PlanCode = 'C' and "
@@ -1003,9 +1007,9 @@ Public Class CReport
             DeleteDC(HR)
         Catch ex As Exception
             Top = 0.25
-            Bottom = 0.25
+            Bottom = P.DefaultPageSettings.PaperSize.Height * 0.01 - 0.25
             Left = 0.25
-            Right = 0.25
+            Right = P.DefaultPageSettings.PaperSize.Width * 0.01 - 0.25
         End Try
         Try
             MTop = GetReg("TopMargin", ".25")
@@ -1041,11 +1045,12 @@ Public Class CReport
         Dim x As Integer
         'crete a watermark
         Dim gp As New System.Drawing.Drawing2D.GraphicsPath
+        Dim ff As New System.Drawing.FontFamily("Arial")
         ' Lines at y = 250, 500 and 750, at size 100 in the regular style.
         For x = 0 To 2 'Creates three shows
             gp.AddString( _
                 "Student Use Only", _
-                New System.Drawing.FontFamily("Arial"), _
+                ff, _
                 0, _
                 100, _
                 New Point(1, (x + 1) * 250), _
@@ -1068,12 +1073,17 @@ Public Class CReport
         g.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality
         'draw the watermark on the bitmap
 
-        g.DrawPath(New System.Drawing.Pen(System.Drawing.Color.Gray, 1), gp)
+        Dim pen As New System.Drawing.Pen(System.Drawing.Color.Gray, 1)
+        g.DrawPath(pen, gp)
+        pen.Dispose()
         If CP.Orientation = DataDynamics.ActiveReports.Document.PageOrientation.Landscape Then
             CP.DrawImage(bmp, 0, 0, 11, 8.5)
         Else
             CP.DrawImage(bmp, 0, 0, 8.5, 11)
         End If
+        g.Dispose()
+        gp.Dispose()
+        ff.Dispose()
     End Sub
     ''' <summary>
     ''' Returns "&lt;None&gt;" for 0, which is what Nothing means for a Short, and for codes not
@@ -1208,9 +1218,12 @@ Public Class CReport
         SQL = "Select count(*) from Client where " & GetGroupSQLCriteria()
         rs.Open(SQL, DB)
         If rs.EOF OrElse IsDBNull(rs.Fields(0).Value) Then
+            rs.Close()
             Return "0"
         End If
-        Return rs.Fields(0).Value.ToString
+        Dim count As String = rs.Fields(0).Value.ToString
+        rs.Close()
+        Return count
     End Function
     Public Function GetBTotalClients() As String
         Dim SQL As String = ""
@@ -1218,8 +1231,11 @@ Public Class CReport
         SQL = "Select count(*) from Client where " & GetGroupBSQLCriteria()
         rs.Open(SQL, DB)
         If rs.EOF OrElse IsDBNull(rs.Fields(0).Value) Then
+            rs.Close()
             Return "0"
         End If
-        Return rs.Fields(0).Value.ToString
+        Dim count As String = rs.Fields(0).Value.ToString
+        rs.Close()
+        Return count
     End Function
 End Class
