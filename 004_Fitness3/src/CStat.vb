@@ -7,10 +7,11 @@ Imports TXTextControl
 Public Class CStat
     Dim Array As ArrayList
     Public Sub New(ByVal Arr As ArrayList)
-        ' On an empty list only an event is written and Array stays unset, so the other
-        ' members have no list to read.
+        ' On an empty list an event is written and Array holds the empty list, so the other
+        ' members read no items.
         If Arr.Count = 0 Then
             WriteEvent("Invalid Array passed to CStat")
+            Array = Arr
         Else
             Array = Arr
             ' Array refers to the caller's ArrayList, so this sort also reorders the caller's
@@ -19,7 +20,9 @@ Public Class CStat
         End If
     End Sub
     Public Function Median() As Double
-        If Array.Count = 1 Then
+        If Array.Count = 0 Then
+            Return Double.NaN
+        ElseIf Array.Count = 1 Then
             Return Array.Item(0)
         ElseIf Array.Count Mod 2 = 0 Then
             ' For an even count both middle items are averaged, e.g. four items use items 1
