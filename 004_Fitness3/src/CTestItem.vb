@@ -26,7 +26,8 @@ Public Class CTestItem
         ' Apostrophes are doubled so the test code stays inside its SQL string literal.
         qry = qry & Replace(TestCode, "'", "''") & "' "
         RS.Open(qry, DB)
-        If RS.EOF Then Return False Else Return True
+        HasNorms = Not RS.EOF
+        RS.Close()
     End Function
 
 End Class
