@@ -142,4 +142,19 @@ Public Class CTests
 
     End Sub
 
+    Protected Overrides Sub OnInsertComplete(ByVal index As Integer, ByVal value As Object)
+        MyBase.OnInsertComplete(index, value)
+        RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemAdded, index))
+    End Sub
+
+    Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As Object)
+        MyBase.OnRemoveComplete(index, value)
+        RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.ItemDeleted, index))
+    End Sub
+
+    Protected Overrides Sub OnClearComplete()
+        MyBase.OnClearComplete()
+        RaiseEvent ListChanged(Me, New ListChangedEventArgs(ListChangedType.Reset, -1))
+    End Sub
+
 End Class
