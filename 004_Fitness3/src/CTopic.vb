@@ -211,9 +211,13 @@ L0:
 
 
                 GetLogo = RI.ConvertToGdiPlusImage()
+                RI.Dispose()
 
             Catch ex As Exception
                 GetLogo = Nothing
+                If RI IsNot Nothing Then RI.Dispose()
+                CL.Dispose()
+                RS.Close()
                 Exit Function
             End Try
 
@@ -222,6 +226,7 @@ L0:
         End If
 
         RS.Close()
+        CL.Dispose()
 
     End Function
 
@@ -237,6 +242,7 @@ L0:
         Dim Logo As System.Drawing.Image = GetLogo()
         If Not Logo Is Nothing Then
             G.DrawImage(Logo, 5, 5, Logo.Width, Logo.Height)
+            Logo.Dispose()
         End If
 
 
