@@ -92,7 +92,7 @@ Module Common
     End Function
     Public Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As IntPtr) As Boolean
     Public Declare Function IsIconic Lib "user32" (ByVal hWnd As IntPtr) As Boolean
-    Public Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As Long) As Long
+    Public Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Long
     Public Declare Function GetDesktopWindow Lib "user32" () As IntPtr
     Public Declare Function WSetFocus Lib "user32" Alias "SetFocus" (ByVal hWnd As IntPtr) As IntPtr
     Public Const SW_RESTORE As Integer = 9
@@ -228,9 +228,11 @@ Module Common
     End Function
     Public Function ValidateNumberField(ByRef F As String, ByRef Min As Short, ByRef Max As Short) As Boolean
         If Not IsNumber(F) Then Return False
-        ' CShort rounds a decimal, so "2.6" is compared as 3.
-        If CShort(F) < Min Then Return False
-        If CShort(F) > Max Then Return False
+        Dim V As Double
+        If Not Double.TryParse(F, V) Then Return False
+        ' A decimal is rounded, so "2.6" is compared as 3.
+        If Math.Round(V) < Min Then Return False
+        If Math.Round(V) > Max Then Return False
         Return True
     End Function
     Public Function GetIdealWeight(ByRef Height As Double, ByRef Unit As String, ByRef Gender As String) As Short
@@ -323,7 +325,7 @@ Module Common
                 Return Fr & "1/16"
             Case CSng(0.125)
                 Return Fr & "1/8"
-            Case CSng(0.1666)
+            Case CSng(0.1667), CSng(0.1666)
                 Return Fr & "1/6"
             Case CSng(0.1875)
                 Return Fr & "3/16"
@@ -347,7 +349,7 @@ Module Common
                 Return Fr & "3/5"
             Case CSng(0.625)
                 Return Fr & "5/8"
-            Case CSng(0.6666), CSng(0.666), CSng(0.66)
+            Case CSng(0.6667), CSng(0.6666), CSng(0.666), CSng(0.66)
                 Return Fr & "2/3"
             Case CSng(0.6875)
                 Return Fr & "11/16"
