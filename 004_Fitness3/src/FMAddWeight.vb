@@ -108,7 +108,7 @@ Friend Class FmAddWeight
 
         ' Improve is stored as TestDirectionUp and is True when the weight is at or below the
         ' target.
-        If CShort(EnWeight.Text) <= CShort(EnTarget.Text) Then Improve = True Else Improve = False
+        If CDbl(EnWeight.Text) <= CDbl(EnTarget.Text) Then Improve = True Else Improve = False
 
         If Me.Key < 0 Then      'adding new record in the ClientTests
             Sql = "Select Max(Key) from ClientTests where ClientId = " & ClientId
