@@ -107,7 +107,7 @@ Friend Class FMTestList
             SqlStr = SqlStr & CStr(Source.Fields("UnitId").Value) & ", #"
             ' The backslashes keep the slashes literal whatever the culture's date separator, as
             ' the #...# date literal needs.
-            SqlStr = SqlStr & Format(Now, "MM\/dd\/yyyy hh:mm:ss") & "#, "
+            SqlStr = SqlStr & Format(Now, "MM\/dd\/yyyy HH:mm:ss") & "#, "
             SqlStr = SqlStr & CStr(Source.Fields("TestDirectionUp").Value) & ", '" & Replace(Source.Fields("Description2").Value & "", "'", "''")
             SqlStr = SqlStr & "', '" & Replace(Source.Fields("PlusDescription").Value & "", "'", "''") & "', '" & Replace(Source.Fields("NegDescription").Value & "", "'", "''") & "', "
             SqlStr = SqlStr & Source.Fields("CategoryId").value.ToString & ", '" & Replace(Source.Fields("Source").value & "", "'", "''")
@@ -151,6 +151,7 @@ Friend Class FMTestList
                 End If
             Else
                 MsgBox("This Test may not be deleted because it is associated with at least one Goal.", , Security.Title)
+                TestRst.Close()
                 Exit Sub
             End If
             TestRst.Close()
