@@ -11,8 +11,8 @@ Partial Public Class FmActivityLog
         Me.Close()
     End Sub
 
-    Private Sub EnEnd_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnEnd.ValueChanged
-        ' Only an end-date change reloads the list; changing the start date alone does not.
+    Private Sub EnEnd_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnEnd.ValueChanged, EnStart.ValueChanged
+        ' A change to either the start date or the end date reloads the list.
         Audit.GetList(LBActivity, EnStart.Text, EnEnd.Text, "", "")
     End Sub
 
