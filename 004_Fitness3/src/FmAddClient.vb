@@ -165,6 +165,7 @@ Friend Class FmAddClient
         If Rs.RecordCount > 0 Then
             MsgBox("This Client Id already exists. Delete the Client with this Id or select a new Id.", MsgBoxStyle.OkOnly, Security.Title)
             EnClientId.Focus()
+            Rs.Close()
             Exit Function
         End If
         Rs.Close()
