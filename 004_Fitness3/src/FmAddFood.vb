@@ -202,6 +202,7 @@ Partial Friend Class FmAddFood
             ' from NutDef. Amt is stored as the current portion value and is not rescaled.
             B = New CNutInfo(Item, Amt, A.Fields("Units").value, A.Fields("Description").value, A.Fields("NutOrder").value)
             Nuts.Add(B)
+            A.Close()
         End If
         GRNutInfo.Rows.Refresh(Infragistics.Win.UltraWinGrid.RefreshRow.ReloadData)
         SyncList = True
@@ -332,6 +333,7 @@ Partial Friend Class FmAddFood
             Nut = New CNutInfo(A.Fields("NutId").value, MyFood.Value, MyFood.Units, MyFood.Description, _
                    A.Fields("NutOrder").value)
             Nuts.Add(Nut)
+            A.Close()
             Changed = True
             SyncFields()
         End If
