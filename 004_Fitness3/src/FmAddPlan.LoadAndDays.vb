@@ -371,6 +371,7 @@ Partial Friend Class FmAddPlan
             TBDays.Tabs.Add(index.ToString, "Day " & index.ToString)
         Next
         RefreshInfo()
+        Changed = True
     End Sub
 
     Private Sub GRPlan_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRPlan.AfterRowActivate
