@@ -131,6 +131,7 @@ Partial Friend Class FmAddPlan
             End If
             Changed = True
         End If
+        Note.Dispose()
     End Sub
 
     Private Sub GRPlan_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GRPlan.MouseUp
@@ -278,7 +279,7 @@ Partial Friend Class FmAddPlan
             End If
         End If
 
-        If Not rows Is Nothing Then
+        If Not rows Is Nothing AndAlso Not rows.ParentRow Is Nothing Then
             MealTimeCode = rows.ParentRow.ListObject.MealTimeCode
         ElseIf cell Is Nothing Then
             Exit Sub
