@@ -127,6 +127,8 @@ Partial Friend Class FmAddPlan
             PBExplanation.BackgroundImage = My.Resources.edit_description
         End If
 
+        F.Dispose()
+
     End Sub
 
 End Class
