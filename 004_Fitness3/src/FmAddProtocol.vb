@@ -233,6 +233,7 @@ Public Class FmAddProtocol
             Else
                 ProtocolId = rs.Fields(0).Value + 1
             End If
+            rs.Close()
             ProtocolOrder = ProtocolId
         Else
             SQL = "Delete from TestProtocols where ProtocolId = " & ProtocolId.ToString
