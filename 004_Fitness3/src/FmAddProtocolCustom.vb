@@ -53,6 +53,7 @@ Public Class FmAddProtocolCustom
             ' Keys count per protocol: existing keys 1, 2, 5 give 6; no rows give 1.
             If RS.EOF OrElse IsDBNull(RS.Fields(0).Value) Then NewCustomKey = 1 Else _
                 NewCustomKey = RS.Fields(0).Value + 1
+            RS.Close()
         Else
             ' Editing deletes the old row and reinserts it below under the same key.
             qry = "Delete from TestProtocolCustom where ProtocolId = " & ProtocolId.ToString & " and "
