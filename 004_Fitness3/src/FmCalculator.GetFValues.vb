@@ -26,14 +26,14 @@ Partial Friend Class FmCalculator
             ' A split entry stores its main and sub-value but never sets the unit code for that
             ' field. Any code read earlier for it is kept.
             SplitDone = True
-        ElseIf EnField0.Visible Then
-            ' Unlike fields 1 to 20, field 0 has no empty-text check. A visible, empty EnField0
-            ' reaches CDbl and throws, so it must hold a number whenever it is shown.
+        ElseIf EnField0.Visible And EnField0.Text.Length > 0 Then
+            ' Like fields 1 to 20, a visible but empty EnField0 skips CDbl and falls through to
+            ' the unit-code branch below.
             Test.F0 = CDbl(EnField0.Text)
             Test.F0Code = GetCode(CmUnits0)
         ElseIf CmUnits0.Visible Then
             ' This runs when the box is hidden but its unit list is shown. It also runs for fields
-            ' 1 to 20 when the box is visible but empty. Only the unit code is stored, and the
+            ' 0 to 20 when the box is visible but empty. Only the unit code is stored, and the
             ' value keeps what Test already held.
             Test.F0Code = GetCode(CmUnits0)
         End If
