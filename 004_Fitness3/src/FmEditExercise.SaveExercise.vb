@@ -13,8 +13,9 @@ Partial Friend Class FmEditExercise
         Dim C As CheckBox
         Dim RsTmp As New CADORecordset
         Dim Ex As String
-        Dim TransWorkFlo As OleDbTransaction
+        Dim TransWorkFlo As OleDbTransaction = Nothing
         #End Region
+        Try
         If ExerciseCode = "" Then
             ' The next counter is the highest counter for this code plus one. For example, a
             ' maximum of 41 gives 42, and no rows at all (a null maximum) gives 1.
@@ -89,7 +90,7 @@ Partial Friend Class FmEditExercise
             End While
             Ex = Ex & DsRep.Fields("Code").Value & ", "
             DsTimes.MoveFirst()
-            While CmTimes.Text <> DsTimes.Fields("Description").Value
+            While Trim(CmTimes.Text) <> DsTimes.Fields("Description").Value
                 DsTimes.MoveNext()
             End While
             ' The trailing 0 fills the Weight column ahead of Weight_Code.
@@ -159,7 +160,7 @@ Partial Friend Class FmEditExercise
             For Each C In Me.GRapid.Controls()
                 Ex = Ex + (C.Tag & " = " & IIf(C.Checked, "True", "False") & ", ")
             Next C
-            Ex = Ex & "Update_Date = #" & Now & "# where Exercise_Counter = " & ExerciseCounter.ToString
+            Ex = Ex & "Update_Date = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# where Exercise_Counter = " & ExerciseCounter.ToString
             Ex = Ex & " and Exercise_Code = '" & ExerciseCode & "'"
             TransWorkFlo = DB.BeginTransaction()
             DC.Execute(Ex, TransWorkFlo)
@@ -170,18 +171,20 @@ Partial Friend Class FmEditExercise
             End While
             Ex = Ex & CStr(DsRep.Fields("Code").Value) & ", Times_Code = "
             DsTimes.MoveFirst()
-            While CmTimes.Text <> DsTimes.Fields("Description").Value
+            While Trim(CmTimes.Text) <> DsTimes.Fields("Description").Value
                 DsTimes.MoveNext()
             End While
             Ex += CStr(DsTimes.Fields("Code").Value)
-            ' When a box is unchecked, the update leaves the stored code and amount as they were,
-            ' rather than setting them to 0 as the insert does.
+            ' When a box is unchecked, the update sets the stored code and amount to 0,
+            ' as the insert does.
             If CBUse.Checked Then
                 DsWeight.MoveFirst()
                 While CmWeight.Text <> DsWeight.Fields("Description").Value
                     DsWeight.MoveNext()
                 End While
                 Ex = Ex & ", Weight_Code = " & CStr(DsWeight.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Weight_Code = 0"
             End If
             If CBRest.Checked Then
                 DsTime.MoveFirst()
@@ -189,6 +192,8 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex + (", Rest = " & Trim(EnRest.Text) & ", Rest_Code = " & DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Rest = 0, Rest_Code = 0"
             End If
             If CBHold.Checked Then
                 DsTime.MoveFirst()
@@ -196,6 +201,8 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex + (", Hold = " & Trim(EnHold.Text) & ", Hold_Code = " & DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Hold = 0, Hold_Code = 0"
             End If
             If CBRate.Checked Then
                 Ex = Ex & ", Rate = " & Trim(EnRate1.Text) & ", Rate2 = " & Trim(EnRate2.Text) & ", "
@@ -204,6 +211,8 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex & "Rate_Code = " & CStr(DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Rate = 0, Rate2 = 0, Rate_Code = 0"
             End If
             ' Times_Code is always written, so each optional part can start with a comma and this
             ' final comma always follows a value.
@@ -214,6 +223,12 @@ Partial Friend Class FmEditExercise
             DC.Execute(Ex, TransWorkFlo)
             TransWorkFlo.Commit()
         End If
+        Catch
+            If TransWorkFlo IsNot Nothing Then TransWorkFlo.Rollback()
+            Throw
+        Finally
+            If TransWorkFlo IsNot Nothing Then TransWorkFlo.Dispose()
+        End Try
         ' The change flag is cleared only after the commit has run.
         Changed = False
         Return True
