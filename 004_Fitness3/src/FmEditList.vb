@@ -56,6 +56,7 @@ Friend Class FmEditList
 				Loop 
 				CmSubList.SelectedIndex = SubListIndex
 			End If
+			DsList.Close()
 		End If
 
     End Sub
@@ -141,6 +142,7 @@ Friend Class FmEditList
 		End If
 		
 		DC.Execute(SQLStr)
+		DsSubList.Close()
 		
 		Me.Close()
 	End Sub
