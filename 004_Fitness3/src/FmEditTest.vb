@@ -92,9 +92,16 @@ Friend Class FmEditTest
 		I = 0
 		' Finds the combo index whose text equals the category description the lookup landed on.
 		' This works because Load filled the combo from this same recordset in the same order.
-		Do While DsCatagories.Fields("Description").value <> CmCategories.Items.Item(I)
-			I = I + 1
-		Loop
+		' If the category is not listed, the first category stays selected.
+		If Not DsCatagories.EOF Then
+			Do While DsCatagories.Fields("Description").value <> CmCategories.Items.Item(I)
+				I = I + 1
+				If I = CmCategories.Items.Count Then
+					I = 0
+					Exit Do
+				End If
+			Loop
+		End If
 		CmCategories.SelectedIndex = I
 
 		' With CalculatorId 0, "<None>" stays selected from Load.
@@ -102,9 +109,16 @@ Friend Class FmEditTest
             DsCalculators.MoveFirst()
             DsCalculators.FindandMove("CalcId=" & Test.CalculatorId.ToString)
             I = 0
-            Do While DsCalculators.Fields("CalcName").Value <> CMCalculator.Items.Item(I)
-                I = I + 1
-            Loop
+            ' With no calculators left, "<None>" stays selected.
+            If Not DsCalculators.EOF Then
+                Do While DsCalculators.Fields("CalcName").Value <> CMCalculator.Items.Item(I)
+                    I = I + 1
+                    If I = CMCalculator.Items.Count Then
+                        I = 0
+                        Exit Do
+                    End If
+                Loop
+            End If
             CMCalculator.SelectedIndex = I
         End If
 
@@ -203,9 +217,10 @@ Friend Class FmEditTest
 		ValidTest = False
 		
 		' Each text field is passed through DeQuote and written back into its control before any
-		' check.
+		' check. The help text is written back only when DeQuote changes it, so its formatting is
+		' otherwise kept.
 		EnDescription.Text = DeQuote(EnDescription.Text)
-		EnHelp.Text = DeQuote(EnHelp.Text)
+		If DeQuote((EnHelp.Text)) <> EnHelp.Text Then EnHelp.Text = DeQuote(EnHelp.Text)
 		EnName.Text = DeQuote(EnName.Text)
 		EnTestDescription.Text = DeQuote(EnTestDescription.Text)
 		EnCongrats.Text = DeQuote(EnCongrats.Text)
