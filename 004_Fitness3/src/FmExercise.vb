@@ -176,7 +176,7 @@ Partial Friend Class FmExercise
         SQLA = SQLA + "= ExerciseAlternative.Exercise_Counter and Exercise.Exercise_Code = "
         SQLA = SQLA + "ExerciseAlternative.Exercise_Code and Picture.Exercise_Counter = "
         SQLA = SQLA + "Exercise.Exercise_Counter and Picture.Exercise_Code = "
-        SQLA = SQLA + "Exercise.Exercise_Code and Primary = False and "
+        SQLA = SQLA + "Exercise.Exercise_Code and Picture.Picture_Seq = 0 and Primary = False and "
         SQLA = SQLA + "GroupId = (Select GroupId from ExerciseAlternative where "
         ' The subquery finds the group where this exercise is the primary. Only the non-primary
         ' members of that group are listed, in ExerciseOrder.
