@@ -240,6 +240,7 @@ Friend Class FmExerciseWiz
         SQL = SQL & "True, True, 'MASTER')"
         Dim T As OleDb.OleDbTransaction
         T = DB.BeginTransaction()
+        Try
         DC.Execute(SQL, T)
 
 
@@ -259,15 +260,15 @@ Friend Class FmExerciseWiz
         Do While CmTimes.SelectedItem <> DsTimes.Fields("Description").Value
             DsTimes.MoveNext()
         Loop
-        SQL = SQL & DsTimes.Fields("Code").Value & ", 0, "
+        SQL = SQL & DsTimes.Fields("Code").Value & ", "
         If CBUse.Checked = False Then
-            SQL = SQL & "0, "
+            SQL = SQL & "0, 0, "
         Else
             DsWeight.MoveFirst()
             Do While CmWeight.SelectedItem <> DsWeight.Fields("Description").Value
                 DsWeight.MoveNext()
             Loop
-            SQL = SQL & DsWeight.Fields("Code").Value & ", "
+            SQL = SQL & Str(Val(EnUse.Text)) & ", " & DsWeight.Fields("Code").Value & ", "
         End If
         If CBRest.Checked = False Then
             SQL = SQL & "0, 0, "
@@ -305,6 +306,12 @@ Friend Class FmExerciseWiz
         SQL = SQL & OfficeCode & "', #" & Now & "#, 'Blank', 'S', 'Blank')"
         DC.Execute(SQL, T)
         T.Commit()
+        Catch
+            T.Rollback()
+            Throw
+        Finally
+            T.Dispose()
+        End Try
 
         SaveExercise = True
 
