@@ -279,18 +279,20 @@ Friend Class FmExercises
                 End If
             Next
             ' After the alternatives dialog closes, the left tree is rebuilt so bolding and child
-            ' nodes reflect any changes made there. Pending edits are saved only if they validate.
+            ' nodes reflect any changes made there. Pending edits are saved only for administrators
+            ' and only if they validate.
             ' GetGoal then reloads the name and the right list from the database, replacing
             ' anything left unsaved.
             ff.ShowDialog(Me)
             PopulateExerciseList()
-            If Changed Then
+            If Changed And Security.IsAdmin Then
                 If ValidateExercise() Then
                     SaveExercise()
                 End If
             End If
             GetGoal()
         End If
+        ff.Dispose()
 	End Sub
 	Private Sub PBCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBCancel.Click
 		Me.Close()
@@ -445,7 +447,7 @@ Friend Class FmExercises
             ' here, so the reload runs once. GetGoal rebuilds the right list so its names follow
             ' the chosen naming.
             PopulateExerciseList()
-            If Changed Then
+            If Changed And Security.IsAdmin Then
                 If ValidateExercise() Then
                     SaveExercise()
                 End If
@@ -462,7 +464,7 @@ Friend Class FmExercises
         If eventSender.Checked Then
             ' Same reload as for anatomical names, run only for the newly checked button.
             PopulateExerciseList()
-            If Changed Then
+            If Changed And Security.IsAdmin Then
                 If ValidateExercise() Then
                     SaveExercise()
                 End If
@@ -559,7 +561,7 @@ Friend Class FmExercises
         Sql = Sql & "ExerciseGroups.Exercise_Counter)) LEFT JOIN ExerciseAlternative ON "
         Sql = Sql & "(Exercise.Exercise_Code = ExerciseAlternative.Exercise_Code) AND "
         Sql = Sql & "(Exercise.Exercise_Counter = ExerciseAlternative.Exercise_Counter) "
-        Sql = Sql & "where ExerciseGroups.GoalId = " & CStr(GoalId) & " and "
+        Sql = Sql & "where Picture.Picture_Seq = 0 and ExerciseGroups.GoalId = " & CStr(GoalId) & " and "
         Sql = Sql & "ExerciseGroups.GoalCode = '" & Replace(GoalCode, "'", "''") & "' "
         Sql = Sql & "GROUP BY Exercise.Exercise_Counter, "
         Sql = Sql & "Exercise.Exercise_Code, Exercise.Exercise_Description, "
