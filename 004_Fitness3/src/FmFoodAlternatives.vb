@@ -211,6 +211,7 @@ Public Class FmFoodAlternatives
             frmDet.FoodCompare = Me.Food
             frmDet.ShowDialog(Me)
         End If
+        frmDet.Dispose()
     End Sub
 
     Private Sub PBSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBSelect.Click
