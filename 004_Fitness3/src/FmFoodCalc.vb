@@ -249,9 +249,9 @@ Friend Class FmFoodCalc
 		Do While DsUnits.Fields(0).Value <> CmUnits.SelectedItem
 			DsUnits.MoveNext()
 		Loop
-        ' Grams of the chosen unit row times the entered amount. For example, 240 grams and an
-        ' amount of 2 give 480.
-        FmShow.WeightMulti = DsUnits.Fields("Grams").Value * EnAmount.Text
+        ' Grams of the chosen unit row divided by its unit amount, times the entered amount. For
+        ' example, 240 grams for a unit amount of 1 and an amount of 2 give 480.
+        FmShow.WeightMulti = EnAmount.Text * (DsUnits.Fields("Grams").Value / DsUnits.Fields("Amount").Value)
 		FmShow.ShowDialog(Me)
 	End Sub
 
