@@ -106,7 +106,7 @@ Friend Class FmFoodList
 		Sql = Sql & CStr(FoodId) & ", 'U', " & CStr(DsFoods.Fields("GroupId").Value) & ", '"
 		Sql = Sql & Replace(NewDesc, "'", "''") & "', "
 		Sql = Sql & DsFoods.Fields("DefaultWeightId").value & ", "
-		Sql = Sql & DsFoods.Fields("DefaultWeightAmt").value
+		Sql = Sql & Convert.ToString(DsFoods.Fields("DefaultWeightAmt").value, System.Globalization.CultureInfo.InvariantCulture)
 		Sql = Sql & ", '" & Replace(DsFoods.Fields("Manufacturer").value & "", "'", "''") & "') "
 		DC.Execute(Sql)
 		
@@ -119,9 +119,9 @@ Friend Class FmFoodList
 			Sql = "Insert Into FoodWeight (FoodId, FoodCode, WeightId, Amount, Description, "
 			Sql = Sql & "Grams) Values (" & CStr(FoodId) & ", 'U', "
 			Sql = Sql & DsTemp.Fields("WeightId").Value
-			Sql = Sql & ", " & DsTemp.Fields("Amount").Value
+			Sql = Sql & ", " & Convert.ToString(DsTemp.Fields("Amount").Value, System.Globalization.CultureInfo.InvariantCulture)
 			Sql = Sql & ", '" & Replace(DsTemp.Fields("Description").Value & "", "'", "''") & "', "
-			Sql = Sql & DsTemp.Fields("Grams").Value & ")"
+			Sql = Sql & Convert.ToString(DsTemp.Fields("Grams").Value, System.Globalization.CultureInfo.InvariantCulture) & ")"
 			DC.Execute(Sql)
 			DsTemp.MoveNext()
 		Loop 
@@ -132,7 +132,7 @@ Friend Class FmFoodList
 		Do While Not DsTemp.EOF
 			Sql = "Insert Into FoodNutDef (FoodId, FoodCode, NutId, [Value]) Values (" & CStr(FoodId)
 			Sql = Sql & ", 'U', " & CStr(DsTemp.Fields("NutId").Value)
-			Sql = Sql & ", " & CStr(DsTemp.Fields("Value").Value) & ")"
+			Sql = Sql & ", " & Convert.ToString(DsTemp.Fields("Value").Value, System.Globalization.CultureInfo.InvariantCulture) & ")"
 			DC.Execute(Sql)
 			DsTemp.MoveNext()
 		Loop 
@@ -157,16 +157,18 @@ Friend Class FmFoodList
 		If LBFoods.SelectedIndex <> -1 Then
 			If MsgBox("If you delete this food you will not be able to restore it. Are you sure you want to delete the food?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
 				DsFoods.MoveFirst()
-				Do While DsFoods.Fields("Description").Value <> LBFoods.SelectedItem
+				For i As Integer = 1 To LBFoods.SelectedIndex
 					DsFoods.MoveNext()
-				Loop 
+				Next
 				Sql = "Select PlanId from PlanFood where FoodId = " & CStr(DsFoods.Fields("FoodId").Value)
 				Sql = Sql & " and FoodCode = '" & DsFoods.Fields("FoodCode").Value & "'"
 				DsTemp.Open(Sql, DB)
 				If DsTemp.RecordCount > 0 Then
+					DsTemp.Close()
 					MsgBox("Unable to delete food it is used in a Meal and/or Meal Plan. It must first be removed from all Meal Plans and Meals.", MsgBoxStyle.OkOnly, Security.Title)
 					Exit Sub
 				End If
+				DsTemp.Close()
 				DC.Execute("Delete from Food where FoodId = " & CStr(DsFoods.Fields("FoodId").Value) & " and FoodCode = '" & DsFoods.Fields("FoodCode").Value & "'")
 				DC.Execute("Delete from FoodWeight where FoodId = " & CStr(DsFoods.Fields("FoodId").Value) & " and FoodCode = '" & DsFoods.Fields("FoodCode").Value & "'")
 				DC.Execute("Delete from FoodNutDef where FoodId = " & CStr(DsFoods.Fields("FoodId").Value) & " and FoodCode = '" & DsFoods.Fields("FoodCode").Value & "'")
@@ -189,9 +191,9 @@ Friend Class FmFoodList
 		End If
 		Frmadd = New FmAddFood
 		DsFoods.MoveFirst()
-		Do While DsFoods.Fields("Description").Value <> LBFoods.SelectedItem
+		For i As Integer = 1 To LBFoods.SelectedIndex
 			DsFoods.MoveNext()
-		Loop 
+		Next
 		Frmadd.FoodId = DsFoods.Fields("FoodId").Value
 		Frmadd.FoodCode = DsFoods.Fields("FoodCode").Value
 		Frmadd.ShowDialog(Me)
@@ -253,6 +255,8 @@ Friend Class FmFoodList
 			Else
 				Sql = Sql & "or Favorite = True) "
 			End If
+		ElseIf Sql.Substring(Sql.Length - 1) = "(" Then
+			Sql = Sql & "1 = 0) "
 		Else
 			Sql = Sql + ") "
 		End If
