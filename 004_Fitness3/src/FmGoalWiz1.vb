@@ -58,6 +58,7 @@ Friend Class FmGoalWiz1
         Else
             Me.Close()
         End If
+        FmGoalWiz2.Dispose()
     End Sub
 
     Function DeleteGoal(ByRef Id As Short, ByRef Code As String) As Boolean
