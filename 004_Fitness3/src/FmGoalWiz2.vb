@@ -77,7 +77,7 @@ Friend Class FmGoalWiz2
 
         ' Tests have no children, so the expansion indicator is shown only if a node really has
         ' children.
-        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = ShowExpansionIndicator.CheckOnExpand
+        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = ShowExpansionIndicator.CheckOnDisplay
 
         ' Only an existing goal loads its tests. The caller must set GoalCode as well as GoalId.
         If GoalId <> 0 Then GetGoalTests()
@@ -152,6 +152,7 @@ Friend Class FmGoalWiz2
 				Me.Close()
             End If
 		End If
+		GoalWiz3.Dispose()
 	End Sub
 	
     Private Sub PBRight_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBRight.Click
@@ -210,6 +211,7 @@ Friend Class FmGoalWiz2
 
         ' Begin transaction
         GoalTrans = DB.BeginTransaction
+        Try
 
         ' Delete the existing Goal Tests
         If GoalId > 0 Then
@@ -241,7 +243,7 @@ Friend Class FmGoalWiz2
             DsTests.MoveFirst()
             ' The list box holds only descriptions, so each test row is found again by its
             ' Description. PBRight_Click keeps descriptions unique in the list.
-            DsTests.FindandMove("Description = '" & LBSelected.Items(I).ToString & "'")
+            DsTests.FindandMove("Description = '" & Replace(LBSelected.Items(I).ToString, "'", "''") & "'")
             TestQry = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values ("
             TestQry = TestQry & IIf(GoalId = 0, NewGoalId, GoalId) & ",'" & GoalCode & "',"
             TestQry = TestQry & DsTests.Fields("TestId").Value & ",'"
@@ -254,6 +256,12 @@ Friend Class FmGoalWiz2
 
         ' Commit
         GoalTrans.Commit()
+        Catch
+            GoalTrans.Rollback()
+            Throw
+        Finally
+            GoalTrans.Dispose()
+        End Try
 
         Return True
 	End Function

@@ -13,6 +13,7 @@ Namespace Infragistics.Win.UltraWinTree
     Public Enum ShowExpansionIndicator
         Never = 2
         CheckOnExpand = 3
+        CheckOnDisplay = 4
     End Enum
     Public Enum NodeConnectorStyle
         None = 1
