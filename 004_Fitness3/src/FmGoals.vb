@@ -86,6 +86,8 @@ Friend Class FmGoals
 			SaveExercise()
 		End If
 		DsGoals.Close()
+		DsTests.Close()
+		DsExercises.Close()
 	End Sub
 	
 	''' <summary>
@@ -157,6 +159,7 @@ Friend Class FmGoals
         Dim DBTran As OleDb.OleDbTransaction
         DBTran = DB.BeginTransaction()
 
+        Try
         sExec = "Delete from GoalTests where GoalId = " & GoalId.ToString
         sExec = sExec & " and GoalCode = '" & GoalCode & "'"
         DC.Execute(sExec, DBTran)
@@ -166,7 +169,7 @@ Friend Class FmGoals
             ' Each test is matched back to its TestId and TestCode by Description. This depends on
             ' DsTests still holding the active goal's tests and on descriptions being distinct
             ' within that goal.
-            DsTests.FindandMove("Description = '" & LBTests.Items.Item(iCount) & "'")
+            DsTests.FindandMove("Description = '" & Replace(CStr(LBTests.Items.Item(iCount)), "'", "''") & "'")
             sExec = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) "
             sExec = sExec & "Values (" & GoalId.ToString & ", '" & GoalCode
             sExec = sExec & "', " & DsTests.Fields("TestId").Value
@@ -175,6 +178,10 @@ Friend Class FmGoals
             DC.Execute(sExec, DBTran)
         Next
         DBTran.Commit()
+        Catch
+            DBTran.Rollback()
+            Throw
+        End Try
 
         TestChanged = False
         Return True
@@ -319,10 +326,10 @@ Friend Class FmGoals
 		
 		FmTests.GoalId = CShort(TRGoals.ActiveNode.Key.Substring(1))
 		FmTests.GoalCode = TRGoals.ActiveNode.Key.Substring(0, 1)
-		FmTests.ShowDialog(Me)
 		If TestChanged Then
 			SaveTests()
 		End If
+		FmTests.ShowDialog(Me)
 		
 		RefreshGoals()
 		
