@@ -36,13 +36,14 @@ Public Class FmLogos
 
         Dim codecs As New Leadtools.Codecs.RasterCodecs
         Dim dlg As New RasterOpenDialog(codecs)
-        Dim image As Leadtools.RasterImage
+        Dim image As Leadtools.RasterImage = Nothing
         Dim LName As String
         Dim Stz As String = ""
         Dim ipos, MaxCode As Int16
         Dim DsLogoAdd As CADORecordset
         Dim SQL As String
 
+        Try
         With dlg
             .Multiselect = False
             .Title = "Please select your logo"
@@ -116,6 +117,11 @@ Public Class FmLogos
                 RefreshLB()
             End If
         End With
+        Finally
+            If image IsNot Nothing Then image.Dispose()
+            dlg.Dispose()
+            codecs.Dispose()
+        End Try
 
     End Sub
 
@@ -200,6 +206,7 @@ Public Class FmLogos
 
         If LBLogos.SelectedIndex < 0 Then
             ImPic.Image = Nothing
+            codecs.Dispose()
             Exit Sub
         End If
 
@@ -215,7 +222,11 @@ Public Class FmLogos
         Try
             image = codecs.Load(PicPath + LName)
             ImPic.Image = image
-        Catch
+        Catch exc As Exception
+            ImPic.Image = Nothing
+            MsgBox("Unable to load logo. Error: " + exc.Message, , Security.Title)
+        Finally
+            codecs.Dispose()
         End Try
 
     End Sub
