@@ -83,6 +83,7 @@ Friend Class FmMETCalc
                 ' is set by Text, so it must match a Description loaded from DsScale.
                 CmWeightUnits.Text = DsTemp.Fields("Description").Value
 			End If 
+			DsTemp.Close()
 		End If 
 		'Set initial conditions
 		CBActivity0.Checked = True
@@ -246,8 +247,8 @@ Friend Class FmMETCalc
 			CmWeightUnits.Focus()
 			Exit Function
 		End If 
-		' TestTime ends as the highest-numbered checked row, and the loop below validates that
-		' row's two combos. With no row checked it stays 0.
+		' TestTime is set again inside the loop below to each checked row in turn, so the two
+		' combos of every checked row are validated.
 		If CBActivity0.Checked Then TestTime = 0
 		If CBActivity1.Checked Then TestTime = 1
 		If CBActivity2.Checked Then TestTime = 2
@@ -260,7 +261,8 @@ Friend Class FmMETCalc
 				' The numeric check must come first. With Option Strict Off, the next line
 				' compares a string Tag to a Short, and a non-numeric Tag would fail to convert.
 				If Common.IsNumber(CStr(Ctl.Tag)) Then
-					If Ctl.Tag = TestTime Then
+					If RowChecked(CDbl(Ctl.Tag)) Then
+						TestTime = CShort(Ctl.Tag)
 						If Ctl.Name = "CmActivity" & TestTime.ToString Then
 							CBox = CType(Ctl, System.Windows.Forms.ComboBox)
 							If CBox.SelectedItem Is Nothing Then
@@ -283,6 +285,19 @@ Friend Class FmMETCalc
 			End If
 		Next Ctl
 		ValidScreen = True
+	End Function
+	
+	Private Function RowChecked(ByVal Row As Double) As Boolean
+		Select Case Row
+			Case 0 : Return CBActivity0.Checked
+			Case 1 : Return CBActivity1.Checked
+			Case 2 : Return CBActivity2.Checked
+			Case 3 : Return CBActivity3.Checked
+			Case 4 : Return CBActivity4.Checked
+			Case 5 : Return CBActivity5.Checked
+			Case 6 : Return CBActivity6.Checked
+			Case Else : Return False
+		End Select
 	End Function
 	
 	Private Sub PBCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
