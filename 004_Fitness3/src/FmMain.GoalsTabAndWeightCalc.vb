@@ -463,9 +463,8 @@ Partial Public Class FmMain
             T = T & Client.ClientId & " and Key = "
             T = T & GRWeight.ActiveRow.Cells("Key").Value.ToString
             DC.Execute(T)
+            Audit.Add(Client.ClientId, "Weight Information has been added or changed for " & Client.Name)
         End If
-
-        Audit.Add(Client.ClientId, "Weight Information has been added or changed for " & Client.Name)
 
         GetClientWeight()
         RefreshClientWeight()
@@ -474,8 +473,8 @@ Partial Public Class FmMain
     Public Function SaveClientWeight() As Boolean
         Dim T As String
 
-        ' Without a valid target date nothing at all is written, and the result is False.
-        If Not IsDate(EnTargetWeightDate.Value) Then Exit Function
+        ' In date mode without a valid target date nothing at all is written, and the result is False.
+        If RBLoseDate.Checked AndAlso Not IsDate(EnTargetWeightDate.Value) Then Exit Function
         T = "Update Client Set "
         ' Only the active mode's value is stored and the other is set to null, so the next load
         ' finds at most one of them.
