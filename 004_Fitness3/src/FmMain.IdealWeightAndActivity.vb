@@ -14,7 +14,7 @@ Partial Public Class FmMain
 
         Dim strCmClientHeight As String
         Dim strCmClientGender As String
-        Dim intIdealWeight As Short
+        Dim intIdealWeight As Double
         Dim sinClientHeight As Double
 
         ' With Option Strict Off, the text is converted implicitly, so non-numeric input throws
