@@ -133,14 +133,17 @@ Partial Public Class FmMain
 		End If
 		
 		If DsClientWeight.RecordCount = 0 Then
+			DsRMR.Close()
 			Exit Function
 		End If
 		
 		' Make sure the user has put the activity
 		' level and weight in the database at least once
 		If IsDBNull(DsRMR.Fields("ActivityLevelCode").value) Then
+			DsRMR.Close()
 			Exit Function
         ElseIf DsRMR.Fields("ActivityLevelCode").value.ToString.Trim.Length = 0 Then
+			DsRMR.Close()
 			Exit Function
 		End If
 		
@@ -236,6 +239,7 @@ Partial Public Class FmMain
 				
 				If DsRMR.EOF Then
 					LRecom5.Text = "Unable to calculate caloric requirements because the Katch-McArdle RMR equation requires a Body Fat test. Please go to the Test tab and perform a Body Fat test."
+					DsRMR.Close()
 					Exit Function
 				End If
 				
@@ -243,13 +247,15 @@ Partial Public Class FmMain
 				' Uses the newest body-fat result for lean mass. At 90.7 kg and 25% fat, lean mass
 				' is 68.0 kg, giving 370+21.6*68.0 = 1839.
 				TotalCalories = 370 + (21.6 * ((1 - (DsRMR.Fields("Value").value * 0.01)) * AverageWeight))
+				DsRMR.Close()
 			End If
 		End If
 		
 		' KatchMcArdleRMR is still 0 on the custom-calorie and body-fat paths, so the Mifflin-St
-		' Jeor form at ideal weight serves as the floor. On the custom-calorie path ClientHeight
-		' was never set and is 0 here.
+		' Jeor form at ideal weight serves as the floor. ClientHeight is set here from the height
+		' field, since the custom-calorie path skips it.
 		If KatchMcArdleRMR = 0 Then
+			ClientHeight = CDbl(EnClientHeight.Text) * IIf(CmClientHeight.SelectedIndex = 0, 1, 2.54)
 			If Client.Gender = "M" Then
 				KatchMcArdleRMR = 5 + 10 * IdealWeightMetric + 6.25 * ClientHeight - (5 * YearDifference)
 			Else
@@ -446,13 +452,13 @@ Partial Public Class FmMain
 			LRecom4.Text = CStr(Math.Abs(Math.Round((Difference * 7 / 3500) * 0.453592, 2))) & " kilos a week."
             LRecom5.Text = "All calculations are based on a current weight of " & CStr(Math.Round(AverageWeight, 1)) & " kilos, a target of " & CStr(Math.Round(GoalWeightMetric, 1)) & " kilos, and a target date of " & Format(EnTargetWeightDate.Text, "short date") & "."
 			If DailyUserCalories >= CalCheck Then
-				CalOneWeek = Math.Abs(Math.Round((Difference * 7 / 3500) * 0.453592, 2))
+				CalOneWeek = Math.Round((Difference * 7 / 3500) * 0.453592, 2)
 			End If
 		Else
 			LRecom4.Text = CStr(Math.Abs(Math.Round((Difference * 7 / 3500), 2))) & " lbs a week."
             LRecom5.Text = "All calculations are based on a current weight of " & CStr(Math.Round(AverageGoalWeight, 1)) & " lbs, a target of " & CStr(Math.Round(GoalWeight, 1)) & " lbs, and a target date of " & Format(EnTargetWeightDate.Text, "short date") & "."
 			If DailyUserCalories >= CalCheck Then
-				CalOneWeek = Math.Abs(Math.Round((Difference * 7 / 3500), 2))
+				CalOneWeek = Math.Round((Difference * 7 / 3500), 2)
 			End If
 		End If
 		
