@@ -240,6 +240,8 @@ Partial Public Class FmMain
 			RefreshHistoryInfo()
 		Else
 			LDietHistoryDate.Text = ""
+			PlanHistory = Nothing
+			RefreshHistoryInfo()
 		End If
 	End Sub
 
@@ -401,7 +403,7 @@ Partial Public Class FmMain
 	'Description: 
 	'Ensures that all rows are expanded in the Current Diet Plan grid. This grid has child bands but not always.
 	Private Sub GRPlan_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRPlan.InitializeRow
-        If Not e.Row.HasChild() Then e.Row.ExpandAll()
+        If e.Row.HasChild() Then e.Row.ExpandAll()
 	End Sub
 
 	Private Sub RBPlanAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBPlanAll.CheckedChanged
