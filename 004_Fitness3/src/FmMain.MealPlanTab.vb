@@ -47,7 +47,7 @@ Partial Public Class FmMain
 
         ' Only items whose text starts with "Client" are client-specific plans; any other entry in
         ' the list is refused here.
-        If Me.LBPlans.SelectedItem.SubString(0, 6) <> "Client" Then
+        If Not CStr(Me.LBPlans.SelectedItem).StartsWith("Client", StringComparison.Ordinal) Then
             MsgBox("Only client specific plans may be deleted.", MsgBoxStyle.OkOnly, Security.Title)
             Exit Sub
         End If
@@ -108,7 +108,7 @@ Partial Public Class FmMain
         DsPlans.MoveFirst()
         ' Client plans are listed with the "Client Plan:" prefix, while other plans are listed by
         ' bare description, so each needs its own lookup.
-        If Me.LBPlans.SelectedItem.SubString(0, 12) = "Client Plan:" Then
+        If CStr(Me.LBPlans.SelectedItem).StartsWith("Client Plan:", StringComparison.Ordinal) Then
             sPlan = Me.LBPlans.SelectedItem.SubString(13)
             Do Until DsPlans.Fields("Description").Value = sPlan And DsPlans.Fields("PlanCode").Value = "C"
                 DsPlans.MoveNext()
@@ -116,7 +116,7 @@ Partial Public Class FmMain
 
         Else
             sPlan = Me.LBPlans.SelectedItem
-            Do While DsPlans.Fields("Description").Value <> sPlan
+            Do While DsPlans.Fields("Description").Value <> sPlan OrElse DsPlans.Fields("PlanCode").Value = "C"
                 DsPlans.MoveNext()
             Loop
 
@@ -125,7 +125,7 @@ Partial Public Class FmMain
 
         ' Editing the client's current plan goes through the selected-plan path instead, so the
         ' plan is reloaded and audited after the dialog.
-        If Not (Me.Plan Is Nothing) AndAlso (Me.Plan.PlanId = DsPlans.Fields("PlanId").Value And Me.LBPlans.SelectedItem.SubString(0, 12) = "Client Plan:") Then
+        If Not (Me.Plan Is Nothing) AndAlso (Me.Plan.PlanId = DsPlans.Fields("PlanId").Value And CStr(Me.LBPlans.SelectedItem).StartsWith("Client Plan:", StringComparison.Ordinal)) Then
             PBSelectedPlan_Click(Me.PBSelectedPlan, New System.EventArgs())
             Exit Sub
 
