@@ -154,6 +154,7 @@ Partial Public Class FmMain
             TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(5).Visible = False
             TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(6).Visible = False
             TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(7).Visible = False
+            If TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns.Count > 8 Then TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(8).Visible = False
             TRTests.Nodes.ColumnSetResolved.Columns(1).LayoutInfo.MinimumCellSize = New System.Drawing.Size(CInt(TRTests.Width * 0.75), 0)
         Else
             TRTests.SetDataBinding(DsTestDataSet, "Tests")
@@ -214,8 +215,8 @@ Partial Public Class FmMain
     End Sub
 
     Private Sub TRTests_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TRTests.DragEnter
-        If e.Data.GetDataPresent(GetType(String)) Then
-            e.Effect = DragDropEffects.Copy
+        If e.Data.GetDataPresent(GetType(UltraTreeNode)) Then
+            e.Effect = DragDropEffects.Move
         Else
             e.Effect = DragDropEffects.None
         End If
@@ -343,7 +344,7 @@ eventExitSub:
         If e.Clicks = 1 And e.Button = Windows.Forms.MouseButtons.Left Then MouseIsDown = True Else MouseIsDown = False
         If e.Clicks = 1 And e.Button = Windows.Forms.MouseButtons.Right Then
             TestNode = TRSelected.UIElement.LastElementEntered.GetContext(GetType(UltraTreeNode))
-            If Not TestNode Is Nothing AndAlso TestNode.Override.NodeAppearance.FontData.Bold Then
+            If Not TestNode Is Nothing AndAlso TestNode.Override.NodeAppearance.FontData.Bold = DefaultableBoolean.True Then
                 ListCursor = New CADORecordset
                 SQL = "Select Tests.TestId, Tests.TestCode, Tests.Description, TestAlternative.TestOrder from "
                 SQL &= "Tests, TestAlternative where [Primary] = False and Tests.TestId = TestAlternative.TestId "
