@@ -49,6 +49,7 @@ Partial Public Class FmMain
                 TBMain.SelectedTab = TBMain.Tabs(TBMain.SelectedTab.Index + 1)
             End If
         End If
+        FmT.Dispose()
     End Sub
     Private Sub SelectTests(ByVal ProtocolId As Long)
         Dim FmT As New FmTest
