@@ -104,6 +104,9 @@ Partial Public Class FmMain
                 ' foreign key on the child pair. It relies on the DISTINCT category query above.
                 DsResultDataSet.Relations.Add(New DataRelation("Category", dc, dd))
 
+                ' Clears the band-1 layout left by an earlier load, including unbound columns,
+                ' before the child columns are bound and set up.
+                If GRTests.DisplayLayout.Bands.Count > 1 Then GRTests.DisplayLayout.Bands(1).Reset()
                 ' Binding comes after the relation so the grid builds Bands(1) from it. Every
                 ' Bands(1) setting below needs that band to exist.
                 GRTests.SetDataBinding(DsResultDataSet, "ResultCategories")
