@@ -319,9 +319,11 @@ Partial Public Class FmMain
         frm.TestId = Ch(I).Tag.ToString.Substring(1)
         frm.ClientId = Client.ClientId
         frm.ShowDialog(Me)
-        ' Annotations may change the data, so the Y range is recomputed and the chart redrawn
-        ' after the dialog closes.
-        ChBarTests(I).GetMinMax(Ch(I).Axis.Y.RangeMin, Ch(I).Axis.Y.RangeMax)
+        ' Annotations may change the data, so the Y range of numeric column charts is recomputed
+        ' and the chart redrawn after the dialog closes.
+        If Ch(I).ChartType = ChartType.ColumnChart AndAlso Not ChBarTests(I).HasTextUnits Then
+            ChBarTests(I).GetMinMax(Ch(I).Axis.Y.RangeMin, Ch(I).Axis.Y.RangeMax)
+        End If
         Ch(I).InvalidateLayers()
     End Sub
 
