@@ -28,7 +28,7 @@ Partial Public Class FmMain
         SQL = SQL & "EndAge >= " & Age(Client.DOB) & " and (Gender = 'A' or Gender = '" & Replace(Client.Gender, "'", "''") & "') "
         Ds.Open(SQL, DB)
         ' With no annotations the chart is drawn unchanged.
-        If Ds.EOF Then Exit Sub
+        If Ds.EOF Then Ds.Close() : Exit Sub
 
         Dim XAxis As IAdvanceAxis = e.Grid("X")
         Dim YAxis As IAdvanceAxis = e.Grid("Y")
@@ -114,7 +114,7 @@ Partial Public Class FmMain
             ' Skips to the first row of the next TestId/TestCode group, so rows of one test must
             ' be adjacent in Ds. The MovePrevious below steps back onto that group's last row,
             ' whose Key is used, and the MoveNext at the loop end moves to the next group.
-            Do While Ds.EOF = False AndAlso (TestId = Ds.Fields("TestId").value) And TestCode = Ds.Fields("TestCode").value
+            Do While Ds.EOF = False AndAlso (TestId = Ds.Fields("TestId").value) AndAlso TestCode = Ds.Fields("TestCode").value
                 Ds.MoveNext()
             Loop
             Ds.MovePrevious()
@@ -150,7 +150,7 @@ Partial Public Class FmMain
                         If Ds1.Fields("Value").value = Ds1.Fields(4).Value Then
                             PhysioAge = Ds1.Fields("StartAge").value + (Ds1.Fields("EndAge").value - Ds1.Fields("StartAge").value) \ 2
                         Else
-                            PhysioAge = Ds1.Fields("StartAge").value + Int(((Ds1.Fields("Value").value - Ds1.Fields(4).Value) / (Percent - Ds1.Fields(4).Value)) * 10)
+                            PhysioAge = StartAge + Int(((Percent - Ds1.Fields("Value").value) / (Percent - Ds1.Fields(4).Value)) * 10)
                         End If
                         Exit Do
                     End If
@@ -178,6 +178,7 @@ Partial Public Class FmMain
                     End If
                 End If
             End If
+            Ds1.Close()
             AgeSum = AgeSum + PhysioAge
             Ds.MoveNext()
         Loop

@@ -130,7 +130,7 @@ Public Class ExerciseFoodSettingsTests
         FMain.GetClientPhysioCharts()
         Dim T As DataTable = Field("DTPhysio")
         Assert.Equal(1, T.Rows.Count)
-        Assert.Equal(45.0, CDbl(T.Rows(0)("Physiologic Age")))
+        Assert.Equal(35.0, CDbl(T.Rows(0)("Physiologic Age")))
         Assert.Equal(CDbl(Age(New Date(1980, 5, 6))), CDbl(T.Rows(0)("Actual Age")))
     End Sub
 
