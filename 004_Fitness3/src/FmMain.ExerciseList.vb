@@ -28,6 +28,7 @@ Partial Public Class FmMain
         LExerciseTitle.Text = "All Exercises:"
         Dim SQL As String = GetExerciseSQL(3)
         RS.Open(SQL, DB)
+        Try
         ' Clearing comes first so the fixed body-area keys below can be added again without
         ' clashing with the previous fill.
         TRExercise.Nodes.Clear()
@@ -84,7 +85,9 @@ Partial Public Class FmMain
             ' Without this call the loop never reaches EOF.
             RS.MoveNext()
         Loop
-        RS.Close()
+        Finally
+            RS.Close()
+        End Try
         Return True
     End Function
 
