@@ -21,6 +21,7 @@ Partial Public Class FmMain
 
         ExerciseSQL = GetExerciseSQL(2)
         rs.Open(ExerciseSQL, DB)
+        Try
 
         ' The old nodes are cleared so that calling this again, such as after switching between
         ' common and full names, does not leave duplicates. The text of each parent is also its
@@ -127,7 +128,9 @@ Partial Public Class FmMain
             rs.MoveNext()
         Loop
 
-        rs.Close()
+        Finally
+            rs.Close()
+        End Try
 
         Return True
 
