@@ -248,6 +248,7 @@ Partial Public Class FmMain
                 ABMenu.MenuItems.Add(Item)
                 RS.MoveNext()
             Loop
+            RS.Close()
             ABMenu.Show(GRExercises, Point1)
         End If
     End Sub
