@@ -131,9 +131,9 @@ Partial Public Class FmMain
         If (IsNumber(R.Fields("Weight").Value) AndAlso CDbl(R.Fields("Weight").Value) <> 0) Or Len(Trim(R.Fields("Weight_Units").Value)) > 1 Then
             U = "Use " & R.Fields("Weight").Value & " "
             EnUse.Enabled = True
-            ' A recorded actual weight that is not zero takes precedence over the prescribed
-            ' weight.
-            EnUse.Text = IIf(Not IsDBNull(R.Fields("AWeight").Value) AndAlso R.Fields("AWeight").Value <> 0, R.Fields("AWeight").Value, R.Fields("Weight").Value)
+            ' A recorded actual weight that is not empty or zero takes precedence over the
+            ' prescribed weight.
+            EnUse.Text = IIf(Not IsDBNull(R.Fields("AWeight").Value) AndAlso Len(Trim(R.Fields("AWeight").Value)) > 0 AndAlso (Not IsNumber(R.Fields("AWeight").Value) OrElse CDbl(R.Fields("AWeight").Value) <> 0), R.Fields("AWeight").Value, R.Fields("Weight").Value)
             CmWeight.Enabled = True
             I = 0
             ' This is a linear search of the combo items. An unmatched unit leaves no selection,
