@@ -233,10 +233,9 @@ Partial Public Class FmMain
 
         SQL = "Select Code, Description, ListOrder from ListCode where ListCode = 37 Union All "
         ' The second select adds a single '<None>' row only if ListCode holds a row with ListCode
-        ' 0 and Code 1. The sort is by Description, not ListOrder, so '<None>' comes first only
-        ' while no description sorts ahead of "<". PBClearReport_Click treats index 0 as the
-        ' cleared choice.
-        SQL = SQL & "Select 0 as Code, '<None>' as Description, -1 as ListOrder from ListCode where ListCode = 0 and Code = 1 order by Description"
+        ' 0 and Code 1. The sort is by ListOrder, so '<None>' with ListOrder -1 comes first.
+        ' PBClearReport_Click treats index 0 as the cleared choice.
+        SQL = SQL & "Select 0 as Code, '<None>' as Description, -1 as ListOrder from ListCode where ListCode = 0 and Code = 1 order by ListOrder"
         DsClientCategories.Open(SQL, DB)
         CmRCategory1.DataSource = DsClientCategories.DataTable
         CmRCategory1.DisplayMember = "Description"
@@ -325,9 +324,11 @@ Partial Public Class FmMain
         ' returns False.
         If ds.RecordCount < 5 Then
             MsgBox("Physiologic Test Report can not be printed because the tests have not been performed on the client. Go to the tests tab and perform Physiologic Tests.", , Security.Title)
+            ds.Close()
             Return False
         End If
 
+        ds.Close()
         Return True
     End Function
 
