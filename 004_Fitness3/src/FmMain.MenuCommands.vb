@@ -161,8 +161,11 @@ Partial Public Class FmMain
                 ' truncate the last ', ' off 
                 SqlRow = SqlRow.Substring(0, SqlRow.Length - 2) + ") "
                 InsertCmd.CommandText = SqlRow
-                InsertCmd.ExecuteNonQuery()
-                InsertCmd.Dispose()
+                Try
+                    InsertCmd.ExecuteNonQuery()
+                Finally
+                    InsertCmd.Dispose()
+                End Try
                 RowLoop = CShort(RowLoop + 1)
             Loop
             ' Commit happens only after every row inserted without error.
