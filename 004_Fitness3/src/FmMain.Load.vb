@@ -51,7 +51,7 @@ Partial Public Class FmMain
             idx = GetReg("Width", "795")
 
             If idx < 1 Or idx > System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width Then
-                idx = 9540
+                idx = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
             End If
 
             Me.Width = idx
