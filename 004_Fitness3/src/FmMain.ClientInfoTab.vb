@@ -97,9 +97,9 @@ Partial Public Class FmMain
             Str = "Insert into ClientLists (ClientId, ListId, ListType, Value1, "
             Str = Str & "Value2, CreateDate) "
             Str = Str & "Values (" & Client.ClientId & ", " & ListId & ", 'E', '"
-            ' Now is concatenated as text, so the stored CreateDate takes the format of the
+            ' Now is written as ISO 8601 text, so the stored CreateDate does not depend on the
             ' current culture.
-            Str = Str & Replace(FrmInput.Val1, "'", "''") & "', '" & Replace(FrmInput.Val2, "'", "''") & "', '" & Now & "')"
+            Str = Str & Replace(FrmInput.Val1, "'", "''") & "', '" & Replace(FrmInput.Val2, "'", "''") & "', '" & Now.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
             Call DC.Execute(Str)
 
@@ -181,7 +181,7 @@ Partial Public Class FmMain
             Str = "Insert into ClientLists (ClientId, ListId, ListType, Value1, "
             Str = Str & "Value2, Value3, CreateDate) "
             Str = Str & "Values (" & Client.ClientId & ", " & ListId & ", 'D', '"
-            Str = Str & Replace(FrmInput.Val1, "'", "''") & "', '" & Replace(FrmInput.Val2, "'", "''") & "', '" & Replace(FrmInput.Val3, "'", "''") & "', '" & Now & "')"
+            Str = Str & Replace(FrmInput.Val1, "'", "''") & "', '" & Replace(FrmInput.Val2, "'", "''") & "', '" & Replace(FrmInput.Val3, "'", "''") & "', '" & Now.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
 
             Call DC.Execute(Str)
 
@@ -284,8 +284,11 @@ Partial Public Class FmMain
 		' Image.FromFile, so the picture box does not keep the file open. The matching Remove
 		' handler then deletes this file.
 		FileStream = New FileStream(FileName, FileMode.Open, FileAccess.Read)
-		ImFace.Image = Image.FromStream(FileStream)
-		FileStream.Close()
+		Try
+			ImFace.Image = Image.FromStream(FileStream)
+		Finally
+			FileStream.Close()
+		End Try
     End Sub
 
     ''' <summary>
@@ -309,15 +312,14 @@ Partial Public Class FmMain
             Exit Sub
         End If
 
-        ' The image is cleared before the file is deleted. If Kill still fails, the error is only
-        ' written to debug output, so the picture disappears from the screen while the file stays
-        ' on disk.
+        ' The image is cleared before the file is deleted. If Kill still fails, the user is told
+        ' that the file could not be removed.
         ImFace.Image = Nothing
         System.Threading.Thread.Sleep(100)
         Try
             Kill(PicPath & PicName)
         Catch ex As Exception
-            Debug.Write("Unable to kill face file")
+            MsgBox("Unable to remove the face picture file.", MsgBoxStyle.OkOnly, Module1.Security.Title)
         End Try
     End Sub
 	
@@ -342,8 +344,11 @@ Partial Public Class FmMain
 		FileCopy(FileDialog.FileName(), FileName)
 		
 		FileStream = New FileStream(FileName, FileMode.Open, FileAccess.Read)
-		ImBefore.Image = Image.FromStream(FileStream)
-		FileStream.Close()
+		Try
+			ImBefore.Image = Image.FromStream(FileStream)
+		Finally
+			FileStream.Close()
+		End Try
     End Sub
 
     Private Sub PBRemoveBefore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBRemoveBefore.Click
@@ -368,7 +373,7 @@ Partial Public Class FmMain
         Try
             Kill(PicPath & PicName)
         Catch ex As Exception
-            Debug.Write("Unable to kill before file")
+            MsgBox("Unable to remove the before picture file.", MsgBoxStyle.OkOnly, Module1.Security.Title)
         End Try
 	End Sub
 	
@@ -393,8 +398,11 @@ Partial Public Class FmMain
         FileCopy(FileDialog.FileName(), FileName)
 
         FileStream = New FileStream(FileName, FileMode.Open, FileAccess.Read)
-        ImAfter.Image = Image.FromStream(FileStream)
-        FileStream.Close()
+        Try
+            ImAfter.Image = Image.FromStream(FileStream)
+        Finally
+            FileStream.Close()
+        End Try
     End Sub
 
     Private Sub PBRemoveAfter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBRemoveAfter.Click
@@ -419,7 +427,7 @@ Partial Public Class FmMain
         Try
             Kill(PicPath & PicName)
         Catch ex As Exception
-            Debug.Write("Unable to kill after file")
+            MsgBox("Unable to remove the after picture file.", MsgBoxStyle.OkOnly, Module1.Security.Title)
         End Try
     End Sub
 	
