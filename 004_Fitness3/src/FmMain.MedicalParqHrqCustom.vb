@@ -152,6 +152,7 @@ Partial Public Class FmMain
         TX.CreateControl()
         TX.Load(PicPath & Plan.FileName & ".tx", StreamType.InternalFormat)
         Plan.Print(True, TX, "")
+        TX.Dispose()
     End Sub
 
     Private Sub PBHelpMedicalPARQ_Click(ByVal pSender As Object, ByVal pE As System.EventArgs) Handles PBHelpMedicalPARQ.Click
@@ -275,6 +276,7 @@ Partial Public Class FmMain
         TX.CreateControl()
         TX.Load(PicPath & Plan.FileName & ".tx", StreamType.InternalFormat)
         Plan.Print(True, TX, "")
+        TX.Dispose()
     End Sub
 
     Private Sub PBHelpMedicalHRQ_Click(ByVal pSender As Object, ByVal pE As System.EventArgs) Handles PBHelpMedicalHRQ.Click
@@ -349,6 +351,8 @@ Partial Public Class FmMain
                 Rec.Close()
                 Audit.Add(Client.ClientId, AuditText)
                 UpdateCustomStatus()
+            Else
+                Rec.Close()
             End If
         End If
 
@@ -393,6 +397,8 @@ Partial Public Class FmMain
                 Rec.Close()
                 Audit.Add(Client.ClientId, AuditText)
                 UpdateCustomStatus()
+            Else
+                Rec.Close()
             End If
         End If
 
