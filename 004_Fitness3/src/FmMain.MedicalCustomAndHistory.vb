@@ -35,7 +35,12 @@ Partial Public Class FmMain
         NoUpdate = True
 
         ' Clear also removes the designer buttons, which is why they are added back at the end.
+        Dim OldControls(TPMedCustom.Controls.Count - 1) As Control
+        TPMedCustom.Controls.CopyTo(OldControls, 0)
         TPMedCustom.Controls.Clear()
+        For Each OldControl As Control In OldControls
+            If Not TypeOf OldControl Is Button Then OldControl.Dispose()
+        Next
         strSQL = "SELECT CustomMedical.QuestionId, CustomMedical.Description, CustomMedical.Critical, CustomMedical.ListOrder, "
         ' The TestId and ClientId tests sit in the ON clause so that a question with no answer
         ' still returns a row, with a null Value.
@@ -48,6 +53,7 @@ Partial Public Class FmMain
             DefLabel.Width = 500
             Dim graphics As System.Drawing.Graphics = DefLabel.CreateGraphics
             Dim size As SizeF = graphics.MeasureString(DefLabel.Text, DefLabel.Font)
+            graphics.Dispose()
             ' Wraps at the 500 px label width. For example, text measuring 1200 px wide with 15 px
             ' lines gives 1200 \ 500 = 2, plus 1, so 3 lines and a 45 px height.
             DefLabel.Height = size.Height * ((size.Width \ DefLabel.Width) + 1)
@@ -136,6 +142,7 @@ Partial Public Class FmMain
             UpdateMedicalStatus()
             TPMedCustom.Controls.Add(DefLabel)
         End If
+        rs.Close()
 
         Pb = PBAddEditQuestions
         ' Aligned 19 px in from the right edge. Each following button stacks 5 px below the one
@@ -207,6 +214,7 @@ Partial Public Class FmMain
             LBMedicalHistory.Items.Add(rs.Fields(0).value)
             rs.MoveNext()
         Loop
+        rs.Close()
     End Sub
 
     Private Sub PBPrintMedicalHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBViewMedicalHistory.Click, _
@@ -269,6 +277,7 @@ Partial Public Class FmMain
         NoUpdate = True
         ' PopulateCustom sets NoUpdate back to False before it returns.
         PopulateCustom()
+        NoUpdate = True
 
         Dim rbY, rbN As RadioButton
         Dim strSQL As String
