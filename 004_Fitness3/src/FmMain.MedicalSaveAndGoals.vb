@@ -147,7 +147,7 @@ Partial Public Class FmMain
                 SQL = SQL & " and TestId = 3 and QuestionId = " & Index.ToString
                 ClientMed.Open(SQL, DB)
 
-                If ClientMed.EOF OrElse ClientMed.Fields("Value").value <> Value Then
+                If ClientMed.EOF OrElse ClientMed.Fields("Value").value <> Trim(DeQuote(Value, False)) Then
                     ClientMed.Close()
                     SQL = "Delete from MedicalHistory where ClientId = " & Client.ClientId.ToString
                     SQL = SQL & " and TestId = 3 and QuestionId = " & Index.ToString
