@@ -79,7 +79,6 @@ Friend Class FmNewPract
         Dim SQL As String
 
         EnUserId.Text = DeQuote(EnUserId.Text)
-        EnPassword.Text = DeQuote(EnPassword.Text)
         EnQuestion.Text = DeQuote(EnQuestion.Text)
         EnFullName.Text = DeQuote(EnFullName.Text)
 
@@ -110,13 +109,14 @@ Friend Class FmNewPract
                 RsTP.Open(SQL, DB)
                 If RsTP.RecordCount > 0 Then
                     MsgBox("The User Id already exists in the database. Please create a new User Id.", MsgBoxStyle.OkOnly, Security.Title)
+                    RsTP.Close()
                     Exit Sub
                 End If
                 RsTP.Close()
                 SQL = "Update Practitioner Set Practitioner_Name = '" & Trim(EnFullName.Text) & "', "
                 SQL = SQL & "PractitionerType = '" & IIf(RBAdministrator.Checked, "A", "U") & "', "
                 SQL = SQL & "PractitionerLogin = '" & UCase(Trim(EnUserId.Text)) & "', "
-                SQL = SQL & "PractitionerPassword = '" & UCase(Trim(EnPassword.Text)) & "', "
+                SQL = SQL & "PractitionerPassword = '" & Replace(UCase(Trim(EnPassword.Text)), "'", "''") & "', "
                 SQL = SQL & "Question = '" & Trim(EnQuestion.Text) & "' where "
                 SQL = SQL & "Practitioner_Code = " & PractitionerCode.ToString
             Else
@@ -124,6 +124,7 @@ Friend Class FmNewPract
                 RsTP.Open(SQL, DB)
                 If RsTP.RecordCount > 0 Then
                     MsgBox("The User Id already exists in the database. Please create a new User Id.", MsgBoxStyle.OkOnly, Security.Title)
+                    RsTP.Close()
                     Exit Sub
                 End If
                 RsTP.Close()
@@ -142,7 +143,7 @@ Friend Class FmNewPract
                 SQL = "Insert into Practitioner (Practitioner_code, Practitioner_Name, PractitionerType, "
                 SQL = SQL & "PractitionerLogin, PractitionerPassword, Question) Values ("
                 SQL = SQL & NewPCode & ",'" & Trim(EnFullName.Text) & "', '" & IIf(RBAdministrator.Checked, "A", "U")
-                SQL = SQL & "', '" & UCase(Trim(EnUserId.Text)) & "', '" & UCase(Trim(EnPassword.Text)) & "', '"
+                SQL = SQL & "', '" & UCase(Trim(EnUserId.Text)) & "', '" & Replace(UCase(Trim(EnPassword.Text)), "'", "''") & "', '"
                 SQL = SQL & Trim(EnQuestion.Text) & "')"
                 PractitionerCode = NewPCode
             End If
