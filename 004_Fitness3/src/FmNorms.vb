@@ -96,6 +96,10 @@ Friend Class FmNorms
             Case 4  'Percent
                 If Value < 0 Or Value > 100 Then Bad = True
         End Select
+        If Bad Then
+            MsgBox("Value is out of range.", , Security.Title)
+            e.Cancel = True
+        End If
     End Sub
 
     Private Sub GRNorms_BeforeRowDeactivate(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles GRNorms.BeforeRowDeactivate
@@ -253,8 +257,10 @@ Friend Class FmNorms
 
         Catch ex As Exception
 
-            ' The error is only logged, and the dialog still closes below.
+            ' The error is logged and shown, and the dialog stays open.
             WriteEvent(ex.Message)
+            MsgBox(ex.Message, , Security.Title)
+            Exit Sub
 
         End Try
 
