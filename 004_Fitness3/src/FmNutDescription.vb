@@ -25,6 +25,7 @@ Friend Class FmNutDescription
         SQL = SQL & CStr(NutId)
         RsLoc.Open(SQL, DB)
         EnText.Text = IIf(IsDBNull(RsLoc.Fields(0).Value), "", RsLoc.Fields(0).Value)
+        RsLoc.Close()
         ' Assigning EnText.Text raises TextChanged and sets Changed, so it is reset here or every
         ' close would prompt to save.
         Changed = False
