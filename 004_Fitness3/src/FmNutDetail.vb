@@ -124,9 +124,9 @@ Friend Class FmNutDetail
                 ' Grams 100 and FoodWeightAmount 50 give 50 * 2 / 100 = 1. A Value of 20 at Amount
                 ' 1.5 then gives Val 30, Minus 27 and Plus 33, which is the 10% band.
                 Amount = FoodCompare.GRAmount * (FoodCompare.Grams / FoodCompare.FoodWeightAmount) / 100 'assumes value was weight
-                Sql = "Select NutId, (Value * " & Amount.ToString & " * .9) as Minus, "
-                Sql = Sql & "Value * " & Amount.ToString & " * 1.1 as Plus, "
-                Sql = Sql & "Value * " & Amount.ToString & " as Val from FoodNutDef where FoodId = "
+                Sql = "Select NutId, (Value * " & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " * .9) as Minus, "
+                Sql = Sql & "Value * " & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " * 1.1 as Plus, "
+                Sql = Sql & "Value * " & Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " as Val from FoodNutDef where FoodId = "
                 Sql = Sql & FoodCompare.FoodId & " and FoodCode = '" & Replace(FoodCompare.FoodCode, "'", "''") & "' "
                 DsMinMax.Open(Sql, DB)
             End If
@@ -141,7 +141,7 @@ Friend Class FmNutDetail
     Private Sub GRNuts_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GRNuts.AfterRowActivate
         Dim Rec As DataRow
         ' The red fore colour set in InitializeRow is the only marker of an out-of-range row.
-        If GRNuts.ActiveRow.Cells.Item("GRAmount").Appearance.ForeColor = Color.Red And Not (FoodCompare Is Nothing) Then
+        If GRNuts.ActiveRow.Cells.Item("GRAmount").Appearance.ForeColor = Color.Red And Not (FoodCompare Is Nothing) And ClientId = - 1 Then
             If FoodCompare.IsRecipe Then
                 If CompareNuts.GetNut(GRNuts.ActiveRow.Cells.Item("GRNutId").Value) Is Nothing Then Exit Sub
                 ' A compare value of 0 gives no message.
