@@ -77,6 +77,7 @@ Friend Class FmNutInfo
             EnValue.Focus()
         Else
             If AddFlag = True Then
+                CmItems_Leave(CmItems, New System.EventArgs())
                 Description = CmItems.SelectedItem
             Else
                 Description = LNut.Text
@@ -86,6 +87,12 @@ Friend Class FmNutInfo
             Units = Trim(LUnits.Text)
             Me.Close()
         End If
+    End Sub
+
+    Private Sub FmNutInfo_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+
+        If AddFlag = True Then DsItems.Close()
+
     End Sub
 
 End Class
