@@ -288,7 +288,7 @@ Friend Class FmNutParams
                 SQLStr = SQLStr & "Id, StartAge, EndAge, Gender) "
                 SQLStr = SQLStr & "Values (" & DataRow("NutId").ToString & ", " & ClientId.ToString() & ", "
                 ' Monitor is written as a True or False literal.
-                SQLStr += IIf(CBool(DataRow("Monitor")), "True", "False") & ", " & DataRow("Minus").ToString()
+                SQLStr += IIf(Not IsDBNull(DataRow("Monitor")) AndAlso CBool(DataRow("Monitor")), "True", "False") & ", " & DataRow("Minus").ToString()
                 ' A null UnitsId is stored as 0.
                 SQLStr += ", " & DataRow("Plus").ToString() & ", " & IIf(IsDBNull(DataRow("UnitsId")), "0", DataRow("UnitsId").ToString()) & ", "
                 SQLStr = SQLStr & DataRow("Amount").ToString() & ", "
