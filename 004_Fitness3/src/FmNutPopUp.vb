@@ -49,6 +49,7 @@ Friend Class FmNutPopUp
         ' Closing here skips SelectedIndex = 0, which would fail on an empty list.
         If DsUnits.EOF Then
             MsgBox("Unable to find food/recipe", MsgBoxStyle.OkOnly, Security.Title)
+            DsUnits.Close()
             Me.Close()
             Exit Sub
         End If
@@ -68,6 +69,11 @@ Friend Class FmNutPopUp
 
     Private Sub PBDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBDone.Click
         Me.Close()
+    End Sub
+
+    Private Sub FmNutPopUp_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' The early exit in Load closes DsUnits itself and leaves the combo empty.
+        If CmUnits.Items.Count > 0 Then DsUnits.Close()
     End Sub
 
     Private Function RefreshValues() As Boolean
