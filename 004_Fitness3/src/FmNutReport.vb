@@ -97,6 +97,7 @@ Friend Class FmNutReport
             NutRep.RptSettings = MyReport
             NutRep.rpt = reportViewer
             NutRep.ShowDialog(Me)
+            NutRep.Dispose()
         End If
     End Sub
 End Class
