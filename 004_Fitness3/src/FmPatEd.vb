@@ -229,6 +229,10 @@ Friend Class FmPatEd
         Try
             TXMain.Load(Me.FileName, TXTextControl.StreamType.InternalUnicodeFormat)
         Catch ex As Exception
+            If File.Exists(Me.FileName) Then
+                MsgBox("Unable to load document. Error: " + ex.Message, MsgBoxStyle.OkOnly, Security.Title)
+                ABSave.Enabled = False
+            End If
         End Try
 
         Me.MainMenu1.MenuItems(2).MenuItems(0).Checked = True
