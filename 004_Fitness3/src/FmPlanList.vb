@@ -162,6 +162,10 @@ Friend Class FmPlanList
         SQL &= "PlanCode = '" & SqlText(DsPlans.Fields("PlanCode").Value) & "' and ClientId = 0 "
         DC.Execute(SQL)
 
+        SQL = "Delete from PlanNotes where PlanId = " & DsPlans.Fields("PlanId").Value & " and "
+        SQL &= "PlanCode = '" & SqlText(DsPlans.Fields("PlanCode").Value) & "' and ClientId = 0 "
+        DC.Execute(SQL)
+
         Call RefreshScreen()
     End Sub
 
