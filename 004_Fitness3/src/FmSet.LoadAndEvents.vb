@@ -323,8 +323,9 @@ Partial Friend Class FmSet
     End Sub
 
     Private Sub PBLogos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBLogos.Click
-        Dim Logos As New FmLogos
-        Logos.ShowDialog(Me)
+        Using Logos As New FmLogos
+            Logos.ShowDialog(Me)
+        End Using
     End Sub
 
 
