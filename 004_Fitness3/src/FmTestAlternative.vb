@@ -51,6 +51,8 @@ Public Class FmTestAlternative
             Loop
 
             Rs.Close()
+        Else
+            Rs.Close()
         End If
 
         DsTestDataSet.Clear()
@@ -260,7 +262,7 @@ Public Class FmTestAlternative
 
                 ' The list stores only descriptions, so each one is mapped back to TestId and
                 ' TestCode by Description. A description with no match is skipped without saving.
-                S = Rs.Find("Description = '" & LBSelected.Items(X) & "'")
+                S = Rs.Find("Description = '" & Replace(LBSelected.Items(X).ToString, "'", "''") & "'")
                 If Not S Is Nothing Then
                     Sql = "Insert into TestAlternative (GroupId, TestId, TestCode, [Primary], TestOrder) Values ("
                     Sql &= GroupId.ToString & ", " & S("TestId").ToString & ", '" & Replace(S("TestCode").ToString, "'", "''") & "', False, "
