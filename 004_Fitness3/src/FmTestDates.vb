@@ -39,6 +39,10 @@ Public Class FmTestDates
     End Sub
 
 
+    Private Sub FmTestDates_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        DsDates.Close()
+    End Sub
+
     Private Sub RBRecent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBRecent.CheckedChanged
         'Used to enable/disable control
         If RBRecent.Checked = True Then LBDates.Enabled = False
