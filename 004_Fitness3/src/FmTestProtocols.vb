@@ -49,10 +49,12 @@ Public Class FmTestProtocols
         ' stored row already holding -1.
         sSql = "Update TestProtocols Set ProtocolOrder = -1 where ProtocolId = " & oRow("ProtocolId").ToString
         DC.Execute(sSql)
-        ' Assumes the row shown above holds exactly iOrder - 1.
-        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder.ToString & " where ProtocolOrder = " & iOrder - 1
+        ' The row shown above takes iOrder and the selected row takes that row's order.
+        Dim oPrev As DataRowView = LBProtocols.Items(iPosn - 1)
+        Dim iPrevOrder As Short = oPrev("ProtocolOrder")
+        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder.ToString & " where ProtocolId = " & oPrev("ProtocolId").ToString
         DC.Execute(sSql)
-        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder - 1 & " where ProtocolOrder = -1"
+        sSql = "Update TestProtocols Set ProtocolOrder = " & iPrevOrder & " where ProtocolOrder = -1"
         DC.Execute(sSql)
         RefreshList()
         ' The moved protocol now sits one index higher.
@@ -75,12 +77,14 @@ Public Class FmTestProtocols
         iPosn = LBProtocols.SelectedIndex
         iOrder = oRow("ProtocolOrder")
 
-        ' Same three-step swap as moving up, with the row below at iOrder + 1.
+        ' Same three-step swap as moving up, with the row shown below.
+        Dim oNext As DataRowView = LBProtocols.Items(iPosn + 1)
+        Dim iNextOrder As Short = oNext("ProtocolOrder")
         sSql = "Update TestProtocols Set ProtocolOrder = -1 where ProtocolId = " & oRow("ProtocolId").ToString
         DC.Execute(sSql)
-        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder.ToString & " where ProtocolOrder = " & iOrder + 1
+        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder.ToString & " where ProtocolId = " & oNext("ProtocolId").ToString
         DC.Execute(sSql)
-        sSql = "Update TestProtocols Set ProtocolOrder = " & iOrder + 1 & " where ProtocolOrder = -1"
+        sSql = "Update TestProtocols Set ProtocolOrder = " & iNextOrder & " where ProtocolOrder = -1"
         DC.Execute(sSql)
         RefreshList()
         LBProtocols.SelectedIndex = iPosn + 1
