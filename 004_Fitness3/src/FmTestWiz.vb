@@ -54,6 +54,10 @@ Friend Class FmTestWiz
 	Private Sub PBCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PBCancel.Click
 		Me.Close()
 	End Sub
+
+	Private Sub FmTestWiz_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		DsCategories.Close()
+	End Sub
 	
 	Function UpdateScreen() As Boolean
 		Dim g As System.Drawing.Graphics
@@ -66,6 +70,7 @@ Friend Class FmTestWiz
 				L1.Text = "Test Name:"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 25
 				
@@ -85,6 +90,7 @@ Friend Class FmTestWiz
 				L1.Text = "Description:"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 25
 				
@@ -97,6 +103,7 @@ Friend Class FmTestWiz
 				L2.Text = "Units:"
 				g = L2.CreateGraphics
 				s = g.MeasureString(L2.Text, L2.Font)
+				g.Dispose()
 				L2.Width = s.Width + 2
 				L2.Left = EnText.Left + EnText.Width + 5
 				
@@ -114,6 +121,7 @@ Friend Class FmTestWiz
 				L1.Text = "Use Calculator:"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 75
 				
@@ -134,6 +142,7 @@ Friend Class FmTestWiz
 				L1.Text = "Help Text:"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 25
 				
@@ -152,6 +161,7 @@ Friend Class FmTestWiz
 				L1.Text = "Most people perfoming this test will wish to"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 25
 				
@@ -167,6 +177,7 @@ Friend Class FmTestWiz
 				L2.Text = "their test results."
 				g = L2.CreateGraphics
 				s = g.MeasureString(L2.Text, L2.Font)
+				g.Dispose()
 				L2.Width = s.Width + 2
 				L2.Left = CMCombo.Left + CMCombo.Width + 5
 				
@@ -178,6 +189,7 @@ Friend Class FmTestWiz
 				L1.Text = "Select a category for this test:"
 				g = L1.CreateGraphics
 				s = g.MeasureString(L1.Text, L1.Font)
+				g.Dispose()
 				L1.Width = s.Width + 2
 				L1.Left = 25
 				
