@@ -56,6 +56,7 @@ Friend Class FmTests
                 End If
             End If
         End If
+        If Not eventArgs.Cancel Then DsTests.Close()
     End Sub
     '---------------------------------------------------------------------------------------
     ' Procedure : LBSelected_SelectedIndexChanged
@@ -103,13 +104,25 @@ Friend Class FmTests
     ' Date      : 10/11/2006
     '---------------------------------------------------------------------------------------
     Public Function RefreshTests() As Boolean
+        Dim Keys As New System.Collections.Generic.List(Of String)
+        Dim Names As New System.Collections.Generic.Dictionary(Of String, String)
+        Dim Ndx As Short
+        For Ndx = 0 To LBSelected.Items.Count - 1
+            DsTests.MoveFirst()
+            DsTests.FindandMove("Description = '" & Replace(CStr(LBSelected.Items(Ndx)), "'", "''") & "'")
+            Keys.Add(DsTests.Fields("TestId").Value & "|" & DsTests.Fields("TestCode").Value)
+        Next
         DsTests.Requery()
         LBTests.Items.Clear()
         While Not DsTests.EOF
             LBTests.Items.Add(DsTests.Fields("Description").Value)
+            Names(DsTests.Fields("TestId").Value & "|" & DsTests.Fields("TestCode").Value) = DsTests.Fields("Description").Value & ""
             DsTests.MoveNext()
         End While
-        GetGoalTests()
+        LBSelected.Items.Clear()
+        For Ndx = 0 To Keys.Count - 1
+            If Names.ContainsKey(Keys(Ndx)) Then LBSelected.Items.Add(Names(Keys(Ndx)))
+        Next
         RefreshTests = True
     End Function
     '---------------------------------------------------------------------------------------
@@ -140,6 +153,7 @@ Friend Class FmTests
             DsTests.FindandMove("Description = '" & Replace(TName, "'", "''") & "'")
             Dim NewName As String
             NewName = InputBox("Please enter the new Name for the Test.", Security.Title)
+            If Trim(NewName) = "" Then Exit Sub
             If Trim(NewName) = Trim(TName) Then
                 MsgBox("Duplicate name. Give the test a different name.", MsgBoxStyle.OkOnly, Security.Title)
             Else
@@ -234,6 +248,7 @@ Friend Class FmTests
             End If
         Else
             MsgBox("This Test may not be deleted because it is associated with multiple Goals.", , Security.Title)
+            Ds.Close()
             Exit Sub
         End If
         Ds.Close()
@@ -415,6 +430,7 @@ Friend Class FmTests
     Public Function SaveScreen() As Boolean
         Dim Trans As OleDb.OleDbTransaction
         Trans = DB.BeginTransaction()
+        Try
         Dim SQL As String
         Dim Ndx As Short
         Dim Id As Short
@@ -435,8 +451,9 @@ Friend Class FmTests
             Else
                 Id = Ds.Fields(0).Value + 1
             End If
+            Ds.Close()
             SQL = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
-            SQL = SQL & "Values (" & Id & ",'" & GoalCode & "',0,'" & Now() & "','"
+            SQL = SQL & "Values (" & Id & ",'" & GoalCode & "',0,#" & Format(Now(), "MM\/dd\/yyyy HH:mm:ss") & "#,'"
             SQL = SQL & Trim(DeQuote(EnGoal.Text)) & "', 0)"
             DC.Execute(SQL, Trans)
             GoalId = Id
@@ -452,6 +469,12 @@ Friend Class FmTests
             DC.Execute(SQL, Trans)
         Next
         Trans.Commit()
+        Catch
+            Trans.Rollback()
+            Throw
+        Finally
+            Trans.Dispose()
+        End Try
         Changed = False
         SaveScreen = True
     End Function
