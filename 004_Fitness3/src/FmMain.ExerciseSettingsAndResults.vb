@@ -72,7 +72,7 @@ Partial Public Class FmMain
         Dim f As FmPyramids = New FmPyramids()
         ' The comparison is on the exact type name, so only rows bound to CExercise pass. Rows of
         ' any other list object, including a subclass, are rejected.
-        If GRExercises.ActiveRow.ListObject.GetType.ToString <> "Fitness3.CExercise" Then
+        If GRExercises.ActiveRow Is Nothing OrElse GRExercises.ActiveRow.ListObject.GetType.ToString <> "Fitness3.CExercise" Then
             MsgBox("Select an Exercise in the Workout section to set Pyramids.", MsgBoxStyle.OkOnly, Security.Title)
             Exit Sub
         End If
