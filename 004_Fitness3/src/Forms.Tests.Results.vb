@@ -10,9 +10,9 @@ Public Class FmResults
     Private Sub GRResults_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GRResults.InitializeRow
         Try
             ' Any Gender other than M or F, including an empty value, is shown as "All".
-            If e.Row.Cells("Gender").Value = "M" Then
+            If Convert.ToString(e.Row.Cells("Gender").Value) = "M" Then
                 e.Row.Cells("GenderVal").Value = "Male"
-            ElseIf e.Row.Cells("Gender").Value = "F" Then
+            ElseIf Convert.ToString(e.Row.Cells("Gender").Value) = "F" Then
                 e.Row.Cells("GenderVal").Value = "Female"
             Else
                 e.Row.Cells("GenderVal").Value = "All"
