@@ -517,18 +517,7 @@ False_Entry:
             sr.Close()
 
             If Not UpgVer = "" Then
-                CurVer = UpgVer
-                Do While InStr(CurVer, ".") <> 0
-                    CurVer = CurVer.Remove(InStr(CurVer, ".") - 1, 1)
-                Loop
-                UpgVer = CurVer
-
-                CurVer = Application.ProductVersion
-                Do While InStr(CurVer, ".") <> 0
-                    CurVer = CurVer.Remove(InStr(CurVer, ".") - 1, 1)
-                Loop
-
-                If CLng(UpgVer) > CLng(CurVer) Then
+                If New Version(UpgVer.Trim()) > New Version(Application.ProductVersion) Then
 
                     If MsgBox("A new version is available on the internet. Would you like to upgrade your software?", vbYesNo, Security.Title) = vbYes Then
                         Frm = New FmDownloadProgress
@@ -554,6 +543,9 @@ False_Entry:
             End If
         Catch ex As Exception
             System.Diagnostics.Debug.WriteLine("Error on CheckforUpdate: " & ex.Message)
+            If ShowMsg Then
+                MsgBox("Unable to check for updates. " & ex.Message, vbOKOnly, Security.Title)
+            End If
         End Try
     End Sub
 
@@ -711,6 +703,7 @@ False_Entry:
             OImage = MyCodec.Load(S)
         Catch ex As Exception
             WriteEvent("Unable to perform codecs.load on " & S & ". Error: " & ex.Message)
+            MyCodec.Dispose()
             Return False
         End Try
 
@@ -732,6 +725,11 @@ False_Entry:
             GPImage.Dispose()
         Catch ex As Exception
             WriteEvent("Unable to perform picture resize on " & S & ". Error: " & ex.Message)
+            Return False
+        Finally
+            If gc IsNot Nothing Then gc.Dispose()
+            OImage.Dispose()
+            MyCodec.Dispose()
         End Try
 
         Pic.Image = MyImage
@@ -884,7 +882,7 @@ False_Entry:
                 SetReg(ValueNames(x), CStr(RegKey.GetValue(ValueNames(x))))
             End If
         Next
-        My.Computer.Registry.CurrentUser.SetValue("Software\VB and VBA Program Settings\" & PathName & "\FitnessMaker\LinkPrograms", "False")
+        SaveSetting(PathName, "FitnessMaker", "LinkPrograms", "False")
         DB2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & _
         Trim(GetSetting(PathName, "FitnessMaker", "DBMPath", "")) & "expro4.mdb;"
         DB2.Open()
@@ -1365,7 +1363,11 @@ ConvertData_Err:
             S = "Select [Value] from FoodNutDef where FoodId = " & DS.Fields("FoodId").value.ToString
             S = S & " and FoodCode = '" & DS.Fields("FoodCode").value & "' and NutId = 203 "
             DS2.Open(S, DB)
-            Val = DS2.Fields(0).Value
+            If DS2.EOF OrElse IsDBNull(DS2.Fields(0).Value) Then
+                Val = 0
+            Else
+                Val = DS2.Fields(0).Value
+            End If
             DS2.Close()
 
             S = "Select [Value], NutId from FoodNutDef where FoodId = " & DS.Fields("FoodId").value.ToString
