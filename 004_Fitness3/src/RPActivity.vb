@@ -245,13 +245,14 @@ Public Class RPActivity
         ' forward before testing EOF, so no row is skipped.
         If DsActivity Is Nothing Then
             strSelect = "Select UserId, CreateDate, Description from ClientHistory "
-            strSelect = strSelect & "where CreateDate >= #" & rptSettings.StartDate.Date & "# and CreateDate <= #"
+            strSelect = strSelect & "where CreateDate >= #" & rptSettings.StartDate.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and CreateDate <= #"
             ' The end date gets 23:59:59 so the whole last day is included. For example, 3/1 to
             ' 3/5 selects 3/1 00:00:00 through 3/5 23:59:59.
-            strSelect = strSelect & rptSettings.EndDate.Date & " 23:59:59# "
+            strSelect = strSelect & rptSettings.EndDate.Date.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59# "
             strSelect = strSelect & "order by CreateDate DESC "
             DsActivity = New CADORecordset
             DsActivity.Open(strSelect, DB)
+            eArgs.EOF = False
 
         Else
             ' Guarding MoveNext keeps a recordset already at EOF from being moved past its end.
