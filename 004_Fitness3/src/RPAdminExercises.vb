@@ -29,6 +29,7 @@ Public Class RPAdminExercises
 
             SQL = strSort
             DsExercises.Open(SQL, DB)
+            eArgs.EOF = False
         Else
             ' Guarded so MoveNext is never called past the end.
             If Not DsExercises.EOF Then
