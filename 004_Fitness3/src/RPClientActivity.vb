@@ -20,6 +20,13 @@ Public Class RPClientActivity
 
     End Sub
 
+    Private Sub RPClientActivity_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If DsActivity IsNot Nothing Then
+            DsActivity.Close()
+            DsActivity = Nothing
+        End If
+    End Sub
+
     Private Sub RPClientActivity_FetchData(ByVal sender As System.Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         ' The first FetchData call opens one row per distinct day. Later calls advance the
         ' recordset, and EOF ends the detail rows.
