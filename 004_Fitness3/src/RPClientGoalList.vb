@@ -9,6 +9,13 @@ Public Class RPClientGoalList
         RptSettings.GetMargins(Document.Printer.PrinterSettings, Me.PageSettings)
     End Sub
 
+    Private Sub RPClientGoalList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If DsGoals IsNot Nothing Then
+            DsGoals.Close()
+            DsGoals = Nothing
+        End If
+    End Sub
+
     Private Sub RPClientGoalList_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Dim SQL As String
         ' The first call opens the recordset and every later call advances one row, so the current
