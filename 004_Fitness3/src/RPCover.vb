@@ -41,6 +41,7 @@ Public Class RPCover
         rs.Open(sSQL, DB)
         ' With no matching practitioner, LEmail keeps its designer text; a NULL Email shows blank.
         If Not rs.EOF Then Me.LEmail.Value = IIf(IsDBNull(rs.Fields("Email").value), "", rs.Fields("Email").value)
+        rs.Close()
         Me.Image.Image = RptSettings.GetLogoImage
 
     End Sub
