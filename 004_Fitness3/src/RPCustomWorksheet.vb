@@ -20,6 +20,10 @@ Public Class RPCustomWorksheet
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            If DsQuestions IsNot Nothing Then
+                DsQuestions.Close()
+                DsQuestions = Nothing
+            End If
         End If
         MyBase.Dispose(disposing)
     End Sub
@@ -280,6 +284,14 @@ Public Class RPCustomWorksheet
         ' rptSettings must be assigned before the report runs, since it is read here and in the
         ' header.
         rptSettings.GetMargins(Me.Document.Printer.PrinterSettings, Me.PageSettings)
+    End Sub
+
+    Private Sub RPCustomWorksheet_ReportEnd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If DsQuestions IsNot Nothing Then
+            DsQuestions.Close()
+            DsQuestions = Nothing
+        End If
+        Counter = 1
     End Sub
 
     Private Sub RPCustomWorksheet_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
