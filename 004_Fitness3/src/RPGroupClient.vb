@@ -65,6 +65,7 @@ Public Class RPGroupClient
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing = True Then
             'release created resources
+            If DsTests IsNot Nothing Then DsTests.Close() : DsTests = Nothing
         End If
         MyBase.Dispose(disposing)
     End Sub
@@ -713,7 +714,7 @@ Public Class RPGroupClient
             SQL = SQL & "Tests.TestCode = ClientTests.TestCode and ClientTests.CreateDate >= #"
             ' The slashes are escaped so the # date literal is always month/day/year, whatever the
             ' regional separator.
-            SQL = SQL & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate <= #"
+            SQL = SQL & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate < #"
             ' One day is added so that tests taken during the end date, which carry a time after
             ' midnight, are still included.
             SQL = SQL & Format(DateAdd(DateInterval.Day, 1, RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
@@ -724,6 +725,7 @@ Public Class RPGroupClient
             SQL = SQL & " order by Tests.Description, Tests.TestId, Tests.TestCode, Client.Name, Client.ClientId, ClientTests.CreateDate "
             DsTests = New CADORecordset
             DsTests.Open(SQL, DB)
+            eArgs.EOF = False
         Else 'Already read last line, move forward 1 line
             ' The first fetch never moves the cursor, so the first row is used as is; later
             ' fetches advance one row from where Detail1_Format left it.
@@ -772,12 +774,12 @@ Public Class RPGroupClient
         RecordPos = 0
         ' Walk back until one row before the test's first row (or BOF), then step forward onto
         ' that first row.
-        Do Until DsTests.BOF Or DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.BOF OrElse DsTests.Fields("TestId").value <> TestId OrElse DsTests.Fields("TestCode").value <> TestCode
             DsTests.MovePrevious()
         Loop
         DsTests.MoveNext()
 
-        Do Until DsTests.EOF Or DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.EOF OrElse DsTests.Fields("TestId").value <> TestId OrElse DsTests.Fields("TestCode").value <> TestCode
             ClientId = DsTests.Fields("ClientId").value
             'Move forward to the last record of the Client
             Found = False
@@ -860,6 +862,7 @@ Public Class RPGroupClient
             ' Single quotes in TestCode are doubled so the value stays inside the SQL string
             ' literal.
             S += Replace(DsTests.Fields("TestCode").value & "", "'", "''") & "' order by CreateDate DESC "
+            CRSub.Close()
             CRSub.Open(S, DB)
             ' Client has no result for this test: show the message and draw no bars.
             If CRSub.EOF Then
@@ -907,6 +910,7 @@ Public Class RPGroupClient
                 ChPerformance.Series.Add(Series2)
                 ChPerformance.Series.Add(Series3)
             End If
+            CRSub.Close()
             ' Leave the cursor on the last row of this test, so the next FetchData MoveNext lands
             ' on the first row of the next test and each test prints once. If the loop reaches
             ' EOF, MovePrevious returns to the last row and the next fetch ends the report.
