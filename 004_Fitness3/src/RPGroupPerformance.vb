@@ -20,9 +20,9 @@ Public Class RPGroupPerformance
             Sql = Sql & "ClientTests.TestDirectionUp, Client.ClientId, Client.Name, ClientPTId, UnitId from Tests, ClientTests, Client "
             Sql = Sql & "where Client.ClientId = ClientTests.ClientId and Tests.TestId = ClientTests.TestId and "
             Sql = Sql & "Tests.TestCode = ClientTests.TestCode and ClientTests.CreateDate >= #"
-            Sql = Sql & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate <= #"
+            Sql = Sql & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate < #"
             ' One day is added to the end date so that rows created during the end date still pass
-            ' the <= test.
+            ' the < test.
             Sql = Sql & Format(DateAdd(DateInterval.Day, 1, RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
             Sql = Sql & RptSettings.GetGroupSQLCriteria
             ' GetArray and Detail1_Format rely on each test's rows being contiguous, with each
@@ -149,6 +149,7 @@ Public Class RPGroupPerformance
             End If
         End If
 
+        RsUnit.Close()
         EnTestName.Text = DsTests.Fields("Description").value
 
         St = New CStat(GetArray)
