@@ -46,7 +46,7 @@ Public Class RPGroupResults
 
             ' The backslashes make the slashes literal, so the date separator stays "/" whatever
             ' the regional settings.
-            strSQL = strSQL & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate <= #"
+            strSQL = strSQL & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate < #"
             ' One day is added to the end date so that tests taken at any time on the end date
             ' fall within the range.
             strSQL = strSQL & Format(DateAdd(DateInterval.Day, 1, RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
@@ -168,7 +168,7 @@ Public Class RPGroupResults
 
                         DsDescription.Open(strSQL, DB)
 
-                        If Not DsDescription.EOF Then TestUnits = DsDescription.Fields("Description").value
+                        If Not DsDescription.EOF Then TestUnits = DsDescription.Fields("Description").value Else TestUnits = ""
                     Else
                         TestUnits = DsDescription.Fields("Description").value
                     End If
@@ -176,6 +176,7 @@ Public Class RPGroupResults
                     TestUnits = DsDescription.Fields("Description").value
                 End If
             End If
+            DsDescription.Close()
             EnMedian.Text = Math.Round(DStats.Median(), 2).ToString() & " " & TestUnits
             EnAverage.Text = Math.Round(DStats.Average(), 2).ToString() & " " & TestUnits
         End If
@@ -205,17 +206,17 @@ Public Class RPGroupResults
         ' Rewind to the test's first row, then take one value per client: the last row of each
         ' client's run, which is the latest. For example, client A with 10 then 12 and client B
         ' with 8 give {12, 8}.
-        Do Until DsTests.BOF Or DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.BOF OrElse (DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode)
             DsTests.MovePrevious()
         Loop
 
         DsTests.MoveNext()
 
-        Do Until DsTests.EOF Or DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.EOF OrElse (DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode)
             ClientId = DsTests.Fields("ClientId").value
             NewIteration = False
 
-            Do Until DsTests.EOF OrElse DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode Or DsTests.Fields("ClientId").value <> ClientId
+            Do Until DsTests.EOF OrElse (DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode Or DsTests.Fields("ClientId").value <> ClientId)
 
                 NewIteration = True
                 DsTests.MoveNext()
@@ -254,19 +255,19 @@ Public Class RPGroupResults
         TestValue = DsTests.Fields("Value").value
         ' Walk back until BOF or the row before this test's first row. The MoveNext after the loop
         ' then lands on the test's first row.
-        Do Until DsTests.BOF Or DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.BOF OrElse (DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode)
             DsTests.MovePrevious()
         Loop
 
         DsTests.MoveNext()
 
-        Do Until DsTests.EOF OrElse DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode
+        Do Until DsTests.EOF OrElse (DsTests.Fields("TestId").value <> TestId Or DsTests.Fields("TestCode").value <> TestCode)
             ClientId = DsTests.Fields("ClientId").value
             NewIteration = False
 
-            Do Until DsTests.EOF OrElse ClientId <> DsTests.Fields("ClientId").value Or
+            Do Until DsTests.EOF OrElse (ClientId <> DsTests.Fields("ClientId").value Or
                 TestId <> DsTests.Fields("TestId").value Or
-                TestCode <> DsTests.Fields("TestCode").value
+                TestCode <> DsTests.Fields("TestCode").value)
 
                 DsTests.MoveNext()
                 NewIteration = True
