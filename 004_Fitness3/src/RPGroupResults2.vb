@@ -28,9 +28,9 @@ Public Class RPGroupResults2
             strSQL = strSQL & "ListCode.SubList, UnitId from Tests, ClientTests, Client, ListCode where ListCode.ListCode = 2 and "
             strSQL = strSQL & "ListCode.Code = UnitId and "
             strSQL = strSQL & "Client.ClientId = ClientTests.ClientId and Tests.TestId = ClientTests.TestId and "
-            ' The end date is pushed forward one day and compared with <=, so results saved on the
+            ' The end date is pushed forward one day and compared with <, so results saved on the
             ' end date with a time of day are still included.
-            strSQL = strSQL & "Tests.TestCode = ClientTests.TestCode and ClientTests.CreateDate >= #" & Format(Me.RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate <= #" & Format(DateAdd(DateInterval.Day, 1, Me.RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
+            strSQL = strSQL & "Tests.TestCode = ClientTests.TestCode and ClientTests.CreateDate >= #" & Format(Me.RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate < #" & Format(DateAdd(DateInterval.Day, 1, Me.RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
             strSQL = strSQL & RptSettings.GetGroupSQLCriteria()
             strSQL = strSQL & " order by Tests.Description, Client.Name, ClientTests.CreateDate "
 
@@ -217,6 +217,7 @@ Public Class RPGroupResults2
         Else
             strUnits = DsConv.Fields("Description").value
         End If
+        DsConv.Close()
         EnTestName.Text = DsTests.Fields("Description").value
         stat = New CStat(GetArray())
         EnMedian.Text = Math.Round(stat.Median, 2).ToString & " " & strUnits
