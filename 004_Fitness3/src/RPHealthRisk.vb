@@ -55,7 +55,7 @@ Public Class RPHealthRisk
         SQL &= " and Left(Description, 4) = '*HRQ' "
         ' The # literal is written month/day/year rather than in the local short date form. The
         ' 23:59:59 time keeps entries made on the start date itself.
-        SQL &= "and CreateDate <= #" & Format(rptSettings.HealthStartDate, "MM/dd/yyyy") & " 23:59:59# "
+        SQL &= "and CreateDate <= #" & Format(rptSettings.HealthStartDate, "MM\/dd\/yyyy") & " 23:59:59# "
         ' Sorting by the 8-character prefix, then date, then Id groups every answer to one
         ' question together, with the latest last.
         SQL &= "order by 3, 2, 4 "
