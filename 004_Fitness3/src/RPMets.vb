@@ -23,6 +23,13 @@ Public Class RPMets
         If Weight = -1 Then eArgs.EOF = True
     End Sub
 
+    Private Sub RPMets_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If DsActivity IsNot Nothing Then
+            DsActivity.Close()
+            DsActivity = Nothing
+        End If
+    End Sub
+
     Private Sub PageHeader1_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageHeader1.Format
         EnDate.Text = Format(Date.Now, "short date")
         EnPage.Text = PageNumber.ToString
@@ -47,6 +54,7 @@ Public Class RPMets
             ' print the warning instead of activity rows.
             Weight = -1
             LDescription.Text = ""
+            DsWeight.Close()
         Else
             ' The rows are ordered by CreateDate, so the last one is the latest weight.
             DsWeight.MoveLast()
