@@ -92,8 +92,13 @@ Public Class RPNutInfo
 
         ' Days is the largest DayVal seen, so the weighted hours become an average per day. For
         ' example, 8 hours at key 3 plus 16 hours at key 0 on one day gives (32 + 16) / 24 = 2.0.
-        ' With no rows, Days stays 0 and the Double division gives NaN.
-        GetCustomActivity = HoursPerDay / Days
+        ' With no rows, Days stays 0 and the multiplier is 1.
+        Ds.Close()
+        If Days = 0 Then
+            GetCustomActivity = 1
+        Else
+            GetCustomActivity = HoursPerDay / Days
+        End If
 
     End Function
 
@@ -192,11 +197,12 @@ Public Class RPNutInfo
         CurrentHeight = CurrentHeight * DsMeasure.Fields("Conversion").value * 2.54
 
         DsScale.MoveFirst()
-        ' DsScale must hold a row whose Description equals the latest weight's units, because this
-        ' loop has no other exit.
-        While DsScale.Fields("Description").value <> WeightUnits
+        ' DsScale is searched for a row whose Description equals the latest weight's units. With
+        ' no match the first row is used.
+        While Not DsScale.EOF AndAlso DsScale.Fields("Description").value <> WeightUnits
             DsScale.MoveNext()
         End While
+        If DsScale.EOF Then DsScale.MoveFirst()
 
         ' ClientWeight and BestWeight come from the scale's Conversion. RecentWeight and
         ' ClientTargetWeight become kilos only when Conversion is 1 (200 becomes 90.72); otherwise
@@ -215,7 +221,7 @@ Public Class RPNutInfo
         ' chart; the fields above are filled either way.
         If Not IsDBNull(Ds.Fields("ActivityLevelCode").value) Then
             If Ds.Fields("ActivityLevelCode").value.ToString.Trim.Length = 0 Then
-
+                Ds.Close()
             Else
 
                 ' A blank RMR method falls back to "M".
@@ -256,10 +262,14 @@ Public Class RPNutInfo
                         Ds.Open(StrSql, DB)
                         ' The newest body fat test comes first. With none, calories, macros, goal
                         ' date and chart are left unfilled.
-                        If Ds.EOF Then Exit Sub
+                        If Ds.EOF Then
+                            Ds.Close()
+                            Exit Sub
+                        End If
                         ' Lean mass is weight times (1 - body fat percent / 100). For example, 80
                         ' kg at 20% gives 370 + 21.6 * 64 = 1752.4, stored in a Short as 1752.
                         RestingCalories = 370 + (21.6 * ((1 - (Ds.Fields("Value").value * 0.01)) * RecentWeight))
+                        Ds.Close()
 
                     End If
                 End If
@@ -385,7 +395,7 @@ Public Class RPNutInfo
                 EnCarbs.Text = Math.Round(Calories * Carbs / 4, 0).ToString & " grams" & " (" & Carbs * 100 & "%)"
 
                 If Ds.Fields("Protein").Value = 0 Then
-                    Proteins = GetReg("Protein", "2") * 0.01
+                    Proteins = GetReg("Protein", "20") * 0.01
                 Else
                     Proteins = Ds.Fields("Protein").Value * 0.01
                 End If
@@ -482,6 +492,8 @@ Public Class RPNutInfo
 
                 Chart.Series.Add(s)
             End If
+        Else
+            Ds.Close()
         End If
 
     End Sub
