@@ -60,6 +60,8 @@ Public Class RPNutList
 		If Not DsFood.EOF Then
 			' Copied on every row so the group break sees the current group.
 			Fields("GroupId").Value = DsFood.Fields("GroupId").value
+		Else
+			DsFood.Close()
 		End If
 	End Sub
 
