@@ -1025,10 +1025,12 @@ Public Class RPNutPlanSummary
         Dim Fat As Double
         ' Shares of the energy computed above, not of Plan.Calories, so the three always total
         ' about 100. Using the example: protein 24.2%, carbs 48.5%, fat 27.3%. If all three gram
-        ' totals are 0, Total is 0 and each share is Double NaN.
-        Protein = Plan.Protein * 4 / Total * 100
-        fCarbs = Plan.Carbs * 4 / Total * 100
-        Fat = Plan.Fat * 9 / Total * 100
+        ' totals are 0, Total is 0 and each share stays 0.
+        If Total <> 0 Then
+            Protein = Plan.Protein * 4 / Total * 100
+            fCarbs = Plan.Carbs * 4 / Total * 100
+            Fat = Plan.Fat * 9 / Total * 100
+        End If
 
         EnProtein.Text = Math.Round(Protein, 1).ToString + "%"
         EnCarbs.Text = Math.Round(fCarbs, 1).ToString + "%"
