@@ -30,5 +30,12 @@ Public Class RPSubNutWeight
         EnTarget.Text = DsWeight.Fields("Goal").value & " " & DsWeight.Fields("Description").value
     End Sub
 
+    Private Sub RPSubNutWeight_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not DsWeight Is Nothing Then
+            DsWeight.Close()
+            DsWeight = Nothing
+        End If
+    End Sub
+
 
 End Class
