@@ -71,7 +71,7 @@ Public Class RPSubSummaryTests
                 s = s & ",Percent from TestNorms where TestId = "
                 s += DB.Fields("TestId").value.ToString & " and TestCode = '" & DB.Fields("TestCode").value
                 s += "' and Percent >= 50 and " & IIf(DB.Fields("Gender").value = "M", "MaleValue", "FemaleValue")
-                s += IIf(DB.Fields("Tests.TestDirectionUp").value, " <= ", " >= ") & CStr(DB.Fields("Value").value)
+                s += IIf(DB.Fields("Tests.TestDirectionUp").value, " <= ", " >= ") & Convert.ToString(DB.Fields("Value").value, Globalization.CultureInfo.InvariantCulture)
                 ' Age is the difference in calendar years, not counted from the birthday.
                 s = s & " and (DatePart('yyyy',now()) - DatePart('yyyy',#"
                 ' The # date literal is read month first, so DOB is written in en-US form whatever
