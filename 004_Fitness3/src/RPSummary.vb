@@ -7,6 +7,12 @@ Public Class RPSummary
     Private Sub RPSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         rptSettings.GetMargins(Document.Printer.PrinterSettings, Me.PageSettings)
     End Sub
+    Private Sub RPSummary_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not DsGoals Is Nothing Then
+            DsGoals.Close()
+            DsGoals = Nothing
+        End If
+    End Sub
     ''' <summary>
     ''' The first call only opens the goal query and leaves EOF unset, so its first row is printed;
     ''' later calls advance. With no goals, one detail still prints, showing the "No Goals" text.
@@ -71,6 +77,7 @@ Public Class RPSummary
                 Else
                     EnGoal.Text = DsGoals("Description").value & "  (Not Achieved)"
                 End If
+                DsTests.Close()
                 SubTests.Visible = False
             Else
                 SubTests.Visible = True
