@@ -406,7 +406,7 @@ Partial Public Class RPTest
             sSQL &= RptSettings.TestId.ToString & " and TestCode = '" & Replace(RptSettings.TestCode, "'", "''") & "' And StartAge <= "
             ' Age here comes from field 11, while the annotation and result-text queries use the
             ' client's DOB.
-            sSQL &= Age(DsTests.Fields(11).Value) & "and EndAge >= " & Age(DsTests.Fields(11).Value)
+            sSQL &= Age(DsTests.Fields(11).Value) & " and EndAge >= " & Age(DsTests.Fields(11).Value)
             sSQL &= " order by Percent"
             oData2.Open(sSQL, DB)
             ' A percentile needs at least two norm rows. Otherwise the norm chart is hidden, and
