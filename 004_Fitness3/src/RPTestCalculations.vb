@@ -7,9 +7,30 @@ Public Class RPTestCalculations
     Public RptSettings As CReport
     Private DsTests As CADORecordset
     Private DsCalcs As New CADORecordset
+    Private FieldTops() As Single
 
     Private Sub RPTestCalculations_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         RptSettings.GetMargins(Me.Document.Printer.PrinterSettings, Me.PageSettings)
+        Dim Boxes() As DataDynamics.ActiveReports.ARControl = FieldBoxes()
+        ReDim FieldTops(Boxes.Length - 1)
+        For N As Integer = 0 To Boxes.Length - 1
+            FieldTops(N) = Boxes(N).Top
+        Next
+    End Sub
+
+    Private Function FieldBoxes() As DataDynamics.ActiveReports.ARControl()
+        Return New DataDynamics.ActiveReports.ARControl() {Me.EnF0, Me.LF0, Me.EnF1, Me.LF1, Me.EnF2, Me.LF2, Me.EnF3, Me.LF3, _
+            Me.EnF4, Me.LF4, Me.EnF5, Me.LF5, Me.EnF6, Me.LF6, Me.EnF7, Me.LF7, Me.EnF8, Me.LF8, Me.EnF9, Me.LF9, _
+            Me.EnF10, Me.LF10, Me.EnF11, Me.LF11, Me.EnF12, Me.LF12, Me.EnF13, Me.LF13, Me.EnF14, Me.LF14, _
+            Me.EnF15, Me.LF15, Me.EnF16, Me.LF16, Me.EnF17, Me.LF17, Me.EnF18, Me.LF18, Me.EnF19, Me.LF19, _
+            Me.EnF20, Me.LF20}
+    End Function
+
+    Private Sub RestoreFieldTops()
+        Dim Boxes() As DataDynamics.ActiveReports.ARControl = FieldBoxes()
+        For N As Integer = 0 To Boxes.Length - 1
+            Boxes(N).Top = FieldTops(N)
+        Next
     End Sub
 
     Private Sub RPTestCalculations_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
@@ -127,6 +148,7 @@ Public Class RPTestCalculations
         ' result line and the notes line remain. PopulateCalc is never reached, so the unopened
         ' DsCalcs is never read.
         If Me.DsTests.Fields("CalculatorId").value = 0 Then
+            Me.EnNotes.Text = Me.DsTests.Fields("Notes").value.ToString
             Me.Detail1.Height = Me.EnF0.Top
             Exit Sub
         Else
@@ -134,6 +156,7 @@ Public Class RPTestCalculations
                 Me.EnNotes.Text = Me.DsTests.Fields("Notes").value
                 Me.LNotes.Visible = True
                 Me.EnNotes.Visible = True
+                RestoreFieldTops()
             Else
                 ' Without notes, the sub-measurement rows move up into the notes line, each 0.01
                 ' below the one above. For example, EnF0 is at 0.255 and EnF1 at about 0.442.
@@ -184,7 +207,7 @@ Public Class RPTestCalculations
             End If
 
             'populate fields until something is found not in a field
-            If Me.DsTests.Fields("Notes").value.ToString.Length = 0 Then Me.Detail1.Height = Me.EnF0.Top : Exit Sub
+            If Me.DsCalcs.EOF Then Me.Detail1.Height = Me.EnF0.Top : Exit Sub
             ' Rows are filled in order, and the first field that PopulateCalc rejects ends the
             ' chain.
             If Not PopulateCalc(Me.LF0, Me.EnF0, "F0", FSubUsed) = True Then Exit Sub
@@ -221,6 +244,7 @@ Public Class RPTestCalculations
         Dim ListCodeDs As New CADORecordset
         Dim Q As String
         Dim ListCodeValue As Short = 0
+        Dim ListCodeDesc As Object = ""
 
         ' A row is shown when the record has either a value or a code for S, and the calculator
         ' gives a non-empty description for it.
@@ -229,8 +253,9 @@ Public Class RPTestCalculations
             L.Text = Me.DsCalcs.Fields(S & "Desc").value & ":"
             En.Visible = True
             Q = "Select Description, Other from ListCode where ListCode = " & Me.DsCalcs.Fields(S & "ListCode").value & " and Code = "
-            Q &= Me.DsTests.Fields(S & "Code").value.ToString
+            Q &= IIf(IsDBNull(Me.DsTests.Fields(S & "Code").value), "Null", Me.DsTests.Fields(S & "Code").value.ToString)
             ListCodeDs.Open(Q, Module1.DB)
+            If ListCodeDs.EOF = False Then ListCodeDesc = ListCodeDs.Fields("Description").value
             ' An Other of -1 marks a list entry that is printed on its own, with the value left
             ' out.
             If ListCodeDs.EOF = False AndAlso Not IsDBNull(ListCodeDs.Fields("Other").value) AndAlso ListCodeDs.Fields("Other").value = -1 Then ListCodeValue = -1
@@ -239,14 +264,14 @@ Public Class RPTestCalculations
             ' formatted.
             If L.Text.ToUpper.Contains("BLOOD PRESSURE") Then
                 'special handling for blood pressure
-                En.Text = Me.DsTests.Fields(S).value.ToString & "/" & IIf(FSub0, Me.DsTests.Fields("FSub1").value.ToString, Me.DsTests.Fields("FSub0").value.ToString) & " " & ListCodeDs.Fields("Description").value
+                En.Text = Me.DsTests.Fields(S).value.ToString & "/" & IIf(FSub0, Me.DsTests.Fields("FSub1").value.ToString, Me.DsTests.Fields("FSub0").value.ToString) & " " & ListCodeDesc
                 FSub0 = True
             Else
                 If Not IsDBNull(Me.DsTests.Fields(S).value) And Not ListCodeValue = -1 Then
                     'check if the value is a list code (-1) 
-                    En.Text = Me.DsTests.Fields(S).value.ToString & " " & ListCodeDs.Fields("Description").value
+                    En.Text = Me.DsTests.Fields(S).value.ToString & " " & ListCodeDesc
                 Else
-                    En.Text = ListCodeDs.Fields("Description").value
+                    En.Text = ListCodeDesc
                 End If
             End If
             ListCodeDs.Close()
