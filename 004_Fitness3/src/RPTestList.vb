@@ -13,6 +13,14 @@ Public Class RPTestList
 
     End Sub
 
+    Private Sub RPTestList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If DsTests IsNot Nothing Then
+            DsTests.Close()
+            DsTests = Nothing
+        End If
+
+    End Sub
+
     Private Sub RPTestList_FetchData(ByVal sender As Object, ByVal eArgs As ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         ' The first fetch builds and opens the query, and each later fetch moves forward one row.
         ' EOF tells the report when to stop.
