@@ -31,6 +31,7 @@ Public Class RPTestSummary
             ' last row.
             If Not (DsTests.EOF) Then DsTests.MoveNext()
             eArgs.EOF = DsTests.EOF
+            If DsTests.EOF Then DsTests.Close()
         End If
     End Sub
 
@@ -70,10 +71,8 @@ Public Class RPTestSummary
         ZSeries.LegendText = "Client Result"
         ZSeries2.Type = Chart.ChartType.Bar
         ZSeries2.LegendText = "Client Goal"
-        If Not (IsDBNull(DsTests.Fields(2).Value)) Then
-            ZSeries3.Type = Chart.ChartType.Bar
-            ZSeries3.LegendText = "Normative Value"
-        End If
+        ZSeries3.Type = Chart.ChartType.Bar
+        ZSeries3.LegendText = "Normative Value"
         ' The first SELECT joins the 50th-percentile norm whose age band holds the client. Age is
         ' the difference in calendar years, so birthdays are ignored: a client born in any month
         ' of year Y counts as 40 in year Y+40. The second SELECT returns the same tests with no
@@ -184,7 +183,7 @@ Public Class RPTestSummary
         Me.ChTests.ChartAreas(0).Axes(2).Title = DsValues.Fields(7).Value
         'Put list in here
         If DsValues.Fields("SubList").value > 0 Then
-            StrSQL = "Select Description, ListOrder, Code from ListCode where ListCode = " & DsValues.Fields("SubList").value
+            StrSQL = "Select Description, ListOrder, Code, Other from ListCode where ListCode = " & DsValues.Fields("SubList").value
             StrSQL = StrSQL & " order by ListOrder "
             DsUnits.Open(StrSQL, DB)
             ChTests.ChartAreas(0).Axes(2).Labels.Clear()
