@@ -11,6 +11,13 @@ Public Class RPTopics
 
     End Sub
 
+    Private Sub RPTopics_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
+        If Not DsTopics Is Nothing Then
+            DsTopics.Close()
+            DsTopics = Nothing
+        End If
+    End Sub
+
     Private Sub RPTopics_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles MyBase.FetchData
         Dim SQL As String
 
