@@ -583,9 +583,10 @@ Done:
                 For Each C In Clients
                     S = "Delete from AppointmentStatus Where DataKey = '" & A.DataKey & "' and "
                     ' On Jet, Datevalue strips the stored time so the whole day is compared. On
-                    ' SQL Server the full column is compared with the date literal at midnight.
+                    ' SQL Server the column is compared with the range from that midnight to the next.
                     If Pic.GetIni("ElteTo", "SQLServer", Application.StartupPath & "\ElteTo.ini") = "True" Then
-                        S = S & "ClientId = " & C.ClientId.ToString & " and StartDateTime = "
+                        S = S & "ClientId = " & C.ClientId.ToString & " and StartDateTime < "
+                        S = S & Format(A.StartDateTime.Date.AddDays(1), "\#MM\/dd\/yyyy\#") & " and StartDateTime >= "
                     Else
                         S = S & "ClientId = " & C.ClientId.ToString & " and Datevalue(StartDateTime) = "
                     End If
@@ -599,6 +600,7 @@ Done:
                         DC.Execute(S)
                     End If
                 Next
+                ST.Close()
                 GoTo Done
             End If
             ST.Close()
@@ -617,7 +619,8 @@ Done:
                 S = "Delete from AppointmentClients where DataKey = '" & A.DataKey & "'"
                 DC.Execute(S)
                 If Pic.GetIni("ElteTo", "SQLServer", Application.StartupPath & "\ElteTo.ini") = "True" Then
-                    S = "Delete from AppointmentStatus where StartDateTime = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy\#")
+                    S = "Delete from AppointmentStatus where StartDateTime < " & Format(A.StartDateTime.Date.AddDays(1), "\#MM\/dd\/yyyy\#")
+                    S = S & " and StartDateTime >= " & Format(A.StartDateTime, "\#MM\/dd\/yyyy\#")
                 Else
                     S = "Delete from AppointmentStatus where Datevalue(StartDateTime) = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy\#")
                 End If
@@ -1380,7 +1383,10 @@ Done:
         RS.Open(S, DB)
 
         ' A price of 0 for a quantity of 1 marks a free item, and no count is made.
-        If RS.Fields(0).Value = 0 Then Return True
+        If RS.Fields(0).Value = 0 Then
+            RS.Close()
+            Return True
+        End If
 
         RS.Close()
         For Each C In Clients
@@ -1519,8 +1525,8 @@ Done:
                 I = I + IIf(R.RangeEndDate.DayOfWeek = DayOfWeek.Saturday, 5, R.RangeEndDate.DayOfWeek)
                 Return I
             Else
-                ' Every-N-days series. Example: a 10-day range every 3 days gives 10 \ 3 + 1 = 4.
-                Return I \ R.PatternInterval + 1
+                ' Every-N-days series. Example: a 10-day range every 3 days gives (10 - 1) \ 3 + 1 = 4.
+                Return (I - 1) \ R.PatternInterval + 1
             End If
         ElseIf R.PatternFrequency = Infragistics.Win.UltraWinSchedule.RecurrencePatternFrequency.Weekly Then
 
@@ -1618,7 +1624,7 @@ Done:
             For Each V In R.Variances
                 If V.IsRemoved Then
                     I = I - 1
-                ElseIf V.DataKey <> A.DataKey Then
+                ElseIf V.DataKey <> App.DataKey Then
                     I = I - 1
                     S = "Select ClientId from AppointmentClients where ClientId = " & ClientId.ToString
                     S = S & " and DataKey = '" & V.DataKey & "' "
@@ -1695,6 +1701,7 @@ Done:
                 S = S & " and WorkDay = " & CType(ST(I).DayOfWeek, Integer).ToString
                 RS.Open(S, DB)
                 If RS.EOF Then
+                    RS.Close()
                     If Staffs.Count > 1 Then
                         If MsgBox("At least one staff member is not scheduled to work during this appointment. Do you want to schedule it anyway?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
                             Return True
@@ -1718,10 +1725,12 @@ Done:
                         ' remaining staff.
                         If ST(I).TimeOfDay < SD.TimeOfDay Then
                             F2 = False
+                            RS.Close()
                             Exit For
                         End If
                         If ET(I).TimeOfDay > ED.TimeOfDay Then
                             F2 = False
+                            RS.Close()
                             Exit For
                         End If
                         F2 = True
@@ -1755,22 +1764,29 @@ Done:
     ''' </summary>
     Public Function ClassNameandTime() As String
         Dim N As String, S As String = "", A As Infragistics.Win.UltraWinSchedule.Appointment
+        Dim R As Infragistics.Win.UltraWinSchedule.AppointmentRecurrence
 
         N = Me.A.Subject
         If IsRecurringAppointment Then
-            If Recurrence.PatternFrequency = Infragistics.Win.UltraWinSchedule.RecurrencePatternFrequency.Weekly Then
+            If Recurrence Is Nothing Then R = RecurringAppointmentRoot.Recurrence Else R = Recurrence
+            If R.PatternFrequency = Infragistics.Win.UltraWinSchedule.RecurrencePatternFrequency.Weekly Then
                 ' Bits 1, 2, 4, 8, 16, 32 and 64 stand for Sunday through Saturday, as the appends
                 ' below show. The trailing comma is trimmed at the end.
-                If (CType(Recurrence.PatternDaysOfWeek, Short) And 127) = 127 Then S = "Su,M,Tu,W,Th,F,Sa,"
-                If (CType(Recurrence.PatternDaysOfWeek, Short) And 62) = 62 Then S = "M,Tu,W,Th,F,"
-                If (CType(Recurrence.PatternDaysOfWeek, Short) And 65) = 65 Then S = "Su,Sa,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 1 Then S = S & "Su,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 2 Then S = S & "M,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 4 Then S = S & "Tu,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 8 Then S = S & "W,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 16 Then S = S & "Th,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 32 Then S = S & "F,"
-                If CType(Recurrence.PatternDaysOfWeek, Short) And 64 Then S = S & "Sa,"
+                If (CType(R.PatternDaysOfWeek, Short) And 127) = 127 Then
+                    S = "Su,M,Tu,W,Th,F,Sa,"
+                ElseIf (CType(R.PatternDaysOfWeek, Short) And 127) = 62 Then
+                    S = "M,Tu,W,Th,F,"
+                ElseIf (CType(R.PatternDaysOfWeek, Short) And 127) = 65 Then
+                    S = "Su,Sa,"
+                Else
+                    If CType(R.PatternDaysOfWeek, Short) And 1 Then S = S & "Su,"
+                    If CType(R.PatternDaysOfWeek, Short) And 2 Then S = S & "M,"
+                    If CType(R.PatternDaysOfWeek, Short) And 4 Then S = S & "Tu,"
+                    If CType(R.PatternDaysOfWeek, Short) And 8 Then S = S & "W,"
+                    If CType(R.PatternDaysOfWeek, Short) And 16 Then S = S & "Th,"
+                    If CType(R.PatternDaysOfWeek, Short) And 32 Then S = S & "F,"
+                    If CType(R.PatternDaysOfWeek, Short) And 64 Then S = S & "Sa,"
+                End If
                 S = S.Substring(0, S.Length - 1)
             Else
                 ' Patterns other than weekly show the weekday of the next occurrence.
@@ -1802,7 +1818,7 @@ Done:
 
     ''' <summary>
     ''' Splits a series at DDate. This series then ends on DDate, and a copy owned by NewOwnerId
-    ''' starts the next day with the same clients, item and a staff row per original staff row.
+    ''' starts the next day with the same clients and item, and one staff row for NewOwnerId.
     ''' </summary>
     Public Sub DivideRecurrence(ByVal DDate As Date, ByVal NewOwnerId As Long)
         Dim R As Infragistics.Win.UltraWinSchedule.AppointmentRecurrence, S As String, N As Infragistics.Win.UltraWinSchedule.Appointment, NK As Long, Q As New CADORecordset
@@ -1876,13 +1892,12 @@ Done:
 
         S = "Select DataKey, Practitioner_Code from AppointmentStaff where DataKey = '" & A.DataKey.ToString & "'"
         Q.Open(S, DB)
-        Do Until Q.EOF
-            ' Each copied staff row is rewritten to NewOwnerId.
+        If Not Q.EOF Then
+            ' A single staff row is written, for NewOwnerId.
             S = "Insert into AppointmentStaff (DataKey, Practitioner_Code) Values ('" & NK.ToString
             S = S & "', " & NewOwnerId.ToString & ")"
             DC.Execute(S)
-            Q.MoveNext()
-        Loop
+        End If
         Q.Close()
 
         FMain.DInfo.Appointments.Add(N)
