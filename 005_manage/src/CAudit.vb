@@ -34,7 +34,7 @@ Public Class CAudit
         LB.Items.Clear()
         ' Rows come newest first.
         Dim S1 As String = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= " & Format(StartDate, "\#MM\/dd\/yyyy\#") & _
-            " and CreateDate <= " & Format(EndDate, "\#MM\/dd\/yyyy\#") & " order by CreateDate DESC "
+            " and CreateDate < " & Format(CDate(EndDate).AddDays(1), "\#MM\/dd\/yyyy\#") & " order by CreateDate DESC "
         R.Open(S1, DB)
         While Not R.EOF
             LB.Items.Add(R.Fields("UserId").Value & " - " & R.Fields("CreateDate").Value & " - " & R.Fields("Description").Value)
