@@ -28,7 +28,7 @@ Public Class CColors
     End Sub
     Public Function GetNextColor() As System.Drawing.Color
         Dim i As Integer
-        For i = 0 To CS.Length - 2
+        For i = 0 To CS.Length - 1
             ' Compared through ToArgb because the list holds the stored integer values, not Color
             ' objects.
             If Not List.Contains(CS(i).ToArgb) Then
