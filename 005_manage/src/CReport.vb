@@ -280,6 +280,7 @@ Public Class CReport
             GetLogoImage = image.FromStream(FS)
             FS.Close()
         Catch
+            If FS IsNot Nothing Then FS.Close()
             Return Nothing
         End Try
     End Function
