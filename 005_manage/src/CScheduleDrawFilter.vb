@@ -122,6 +122,7 @@ Public Class CScheduleDrawFilter
             End While
             Return False
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
