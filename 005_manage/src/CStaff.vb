@@ -52,7 +52,7 @@ Public Class CStaff
         Email = IIf(IsDBNull(Ds.Fields("Email").Value), "", Ds.Fields("Email").Value)
         AdministratorFlag = IIf(Ds.Fields("PractitionerType").Value = "A", True, False)
         Phone = IIf(IsDBNull(Ds.Fields("Phone").Value), "", Ds.Fields("Phone").Value)
-        CalendarColor = IIf(IsDBNull(Ds.Fields("CalendarColor").value), Color.FromArgb(0), Color.FromArgb(Ds.Fields("CalendarColor").Value))
+        CalendarColor = If(IsDBNull(Ds.Fields("CalendarColor").value), Color.FromArgb(0), Color.FromArgb(Ds.Fields("CalendarColor").Value))
         StartDate = Ds.Fields("StartDate").value
         FrontOfficeFlag = Ds.Fields("FrontOfficeFlag").value
     End Sub
