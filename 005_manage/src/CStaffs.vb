@@ -61,6 +61,7 @@ Public Class CStaffs
         Q = Q & "Practitioner_Code = " & StaffId.ToString
 		rs.Open(Q, DB)
 		If rs.EOF Then
+			rs.Close()
 			Exit Sub
 		End If
 
@@ -141,6 +142,7 @@ Public Class CStaffs
 			List.Add(NewItem)
 			rs.MoveNext()
 		End While
+		rs.Close()
 	End Sub
 
 
