@@ -106,10 +106,11 @@ Public Class FmAddClient
         Sql = "Select Max(ClientId) from Purchases"
         Ds.Open((Sql), DB)
         If Not IsDBNull(Ds.Fields(0).Value) Then
-            If Ds.Fields(0).Value > ClientPTId Then
+            If Ds.Fields(0).Value >= ClientPTId Then
                 ClientPTId = Ds.Fields(0).Value + 1
             End If
         End If
+        Ds.Close()
         Sql = "Insert into Client (ClientId, ClientPTId, Name, Gender, DOB, Height, "
         Sql = Sql & "HeightUnitsCode, Status, CreateDate, Practitioner_Code, TargetWeightDate, "
         Sql = Sql & "ActivityLevelCode, Fat, Carbohydrates, Protein) Values ("
@@ -164,6 +165,7 @@ Public Class FmAddClient
         If Ds.RecordCount > 0 Then
             MsgBox("This Client Id already exists. Delete the Client with this Id or select a new Id.", MsgBoxStyle.OkOnly, Security.Title)
             EnClientId.Focus()
+            Ds.Close()
             Exit Function
         End If
         Ds.Close()
