@@ -84,12 +84,12 @@ Public Class FmAddClients
                 Do Until LBClients.Items(e.Index).ClientId = Appointment.Clients.GetClient(iBefore).ClientId And Appointment.IsInClass(Appointment.Clients.GetClient(iBefore))
                     iBefore += 1
                 Loop
-                Appointment.RemoveClient(Appointment.Clients.GetClient(iBefore))
                 If Appointment.GetStatus = DialogStatus.EDIT_RECURRING_DLG AndAlso MsgBox("Do you wish to remove the client from this and all future recurring appointments in this series?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.No Then
                     ' Changing NewValue keeps the box checked.
                     e.NewValue = CheckState.Checked
                     Exit Sub
                 End If
+                Appointment.RemoveClient(Appointment.Clients.GetClient(iBefore))
             Else
                 ' With an appointment, changes go straight into it as boxes are ticked, not when
                 ' OK is pressed.
