@@ -2,6 +2,7 @@ Public Class FmAddPrice
     Public Price As Double
     Public Sessions As Short = 0
     Public ItemType As String = ""
+    Private Confirmed As Boolean = False
     Private Sub PBOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBOk.Click
         If Not IsNumber(CStr(EnPrice.Value)) Then
             MsgBox("A valid price must be entered.", MsgBoxStyle.OkOnly, Security.Title)
@@ -12,12 +13,13 @@ Public Class FmAddPrice
         Else
             Price = Convert.ToDouble(EnPrice.Value)
             Sessions = CShort(CInt(EnNumber.Text))
+            Confirmed = True
             Me.Close()
         End If
     End Sub
 
     Private Sub FmAddPrice_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If e.Cancel Then
+        If Not e.Cancel AndAlso Not Confirmed Then
             Sessions = 0
         End If
     End Sub

@@ -451,7 +451,7 @@ Public Class FmItems
 
         ' Once the item has been saved, the quantity of a price break is fixed and only its price
         ' may change. A changed quantity is reported and nothing is updated.
-        If AddPrice.Sessions <> GRPrices.Columns("Quantity").Value And Not Item Is Nothing Then
+        If AddPrice.Sessions > 0 And AddPrice.Sessions <> GRPrices.Columns("Quantity").Value And Not Item Is Nothing Then
             MsgBox("The quantity can not be changed.  Remove the item and add it with the correct quantity.", , Security.Title)
         ElseIf AddPrice.Sessions > 0 Then
             For I = 0 To GridData.Rows.Count - 1
