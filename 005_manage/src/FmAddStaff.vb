@@ -52,6 +52,7 @@ Public Class FmAddStaff
         Rs.Open(Sql, DB)
         If Rs.RecordCount > 0 Then
             MsgBox("The User Id already exists in the database. Please create a new User Id.", , Security.Title)
+            Rs.Close()
             Exit Sub
         End If
         Rs.Close()
