@@ -29,7 +29,7 @@ Public Class FmCustomPurchase
         SQL = "Insert into Purchases (PurchaseId, ClientId, ItemId, PriceId, InvoiceId, [DateTime], "
         SQL += "Description, Price, Quantity, Tax) Values (" & PurchaseId.ToString & ", "
         SQL += ClientId.ToString & ", -1, -1, null, " & Format(Date.Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
-        SQL += ", '" & EnDescription.Text & "', " & Date1.ToString & ", 1, 0)"
+        SQL += ", '" & EnDescription.Text & "', " & Date1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", 1, 0)"
         DC.Execute(SQL)
         Me.Close()
     End Sub
