@@ -62,7 +62,7 @@ Module Module1
                         Dim FmDownload As New FmDownloadProgress
                         FmDownload.Source = "http://updates.example/demo/manupg.exe"
                         FmDownload.Target = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\manupg.exe"
-                        FmDownload.ShowDialog()
+                        If FmDownload.ShowDialog() = DialogResult.Abort Then Exit Sub
 
                         If System.Environment.OSVersion.Version.Major >= 6 Then
                             Dim info As New ProcessStartInfo
