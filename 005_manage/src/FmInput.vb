@@ -51,6 +51,7 @@ Public Class FmInput
             ' Yes discards the entries, Cancel stays on the dialog, and No saves them through the
             ' same path as OK.
             Dim Answer As MsgBoxResult = MsgBox("Do you wish to exit without saving?", MsgBoxStyle.YesNoCancel, Security.Title)
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
             If Answer = vbYes Then
                 ' Empty values tell the calling screen that nothing was entered.
                 Val1 = ""
