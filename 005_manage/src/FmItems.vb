@@ -317,9 +317,11 @@ Public Class FmItems
             'Make sure item hasn't been added before
             Price.Open("Select Name from Items where Ucase(Name) = '" & EnName.Text.ToUpper & "'", DB)
             If Not Price.EOF Then
+                Price.Close()
                 MsgBox("An item with this name already exists.  Please choose a new name.", , Security.Title)
                 Return False
             End If
+            Price.Close()
         End If
 
 
@@ -404,12 +406,9 @@ Public Class FmItems
                     Exit Sub
                 End If
             Next
-            ' New PriceId. With no saved item, the row count plus one is used (two rows give 3).
-            ' Otherwise it is the highest PriceId in the grid plus one (ids 1 and 3 give 4).
+            ' New PriceId. It is the highest PriceId in the grid plus one (ids 1 and 3 give 4).
             ' PriceId 0 is never produced here; it is kept for the single-quantity price.
-            If (Item Is Nothing) Then
-                PriceId = GridData.Rows.Count + 1
-            ElseIf GridData.Rows.Count = 0 Then
+            If GridData.Rows.Count = 0 Then
                 PriceId = 1
             Else
                 PriceId = 1
@@ -445,7 +444,7 @@ Public Class FmItems
         End If
 
         AddPrice.Sessions = CShort(GRPrices.Columns("Quantity").Value)
-        AddPrice.Price = CDbl(GRPrices.Columns("Price").Value)
+        AddPrice.Price = CDbl(GRPrices.Columns("Price2").Value)
         AddPrice.ItemType = IIf(RBClass.Checked = True, "C", IIf(RBSession.Checked = True, "S", "I"))
         AddPrice.ShowDialog()
 
@@ -498,6 +497,7 @@ Public Class FmItems
             S = S & " and PriceId = " & GRPrices.Columns("PriceId").Value.ToString
             Prices.Open(S, DB)
             If Not Prices.EOF Then
+                Prices.Close()
                 MsgBox("This quantity can not be removed because it is used on an invoice.", , Security.Title)
                 Exit Sub
             End If
@@ -608,6 +608,10 @@ Public Class FmItems
                 Collect = FMain.DInfo.GetAppointmentsInRange(DateTime.Now, DateTime.Now.AddMonths(1).Date, Cap.Owner)
 
                 CI = 0
+                If Collect.Count = 0 Then
+                    MsgBox("Unable to find Class.", , Security.Title)
+                    Exit Sub
+                End If
                 Do While (Collect(CI).DataKey <> GRClasses.Columns(0).Value Or Collect(CI).IsVariance = True)
                     CI = CI + 1
                     ' Reaching the end of the range without a match stops the edit with a message.
