@@ -344,7 +344,7 @@ Partial Public Class FmMain
             ' The end is also reset when it is not after the start. For example, a start of 09:00
             ' with an end of 09:00 or 08:30 gets an end of 10:00.
             If row.Item("EndDateTime") Is DBNull.Value OrElse _
-               DateTime.Compare(CType(row.Item("EndDateTime"), DateTime), CType(row.Item("StartDateTime"), DateTime)) <= 0 Then
+               DateTime.Compare(CType(row.Item("EndDateTime"), DateTime), e.Appointment.StartDateTime) <= 0 Then
                 ' The start is set before this line, so the hour is added to the corrected start.
                 e.Appointment.EndDateTime = e.Appointment.StartDateTime.AddHours(1)
             End If
@@ -452,7 +452,7 @@ Partial Public Class FmMain
     ' Private procedure to choose the recurrence edit type.
     '
     Private Function GetRecurrenceEditType() As Int16
-        Dim fmgbox As New FmMsgBox
+        Using fmgbox As New FmMsgBox
         fmgbox.Button1 = "Single Occurance"
         fmgbox.Button2 = "All Occurances"
         fmgbox.Button3 = "Cancel"
@@ -470,6 +470,7 @@ Partial Public Class FmMain
         Else
             Return -1
         End If
+        End Using
     End Function
 
 End Class
