@@ -89,9 +89,11 @@ Partial Public Class FmMain
         DInfo.Tag = "NoEvents"
         Dlg.ShowDialog(Me)
         If Dlg.DialogResult = Windows.Forms.DialogResult.Cancel Then
+            Dlg.Dispose()
             DInfo.Tag = ""
             Exit Sub
         End If
+        Dlg.Dispose()
         ' With several staff, each gets its own copy and its own recurrence copy, keyed by that
         ' staff's owner key. e.Appointment itself is then never added. With one staff,
         ' e.Appointment is added as it is.
@@ -274,6 +276,7 @@ Partial Public Class FmMain
         P = CType(sender.SourceControl.PointToClient(P), Point)
         App = CType(sender.SourceControl.GetAppointmentFromPoint(P), Infragistics.Win.UltraWinSchedule.Appointment)
         If App Is Nothing Then
+            ABPrintRoster.Visible = False
             ABAttended.Enabled = False
             ABDelete.Enabled = False
             ABEdit.Enabled = False
