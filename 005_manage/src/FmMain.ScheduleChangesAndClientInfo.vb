@@ -40,7 +40,7 @@ Partial Public Class FmMain
             Try
                 DA.Update(DsSchedule, "Appointments")
             Catch ex As Exception
-
+                MsgBox("Unable to save appointments: " & ex.Message, , Security.Title)
             End Try
         End If
     End Sub
@@ -133,6 +133,8 @@ Partial Public Class FmMain
                 End If
             End If
         Catch ex As Exception
+            DInfo.Tag = ""
+            MsgBox("Unable to save appointment: " & ex.Message, , Security.Title)
         End Try
     End Sub
 
@@ -230,6 +232,7 @@ Partial Public Class FmMain
             Me.CmClientHeight.Items.Add(Ob.Fields(1).Value)
             Ob.MoveNext()
         End While
+        Ob.Close()
         Staffs.PopulateCombo(Me.CmClientTrainer, False, True)
     End Sub
 
@@ -255,7 +258,7 @@ Partial Public Class FmMain
                     ch.Checked = False
                 Case "ComboBox"
                     cm = CType(Ctl, ComboBox)
-                    cm.SelectedItem = ""
+                    cm.SelectedIndex = -1
                 Case "TextBox"
                     Ctl.Text = ""
                 Case "PictureBox"
