@@ -39,8 +39,11 @@ Partial Public Class FmMain
         FullName = PicPath & sname
         FileCopy(ofile.FileName, FullName)
         FN = New FileStream(FullName, FileMode.Open, FileAccess.Read)
-        ImFace.Image = Image.FromStream(FN)
-        FN.Close()
+        Try
+            ImFace.Image = Image.FromStream(FN)
+        Finally
+            FN.Close()
+        End Try
 
     End Sub
     Private Sub PBRemoveFace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBRemoveFace.Click
@@ -54,13 +57,14 @@ Partial Public Class FmMain
             Exit Sub
         End If
         If MsgBox("Are you sure you want to remove the picture?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
-            ' The picture box is cleared before the file is deleted. A failed Kill is swallowed,
-            ' so the picture can vanish from the screen while the file stays on disk.
+            ' The picture box is cleared before the file is deleted. A failed Kill is reported,
+            ' though the picture has already vanished from the screen while the file stays on disk.
             ImFace.Image = Nothing
             Thread.Sleep(100)
             Try
                 Kill(PicPath & fname)
             Catch ex
+                MsgBox(ex.Message, , Security.Title)
             End Try
         End If
     End Sub
@@ -83,8 +87,11 @@ Partial Public Class FmMain
         FullName = PicPath & sname
         FileCopy(ofile.FileName, FullName)
         FN = New FileStream(FullName, FileMode.Open, FileAccess.Read)
-        ImBefore.Image = Image.FromStream(FN)
-        FN.Close()
+        Try
+            ImBefore.Image = Image.FromStream(FN)
+        Finally
+            FN.Close()
+        End Try
     End Sub
     Private Sub PBLoadAfter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBLoadAfter.Click
         Dim FN As FileStream
@@ -105,8 +112,11 @@ Partial Public Class FmMain
         FullName = PicPath & sname
         FileCopy(ofile.FileName, FullName)
         FN = New FileStream(FullName, FileMode.Open, FileAccess.Read)
-        ImAfter.Image = Image.FromStream(FN)
-        FN.Close()
+        Try
+            ImAfter.Image = Image.FromStream(FN)
+        Finally
+            FN.Close()
+        End Try
 
     End Sub
     Private Sub PBRemoveBefore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBRemoveBefore.Click
@@ -124,6 +134,7 @@ Partial Public Class FmMain
             Try
                 Kill(PicPath & fname)
             Catch ex
+                MsgBox(ex.Message, , Security.Title)
             End Try
         End If
     End Sub
@@ -143,6 +154,7 @@ Partial Public Class FmMain
             Try
                 Kill(PicPath & fname)
             Catch ex
+                MsgBox(ex.Message, , Security.Title)
             End Try
         End If
     End Sub
