@@ -127,6 +127,10 @@ Partial Public Class FmMain
             Loop
 
             rsClient.Close()
+            If ClientIds = "" Then
+                MsgBox("No Clients found.", MsgBoxStyle.OkOnly, Security.Title)
+                Exit Sub
+            End If
             ClientIds = ClientIds.Substring(0, ClientIds.Length - 2)
         ElseIf RBSendWeek.Checked And ClientIds = "" Then
             If EnSendWeek.Value < 1 Then
@@ -232,7 +236,7 @@ Partial Public Class FmMain
         Emails += " are about to be " & IIf(RBClientPostcards.Checked, "printed", "sent")
         Emails += ". Do you want to continue?"
         check = MsgBox(Emails, MsgBoxStyle.YesNo, Security.Title)
-        If check = MsgBoxResult.No Then Exit Sub
+        If check = MsgBoxResult.No Then rsClient.Close() : Exit Sub
 
         If RBClientPostcards.Checked Then
             If CBPrintAddress.Checked And CBPrintText.Checked Then
