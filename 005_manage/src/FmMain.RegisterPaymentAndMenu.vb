@@ -42,9 +42,13 @@ Partial Public Class FmMain
             PmtCode = "O"
         End If
 
-        ' If GenerateInvoice returns -1, nothing is written or printed, yet the change message and
-        ' ClearRegister below still run.
+        ' If GenerateInvoice returns -1, nothing is written or printed, and the register is left
+        ' as it was.
         InvoiceId = GenerateInvoice(ClientReg)
+        If InvoiceId <= -1 Then
+            MsgBox("The invoice could not be created.", , Security.Title)
+            Return
+        End If
         If InvoiceId > -1 Then
             Cmd = "Update Invoices Set InvoiceStatus = 'P'" & _
                   " where InvoiceId = " & CStr(InvoiceId)
@@ -58,6 +62,7 @@ Partial Public Class FmMain
             Else
                 CheckNumber = Received.Fields(0).Value + 1
             End If
+            Received.Close()
             ' The stored amount is RegTotal, not the tendered sum. The date is written as a
             ' #MM/dd/yyyy# literal, and quotes in the check text are doubled.
             Cmd = "Insert into Payments (PaymentId, ClientId, Amount, " & _
