@@ -19,6 +19,7 @@ Partial Public Class FmMain
         S = InputBox("Enter the ClientId for the Source Client (the one to be removed):", Security.Title)
         If IsNumber(S) = False Then Exit Sub
         ToClientId = S
+        If ToClientId = FromClientId Then Exit Sub
 
         S = "Update AppointmentClients Set ClientId = " & FromClientId.ToString & " where ClientId = " & ToClientId.ToString
         DC.Execute(S)
