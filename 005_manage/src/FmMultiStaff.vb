@@ -23,15 +23,20 @@ Public Class FmMultiStaff
             Dim SQL As String
             SQL = "Select Practitioner_Code from ItemsStaff where ItemId = " & ItemId
             RS.Open(SQL, DB)
-            While Not RS.EOF
-                X = 0
-                Do While LBStaff.Items.Item(X).Id <> RS.Fields(0).Value
-                    X = X + 1
-                Loop
-                LBStaff.SetItemChecked(X, True)
-                RS.MoveNext()
-            End While
-            RS.Close()
+            Try
+                While Not RS.EOF
+                    X = 0
+                    Do While X < LBStaff.Items.Count AndAlso LBStaff.Items.Item(X).Id <> RS.Fields(0).Value
+                        X = X + 1
+                    Loop
+                    If X < LBStaff.Items.Count Then
+                        LBStaff.SetItemChecked(X, True)
+                    End If
+                    RS.MoveNext()
+                End While
+            Finally
+                RS.Close()
+            End Try
         End If
 
     End Sub
