@@ -8,7 +8,6 @@ Public Class FmPassword
     Private Sub PBOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBOk.Click
         Dim RS As New CADORecordset
 
-        EnPassword.Text = DeQuote(EnPassword.Text, False)
         EnReminder.Text = DeQuote(EnReminder.Text, False)
 
         If InStr(1, Trim(EnPassword.Text), " ") <> 0 Then
@@ -72,6 +71,7 @@ Public Class FmPassword
     Private Sub PBCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBCancel.Click
         If Changed Then
             If MsgBox("Are you sure you want to exit without saving the changes?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.No Then
+                Me.DialogResult = Windows.Forms.DialogResult.None
                 Exit Sub
             End If
         End If
