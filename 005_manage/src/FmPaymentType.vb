@@ -143,9 +143,10 @@ Public Class FmPaymentType
             ' client with no payments gets 1.
             Id = RS.Fields(0).Value + 1
         End If
+        RS.Close()
         S = "Insert into Payments (PaymentId, ClientId, Amount, PaymentCode, PaymentDate, "
         S &= "CheckNumber) Values (" & Id.ToString & ", " & ClientId.ToString & ", "
-        S &= EnAmount.Value.ToString & ", '" & PaymentCode & "', "
+        S &= Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & PaymentCode & "', "
         ' Quotes in the check number are doubled so the text literal stays intact.
         S &= Microsoft.VisualBasic.Format(CmDate.Value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(CheckNumber, "'", "''") & "')"
         DC.Execute(S)
