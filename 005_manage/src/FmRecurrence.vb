@@ -291,10 +291,11 @@ Public Class FmRecurrence
 
         If GPatternFrequency.Value = "Daily" Then
             Recurrence.PatternFrequency = RecurrencePatternFrequency.Daily
-            ' "Every" stores only the interval. "Every weekday" stores only the Weekdays day set,
-            ' and PopulateRecurrence uses that day set to tell the two apart.
+            ' "Every" stores the interval and the all-days set. "Every weekday" stores only the
+            ' Weekdays day set, and PopulateRecurrence uses that day set to tell the two apart.
             If GPatternDaysOfWeek_Daily.Value = "Every" Then
                 Recurrence.PatternInterval = EnPatternIntervalDaily.Value
+                Recurrence.PatternDaysOfWeek = RecurrencePatternDaysOfWeek.AllDays
             Else
                 Recurrence.PatternDaysOfWeek = RecurrencePatternDaysOfWeek.Weekdays
             End If
@@ -500,7 +501,11 @@ Public Class FmRecurrence
     Private Sub PBGetDescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBGetDescription.Click
         If Not ValidRecurrence() Then Exit Sub
         GetRecurrence()
-        GetRecurrenceText()
+        If Recurrence Is Nothing Then
+            LApptText.Text = "<Not Determined>"
+        Else
+            GetRecurrenceText()
+        End If
     End Sub
 
     Private Sub PBHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBHelp.Click
