@@ -26,7 +26,7 @@ Public Class FmReportCompare
             Rpt.EndDate2 = tmpDate
             ' Stepping back Day - 1 days lands on the 1st of this month, keeping the time of day;
             ' 15 March becomes 1 March.
-            tmpDate = tmpDate.AddDays((System.DateTime.Now.Day - 1) * (-1))
+            tmpDate = tmpDate.AddDays((tmpDate.Day - 1) * (-1))
             Rpt.StartDate2 = tmpDate
             ' The day before the 1st is the last day of the previous month, such as 28 or 29
             ' February.
