@@ -27,10 +27,9 @@ Public Class FmSchedule
         ' filled. Otherwise selecting the owner would also remove a staff entry and add one again
         ' on the appointment.
         CmStaff.Tag = "IGNORE"
-        ' Front-office staff are left out of the list, but the owner check below still runs for
-        ' them.
+        ' Front-office staff are left out of the list unless they own the appointment.
         For Each staff In Staffs
-            If Not staff.FrontOfficeFlag Then CmStaff.Items.Add(staff)
+            If Not staff.FrontOfficeFlag Or staff.Name = Owner Then CmStaff.Items.Add(staff)
             If staff.Name = Owner Then
                 CmStaff.SelectedIndex = CmStaff.Items.Count - 1
                 appointment.AddStaff(staff)
@@ -354,6 +353,8 @@ Public Class FmSchedule
             End If
             CmStaff.SelectedIndex = 0
             CmStaff.Tag = ""
+        ElseIf appointment.StaffCount = 1 Then
+            CmStaff.SelectedItem = appointment.Staffs.GetStaffbyOrd(0)
         Else
             CmStaff.SelectedItem = Staffs.GetStaffbyOrd(0)
         End If
