@@ -36,28 +36,18 @@ Module Module1
 
 
     Public Sub CheckForUpdate(Optional ByVal ShowMsg As Boolean = False)
-        Dim S1, S2 As String
+        Dim S1 As String
 
         Dim web As New WebClient
         Try
 
-            Dim stream As New StreamReader(web.OpenRead("http://updates.example/demo/manupg.txt"))
-            S1 = stream.ReadToEnd
-            stream.Close()
+            Using stream As New StreamReader(web.OpenRead("http://updates.example/demo/manupg.txt"))
+                S1 = stream.ReadToEnd
+                stream.Close()
+            End Using
 
             If S1 <> "" Then
-                S2 = S1
-                Do Until InStr(S2, ".") = 0
-                    S2 = S2.Remove(InStr(S2, ".") - 1, 1)
-                Loop
-                S1 = S2
-
-                S2 = Application.ProductVersion
-                Do Until InStr(S2, ".") = 0
-                    S2 = S2.Remove(InStr(S2, ".") - 1, 1)
-                Loop
-
-                If CLng(S1) > CLng(S2) Then
+                If New Version(S1.Trim()) > New Version(Application.ProductVersion) Then
                     If MsgBox("A new version is available on the internet. Would you like to upgrade your software?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
                         Dim FmDownload As New FmDownloadProgress
                         FmDownload.Source = "http://updates.example/demo/manupg.exe"
@@ -81,7 +71,9 @@ Module Module1
                 End If
             End If
         Catch ex As Exception
-
+            If ShowMsg Then MsgBox("Unable to check for updates. " & ex.Message, MsgBoxStyle.OkOnly, Security.Title)
+        Finally
+            web.Dispose()
         End Try
 
     End Sub
