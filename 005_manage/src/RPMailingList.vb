@@ -16,6 +16,9 @@ Public Class RPMailingList
         If disposing AndAlso Not components Is Nothing Then
             components.Dispose()
         End If
+        If disposing Then
+            CloseClients()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
@@ -139,5 +142,16 @@ Public Class RPMailingList
         EnAddress.Text = S
 
 
+    End Sub
+
+    Private Sub RPMailingList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        CloseClients()
+    End Sub
+
+    Private Sub CloseClients()
+        If Not DsClients Is Nothing Then
+            DsClients.Close()
+            DsClients = Nothing
+        End If
     End Sub
 End Class
