@@ -9,9 +9,10 @@ Public Class RPPostcard35
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         ' PicPath is joined to FileName with no separator added, so one of them must supply it;
         ' FileMode.Open throws if the file is missing.
-        Dim s As New FileStream(PicPath & RptSettings.FileName, FileMode.Open)
-        EnText.Load(s, RichTextType.RTF)
-        s.Close()
+        Using s As New FileStream(PicPath & RptSettings.FileName, FileMode.Open)
+            EnText.Load(s, RichTextType.RTF)
+            s.Close()
+        End Using
     End Sub
     Private Sub RPPostcard35_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         With Me.Document.Printer
