@@ -45,6 +45,13 @@ Public Class RPSubList
         End If
     End Sub
 
+    Private Sub RPSubList_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not DsItems Is Nothing Then
+            DsItems.Close()
+            DsItems = Nothing
+        End If
+    End Sub
+
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         If DsItems.EOF = True Then Exit Sub
         If Type = "Tests" Or Type = "Exers" Then
