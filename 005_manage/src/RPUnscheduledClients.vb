@@ -80,7 +80,8 @@ Public Class RPUnscheduledClients
          Catch ex As Exception
             WriteEvent("Unable to find appointments for report. Error: " & ex.Message)
             ' The error is logged and the rest of this row is skipped.
-            Exit Sub
+            RCls.MoveNext()
+            Continue While
          End Try
          If CurApp.Count > 0 Then
             While CurApp(Index).DataKey <> RCls.Fields("DataKey").value
@@ -154,6 +155,7 @@ Public Class RPUnscheduledClients
                      End If
                   End If
                Catch ex As Exception
+                  FAppoint = Nothing
                End Try   
             End While
          End If
