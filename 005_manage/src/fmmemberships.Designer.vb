@@ -92,7 +92,7 @@ Partial Class FmMemberships
         '
         'PBEdit
         '
-        Me.PBEdit.AccessibleDescription = "Add"
+        Me.PBEdit.AccessibleDescription = "Edit"
         Me.PBEdit.BackColor = System.Drawing.Color.FromArgb(CType(CType(203, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(241, Byte), Integer))
         Me.PBEdit.Cursor = System.Windows.Forms.Cursors.Default
         Me.PBEdit.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
