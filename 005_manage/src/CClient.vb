@@ -915,7 +915,7 @@ NextAppt:
             SQL = SQL & "Description, Price, Quantity, Tax) Values (" & PurchaseId.ToString & ", "
             SQL = SQL & ClientId.ToString & ", " & I.ItemId.ToString & ", 0"
             SQL = SQL & ", null, " & Format(Date.Now, "\#MM\/dd\/yyyy\#") & ", '" & Replace(D, "'", "''") & "', "
-            SQL = SQL & Fee.ToString & ", 1, " & I.SalesTax.ToString & ")"
+            SQL = SQL & Fee.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", 1, " & I.SalesTax.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
             DC.Execute(SQL)
 
         End If

@@ -136,7 +136,7 @@ Partial Public Class FmMain
             Format(DateTime.Now, "\#MM\/dd\/yyyy\#") & ", " & C.ClientId.ToString & ", '"
         ' A zero or negative total, such as credits at least as large as purchases, leaves nothing
         ' owed, so the invoice is posted as 'P'. Any positive total posts as 'U'.
-        SQL += IIf(Total <= 0, "P", "U") & "', " & Total.ToString & ")"
+        SQL += IIf(Total <= 0, "P", "U") & "', " & Total.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         DC.Execute(SQL)
 
         '-Updates the status of the purchases so that they are associated with an invoice.

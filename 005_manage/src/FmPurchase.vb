@@ -100,7 +100,7 @@ Public Class FmPurchase
             ' The date is wrapped in # marks to form a date literal in month/day/year order, and
             ' apostrophes in the name are doubled so it stays inside its quoted string.
             C = C & ", null, " & Format(Date.Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(O.Name, "'", "''") & "', "
-            C = C & EnPrice.Value.ToString & ", " & EnQuantity.Value.ToString & ", " & O.Tax.ToString & ")"
+            C = C & CDbl(EnPrice.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & EnQuantity.Value.ToString & ", " & O.Tax.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
             DC.Execute(C)
             Me.Close()
         End If

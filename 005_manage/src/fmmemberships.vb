@@ -82,7 +82,7 @@ Public Class FmMemberships
             ClientId.ToString & ", " & _
             nextId.ToString & ", '" & _
             Replace(FrmAddMembership.Description, "'", "''") & "', " & _
-            FrmAddMembership.Fee.ToString & ", "
+            FrmAddMembership.Fee.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", "
         ' The backslashes make # and / literal, so the date is always written as #MM/dd/yyyy# with
         ' slashes, whatever the regional separator is.
         strSql = strSql & Format(FrmAddMembership.StartDate, "\#MM\/dd\/yyyy\#") & ", " & _
@@ -119,7 +119,7 @@ Public Class FmMemberships
         End If
 
         strSQL = "Update Membership Set Description = '" & Replace(FrmEditMembership.Description, "'", "''") & _
-            "', Fee = " & FrmEditMembership.Fee.ToString & ", StartDate = " & _
+            "', Fee = " & FrmEditMembership.Fee.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", StartDate = " & _
             Format(FrmEditMembership.StartDate, "\#MM\/dd\/yyyy\#") & ", EndDate = " & _
             Format(FrmEditMembership.EndDate, "\#MM\/dd\/yyyy\#") & " where ClientId = " & ClientId.ToString & _
             " and "
