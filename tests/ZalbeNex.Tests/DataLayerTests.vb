@@ -203,6 +203,15 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub AFailedWriteReachesTheCallerButAMissingTableIsOnlyReported()
+        ' AppendTable ends the merge on a failed insert rather than commit without the row.
+        Assert.ThrowsAny(Of DbException)(Sub() Exec("Insert into Client (ClientId, Name) Values (1, 'Twin')"))
+        ' ReplaceTable empties and drops a table the target lacks before it copies the source's.
+        Exec("Delete From Missing")
+        Exec("Drop Table Missing")
+    End Sub
+
+    <Fact>
     Public Sub ACommittedTransactionHandedToACommandIsNotUsed()
         Dim tr = DB.BeginTransaction()
         Dim cmd As New CADOCommand(DB)
