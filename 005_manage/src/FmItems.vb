@@ -274,13 +274,13 @@ Public Class FmItems
         S = "Delete from ItemPrices where ItemId = " & Item.ItemId.ToString
         DC.Execute(S)
         S = "Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values ("
-        S = S & Item.ItemId.ToString & ", " & "0, 1, " & CDbl(EnPrice.Value).ToString & ")"
+        S = S & Item.ItemId.ToString & ", " & "0, 1, " & CDbl(EnPrice.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         DC.Execute(S)
         For i = 1 To GridData.Rows.Count
             S = "Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values ("
             S = S & Item.ItemId.ToString & ", " & GridData.Rows.Item(i - 1)("PriceId").ToString & ", "
             S = S & GridData.Rows.Item(i - 1)("Quantity").ToString & ", "
-            S = S & GridData.Rows.Item(i - 1)("Price2").ToString & ")"
+            S = S & CDbl(GridData.Rows.Item(i - 1)("Price2")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
             DC.Execute(S)
         Next i
 

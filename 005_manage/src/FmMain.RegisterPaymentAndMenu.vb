@@ -69,7 +69,7 @@ Partial Public Class FmMain
                   "PaymentCode, PaymentDate, " & _
                   "CheckNumber) Values (" & CheckNumber.ToString & ", " & _
                   ClientReg.ClientId.ToString & ", " & _
-                  RegTotal.ToString & ", '" & _
+                  RegTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & _
                   PmtCode & "', " & _
                   Format(Now, "\#MM\/dd\/yyyy\#") & ", '" & _
                   Replace(Me.EnCheckNumber.Text, "'", "''") & "')"
@@ -422,7 +422,7 @@ Partial Public Class FmMain
             Else
                 ' The leftover pool becomes the partial amount, and the subtraction below takes
                 ' the pool below zero.
-                Cmd = "Update Invoices set InvoiceStatus = 'A', PartialPayment = " & TotPmts.ToString
+                Cmd = "Update Invoices set InvoiceStatus = 'A', PartialPayment = " & TotPmts.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 Cmd = Cmd & " where InvoiceId = "
                 Cmd = Cmd & Rec.Fields("InvoiceId").value.ToString
                 DC.Execute(Cmd)
