@@ -38,6 +38,22 @@ Public Class MergeFixAppsTests
     End Sub
 
     <Fact>
+    Public Sub MergingAClientIntoItselfKeepsTheClientAndItsPurchase()
+        M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, [DateTime], Description, Price, Quantity, Tax) Values (3, 1, -1, -1, #01/02/2024#, 'Towel', 5, 1, 0)")
+        For Each Id In {"3", "3"}
+            Drive.On(Of Form)(Sub(F)
+                                  F.Controls.OfType(Of TextBox)().First().Text = Id
+                                  F.Controls.OfType(Of Button)().First(Function(B) B.Text.Replace("&", "") = "OK").PerformClick()
+                              End Sub)
+        Next
+        OpenTools()
+        FMain.PBMerge.PerformClick()
+        Assert.Equal(0, Drive.Pending)
+        Assert.Equal(1, CInt(M.Value("Select Count(*) from Purchases where ClientId = 3")))
+        Assert.Equal(1, CInt(M.Value("Select Count(*) from Client where ClientId = 3")))
+    End Sub
+
+    <Fact>
     Public Sub OneFixAppsRunRestoresAnItemLinkAndAClientLink()
         M.Exec("Insert into Items (ItemId, Name, ItemCode, AttendanceCode, CalendarColor, Duration, MinSize, MaxSize, VisibleFlag) " &
                "Values (1, 'Haircut', 'S', 'Y', -16744448, 60, 1, 1, True)")
