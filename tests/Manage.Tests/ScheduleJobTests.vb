@@ -298,4 +298,21 @@ Public Class ScheduleJobTests
         Assert.Equal(6, FMain.DInfo.GetAppointmentsInRange(Monday, Monday.AddMonths(2)).Count)
     End Sub
 
+    ''' <summary>A daily series from Monday to Friday makes five sessions, one more than bought.</summary>
+    <Fact>
+    Public Sub ADailySeriesIsCountedOncePerDay()
+        M.Exec("Update ItemPrices set Price = 50 where ItemId = 1")
+        M.Exec("Insert into Purchases (ClientId, PurchaseId, ItemId, PriceId, [DateTime], Description, Price, Quantity, Tax) Values (2, 1, 1, 0, #01/01/2026#, 'Personal Session', 50, 4, 0)")
+        M.OnForm("MessageBoxForm") = Dialogs.Answer(M, "No")
+        Book(TimeSpan.FromHours(7), "Personal Session", Sub(F)
+                                                            F.GPatternFrequency.Value = "Daily"
+                                                            F.GPatternDaysOfWeek_Daily.Value = "Every"
+                                                            F.EnPatternIntervalDaily.Value = "1"
+                                                            F.GRangeLimit.Value = "End by"
+                                                            F.CmEndDateRange.Value = Monday.AddDays(4)
+                                                        End Sub)
+        Assert.Equal({"Carl Client is scheduled for more sessions than purchased. The client is short 1 session. Would the client like to purchase more sessions?"}, M.Messages)
+        Assert.Equal(5, FMain.DInfo.GetAppointmentsInRange(Monday, Monday.AddMonths(2)).Count)
+    End Sub
+
 End Class
