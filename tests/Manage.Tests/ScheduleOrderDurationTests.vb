@@ -1,6 +1,7 @@
 Imports Xunit
 
-' A client's schedule in time order over a day; a product edited keeps its duration.
+' A client's schedule in time order over a day; a product edited keeps its duration; a new
+' product's price breaks keep ids of their own.
 Public Class ScheduleOrderDurationTests
 
     Private Shared Sub AddSession(ByVal M As ManageEnv)
@@ -51,6 +52,39 @@ Public Class ScheduleOrderDurationTests
             Assert.Empty(M.Messages)
             Assert.Equal("Personal Session 1h", M.Value("Select Name from Items where ItemId = 1"))
             Assert.Equal(60, CInt(M.Value("Select Duration from Items where ItemId = 1")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANewProductsPriceBreaksKeepIdsOfTheirOwn()
+        Using M As New ManageEnv, D As New Dialogs
+            M.LoggedIn().OpenMain()
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+            FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(1)
+            D.On(Of FmItems)(Sub(F)
+                                 F.EnName.Text = "Ten Pack"
+                                 F.EnPrice.Value = 50D
+                                 F.EnDuration.Value = 60
+                                 F.PBAddPrice.PerformClick()
+                                 F.PBAddPrice.PerformClick()
+                                 F.GRPrices.Row = 0
+                                 F.PBRemovePrice.PerformClick()
+                                 F.PBAddPrice.PerformClick()
+                                 F.PBOk.PerformClick()
+                             End Sub)
+            For Each Q In {5, 10, 20}
+                D.On(Of FmAddPrice)(Sub(F)
+                                        F.EnPrice.Value = 40D * Q
+                                        F.EnNumber.Text = Q.ToString
+                                        F.PBOk.PerformClick()
+                                    End Sub)
+            Next
+            FMain.PBAddItem.PerformClick()
+            Assert.Equal(0, D.Pending)
+            Assert.Empty(M.Messages)
+            Const Prices = "from ItemPrices where ItemId = (Select ItemId from Items where Name = 'Ten Pack')"
+            Assert.Equal(3, CInt(M.Value("Select Count(*) " & Prices)))
+            Assert.Equal(3, CInt(M.Value("Select Count(Distinct PriceId) " & Prices)))
         End Using
     End Sub
 
