@@ -867,7 +867,7 @@ NextRecord:
 
     Public ReadOnly Property AllowNew() As Boolean Implements System.ComponentModel.IBindingList.AllowNew
         Get
-            Return Not Me.FoodReadOnly
+            Return False
         End Get
     End Property
 
