@@ -1374,7 +1374,7 @@ ConvertData_Err:
             S = S & " and FoodCode = '" & DS.Fields("FoodCode").value & "' and NutId in (203,204,205) "
             DS2.Open(S, DB)
             Do While Not DS2.EOF AndAlso Not Val = 0
-                S = "Update FoodNutDef Set WeightedValue = " & CStr(DS2.Fields(0).Value / Val)
+                S = "Update FoodNutDef Set WeightedValue = " & Str(DS2.Fields(0).Value / Val)
                 S = S & " where NutId = " & DS2.Fields(1).Value.ToString & " and FoodId = "
                 S = S & DS.Fields("FoodId").value.ToString & " and FoodCode = '"
                 S = S & DS.Fields("FoodCode").value & "' "
