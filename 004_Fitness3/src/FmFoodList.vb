@@ -87,9 +87,9 @@ Friend Class FmFoodList
 		End If
 		
 		DsFoods.MoveFirst()
-		Do While DsFoods.Fields("Description").Value <> LBFoods.SelectedItem
+		For i As Integer = 1 To LBFoods.SelectedIndex
 			DsFoods.MoveNext()
-		Loop 
+		Next
 		NewDesc = InputBox("Enter the name for the new food:", "Copy Food", DsFoods.Fields("Description").Value)
 		If NewDesc = "" Then Exit Sub
 		' Get the FoodId for the new food.
