@@ -125,7 +125,7 @@ Friend Class FmAddClient
         Do While DsMeasure.Fields("Description").Value <> CmUnits.SelectedItem
             DsMeasure.MoveNext()
         Loop
-        Strsql = Strsql & DsMeasure.Fields("Code").Value & ", 'A','" & Now & "', "
+        Strsql = Strsql & DsMeasure.Fields("Code").Value & ", 'A','" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', "
         Strsql = Strsql & Security.PractitionerCode & ", #1/1/1900#, 'S', 25, 55, 20)"
         DC.Execute(Strsql)
 

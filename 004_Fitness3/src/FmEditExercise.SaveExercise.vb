@@ -50,7 +50,7 @@ Partial Friend Class FmEditExercise
                 End If
             Next C
             Ex = Ex & "Module15, Module0, Office_Code) Values (" & ExerciseCounter.ToString & ", '" & ExerciseCode
-            Ex = Ex & "', '" & Replace(Trim(EnName.Text), "'", "''") & "', '" & Replace(Trim(EnCName.Text), "'", "''") & "', #" & Now & "#, "
+            Ex = Ex & "', '" & Replace(Trim(EnName.Text), "'", "''") & "', '" & Replace(Trim(EnCName.Text), "'", "''") & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, "
             Ex = Ex & "False, "
             ' This loop must walk the same groups in the same order as the column list above,
             ' adding one True per checked box, so that columns and values stay paired.
@@ -136,13 +136,13 @@ Partial Friend Class FmEditExercise
                 End While
                 Ex = Ex & CStr(DsTime.Fields("Code").Value) & ", "
             End If
-            Ex += "'" & Now & "', 0)"
+            Ex += "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
             DC.Execute(Ex, TransWorkFlo)
             Ex = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
             Ex += "Alignment, OldPicture) Values (" & ExerciseCounter.ToString & ", '"
             ' Every new exercise gets a blank picture row, so a Picture row exists for it from the
             ' start.
-            Ex += ExerciseCode.ToString & "', #" & Now & "#, 'Blank', 'S', 'Blank')"
+            Ex += ExerciseCode.ToString & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
             DC.Execute(Ex, TransWorkFlo)
 
             TransWorkFlo.Commit()
@@ -216,7 +216,7 @@ Partial Friend Class FmEditExercise
             End If
             ' Times_Code is always written, so each optional part can start with a comma and this
             ' final comma always follows a value.
-            Ex = Ex & ", Update_Date = #" & Now & "# where Exercise_Counter = " & ExerciseCounter.ToString
+            Ex = Ex & ", Update_Date = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# where Exercise_Counter = " & ExerciseCounter.ToString
             Ex = Ex & " and Exercise_Code = '" & ExerciseCode & "' and "
             ' Only the language 0 text row is updated, the same row the insert creates.
             Ex = Ex + "Language_Code = 0"

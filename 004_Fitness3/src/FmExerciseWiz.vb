@@ -221,7 +221,7 @@ Friend Class FmExerciseWiz
                 SQL = SQL & ctl.Tag & ", "
             End If
         Next ctl
-        SQL = SQL & "Module15, Module0, Office_Code) Values (" & Record & ", '" & OfficeCode & "', '" & Trim(EnName.Text) & "', '" & Trim(EnCName.Text) & "', #" & Now & "#, " & "False, "
+        SQL = SQL & "Module15, Module0, Office_Code) Values (" & Record & ", '" & OfficeCode & "', '" & Trim(EnName.Text) & "', '" & Trim(EnCName.Text) & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, " & "False, "
         For Each ctl In GBodyArea.Controls
             If ctl.Checked Then
                 SQL = SQL & "True, "
@@ -298,12 +298,12 @@ Friend Class FmExerciseWiz
             Loop
             SQL = SQL & CStr(DsTime.Fields("Code").Value) & ", "
         End If
-        SQL = SQL & "'" & Now & "', 0)"
+        SQL = SQL & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
         DC.Execute(SQL, T)
 
         SQL = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
         SQL = SQL & "Alignment, OldPicture) Values (" & Record.ToString & ", '"
-        SQL = SQL & OfficeCode & "', #" & Now & "#, 'Blank', 'S', 'Blank')"
+        SQL = SQL & OfficeCode & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
         DC.Execute(SQL, T)
         T.Commit()
         Catch

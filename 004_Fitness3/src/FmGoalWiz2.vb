@@ -232,7 +232,7 @@ Friend Class FmGoalWiz2
                 NewGoalId = rsGoal.Fields(0).Value + 1
             End If
             TestQry = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
-            TestQry = TestQry & "Values (" & CStr(NewGoalId) & ",'" & GoalCode & "',0,'" & CStr(Now) & "','"
+            TestQry = TestQry & "Values (" & CStr(NewGoalId) & ",'" & GoalCode & "',0,'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "','"
             TestQry = TestQry & Replace(GoalName, "'", "''") & "', 0)"
             DC.Execute(TestQry, GoalTrans)
             GoalId = CStr(NewGoalId)
