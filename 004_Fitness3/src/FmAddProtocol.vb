@@ -52,7 +52,7 @@ Public Class FmAddProtocol
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(5).Visible = False
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(6).Visible = False
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(7).Visible = False
-        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnExpand
+        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnDisplay
         TRTests.Nodes.ColumnSetResolved.Columns(1).LayoutInfo.MinimumCellSize = New Size(TRTests.Width * 0.65, 0)
         Return True
 
