@@ -69,4 +69,15 @@ Public Class EditExerciseTests
         Assert.Equal({"The Exercise has been changed. Do you wish to save the changes before exiting?"}, D.Said)
         Assert.Equal(4, CInt(DBTable("Select Sets from Exercise_Text").Rows(0)(0)))
     End Sub
+
+    <Fact>
+    Public Sub AnUncheckedSettingIsClearedOnSave()
+        Edit(Sub(E)
+                 E.CBUse.Checked = False
+                 E.CBRest.Checked = False
+                 E.PBOk.PerformClick()
+             End Sub)
+        Assert.Empty(D.Said)
+        Assert.Equal("0|0|0", String.Join("|", DBTable("Select Weight_Code, Rest, Rest_Code from Exercise_Text").Rows(0).ItemArray))
+    End Sub
 End Class

@@ -195,4 +195,47 @@ Public Class NutritionTests
         Assert.Equal(1, Goals)
         Assert.Empty(D.Said)
     End Sub
+
+    ' A goal whose test is named with an apostrophe keeps both tests, in the new order, when they
+    ' are reordered.
+    <Fact>
+    Public Sub GoalTestsNamedWithAnApostropheAreReordered()
+        DBExecute("Insert into Goals (GoalId, GoalCode, Description, Deleted, [Module]) Values (1, 'U', 'Lose weight', False, 0)")
+        DBExecute("Insert into Tests (TestId, TestCode, Description, [Module]) Values (1, 'U', 'Step Test', 0), (2, 'U', 'Sit ''n Reach', 0)")
+        DBExecute("Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values (1, 'U', 1, 'U', 0), (1, 'U', 2, 'U', 1)")
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim G As FmGoals = X
+                                 G.TRGoals.ActiveNode = G.TRGoals.Nodes(0)
+                                 G.LBTests.SelectedIndex = 1
+                                 G.PBUpTest.PerformClick()
+                                 G.Close()
+                             End Sub))
+        FMain.ABGoals.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({2, 1}, DBTable("Select TestId from GoalTests where GoalId = 1 order by TestOrder").Rows.Cast(Of DataRow).Select(Function(R) CInt(R(0))).ToArray())
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' Of two foods of one name from different databases, the one selected in the food list is the
+    ' one deleted.
+    <Fact>
+    Public Sub TheSelectedOfTwoLikeNamedFoodsIsDeleted()
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'E', 100, 'Apple', '', 'Apple', 1, 1, False), (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False)")
+        Dim Chosen As String = Nothing
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim L As FmFoodList = X
+                                 L.PBSearch.PerformClick()
+                                 L.LBFoods.SelectedIndex = 1
+                                 Dim Found As CADORecordset = GetType(FmFoodList).GetField("DsFoods", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(L)
+                                 Chosen = CStr(Found.DataTable.Rows(1)("FoodCode"))
+                                 L.PBDeleteFood.PerformClick()
+                                 L.PBOk.PerformClick()
+                             End Sub))
+        FMain.ABFoods.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({"If you delete this food you will not be able to restore it. Are you sure you want to delete the food?"}, D.Said)
+        Dim Left As DataTable = DBTable("Select FoodCode from Food where Description = 'Apple'")
+        Assert.Equal(1, Left.Rows.Count)
+        Assert.NotEqual(Chosen, CStr(Left.Rows(0)(0)))
+    End Sub
 End Class
