@@ -467,8 +467,8 @@ Partial Public Class FmMain
 		' The second SELECT adds one "<None>" entry with Code 0 and ListOrder -1. It reads the
 		' single ListCode row with ListCode 0 and Code 1 only to produce that one row; if that row
 		' is absent, no "<None>" choice appears. The ORDER BY sorts the whole union by
-		' Description.
-		Str = Str & "Select 0 as Code, '<None>' as Description, -1 as ListOrder from ListCode where ListCode = 0 and Code = 1 order by Description"
+		' ListOrder, so "<None>" comes first.
+		Str = Str & "Select 0 as Code, '<None>' as Description, -1 as ListOrder from ListCode where ListCode = 0 and Code = 1 order by ListOrder"
 		
 		Call DsClientCategories.Open(Str, DB)
 		
