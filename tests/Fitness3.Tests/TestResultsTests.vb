@@ -46,6 +46,14 @@ Public Class TestResultsTests
     End Sub
 
     <Fact>
+    Public Sub GroupedListReloadsWithItsColumnsOnce()
+        FMain.CBTestGroup.Checked = True
+        FMain.EnTestStartDate.Value = Date.Today.AddDays(-7)
+        Assert.Equal(1, FMain.GRTests.DisplayLayout.Bands(1).Columns.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridColumn).Count(Function(C) C.Key = "ValueVal"))
+        Assert.Equal(1, FMain.GRTests.Rows(0).ChildBands(0).Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub DeletesTheSelectedResult()
         FMain.PBDeleteTest.PerformClick()
         Assert.Equal({"Select a test result to delete."}, D.Said)
