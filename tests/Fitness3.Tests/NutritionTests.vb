@@ -42,6 +42,27 @@ Public Class NutritionTests
         Assert.Empty(D.Said)
     End Sub
 
+    ' A weekly rate below zero is a gain, and the recommendation keeps it as one.
+    <Fact>
+    Public Sub WeeklyGainKeepsItsSign()
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(4)
+        Application.DoEvents()
+        FMain.RBActivityModerate.Checked = True
+        FMain.RBLoseAmount.Checked = True
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim A As FmAddWeight = X
+                                 A.EnWeight.Text = "150"
+                                 A.EnTarget.Text = "160"
+                                 A.CmWeight.SelectedIndex = 0
+                                 A.PBOk.PerformClick()
+                             End Sub))
+        FMain.PBAddWeight.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        FMain.EnTargetWeight.Value = -1
+        Assert.Equal(-1D, FMain.EnTargetWeight.Value)
+        Assert.Equal("On this plan the Client will gain:", FMain.LClientLose.Text)
+    End Sub
+
     ' A diet history with two foods and a recipe on its first day and a food on an added day is
     ' saved and reopened with its days, meals and totals (the client's targets from the default
     ' group); a template made in Add/Edit Meal Plans is selected for the client on the Meal Plan tab.
