@@ -29,6 +29,30 @@ Public Class MealPlanListLogTests
         Assert.Empty(D.Said)
     End Sub
 
+    ' A template with a short name is refused for delete and opened for edit.
+    <Fact>
+    Public Sub ShortTemplateNameIsRefusedForDeleteAndOpenedForEdit()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, StartDate, ModuleCode) Values (1, 'U', 0, 'Keto', ?, 0)", Date.Today)
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False)")
+        DBExecute("Insert into FoodWeight (FoodId, FoodCode, WeightId, Amount, Description, Grams) Values (1, 'U', 1, 1, 'medium', 200)")
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (1, 'U', 0, 1, 'B', 0, '', 1, 'U', 1, 1, 0)")
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+        Application.DoEvents()
+        FMain.RBPlanAll.Checked = True
+        FMain.LBPlans.SelectedIndex = 0
+        FMain.PBDeletePlan.PerformClick()
+        Assert.Equal({"Only client specific plans may be deleted."}, D.Said)
+        Dim Opened As Short = 0
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Opened = CType(X, FmAddPlan).PlanId
+                                 CType(X, FmAddPlan).PBCancel.PerformClick()
+                             End Sub))
+        FMain.PBEditPlan.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Pump(Function() True)
+        Assert.Equal(1S, Opened)
+    End Sub
+
     <Fact>
     Public Sub ShippedListEntriesAreEditedAndSaved()
         D.Drive.Enqueue(D.Safe(Sub(X As Form)
