@@ -30,9 +30,10 @@ Public Class RPGroupPerformance
             Sql = Sql & " order by Tests.Description, Client.Name, ClientTests.CreateDate "
             DsTests = New CADORecordset
             DsTests.Open(Sql, DB)
+            eArgs.EOF = False
         Else
-            ' The first call only opens the recordset and leaves eArgs.EOF unset, so the first row
-            ' is used as it stands. Each later call moves one row forward.
+            ' The first call only opens the recordset, so the first row is used as it stands. Each
+            ' later call moves one row forward.
             If Not DsTests.EOF Then
                 DsTests.MoveNext()
             End If

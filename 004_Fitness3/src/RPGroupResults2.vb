@@ -36,6 +36,7 @@ Public Class RPGroupResults2
 
             DsTests = New CADORecordset
             DsTests.Open(strSQL, DB)
+            eArgs.EOF = False
         Else
             ' On every call after the first, the previous detail has left the cursor on the last
             ' row of its test, so one step forward moves to the next test.

@@ -14,8 +14,8 @@ Public Class RPSummary
         End If
     End Sub
     ''' <summary>
-    ''' The first call only opens the goal query and leaves EOF unset, so its first row is printed;
-    ''' later calls advance. With no goals, one detail still prints, showing the "No Goals" text.
+    ''' The first call only opens the goal query, so its first row is printed; later calls advance.
+    ''' With no goals, one detail still prints, showing the "No Goals" text.
     ''' </summary>
     Private Sub RPSummary_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Dim SQL As String
@@ -30,6 +30,7 @@ Public Class RPSummary
             SQL = SQL & "order by Description "
             DsGoals = New CADORecordset
             DsGoals.Open(SQL, DB)
+            eArgs.EOF = False
         Else
             If DsGoals.EOF = False Then DsGoals.MoveNext()
             eArgs.EOF = DsGoals.EOF

@@ -26,6 +26,7 @@ Public Class RPTestSummary
             StrSQL = StrSQL & "# and CreateDate <= #" & rptSettings.EndDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 23:59:59# order by TestId "
             DsTests = New CADORecordset
             DsTests.Open(StrSQL, DB)
+            eArgs.EOF = False
         Else
             ' The guard keeps MoveNext from being called once the recordset is already past its
             ' last row.
