@@ -156,6 +156,41 @@ Public Class OwnJobTests
             Assert.True(Rpt.Document.Pages.Count > 0, Flag)
         Next
     End Sub
+
+    ' The text of the report GetReport makes with the one flag set, exported to PDF.
+    Private Function ReportText(ByVal Flag As String, ByVal From As Date, ByVal Till As Date) As String
+        Dim R As New CReport
+        R.Client = FMain.Client
+        R.StartDate = From
+        R.EndDate = Till
+        R.StartAge = 0 : R.EndAge = 120
+        GetType(CReport).GetField(Flag).SetValue(R, True)
+        Dim Pdf As String = Env.Folder & Flag & ".pdf"
+        Call New DataDynamics.ActiveReports.Export.Pdf.PdfExport().Export(R.GetReport().Document, Pdf)
+        Return PdfText(Pdf)
+    End Function
+
+    <Fact>
+    Public Sub ListReportsPrintEveryRow()
+        DBExecute("Insert into ClientHistory (ClientId, CreateDate, Description, UserId) Values (?, ?, 'Plan printed', 'pat')", FMain.Client.ClientId, Date.Today.AddDays(-1))
+        DBExecute("Insert into Goals (GoalId, GoalCode, Description) Values (1, 'E', 'Lose weight'), (2, 'E', 'Run a mile')")
+        DBExecute("Insert into ClientGoals (ClientId, GoalId, GoalCode, Status, CreateDate) Values (?, 1, 'E', 'S', ?), (?, 2, 'E', 'A', ?)", FMain.Client.ClientId, Date.Today.AddHours(-12), FMain.Client.ClientId, Date.Today.AddHours(-12))
+        Dim T As String = ReportText("RPActivity", Date.Today.AddDays(-7), Date.Today)
+        Assert.Contains("Plan printed", T)
+        T = ReportText("RPFitnessBook", Date.Today.AddDays(-7), Date.Today)
+        Assert.Contains("Goal: Lose weight (Not Achieved)", T)
+        Assert.Contains("Goal: Run a mile (Achieved)", T)
+    End Sub
+
+    <Fact>
+    Public Sub GroupReportKeepsToTheRangeAndPrintsEveryTest()
+        DBExecute("Insert into ClientTests (ClientId, TestId, TestCode, [Key], CreateDate, [Value], Value2, TestDirectionUp, TestUnitsCode) Values (?, 53, 'E', 0, ?, 120, 80, False, -1)", FMain.Client.ClientId, Date.Today.AddDays(-2))
+        DBExecute("Insert into ClientTests (ClientId, TestId, TestCode, [Key], CreateDate, [Value], TestDirectionUp, TestUnitsCode) Values (?, 2, 'E', 0, ?, 180, False, -1), (?, 2, 'E', 1, ?, 200, False, -1)", FMain.Client.ClientId, Date.Today.AddDays(-1), FMain.Client.ClientId, Date.Today)
+        Dim T As String = ReportText("RPGroupPerformance", Date.Today.AddDays(-7), Date.Today.AddDays(-1))
+        Assert.Contains("Test: Blood Pressure", T)
+        Assert.Contains("Test: Weight", T)
+        Assert.Contains("Median:180 lbs", T)
+    End Sub
 End Class
 Public Class PyramidDialogTests
     Inherits ClientTest
