@@ -26,7 +26,7 @@ Public Class RPSummary
             ' Dates are written month-first in en-US so the # literals read the same under any
             ' machine culture.
             SQL = SQL & rptSettings.EndDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 11:59:59 PM# and ClientGoals.CreateDate >= #"
-            SQL = SQL & rptSettings.StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 00:00:01 AM# "
+            SQL = SQL & rptSettings.StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# "
             SQL = SQL & "order by Description "
             DsGoals = New CADORecordset
             DsGoals.Open(SQL, DB)
