@@ -122,7 +122,7 @@ Public Class FmAddClient
         Do While DsMeasure.Fields("Description").value <> CmUnits.SelectedItem
             DsMeasure.MoveNext()
         Loop
-        Sql = Sql & DsMeasure.Fields("Code").value & ", 'A','" & Now & "', "
+        Sql = Sql & DsMeasure.Fields("Code").value & ", 'A','" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', "
         Sql = Sql & CmClientTrainer.SelectedItem.Id.ToString()
         Sql = Sql & ", #1/1/1900#, 'S', 25, 55, 20)"
         DC.Execute((Sql))

@@ -233,7 +233,7 @@ Partial Public Class FmMain
 
         If C.HasFee = False Then Exit Sub
 
-        sql = "Select MembershipId, StartDate, Description, Fee from Membership where ClientId = " & C.ClientId.ToString & " and StartDate <= #" & Now & "# and EndDate >= #" & Now & "# "
+        sql = "Select MembershipId, StartDate, Description, Fee from Membership where ClientId = " & C.ClientId.ToString & " and StartDate <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# and EndDate >= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
         MS.Open(sql, DB)
         Do Until MS.EOF
             MDate = MS.Fields("StartDate").value

@@ -379,7 +379,7 @@ Partial Public Class FmMain
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             ' Single quotes are doubled so the typed text stays inside the SQL string literal.
             SQL = SQL & ", 'P', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Now & "')"
+            SQL = SQL & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientPhone(Me)
         End If
@@ -459,7 +459,7 @@ Partial Public Class FmMain
             SQL = SQL & "Value2, CreateDate) "
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             SQL = SQL & ", 'E', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Now & "')"
+            SQL = SQL & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientEmail(Me)
         End If
@@ -535,7 +535,7 @@ Partial Public Class FmMain
             SQL = SQL & "Value2, Value3, CreateDate) "
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             SQL = SQL & ", 'D', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Replace(FM.Val3, "'", "''") & "', '" & Now & "')"
+            SQL = SQL & "', '" & Replace(FM.Val3, "'", "''") & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientDoctor(Me)
         End If
