@@ -304,7 +304,7 @@ Friend Class FmTestWiz
 		SQL = SQL & Trim(TestDescription) & "', "
 		
 		If DescriptionIdx = -1 Then
-			SQL = SQL & "0, '"
+			SQL = SQL & "0, #"
 		Else
 			DsUnits.MoveFirst()
 			idx = 0
@@ -312,10 +312,10 @@ Friend Class FmTestWiz
 				DsUnits.MoveNext()
 				idx = idx + 1
 			Loop
-			SQL = SQL & DsUnits.Fields("Code").Value & ", '"
+			SQL = SQL & DsUnits.Fields("Code").Value & ", #"
 		End If
 		
-		SQL = SQL & Now & "', " & IIf(DirectionIdx = 0, True, False) & ", '', 0, "
+		SQL = SQL & Format(Now(), "MM\/dd\/yyyy HH:mm:ss") & "#, " & IIf(DirectionIdx = 0, True, False) & ", '', 0, "
 		
 		DsCategories.MoveFirst()
 		Do Until DsCategories.Fields("Description").value = Me.CategoryDesc
