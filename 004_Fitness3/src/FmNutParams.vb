@@ -288,9 +288,9 @@ Friend Class FmNutParams
                 SQLStr = SQLStr & "Id, StartAge, EndAge, Gender) "
                 SQLStr = SQLStr & "Values (" & DataRow("NutId").ToString & ", " & ClientId.ToString() & ", "
                 ' Monitor is written as a True or False literal.
-                SQLStr += IIf(Not IsDBNull(DataRow("Monitor")) AndAlso CBool(DataRow("Monitor")), "True", "False") & ", " & DataRow("Minus").ToString()
+                SQLStr += IIf(Not IsDBNull(DataRow("Monitor")) AndAlso CBool(DataRow("Monitor")), "True", "False") & ", " & Convert.ToString(DataRow("Minus"), System.Globalization.CultureInfo.InvariantCulture)
                 ' A null UnitsId is stored as 0.
-                SQLStr += ", " & DataRow("Plus").ToString() & ", " & IIf(IsDBNull(DataRow("UnitsId")), "0", DataRow("UnitsId").ToString()) & ", "
+                SQLStr += ", " & Convert.ToString(DataRow("Plus"), System.Globalization.CultureInfo.InvariantCulture) & ", " & IIf(IsDBNull(DataRow("UnitsId")), "0", DataRow("UnitsId").ToString()) & ", "
                 SQLStr = SQLStr & DataRow("Amount").ToString() & ", "
                 If ClientId = 0 Then
                     SQLStr = SQLStr & GroupId.ToString() & ", " & StartAge.ToString() & ", "
