@@ -47,6 +47,23 @@ Public Class StartTests
         Assert.Equal(GetReg("NetworkCode", ""), DBTable("Select NetworkCode from MakerNetwork where WSFlag = True").Rows(0)(0))
     End Sub
 
+    ' A password with a quote in it is kept as typed, so the new user logs in as typed.
+    <Fact>
+    Public Sub NewUserLogsInWithAQuoteInThePassword()
+        Licensed(15)
+        Settings(Env)
+        D.Drive.Enqueue(NewUser("Pat Lee", "pat", "secret"))
+        Dim S As FmStart = Start()
+        D.Drive.Enqueue(Sub(F As Form)
+                            NewUser("Kim Ode", "kim", "it's").Invoke(F)
+                            If F.Visible Then F.Dispose()
+                        End Sub)
+        Dim P As New FmNewPract
+        P.ShowDialog()
+        Assert.Empty(D.Said)
+        Assert.True(S.Login("kim", "it's"))
+    End Sub
+
     <Fact>
     Public Sub LogsOutAndInAgainWithANewMainWindow()
         Licensed(15)
