@@ -179,6 +179,24 @@ Public Class NutritionTests
         Assert.Equal(2000.0, CDbl(DBTable("Select Plus from NutParams where ClientId = 0 and Id = 1 and NutId = 307").Rows(0)(0)))
     End Sub
 
+    ' A target given to a listed nutrient that had none in the group is saved.
+    <Fact>
+    Public Sub NutritionDefaultsSaveANewTarget()
+        DBExecute("Delete from NutParams where ClientId = 0 and Id = 1 and NutId = 291")
+        ' Yes to saving; No when a failed save leaves the window to be closed again.
+        D.Buttons.Enqueue(0) : D.Buttons.Enqueue(1)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim N As FmNutParams = X
+                                 N.GRNut.Rows(0).Cells("Plus").Value = 38
+                                 N.GRNut.Rows(0).Update()
+                                 N.PBOk.PerformClick()
+                                 If N.Visible Then N.Dispose()
+                             End Sub))
+        FMain.ABNutDefaults.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal(38.0, CDbl(DBTable("Select Plus from NutParams where ClientId = 0 and Id = 1 and NutId = 291").Rows(0)(0)))
+    End Sub
+
     ' The custom activity level opens, takes two days of hours and becomes the client's level.
     <Fact>
     Public Sub CustomActivityLevelIsSaved()
