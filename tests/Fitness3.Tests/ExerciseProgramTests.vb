@@ -60,6 +60,47 @@ Public Class ExerciseProgramTests
                      R.Rows.Cast(Of DataRow).Select(Function(W) String.Join(" ", W.ItemArray.Select(Function(V) CDbl(V).ToString()))).ToArray())
     End Sub
 
+    ' Tests picked for a new goal stay picked when a test is edited before the goal is saved.
+    <Fact>
+    Public Sub PickedTestsStayAfterATestIsEdited()
+        Dim First As String = Nothing, Picked As String() = Nothing
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                            Dim T As FmTests = X
+                            T.LBTests.SelectedIndex = 0
+                            First = T.LBTests.SelectedItem
+                            T.PBRight.PerformClick()
+                            T.PBEditTest.PerformClick()
+                            Picked = T.LBSelected.Items.Cast(Of String).ToArray
+                            T.Dispose()
+                        End Sub))
+        D.Drive.Enqueue(D.Safe(Sub(X As Form) X.Close()))
+        Dim F As New FmTests With {.GoalCode = "U"}
+        F.ShowDialog()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({First}, Picked)
+    End Sub
+
+    ' With two activities ticked, the one left without an activity is asked for.
+    <Fact>
+    Public Sub METCalculatorAsksForEachTickedActivity()
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                            Dim M As FmMETCalc = X
+                            M.EnWeight.Text = "150"
+                            M.CmWeightUnits.SelectedIndex = 0
+                            M.CBActivity0.Checked = True
+                            M.CBActivity1.Checked = True
+                            M.CmActivity1.SelectedItem = "Running, 6 mph"
+                            M.EnTime1.Value = 30
+                            M.CmTimeUnits1.SelectedIndex = 1
+                            M.EnWeek1.Value = 1
+                            M.PBCalculate.PerformClick()
+                            M.Close()
+                        End Sub))
+        FMain.ABMetCalc.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({"A valid activity must be entered."}, D.Said)
+    End Sub
+
     ' A private field of the main window.
     Private Shared Function Field(ByVal Name As String) As Object
         Return GetType(FmMain).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(FMain)
