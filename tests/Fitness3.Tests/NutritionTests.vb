@@ -140,6 +140,23 @@ Public Class NutritionTests
         Assert.Empty(D.Said)
     End Sub
 
+    ' A deleted template plan takes its notes with it.
+    <Fact>
+    Public Sub DeletedPlanLeavesNoNotes()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, ModuleCode) Values (1, 'U', 0, 'Milk Day', 0)")
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'U', 0, 1, 'B', 'Drink it cold')")
+        D.Drive.Enqueue(D.Safe(Sub(L As Form)
+                                 Dim P As FmPlanList = L
+                                 P.LBPlans.SelectedItem = "Milk Day"
+                                 P.PBDelete.PerformClick()
+                                 P.Close()
+                             End Sub))
+        FMain.ABMealPlans.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Empty(DBTable("Select * from Plan where PlanId = 1 and PlanCode = 'U'").Rows)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanId = 1 and PlanCode = 'U'").Rows)
+    End Sub
+
     ' A food's nutrients show for its first unit as it opens, and an edit is saved per 100 g.
     <Fact>
     Public Sub FoodNutrientsAreEditedAndSaved()
