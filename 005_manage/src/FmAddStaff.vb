@@ -11,7 +11,6 @@ Public Class FmAddStaff
         Dim Colors As CColors
 
         EnUserId.Text = DeQuote(EnUserId.Text, False)
-        EnPassword.Text = DeQuote(EnPassword.Text, False)
         EnReminder.Text = DeQuote(EnReminder.Text, False)
         EnName.Text = DeQuote(EnName.Text, False)
 
