@@ -107,7 +107,7 @@ Public Class FmTestAlternative
         TRTests.ShowRootLines = True
 
         TRTests.Nodes.ColumnSetResolved.Columns(0).Visible = False
-        TRTests.NodeLevelOverrides(1).ShowExpansionIndicator = UltraWinTree.ShowExpansionIndicator.CheckOnExpand
+        TRTests.NodeLevelOverrides(1).ShowExpansionIndicator = UltraWinTree.ShowExpansionIndicator.CheckOnDisplay
         ' Requires at least one category row. Nodes(0) is used to reach the shared column set of
         ' the test nodes, where only Description (column 2) stays visible.
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(0).Visible = False
