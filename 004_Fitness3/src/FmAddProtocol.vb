@@ -52,7 +52,7 @@ Public Class FmAddProtocol
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(5).Visible = False
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(6).Visible = False
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(7).Visible = False
-        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnExpand
+        TRTests.Nodes(0).Nodes.Override.ShowExpansionIndicator = Infragistics.Win.UltraWinTree.ShowExpansionIndicator.CheckOnDisplay
         TRTests.Nodes.ColumnSetResolved.Columns(1).LayoutInfo.MinimumCellSize = New Size(TRTests.Width * 0.65, 0)
         Return True
 
@@ -233,6 +233,7 @@ Public Class FmAddProtocol
             Else
                 ProtocolId = rs.Fields(0).Value + 1
             End If
+            rs.Close()
             ProtocolOrder = ProtocolId
         Else
             SQL = "Delete from TestProtocols where ProtocolId = " & ProtocolId.ToString

@@ -13,8 +13,9 @@ Partial Friend Class FmEditExercise
         Dim C As CheckBox
         Dim RsTmp As New CADORecordset
         Dim Ex As String
-        Dim TransWorkFlo As OleDbTransaction
+        Dim TransWorkFlo As OleDbTransaction = Nothing
         #End Region
+        Try
         If ExerciseCode = "" Then
             ' The next counter is the highest counter for this code plus one. For example, a
             ' maximum of 41 gives 42, and no rows at all (a null maximum) gives 1.
@@ -49,7 +50,7 @@ Partial Friend Class FmEditExercise
                 End If
             Next C
             Ex = Ex & "Module15, Module0, Office_Code) Values (" & ExerciseCounter.ToString & ", '" & ExerciseCode
-            Ex = Ex & "', '" & Replace(Trim(EnName.Text), "'", "''") & "', '" & Replace(Trim(EnCName.Text), "'", "''") & "', #" & Now & "#, "
+            Ex = Ex & "', '" & Replace(Trim(EnName.Text), "'", "''") & "', '" & Replace(Trim(EnCName.Text), "'", "''") & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, "
             Ex = Ex & "False, "
             ' This loop must walk the same groups in the same order as the column list above,
             ' adding one True per checked box, so that columns and values stay paired.
@@ -89,7 +90,7 @@ Partial Friend Class FmEditExercise
             End While
             Ex = Ex & DsRep.Fields("Code").Value & ", "
             DsTimes.MoveFirst()
-            While CmTimes.Text <> DsTimes.Fields("Description").Value
+            While Trim(CmTimes.Text) <> DsTimes.Fields("Description").Value
                 DsTimes.MoveNext()
             End While
             ' The trailing 0 fills the Weight column ahead of Weight_Code.
@@ -135,13 +136,13 @@ Partial Friend Class FmEditExercise
                 End While
                 Ex = Ex & CStr(DsTime.Fields("Code").Value) & ", "
             End If
-            Ex += "'" & Now & "', 0)"
+            Ex += "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
             DC.Execute(Ex, TransWorkFlo)
             Ex = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
             Ex += "Alignment, OldPicture) Values (" & ExerciseCounter.ToString & ", '"
             ' Every new exercise gets a blank picture row, so a Picture row exists for it from the
             ' start.
-            Ex += ExerciseCode.ToString & "', #" & Now & "#, 'Blank', 'S', 'Blank')"
+            Ex += ExerciseCode.ToString & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
             DC.Execute(Ex, TransWorkFlo)
 
             TransWorkFlo.Commit()
@@ -159,7 +160,7 @@ Partial Friend Class FmEditExercise
             For Each C In Me.GRapid.Controls()
                 Ex = Ex + (C.Tag & " = " & IIf(C.Checked, "True", "False") & ", ")
             Next C
-            Ex = Ex & "Update_Date = #" & Now & "# where Exercise_Counter = " & ExerciseCounter.ToString
+            Ex = Ex & "Update_Date = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# where Exercise_Counter = " & ExerciseCounter.ToString
             Ex = Ex & " and Exercise_Code = '" & ExerciseCode & "'"
             TransWorkFlo = DB.BeginTransaction()
             DC.Execute(Ex, TransWorkFlo)
@@ -170,18 +171,20 @@ Partial Friend Class FmEditExercise
             End While
             Ex = Ex & CStr(DsRep.Fields("Code").Value) & ", Times_Code = "
             DsTimes.MoveFirst()
-            While CmTimes.Text <> DsTimes.Fields("Description").Value
+            While Trim(CmTimes.Text) <> DsTimes.Fields("Description").Value
                 DsTimes.MoveNext()
             End While
             Ex += CStr(DsTimes.Fields("Code").Value)
-            ' When a box is unchecked, the update leaves the stored code and amount as they were,
-            ' rather than setting them to 0 as the insert does.
+            ' When a box is unchecked, the update sets the stored code and amount to 0,
+            ' as the insert does.
             If CBUse.Checked Then
                 DsWeight.MoveFirst()
                 While CmWeight.Text <> DsWeight.Fields("Description").Value
                     DsWeight.MoveNext()
                 End While
                 Ex = Ex & ", Weight_Code = " & CStr(DsWeight.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Weight_Code = 0"
             End If
             If CBRest.Checked Then
                 DsTime.MoveFirst()
@@ -189,6 +192,8 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex + (", Rest = " & Trim(EnRest.Text) & ", Rest_Code = " & DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Rest = 0, Rest_Code = 0"
             End If
             If CBHold.Checked Then
                 DsTime.MoveFirst()
@@ -196,6 +201,8 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex + (", Hold = " & Trim(EnHold.Text) & ", Hold_Code = " & DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Hold = 0, Hold_Code = 0"
             End If
             If CBRate.Checked Then
                 Ex = Ex & ", Rate = " & Trim(EnRate1.Text) & ", Rate2 = " & Trim(EnRate2.Text) & ", "
@@ -204,16 +211,24 @@ Partial Friend Class FmEditExercise
                     DsTime.MoveNext()
                 End While
                 Ex = Ex & "Rate_Code = " & CStr(DsTime.Fields("Code").Value)
+            Else
+                Ex = Ex & ", Rate = 0, Rate2 = 0, Rate_Code = 0"
             End If
             ' Times_Code is always written, so each optional part can start with a comma and this
             ' final comma always follows a value.
-            Ex = Ex & ", Update_Date = #" & Now & "# where Exercise_Counter = " & ExerciseCounter.ToString
+            Ex = Ex & ", Update_Date = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# where Exercise_Counter = " & ExerciseCounter.ToString
             Ex = Ex & " and Exercise_Code = '" & ExerciseCode & "' and "
             ' Only the language 0 text row is updated, the same row the insert creates.
             Ex = Ex + "Language_Code = 0"
             DC.Execute(Ex, TransWorkFlo)
             TransWorkFlo.Commit()
         End If
+        Catch
+            If TransWorkFlo IsNot Nothing Then TransWorkFlo.Rollback()
+            Throw
+        Finally
+            If TransWorkFlo IsNot Nothing Then TransWorkFlo.Dispose()
+        End Try
         ' The change flag is cleared only after the commit has run.
         Changed = False
         Return True

@@ -221,7 +221,7 @@ Friend Class FmExerciseWiz
                 SQL = SQL & ctl.Tag & ", "
             End If
         Next ctl
-        SQL = SQL & "Module15, Module0, Office_Code) Values (" & Record & ", '" & OfficeCode & "', '" & Trim(EnName.Text) & "', '" & Trim(EnCName.Text) & "', #" & Now & "#, " & "False, "
+        SQL = SQL & "Module15, Module0, Office_Code) Values (" & Record & ", '" & OfficeCode & "', '" & Trim(EnName.Text) & "', '" & Trim(EnCName.Text) & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, " & "False, "
         For Each ctl In GBodyArea.Controls
             If ctl.Checked Then
                 SQL = SQL & "True, "
@@ -240,6 +240,7 @@ Friend Class FmExerciseWiz
         SQL = SQL & "True, True, 'MASTER')"
         Dim T As OleDb.OleDbTransaction
         T = DB.BeginTransaction()
+        Try
         DC.Execute(SQL, T)
 
 
@@ -259,15 +260,15 @@ Friend Class FmExerciseWiz
         Do While CmTimes.SelectedItem <> DsTimes.Fields("Description").Value
             DsTimes.MoveNext()
         Loop
-        SQL = SQL & DsTimes.Fields("Code").Value & ", 0, "
+        SQL = SQL & DsTimes.Fields("Code").Value & ", "
         If CBUse.Checked = False Then
-            SQL = SQL & "0, "
+            SQL = SQL & "0, 0, "
         Else
             DsWeight.MoveFirst()
             Do While CmWeight.SelectedItem <> DsWeight.Fields("Description").Value
                 DsWeight.MoveNext()
             Loop
-            SQL = SQL & DsWeight.Fields("Code").Value & ", "
+            SQL = SQL & Str(Val(EnUse.Text)) & ", " & DsWeight.Fields("Code").Value & ", "
         End If
         If CBRest.Checked = False Then
             SQL = SQL & "0, 0, "
@@ -297,14 +298,20 @@ Friend Class FmExerciseWiz
             Loop
             SQL = SQL & CStr(DsTime.Fields("Code").Value) & ", "
         End If
-        SQL = SQL & "'" & Now & "', 0)"
+        SQL = SQL & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
         DC.Execute(SQL, T)
 
         SQL = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
         SQL = SQL & "Alignment, OldPicture) Values (" & Record.ToString & ", '"
-        SQL = SQL & OfficeCode & "', #" & Now & "#, 'Blank', 'S', 'Blank')"
+        SQL = SQL & OfficeCode & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
         DC.Execute(SQL, T)
         T.Commit()
+        Catch
+            T.Rollback()
+            Throw
+        Finally
+            T.Dispose()
+        End Try
 
         SaveExercise = True
 

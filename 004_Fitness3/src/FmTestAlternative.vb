@@ -51,6 +51,8 @@ Public Class FmTestAlternative
             Loop
 
             Rs.Close()
+        Else
+            Rs.Close()
         End If
 
         DsTestDataSet.Clear()
@@ -105,7 +107,7 @@ Public Class FmTestAlternative
         TRTests.ShowRootLines = True
 
         TRTests.Nodes.ColumnSetResolved.Columns(0).Visible = False
-        TRTests.NodeLevelOverrides(1).ShowExpansionIndicator = UltraWinTree.ShowExpansionIndicator.CheckOnExpand
+        TRTests.NodeLevelOverrides(1).ShowExpansionIndicator = UltraWinTree.ShowExpansionIndicator.CheckOnDisplay
         ' Requires at least one category row. Nodes(0) is used to reach the shared column set of
         ' the test nodes, where only Description (column 2) stays visible.
         TRTests.Nodes(0).Nodes.ColumnSetResolved.Columns(0).Visible = False
@@ -260,7 +262,7 @@ Public Class FmTestAlternative
 
                 ' The list stores only descriptions, so each one is mapped back to TestId and
                 ' TestCode by Description. A description with no match is skipped without saving.
-                S = Rs.Find("Description = '" & LBSelected.Items(X) & "'")
+                S = Rs.Find("Description = '" & Replace(LBSelected.Items(X).ToString, "'", "''") & "'")
                 If Not S Is Nothing Then
                     Sql = "Insert into TestAlternative (GroupId, TestId, TestCode, [Primary], TestOrder) Values ("
                     Sql &= GroupId.ToString & ", " & S("TestId").ToString & ", '" & Replace(S("TestCode").ToString, "'", "''") & "', False, "

@@ -20,9 +20,9 @@ Public Class RPGroupPerformance
             Sql = Sql & "ClientTests.TestDirectionUp, Client.ClientId, Client.Name, ClientPTId, UnitId from Tests, ClientTests, Client "
             Sql = Sql & "where Client.ClientId = ClientTests.ClientId and Tests.TestId = ClientTests.TestId and "
             Sql = Sql & "Tests.TestCode = ClientTests.TestCode and ClientTests.CreateDate >= #"
-            Sql = Sql & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate <= #"
+            Sql = Sql & Format(RptSettings.StartDate, "MM\/dd\/yyyy") & "# and ClientTests.CreateDate < #"
             ' One day is added to the end date so that rows created during the end date still pass
-            ' the <= test.
+            ' the < test.
             Sql = Sql & Format(DateAdd(DateInterval.Day, 1, RptSettings.EndDate), "MM\/dd\/yyyy") & "# and "
             Sql = Sql & RptSettings.GetGroupSQLCriteria
             ' GetArray and Detail1_Format rely on each test's rows being contiguous, with each
@@ -30,9 +30,10 @@ Public Class RPGroupPerformance
             Sql = Sql & " order by Tests.Description, Client.Name, ClientTests.CreateDate "
             DsTests = New CADORecordset
             DsTests.Open(Sql, DB)
+            eArgs.EOF = False
         Else
-            ' The first call only opens the recordset and leaves eArgs.EOF unset, so the first row
-            ' is used as it stands. Each later call moves one row forward.
+            ' The first call only opens the recordset, so the first row is used as it stands. Each
+            ' later call moves one row forward.
             If Not DsTests.EOF Then
                 DsTests.MoveNext()
             End If
@@ -149,6 +150,7 @@ Public Class RPGroupPerformance
             End If
         End If
 
+        RsUnit.Close()
         EnTestName.Text = DsTests.Fields("Description").value
 
         St = New CStat(GetArray)

@@ -7,9 +7,15 @@ Public Class RPSummary
     Private Sub RPSummary_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         rptSettings.GetMargins(Document.Printer.PrinterSettings, Me.PageSettings)
     End Sub
+    Private Sub RPSummary_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
+        If Not DsGoals Is Nothing Then
+            DsGoals.Close()
+            DsGoals = Nothing
+        End If
+    End Sub
     ''' <summary>
-    ''' The first call only opens the goal query and leaves EOF unset, so its first row is printed;
-    ''' later calls advance. With no goals, one detail still prints, showing the "No Goals" text.
+    ''' The first call only opens the goal query, so its first row is printed; later calls advance.
+    ''' With no goals, one detail still prints, showing the "No Goals" text.
     ''' </summary>
     Private Sub RPSummary_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         Dim SQL As String
@@ -20,10 +26,11 @@ Public Class RPSummary
             ' Dates are written month-first in en-US so the # literals read the same under any
             ' machine culture.
             SQL = SQL & rptSettings.EndDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 11:59:59 PM# and ClientGoals.CreateDate >= #"
-            SQL = SQL & rptSettings.StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & " 00:00:01 AM# "
+            SQL = SQL & rptSettings.StartDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# "
             SQL = SQL & "order by Description "
             DsGoals = New CADORecordset
             DsGoals.Open(SQL, DB)
+            eArgs.EOF = False
         Else
             If DsGoals.EOF = False Then DsGoals.MoveNext()
             eArgs.EOF = DsGoals.EOF
@@ -71,6 +78,7 @@ Public Class RPSummary
                 Else
                     EnGoal.Text = DsGoals("Description").value & "  (Not Achieved)"
                 End If
+                DsTests.Close()
                 SubTests.Visible = False
             Else
                 SubTests.Visible = True

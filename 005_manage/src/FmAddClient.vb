@@ -106,10 +106,11 @@ Public Class FmAddClient
         Sql = "Select Max(ClientId) from Purchases"
         Ds.Open((Sql), DB)
         If Not IsDBNull(Ds.Fields(0).Value) Then
-            If Ds.Fields(0).Value > ClientPTId Then
+            If Ds.Fields(0).Value >= ClientPTId Then
                 ClientPTId = Ds.Fields(0).Value + 1
             End If
         End If
+        Ds.Close()
         Sql = "Insert into Client (ClientId, ClientPTId, Name, Gender, DOB, Height, "
         Sql = Sql & "HeightUnitsCode, Status, CreateDate, Practitioner_Code, TargetWeightDate, "
         Sql = Sql & "ActivityLevelCode, Fat, Carbohydrates, Protein) Values ("
@@ -121,7 +122,7 @@ Public Class FmAddClient
         Do While DsMeasure.Fields("Description").value <> CmUnits.SelectedItem
             DsMeasure.MoveNext()
         Loop
-        Sql = Sql & DsMeasure.Fields("Code").value & ", 'A','" & Now & "', "
+        Sql = Sql & DsMeasure.Fields("Code").value & ", 'A','" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', "
         Sql = Sql & CmClientTrainer.SelectedItem.Id.ToString()
         Sql = Sql & ", #1/1/1900#, 'S', 25, 55, 20)"
         DC.Execute((Sql))
@@ -164,6 +165,7 @@ Public Class FmAddClient
         If Ds.RecordCount > 0 Then
             MsgBox("This Client Id already exists. Delete the Client with this Id or select a new Id.", MsgBoxStyle.OkOnly, Security.Title)
             EnClientId.Focus()
+            Ds.Close()
             Exit Function
         End If
         Ds.Close()

@@ -11,7 +11,6 @@ Public Class FmAddStaff
         Dim Colors As CColors
 
         EnUserId.Text = DeQuote(EnUserId.Text, False)
-        EnPassword.Text = DeQuote(EnPassword.Text, False)
         EnReminder.Text = DeQuote(EnReminder.Text, False)
         EnName.Text = DeQuote(EnName.Text, False)
 
@@ -52,6 +51,7 @@ Public Class FmAddStaff
         Rs.Open(Sql, DB)
         If Rs.RecordCount > 0 Then
             MsgBox("The User Id already exists in the database. Please create a new User Id.", , Security.Title)
+            Rs.Close()
             Exit Sub
         End If
         Rs.Close()

@@ -274,13 +274,13 @@ Public Class FmItems
         S = "Delete from ItemPrices where ItemId = " & Item.ItemId.ToString
         DC.Execute(S)
         S = "Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values ("
-        S = S & Item.ItemId.ToString & ", " & "0, 1, " & CDbl(EnPrice.Value).ToString & ")"
+        S = S & Item.ItemId.ToString & ", " & "0, 1, " & CDbl(EnPrice.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         DC.Execute(S)
         For i = 1 To GridData.Rows.Count
             S = "Insert into ItemPrices (ItemId, PriceId, Quantity, Price) Values ("
             S = S & Item.ItemId.ToString & ", " & GridData.Rows.Item(i - 1)("PriceId").ToString & ", "
             S = S & GridData.Rows.Item(i - 1)("Quantity").ToString & ", "
-            S = S & GridData.Rows.Item(i - 1)("Price2").ToString & ")"
+            S = S & CDbl(GridData.Rows.Item(i - 1)("Price2")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
             DC.Execute(S)
         Next i
 
@@ -317,9 +317,11 @@ Public Class FmItems
             'Make sure item hasn't been added before
             Price.Open("Select Name from Items where Ucase(Name) = '" & EnName.Text.ToUpper & "'", DB)
             If Not Price.EOF Then
+                Price.Close()
                 MsgBox("An item with this name already exists.  Please choose a new name.", , Security.Title)
                 Return False
             End If
+            Price.Close()
         End If
 
 
@@ -404,12 +406,9 @@ Public Class FmItems
                     Exit Sub
                 End If
             Next
-            ' New PriceId. With no saved item, the row count plus one is used (two rows give 3).
-            ' Otherwise it is the highest PriceId in the grid plus one (ids 1 and 3 give 4).
+            ' New PriceId. It is the highest PriceId in the grid plus one (ids 1 and 3 give 4).
             ' PriceId 0 is never produced here; it is kept for the single-quantity price.
-            If (Item Is Nothing) Then
-                PriceId = GridData.Rows.Count + 1
-            ElseIf GridData.Rows.Count = 0 Then
+            If GridData.Rows.Count = 0 Then
                 PriceId = 1
             Else
                 PriceId = 1
@@ -445,13 +444,13 @@ Public Class FmItems
         End If
 
         AddPrice.Sessions = CShort(GRPrices.Columns("Quantity").Value)
-        AddPrice.Price = CDbl(GRPrices.Columns("Price").Value)
+        AddPrice.Price = CDbl(GRPrices.Columns("Price2").Value)
         AddPrice.ItemType = IIf(RBClass.Checked = True, "C", IIf(RBSession.Checked = True, "S", "I"))
         AddPrice.ShowDialog()
 
         ' Once the item has been saved, the quantity of a price break is fixed and only its price
         ' may change. A changed quantity is reported and nothing is updated.
-        If AddPrice.Sessions <> GRPrices.Columns("Quantity").Value And Not Item Is Nothing Then
+        If AddPrice.Sessions > 0 And AddPrice.Sessions <> GRPrices.Columns("Quantity").Value And Not Item Is Nothing Then
             MsgBox("The quantity can not be changed.  Remove the item and add it with the correct quantity.", , Security.Title)
         ElseIf AddPrice.Sessions > 0 Then
             For I = 0 To GridData.Rows.Count - 1
@@ -498,6 +497,7 @@ Public Class FmItems
             S = S & " and PriceId = " & GRPrices.Columns("PriceId").Value.ToString
             Prices.Open(S, DB)
             If Not Prices.EOF Then
+                Prices.Close()
                 MsgBox("This quantity can not be removed because it is used on an invoice.", , Security.Title)
                 Exit Sub
             End If
@@ -608,6 +608,10 @@ Public Class FmItems
                 Collect = FMain.DInfo.GetAppointmentsInRange(DateTime.Now, DateTime.Now.AddMonths(1).Date, Cap.Owner)
 
                 CI = 0
+                If Collect.Count = 0 Then
+                    MsgBox("Unable to find Class.", , Security.Title)
+                    Exit Sub
+                End If
                 Do While (Collect(CI).DataKey <> GRClasses.Columns(0).Value Or Collect(CI).IsVariance = True)
                     CI = CI + 1
                     ' Reaching the end of the range without a match stops the edit with a message.

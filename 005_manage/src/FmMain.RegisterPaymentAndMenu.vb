@@ -42,9 +42,13 @@ Partial Public Class FmMain
             PmtCode = "O"
         End If
 
-        ' If GenerateInvoice returns -1, nothing is written or printed, yet the change message and
-        ' ClearRegister below still run.
+        ' If GenerateInvoice returns -1, nothing is written or printed, and the register is left
+        ' as it was.
         InvoiceId = GenerateInvoice(ClientReg)
+        If InvoiceId <= -1 Then
+            MsgBox("The invoice could not be created.", , Security.Title)
+            Return
+        End If
         If InvoiceId > -1 Then
             Cmd = "Update Invoices Set InvoiceStatus = 'P'" & _
                   " where InvoiceId = " & CStr(InvoiceId)
@@ -58,13 +62,14 @@ Partial Public Class FmMain
             Else
                 CheckNumber = Received.Fields(0).Value + 1
             End If
+            Received.Close()
             ' The stored amount is RegTotal, not the tendered sum. The date is written as a
             ' #MM/dd/yyyy# literal, and quotes in the check text are doubled.
             Cmd = "Insert into Payments (PaymentId, ClientId, Amount, " & _
                   "PaymentCode, PaymentDate, " & _
                   "CheckNumber) Values (" & CheckNumber.ToString & ", " & _
                   ClientReg.ClientId.ToString & ", " & _
-                  RegTotal.ToString & ", '" & _
+                  RegTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & _
                   PmtCode & "', " & _
                   Format(Now, "\#MM\/dd\/yyyy\#") & ", '" & _
                   Replace(Me.EnCheckNumber.Text, "'", "''") & "')"
@@ -417,7 +422,7 @@ Partial Public Class FmMain
             Else
                 ' The leftover pool becomes the partial amount, and the subtraction below takes
                 ' the pool below zero.
-                Cmd = "Update Invoices set InvoiceStatus = 'A', PartialPayment = " & TotPmts.ToString
+                Cmd = "Update Invoices set InvoiceStatus = 'A', PartialPayment = " & TotPmts.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 Cmd = Cmd & " where InvoiceId = "
                 Cmd = Cmd & Rec.Fields("InvoiceId").value.ToString
                 DC.Execute(Cmd)

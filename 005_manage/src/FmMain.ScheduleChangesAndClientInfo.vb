@@ -40,7 +40,7 @@ Partial Public Class FmMain
             Try
                 DA.Update(DsSchedule, "Appointments")
             Catch ex As Exception
-
+                MsgBox("Unable to save appointments: " & ex.Message, , Security.Title)
             End Try
         End If
     End Sub
@@ -133,6 +133,8 @@ Partial Public Class FmMain
                 End If
             End If
         Catch ex As Exception
+            DInfo.Tag = ""
+            MsgBox("Unable to save appointment: " & ex.Message, , Security.Title)
         End Try
     End Sub
 
@@ -230,6 +232,7 @@ Partial Public Class FmMain
             Me.CmClientHeight.Items.Add(Ob.Fields(1).Value)
             Ob.MoveNext()
         End While
+        Ob.Close()
         Staffs.PopulateCombo(Me.CmClientTrainer, False, True)
     End Sub
 
@@ -255,7 +258,7 @@ Partial Public Class FmMain
                     ch.Checked = False
                 Case "ComboBox"
                     cm = CType(Ctl, ComboBox)
-                    cm.SelectedItem = ""
+                    cm.SelectedIndex = -1
                 Case "TextBox"
                     Ctl.Text = ""
                 Case "PictureBox"
@@ -376,7 +379,7 @@ Partial Public Class FmMain
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             ' Single quotes are doubled so the typed text stays inside the SQL string literal.
             SQL = SQL & ", 'P', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Now & "')"
+            SQL = SQL & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientPhone(Me)
         End If
@@ -456,7 +459,7 @@ Partial Public Class FmMain
             SQL = SQL & "Value2, CreateDate) "
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             SQL = SQL & ", 'E', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Now & "')"
+            SQL = SQL & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientEmail(Me)
         End If
@@ -532,7 +535,7 @@ Partial Public Class FmMain
             SQL = SQL & "Value2, Value3, CreateDate) "
             SQL = SQL & "Values (" & CStr(Client.ClientId) & ", " & CStr(ListId)
             SQL = SQL & ", 'D', '" & Replace(FM.Val1, "'", "''") & "', '" & Replace(FM.Val2, "'", "''")
-            SQL = SQL & "', '" & Replace(FM.Val3, "'", "''") & "', '" & Now & "')"
+            SQL = SQL & "', '" & Replace(FM.Val3, "'", "''") & "', '" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
             DC.Execute(SQL)
             Client.PopulateClientDoctor(Me)
         End If

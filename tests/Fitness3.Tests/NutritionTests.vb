@@ -42,6 +42,27 @@ Public Class NutritionTests
         Assert.Empty(D.Said)
     End Sub
 
+    ' A weekly rate below zero is a gain, and the recommendation keeps it as one.
+    <Fact>
+    Public Sub WeeklyGainKeepsItsSign()
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(4)
+        Application.DoEvents()
+        FMain.RBActivityModerate.Checked = True
+        FMain.RBLoseAmount.Checked = True
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim A As FmAddWeight = X
+                                 A.EnWeight.Text = "150"
+                                 A.EnTarget.Text = "160"
+                                 A.CmWeight.SelectedIndex = 0
+                                 A.PBOk.PerformClick()
+                             End Sub))
+        FMain.PBAddWeight.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        FMain.EnTargetWeight.Value = -1
+        Assert.Equal(-1D, FMain.EnTargetWeight.Value)
+        Assert.Equal("On this plan the Client will gain:", FMain.LClientLose.Text)
+    End Sub
+
     ' A diet history with two foods and a recipe on its first day and a food on an added day is
     ' saved and reopened with its days, meals and totals (the client's targets from the default
     ' group); a template made in Add/Edit Meal Plans is selected for the client on the Meal Plan tab.
@@ -119,6 +140,23 @@ Public Class NutritionTests
         Assert.Empty(D.Said)
     End Sub
 
+    ' A deleted template plan takes its notes with it.
+    <Fact>
+    Public Sub DeletedPlanLeavesNoNotes()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, ModuleCode) Values (1, 'U', 0, 'Milk Day', 0)")
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'U', 0, 1, 'B', 'Drink it cold')")
+        D.Drive.Enqueue(D.Safe(Sub(L As Form)
+                                 Dim P As FmPlanList = L
+                                 P.LBPlans.SelectedItem = "Milk Day"
+                                 P.PBDelete.PerformClick()
+                                 P.Close()
+                             End Sub))
+        FMain.ABMealPlans.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Empty(DBTable("Select * from Plan where PlanId = 1 and PlanCode = 'U'").Rows)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanId = 1 and PlanCode = 'U'").Rows)
+    End Sub
+
     ' A food's nutrients show for its first unit as it opens, and an edit is saved per 100 g.
     <Fact>
     Public Sub FoodNutrientsAreEditedAndSaved()
@@ -158,6 +196,24 @@ Public Class NutritionTests
         Assert.Equal(2000.0, CDbl(DBTable("Select Plus from NutParams where ClientId = 0 and Id = 1 and NutId = 307").Rows(0)(0)))
     End Sub
 
+    ' A target given to a listed nutrient that had none in the group is saved.
+    <Fact>
+    Public Sub NutritionDefaultsSaveANewTarget()
+        DBExecute("Delete from NutParams where ClientId = 0 and Id = 1 and NutId = 291")
+        ' Yes to saving; No when a failed save leaves the window to be closed again.
+        D.Buttons.Enqueue(0) : D.Buttons.Enqueue(1)
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim N As FmNutParams = X
+                                 N.GRNut.Rows(0).Cells("Plus").Value = 38
+                                 N.GRNut.Rows(0).Update()
+                                 N.PBOk.PerformClick()
+                                 If N.Visible Then N.Dispose()
+                             End Sub))
+        FMain.ABNutDefaults.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal(38.0, CDbl(DBTable("Select Plus from NutParams where ClientId = 0 and Id = 1 and NutId = 291").Rows(0)(0)))
+    End Sub
+
     ' The custom activity level opens, takes two days of hours and becomes the client's level.
     <Fact>
     Public Sub CustomActivityLevelIsSaved()
@@ -194,5 +250,48 @@ Public Class NutritionTests
         If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal(1, Goals)
         Assert.Empty(D.Said)
+    End Sub
+
+    ' A goal whose test is named with an apostrophe keeps both tests, in the new order, when they
+    ' are reordered.
+    <Fact>
+    Public Sub GoalTestsNamedWithAnApostropheAreReordered()
+        DBExecute("Insert into Goals (GoalId, GoalCode, Description, Deleted, [Module]) Values (1, 'U', 'Lose weight', False, 0)")
+        DBExecute("Insert into Tests (TestId, TestCode, Description, [Module]) Values (1, 'U', 'Step Test', 0), (2, 'U', 'Sit ''n Reach', 0)")
+        DBExecute("Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values (1, 'U', 1, 'U', 0), (1, 'U', 2, 'U', 1)")
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim G As FmGoals = X
+                                 G.TRGoals.ActiveNode = G.TRGoals.Nodes(0)
+                                 G.LBTests.SelectedIndex = 1
+                                 G.PBUpTest.PerformClick()
+                                 G.Close()
+                             End Sub))
+        FMain.ABGoals.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({2, 1}, DBTable("Select TestId from GoalTests where GoalId = 1 order by TestOrder").Rows.Cast(Of DataRow).Select(Function(R) CInt(R(0))).ToArray())
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' Of two foods of one name from different databases, the one selected in the food list is the
+    ' one deleted.
+    <Fact>
+    Public Sub TheSelectedOfTwoLikeNamedFoodsIsDeleted()
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'E', 100, 'Apple', '', 'Apple', 1, 1, False), (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False)")
+        Dim Chosen As String = Nothing
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim L As FmFoodList = X
+                                 L.PBSearch.PerformClick()
+                                 L.LBFoods.SelectedIndex = 1
+                                 Dim Found As CADORecordset = GetType(FmFoodList).GetField("DsFoods", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(L)
+                                 Chosen = CStr(Found.DataTable.Rows(1)("FoodCode"))
+                                 L.PBDeleteFood.PerformClick()
+                                 L.PBOk.PerformClick()
+                             End Sub))
+        FMain.ABFoods.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({"If you delete this food you will not be able to restore it. Are you sure you want to delete the food?"}, D.Said)
+        Dim Left As DataTable = DBTable("Select FoodCode from Food where Description = 'Apple'")
+        Assert.Equal(1, Left.Rows.Count)
+        Assert.NotEqual(Chosen, CStr(Left.Rows(0)(0)))
     End Sub
 End Class
