@@ -111,7 +111,6 @@ Public Class FmUpgrade
     ''' </summary>
     Private Sub ReplaceTable(ByVal T As String, ByVal SPath As String)
         Dim DBCmd As New CADOCommand(DBTarget)
-        Dim RS As New CADORecordset
         Dim SCmd As String = "Delete From " & T
         Dim Cmd As OleDbCommand
 
