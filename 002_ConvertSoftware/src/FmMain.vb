@@ -24,7 +24,7 @@ Public Class FmMain
     ByVal wEventID As Long, _
     ByVal uFlags As Long, _
     ByVal dwitem1 As Long, _
-    ByVal deitem2 As Long) As Long
+    ByVal dwitem2 As Long) As Long
         Return 0
     End Function
 
