@@ -327,10 +327,10 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleProNetworkDirectoryVariable];
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleProNetworkDirectoryVariable];
                 // The token is expanded only in the value handed back. A value read here and then
                 // assigned back through the setter stores the expanded path in place of the token.
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     // This uses the same x86-first choice as LayoutDirectory. On a system with no
                     // separate x86 folder, the plain ProgramFiles path is used.
@@ -340,17 +340,17 @@ namespace QuasaTo
                         // "[ProgramFilesFolder]App" becomes the x86 Program Files path, then "\",
                         // then "App". A value that already has "\" after the token gets a doubled
                         // separator.
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
 
                 }
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -367,22 +367,22 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleExpertNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleExpertNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
             }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -399,22 +399,22 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAExerciseNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAExerciseNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
             }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -431,23 +431,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerPlusNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerPlusNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -464,23 +464,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerFocusNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerFocusNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -497,23 +497,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerProNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerProNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -530,23 +530,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerNMNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerNMNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -563,23 +563,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerFMNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerFMNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                     }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -596,23 +596,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerDesktopNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerDesktopNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -629,16 +629,16 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAAssessmentNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAAssessmentNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
 
@@ -646,7 +646,7 @@ namespace QuasaTo
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -663,16 +663,16 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRANutritionNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRANutritionNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
 
@@ -680,7 +680,7 @@ namespace QuasaTo
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -697,23 +697,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRABothNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRABothNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -730,23 +730,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAOfficeNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAOfficeNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                     }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -763,23 +763,23 @@ namespace QuasaTo
                     return null;
                 }
 
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleManageNetworkDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleManageNetworkDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -798,16 +798,16 @@ namespace QuasaTo
                     return null;
                 }
 
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleProInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleProInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
             
 
@@ -816,7 +816,7 @@ namespace QuasaTo
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -833,23 +833,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleExpertInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleExpertInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -865,23 +865,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAExerciseInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAExerciseInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -897,23 +897,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerPlusInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerPlusInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -929,23 +929,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerFocusInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerFocusInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -961,23 +961,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerProInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerProInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -993,23 +993,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerNMInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerNMInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1025,22 +1025,22 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerFMInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerFMInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                     }
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1056,23 +1056,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                String proDir = this.Engine.StringVariables[WizardModel.BurnBundleMakerDesktopInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                String folder = this.Engine.StringVariables[WizardModel.BurnBundleMakerDesktopInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1088,23 +1088,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAAssessmentInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAAssessmentInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1120,23 +1120,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRANutritionInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRANutritionInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                     }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1152,23 +1152,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRABothInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRABothInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1184,23 +1184,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAOfficeInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleOBVETRAOfficeInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1216,23 +1216,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleManageInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleManageInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1248,23 +1248,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleErgoProInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleErgoProInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
@@ -1284,23 +1284,23 @@ namespace QuasaTo
                 {
                     return null;
                 }
-                string proDir = this.Engine.StringVariables[WizardModel.BurnBundleAllInstallDirectoryVariable];
-                if (proDir.Contains("[ProgramFilesFolder]"))
+                string folder = this.Engine.StringVariables[WizardModel.BurnBundleAllInstallDirectoryVariable];
+                if (folder.Contains("[ProgramFilesFolder]"))
                 {
                     if (Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86).Length > 0)
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + @"\");
                     }
                     else
                     {
-                        proDir = proDir.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
+                        folder = folder.Replace("[ProgramFilesFolder]", Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + @"\");
                 }
 
                 }
 
 
 
-                return proDir;
+                return folder;
             }
 
             set
