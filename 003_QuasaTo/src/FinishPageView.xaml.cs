@@ -25,13 +25,13 @@ namespace QuasaTo
 		    // Load the logo
 		    using (Stream stream = Assembly.GetExecutingAssembly().GetManifestResourceStream("QuasaTo.Assets.LogoSide.png"))
 		    {
-		        var temp = new BitmapImage();
-		        temp.BeginInit();
-		        temp.StreamSource = stream;
+		        var logo = new BitmapImage();
+		        logo.BeginInit();
+		        logo.StreamSource = stream;
 		        // Set to OnLoad so that we can close the stream below
-		        temp.CacheOption = BitmapCacheOption.OnLoad;
-		        temp.EndInit();
-		        this.LogoSide.Source = temp;
+		        logo.CacheOption = BitmapCacheOption.OnLoad;
+		        logo.EndInit();
+		        this.LogoSide.Source = logo;
 		    }
 		}
 	}
