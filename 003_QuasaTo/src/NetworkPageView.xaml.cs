@@ -25,7 +25,7 @@ namespace QuasaTo
         private void BrowseDirectory_Click(Object o, EventArgs e)
         {
             OpenFileDialog openFileDialog = new OpenFileDialog();
-            NetworkPageViewModel myModel = (NetworkPageViewModel)this.DataContext;
+            NetworkPageViewModel viewModel = (NetworkPageViewModel)this.DataContext;
 
             // The dialog will not return OK until the named file actually exists, so the path it
             // gives back always ends in the database file name.
@@ -34,13 +34,13 @@ namespace QuasaTo
             openFileDialog.DefaultExt = ".mdb";
             // Seeds the dialog with the last chosen folder, so reopening it starts near the
             // previous choice.
-            openFileDialog.FileName = myModel.NetworkFolder;
+            openFileDialog.FileName = viewModel.NetworkFolder;
             openFileDialog.Filter = "Database File expro4.mdb|expro4.mdb";
             openFileDialog.Title = "Select the folder that contains the expro4.mdb file on the server.";
             if (openFileDialog.ShowDialog() == DialogResult.OK)
             {
                 // Strip the expro4.mdb portion off the end of it
-                myModel.NetworkFolder = openFileDialog.FileName.Substring(0, openFileDialog.FileName.Length - 11);
+                viewModel.NetworkFolder = openFileDialog.FileName.Substring(0, openFileDialog.FileName.Length - 11);
             }
         }
 
