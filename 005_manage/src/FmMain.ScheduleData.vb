@@ -453,23 +453,23 @@ Partial Public Class FmMain
     '
     Private Function GetRecurrenceEditType() As Int16
         Using fmgbox As New FmMsgBox
-        fmgbox.Button1 = "Single Occurance"
-        fmgbox.Button2 = "All Occurances"
-        fmgbox.Button3 = "Cancel"
-        fmgbox.Title = "Edit Occurances?"
-        fmgbox.Question = "Do you want to edit just this occurance or all future occurances of this event?"
-        fmgbox.ShowDialog(Me)
-        ' The result is matched on the button caption, so each caption must stay distinct from the
-        ' other two.
-        If fmgbox.Result = fmgbox.Button1 Then
-            ' The return values are 2 for a single occurrence, 1 for all occurrences, and -1 for
-            ' Cancel or for closing the box any other way.
-            Return 2
-        ElseIf fmgbox.Result = fmgbox.Button2 Then
-            Return 1
-        Else
-            Return -1
-        End If
+            fmgbox.Button1 = "Single Occurance"
+            fmgbox.Button2 = "All Occurances"
+            fmgbox.Button3 = "Cancel"
+            fmgbox.Title = "Edit Occurances?"
+            fmgbox.Question = "Do you want to edit just this occurance or all future occurances of this event?"
+            fmgbox.ShowDialog(Me)
+            ' The result is matched on the button caption, so each caption must stay distinct from the
+            ' other two.
+            If fmgbox.Result = fmgbox.Button1 Then
+                ' The return values are 2 for a single occurrence, 1 for all occurrences, and -1 for
+                ' Cancel or for closing the box any other way.
+                Return 2
+            ElseIf fmgbox.Result = fmgbox.Button2 Then
+                Return 1
+            Else
+                Return -1
+            End If
         End Using
     End Function
 
