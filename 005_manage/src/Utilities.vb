@@ -17,7 +17,7 @@ Friend Class Utilities
 
 #Region "Scheduler Appointments related methods"
 
-    ' #477 Cultural Independence
+    ' Cultural Independence
     '
     '   This was hard coded to always use a 24 hour clock with a string format of "HH:mm:ss".
     '   There are two problems with this.  First, cultures that use a twelve hour clock format
@@ -106,8 +106,6 @@ Friend Class Utilities
     ''' </summary>
     Friend Shared Function FormatTimeSpan(ByVal timeSpan As TimeSpan, _
                                           ByVal encloseInParentheses As Boolean) As String
-
-        '#596 Add support for "months", "weeks", "year" in Schedule editor control display.
 
         Dim minutes = timeSpan.TotalMinutes
         ' The larger units use absolute values, so a negative span of two hours formats as "2
@@ -216,8 +214,6 @@ Friend Class Utilities
             Return False
         End If
 
-        ' #596 Add support for "months", "weeks", "year" in Schedule editor control display.
-
         If (value.IndexOf("minute") > -1) Or _
             (value.IndexOf("hour") > -1) Or _
             (value.IndexOf("day") > -1) Or _
@@ -254,7 +250,6 @@ Friend Class Utilities
                 v = v.Replace("month", String.Empty)
                 isMonths = True
 
-                ' #596 Add support for "months", "weeks", "year" in Schedule editor control display.
             ElseIf value.IndexOf("year") > -1 Then
                 v = v.Replace("year", String.Empty)
                 isYears = True
@@ -282,7 +277,6 @@ Friend Class Utilities
                 ElseIf isDays Then
                     timeSpan = System.TimeSpan.FromDays(val)
 
-                    ' #596 Add support for "months", "weeks", "year" in Schedule editor control display.
                 ElseIf isWeeks Then
                     timeSpan = System.TimeSpan.FromDays(val * 7)
 
