@@ -800,9 +800,9 @@ Public Class CClient
                         Try
                             ' Statuses 2, 4 and 5 do not use a session. Status 4 is also the one
                             ' SetFee charges a cancellation fee for.
-                            If appt.ItemId = ItemId And appt.AppointmentStatus(ClientId) <> 2 And _
-                            appt.AppointmentStatus(ClientId) <> 4 And _
-                            appt.AppointmentStatus(ClientId) <> 5 Then
+                            If appt.ItemId = ItemId And appt.AppointmentStatus(ClientId) <> FAppointmentStatusEnum.UNSCHEDULED And _
+                            appt.AppointmentStatus(ClientId) <> FAppointmentStatusEnum.CLIENTCANCELED And _
+                            appt.AppointmentStatus(ClientId) <> FAppointmentStatusEnum.NOSHOW Then
                                 UsedCount -= 1
                             End If
                         Catch ex As Exception
