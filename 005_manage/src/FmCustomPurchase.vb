@@ -21,15 +21,15 @@ Public Class FmCustomPurchase
             PurchaseId = Rs.Fields(0).Value + 1
         End If
         Rs.Close()
-        Dim Date1 As Double
-        Date1 = EnPrice.Value
+        Dim Price As Double
+        Price = EnPrice.Value
         If (Credit = True) Then
-            Date1 = Date1 * (-1)
+            Price = Price * (-1)
         End If
         SQL = "Insert into Purchases (PurchaseId, ClientId, ItemId, PriceId, InvoiceId, [DateTime], "
         SQL += "Description, Price, Quantity, Tax) Values (" & PurchaseId.ToString & ", "
         SQL += ClientId.ToString & ", -1, -1, null, " & Format(Date.Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
-        SQL += ", '" & EnDescription.Text & "', " & Date1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", 1, 0)"
+        SQL += ", '" & EnDescription.Text & "', " & Price.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", 1, 0)"
         DC.Execute(SQL)
         Me.Close()
     End Sub
