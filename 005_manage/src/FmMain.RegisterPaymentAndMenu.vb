@@ -4,7 +4,7 @@ Partial Public Class FmMain
     Private Sub PBRegComplete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PBRegComplete.Click
         Dim Rpt As CReport = New CReport
         Dim InvoiceId As Long
-        Dim CheckNumber As Long
+        Dim PaymentId As Long
         Dim Cmd As String
         Dim PmtCode As String
         Dim Received As CADORecordset = New CADORecordset
@@ -58,16 +58,16 @@ Partial Public Class FmMain
             Cmd = "Select Max(PaymentId) from Payments where ClientId = " & CStr(ClientReg.ClientId)
             Received.Open(Cmd, DB)
             If Received.EOF OrElse IsDBNull(Received.Fields(0).Value) Then
-                CheckNumber = 1
+                PaymentId = 1
             Else
-                CheckNumber = Received.Fields(0).Value + 1
+                PaymentId = Received.Fields(0).Value + 1
             End If
             Received.Close()
             ' The stored amount is RegTotal, not the tendered sum. The date is written as a
             ' #MM/dd/yyyy# literal, and quotes in the check text are doubled.
             Cmd = "Insert into Payments (PaymentId, ClientId, Amount, " & _
                   "PaymentCode, PaymentDate, " & _
-                  "CheckNumber) Values (" & CheckNumber.ToString & ", " & _
+                  "CheckNumber) Values (" & PaymentId.ToString & ", " & _
                   ClientReg.ClientId.ToString & ", " & _
                   RegTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & _
                   PmtCode & "', " & _
@@ -92,7 +92,7 @@ Partial Public Class FmMain
                 DC.Execute(Cmd)
                 Cmd = "Update Purchases Set InvoiceId = null where InvoiceId = " & CStr(InvoiceId)
                 DC.Execute(Cmd)
-                Cmd = "Delete from Payments where PaymentId = " & CheckNumber.ToString & _
+                Cmd = "Delete from Payments where PaymentId = " & PaymentId.ToString & _
                          " and ClientId = "
                 Cmd = Cmd & ClientReg.ClientId.ToString
                 DC.Execute(Cmd)
