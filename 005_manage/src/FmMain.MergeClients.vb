@@ -8,7 +8,7 @@ Partial Public Class FmMain
     Private Sub PBMerge_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PBMerge.Click
         Dim RS As New CADORecordset, S As String
         Dim KeptClientId As Long, RemovedClientId As Long
-        Dim INewClientId As Long
+        Dim NewId As Long
         Dim RS2 As New CADORecordset
         S = InputBox("Enter the ClientId for the Target Client (the one you want to keep):", Security.Title)
         ' A non-numeric entry exits before any table is changed.
@@ -40,13 +40,13 @@ Partial Public Class FmMain
             S += RS.Fields("TestCode").value & "' and ClientId = " & KeptClientId.ToString
             RS2.Open(S, DB)
             If RS2.EOF OrElse IsDBNull(RS2.Fields(0).Value) Then
-                INewClientId = 0
+                NewId = 0
             Else
-                INewClientId = RS2.Fields(0).Value + 1
+                NewId = RS2.Fields(0).Value + 1
             End If
             S = "Insert Into ClientTests (TestId, TestCode, ClientId, [Key], [CreateDate], [Value], Value2, [Notes], [Goal], "
             S += "Goal2, TestDirectionUp, TestUnitsCode) Values (" & RS.Fields("TestId").valuetype & ","
-            S += RS.Fields("TestCode").ValueType & ", " & KeptClientId.ToString & ", " & INewClientId.ToString
+            S += RS.Fields("TestCode").ValueType & ", " & KeptClientId.ToString & ", " & NewId.ToString
             S += ", " & RS.Fields("CreateDate").ValueType & ", " & RS.Fields("Value").ValueType & ", "
             S += RS.Fields("Value2").ValueType & ", " & RS.Fields("Notes").ValueType & ", "
             S += RS.Fields("Goal").ValueType & ", " & RS.Fields("Goal2").ValueType & ", "
@@ -67,12 +67,12 @@ Partial Public Class FmMain
             S = "Select Max(PaymentId) from Payments where ClientId = " & KeptClientId.ToString
             RS2.Open(S, DB)
             If RS2.EOF OrElse IsDBNull(RS2.Fields(0).Value) Then
-                INewClientId = 0
+                NewId = 0
             Else
-                INewClientId = RS2.Fields(0).Value + 1
+                NewId = RS2.Fields(0).Value + 1
             End If
             S = "Insert into Payments (PaymentId, ClientId, [Amount], PaymentCode, CheckNumber, PaymentDate) Values ("
-            S += INewClientId.ToString & ", " & KeptClientId.ToString & ", " & RS.Fields("Amount").ValueType & ", "
+            S += NewId.ToString & ", " & KeptClientId.ToString & ", " & RS.Fields("Amount").ValueType & ", "
             S += RS.Fields("PaymentCode").valuetype & ", " & RS.Fields("CheckNumber").valuetype & ", "
             S += RS.Fields("PaymentDate").valueType & ")"
             DC.Execute(S)
@@ -89,12 +89,12 @@ Partial Public Class FmMain
             S = "Select Max(PurchaseId) from Purchases where ClientId = " & KeptClientId.ToString
             RS2.Open(S, DB)
             If RS2.EOF OrElse IsDBNull(RS2.Fields(0).Value) Then
-                INewClientId = 0
+                NewId = 0
             Else
-                INewClientId = RS2.Fields(0).Value + 1
+                NewId = RS2.Fields(0).Value + 1
             End If
             S = "Insert into Purchases (PurchaseId, ClientId, ItemId, PriceId, InvoiceId, [DateTime], [Description], [Price], "
-            S += "[Quantity], Tax, MembershipDate) Values (" & INewClientId.ToString & ", " & KeptClientId.ToString & ", "
+            S += "[Quantity], Tax, MembershipDate) Values (" & NewId.ToString & ", " & KeptClientId.ToString & ", "
             S += RS.Fields("ItemId").valuetype & ", " & RS.Fields("PriceId").ValueType & ", "
             S += RS.Fields("InvoiceId").ValueType & ", " & RS.Fields("DateTime").ValueType & ", "
             S += RS.Fields("Description").ValueType & ", " & RS.Fields("Price").valueType & ", "
