@@ -263,17 +263,17 @@ Public Class CExercises
         ' committed whole. The audit entry follows only after the commit.
         Dim tr As OleDb.OleDbTransaction = DB.BeginTransaction
         Try
-        SQLS = "Insert into History (First_Name, Last_Name, Practitioner_Name, History_Key, [Date], [Language], "
-        SQLS = SQLS & "ChartComment, GridStart, GridDays, Office_Code, ClientId) Values (' ', '" & DBQuote(CName)
-        SQLS = SQLS & "', '" & DBQuote(PName) & "', " & HistoryKey.ToString
-        SQLS = SQLS & ", '" & CStr(Now) & "', 0, ' ', '" & CStr(Now)
-        SQLS = SQLS & "', 14, 'MASTER', " & CId.ToString & ") "
-        DC.Execute(SQLS, tr)
-        ' Groups are saved under the same HistoryKey in U, M, D order.
-        If PU IsNot Nothing Then PU.Save(HistoryKey, tr)
-        If PM IsNot Nothing Then PM.Save(HistoryKey, tr)
-        If PD IsNot Nothing Then PD.Save(HistoryKey, tr)
-        tr.Commit()
+            SQLS = "Insert into History (First_Name, Last_Name, Practitioner_Name, History_Key, [Date], [Language], "
+            SQLS = SQLS & "ChartComment, GridStart, GridDays, Office_Code, ClientId) Values (' ', '" & DBQuote(CName)
+            SQLS = SQLS & "', '" & DBQuote(PName) & "', " & HistoryKey.ToString
+            SQLS = SQLS & ", '" & CStr(Now) & "', 0, ' ', '" & CStr(Now)
+            SQLS = SQLS & "', 14, 'MASTER', " & CId.ToString & ") "
+            DC.Execute(SQLS, tr)
+            ' Groups are saved under the same HistoryKey in U, M, D order.
+            If PU IsNot Nothing Then PU.Save(HistoryKey, tr)
+            If PM IsNot Nothing Then PM.Save(HistoryKey, tr)
+            If PD IsNot Nothing Then PD.Save(HistoryKey, tr)
+            tr.Commit()
         Catch
             tr.Rollback()
             Throw

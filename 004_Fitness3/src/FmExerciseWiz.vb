@@ -241,71 +241,71 @@ Friend Class FmExerciseWiz
         Dim T As OleDb.OleDbTransaction
         T = DB.BeginTransaction()
         Try
-        DC.Execute(SQL, T)
+            DC.Execute(SQL, T)
 
 
-        SQL = "Insert Into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, "
-        SQL = SQL & "Exercise_Text, Sets, Repetitions, "
-        SQL = SQL & "Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, "
-        SQL = SQL & "Hold, Hold_Code, Rate, Rate2, Rate_Code, "
-        SQL = SQL & "Update_Date, Repetitions_Flag) VALUES ("
-        SQL = SQL & Record.ToString & ", '" & OfficeCode & "', 0, '<No Text>', "
-        SQL = SQL & EnSets.Value.ToString & ", " & EnRepetitions.Value.ToString & ", "
-        DsRep.MoveFirst()
-        Do While CmRepetitions.SelectedItem <> DsRep.Fields("Description").Value
-            DsRep.MoveNext()
-        Loop
-        SQL = SQL & DsRep.Fields("Code").Value & ", "
-        DsTimes.MoveFirst()
-        Do While CmTimes.SelectedItem <> DsTimes.Fields("Description").Value
-            DsTimes.MoveNext()
-        Loop
-        SQL = SQL & DsTimes.Fields("Code").Value & ", "
-        If CBUse.Checked = False Then
-            SQL = SQL & "0, 0, "
-        Else
-            DsWeight.MoveFirst()
-            Do While CmWeight.SelectedItem <> DsWeight.Fields("Description").Value
-                DsWeight.MoveNext()
+            SQL = "Insert Into Exercise_Text (Exercise_Counter, Exercise_Code, Language_Code, "
+            SQL = SQL & "Exercise_Text, Sets, Repetitions, "
+            SQL = SQL & "Repetition_Code, Times_Code, Weight, Weight_Code, Rest, Rest_Code, "
+            SQL = SQL & "Hold, Hold_Code, Rate, Rate2, Rate_Code, "
+            SQL = SQL & "Update_Date, Repetitions_Flag) VALUES ("
+            SQL = SQL & Record.ToString & ", '" & OfficeCode & "', 0, '<No Text>', "
+            SQL = SQL & EnSets.Value.ToString & ", " & EnRepetitions.Value.ToString & ", "
+            DsRep.MoveFirst()
+            Do While CmRepetitions.SelectedItem <> DsRep.Fields("Description").Value
+                DsRep.MoveNext()
             Loop
-            SQL = SQL & Str(Val(EnUse.Text)) & ", " & DsWeight.Fields("Code").Value & ", "
-        End If
-        If CBRest.Checked = False Then
-            SQL = SQL & "0, 0, "
-        Else
-            DsTime.MoveFirst()
-            Do While CmRest.SelectedItem <> DsTime.Fields("Description").Value
-                DsTime.MoveNext()
+            SQL = SQL & DsRep.Fields("Code").Value & ", "
+            DsTimes.MoveFirst()
+            Do While CmTimes.SelectedItem <> DsTimes.Fields("Description").Value
+                DsTimes.MoveNext()
             Loop
-            SQL = SQL & EnRest.Text & ", " & DsTime.Fields("Code").Value & ", "
-        End If
-        If CBHold.Checked = False Then
-            SQL = SQL & "0, 0, "
-        Else
-            DsTime.MoveFirst()
-            Do While CmHold.SelectedItem <> DsTime.Fields("Description").Value
-                DsTime.MoveNext()
-            Loop
-            SQL = SQL & EnHold.Text & ", " & DsTime.Fields("Code").Value & ", "
-        End If
-        If CBRate.Checked = False Then
-            SQL = SQL & "0, 0, 0, "
-        Else
-            SQL = SQL & EnRate1.Value.ToString & ", " & EnRate2.Value.ToString & ", "
-            DsTime.MoveFirst()
-            Do While CmRate.SelectedItem <> DsTime.Fields("Description").Value
-                DsTime.MoveNext()
-            Loop
-            SQL = SQL & CStr(DsTime.Fields("Code").Value) & ", "
-        End If
-        SQL = SQL & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
-        DC.Execute(SQL, T)
+            SQL = SQL & DsTimes.Fields("Code").Value & ", "
+            If CBUse.Checked = False Then
+                SQL = SQL & "0, 0, "
+            Else
+                DsWeight.MoveFirst()
+                Do While CmWeight.SelectedItem <> DsWeight.Fields("Description").Value
+                    DsWeight.MoveNext()
+                Loop
+                SQL = SQL & Str(Val(EnUse.Text)) & ", " & DsWeight.Fields("Code").Value & ", "
+            End If
+            If CBRest.Checked = False Then
+                SQL = SQL & "0, 0, "
+            Else
+                DsTime.MoveFirst()
+                Do While CmRest.SelectedItem <> DsTime.Fields("Description").Value
+                    DsTime.MoveNext()
+                Loop
+                SQL = SQL & EnRest.Text & ", " & DsTime.Fields("Code").Value & ", "
+            End If
+            If CBHold.Checked = False Then
+                SQL = SQL & "0, 0, "
+            Else
+                DsTime.MoveFirst()
+                Do While CmHold.SelectedItem <> DsTime.Fields("Description").Value
+                    DsTime.MoveNext()
+                Loop
+                SQL = SQL & EnHold.Text & ", " & DsTime.Fields("Code").Value & ", "
+            End If
+            If CBRate.Checked = False Then
+                SQL = SQL & "0, 0, 0, "
+            Else
+                SQL = SQL & EnRate1.Value.ToString & ", " & EnRate2.Value.ToString & ", "
+                DsTime.MoveFirst()
+                Do While CmRate.SelectedItem <> DsTime.Fields("Description").Value
+                    DsTime.MoveNext()
+                Loop
+                SQL = SQL & CStr(DsTime.Fields("Code").Value) & ", "
+            End If
+            SQL = SQL & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "', 0)"
+            DC.Execute(SQL, T)
 
-        SQL = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
-        SQL = SQL & "Alignment, OldPicture) Values (" & Record.ToString & ", '"
-        SQL = SQL & OfficeCode & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
-        DC.Execute(SQL, T)
-        T.Commit()
+            SQL = "Insert Into Picture (Exercise_Counter, Exercise_Code, Update_Date, Picture, "
+            SQL = SQL & "Alignment, OldPicture) Values (" & Record.ToString & ", '"
+            SQL = SQL & OfficeCode & "', #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#, 'Blank', 'S', 'Blank')"
+            DC.Execute(SQL, T)
+            T.Commit()
         Catch
             T.Rollback()
             Throw

@@ -213,49 +213,49 @@ Friend Class FmGoalWiz2
         GoalTrans = DB.BeginTransaction
         Try
 
-        ' Delete the existing Goal Tests
-        If GoalId > 0 Then
-            ' An existing goal has all its tests deleted and then re-inserted, so removals and
-            ' reordering are saved the same way as additions.
-            TestQry = "Delete from GoalTests where GoalId = " & CStr(GoalId) & " and GoalCode = '"
-            TestQry = TestQry & GoalCode & "'"
-            DC.Execute(TestQry, GoalTrans)
-        Else
-            TestQry = "Select Max(GoalId) from Goals where GoalCode = '" & GoalCode & "'"
-            rsGoal.Open(TestQry, DB, GoalTrans)
-            If IsDBNull(rsGoal.Fields(0).Value) Then
-                NewGoalId = 1
+            ' Delete the existing Goal Tests
+            If GoalId > 0 Then
+                ' An existing goal has all its tests deleted and then re-inserted, so removals and
+                ' reordering are saved the same way as additions.
+                TestQry = "Delete from GoalTests where GoalId = " & CStr(GoalId) & " and GoalCode = '"
+                TestQry = TestQry & GoalCode & "'"
+                DC.Execute(TestQry, GoalTrans)
             Else
-                ' New ids are numbered per GoalCode. For example, a highest GoalId of 7 gives 8.
-                ' With no goals for the code, Max returns NULL and the first id is 1. The query
-                ' runs inside the transaction.
-                NewGoalId = rsGoal.Fields(0).Value + 1
+                TestQry = "Select Max(GoalId) from Goals where GoalCode = '" & GoalCode & "'"
+                rsGoal.Open(TestQry, DB, GoalTrans)
+                If IsDBNull(rsGoal.Fields(0).Value) Then
+                    NewGoalId = 1
+                Else
+                    ' New ids are numbered per GoalCode. For example, a highest GoalId of 7 gives 8.
+                    ' With no goals for the code, Max returns NULL and the first id is 1. The query
+                    ' runs inside the transaction.
+                    NewGoalId = rsGoal.Fields(0).Value + 1
+                End If
+                TestQry = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
+                TestQry = TestQry & "Values (" & CStr(NewGoalId) & ",'" & GoalCode & "',0,'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "','"
+                TestQry = TestQry & Replace(GoalName, "'", "''") & "', 0)"
+                DC.Execute(TestQry, GoalTrans)
+                GoalId = CStr(NewGoalId)
             End If
-            TestQry = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
-            TestQry = TestQry & "Values (" & CStr(NewGoalId) & ",'" & GoalCode & "',0,'" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "','"
-            TestQry = TestQry & Replace(GoalName, "'", "''") & "', 0)"
-            DC.Execute(TestQry, GoalTrans)
-            GoalId = CStr(NewGoalId)
-        End If
 
-        ' Insert the Goal Tests
-        For I = 0 To CShort(LBSelected.Items.Count - 1)
-            DsTests.MoveFirst()
-            ' The list box holds only descriptions, so each test row is found again by its
-            ' Description. PBRight_Click keeps descriptions unique in the list.
-            DsTests.FindandMove("Description = '" & Replace(LBSelected.Items(I).ToString, "'", "''") & "'")
-            TestQry = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values ("
-            TestQry = TestQry & IIf(GoalId = 0, NewGoalId, GoalId) & ",'" & GoalCode & "',"
-            TestQry = TestQry & DsTests.Fields("TestId").Value & ",'"
-            TestQry = TestQry & DsTests.Fields("TestCode").Value & "', "
-            ' TestOrder is the 0-based list position. GetGoalTests sorts by it to restore the same
-            ' order.
-            TestQry = TestQry & CStr(I) & ")"
-            DC.Execute(TestQry, GoalTrans)
-        Next
+            ' Insert the Goal Tests
+            For I = 0 To CShort(LBSelected.Items.Count - 1)
+                DsTests.MoveFirst()
+                ' The list box holds only descriptions, so each test row is found again by its
+                ' Description. PBRight_Click keeps descriptions unique in the list.
+                DsTests.FindandMove("Description = '" & Replace(LBSelected.Items(I).ToString, "'", "''") & "'")
+                TestQry = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values ("
+                TestQry = TestQry & IIf(GoalId = 0, NewGoalId, GoalId) & ",'" & GoalCode & "',"
+                TestQry = TestQry & DsTests.Fields("TestId").Value & ",'"
+                TestQry = TestQry & DsTests.Fields("TestCode").Value & "', "
+                ' TestOrder is the 0-based list position. GetGoalTests sorts by it to restore the same
+                ' order.
+                TestQry = TestQry & CStr(I) & ")"
+                DC.Execute(TestQry, GoalTrans)
+            Next
 
-        ' Commit
-        GoalTrans.Commit()
+            ' Commit
+            GoalTrans.Commit()
         Catch
             GoalTrans.Rollback()
             Throw

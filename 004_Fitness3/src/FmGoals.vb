@@ -160,24 +160,24 @@ Friend Class FmGoals
         DBTran = DB.BeginTransaction()
 
         Try
-        sExec = "Delete from GoalTests where GoalId = " & GoalId.ToString
-        sExec = sExec & " and GoalCode = '" & GoalCode & "'"
-        DC.Execute(sExec, DBTran)
-        For iCount = 0 To LBTests.Items.Count - 1
-            ' This rewinds the recordset so each lookup starts from the first row.
-            DsTests.MoveFirst()
-            ' Each test is matched back to its TestId and TestCode by Description. This depends on
-            ' DsTests still holding the active goal's tests and on descriptions being distinct
-            ' within that goal.
-            DsTests.FindandMove("Description = '" & Replace(CStr(LBTests.Items.Item(iCount)), "'", "''") & "'")
-            sExec = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) "
-            sExec = sExec & "Values (" & GoalId.ToString & ", '" & GoalCode
-            sExec = sExec & "', " & DsTests.Fields("TestId").Value
-            sExec = sExec & ", '" & DsTests.Fields("TestCode").Value
-            sExec = sExec & "', " & iCount & ")"
+            sExec = "Delete from GoalTests where GoalId = " & GoalId.ToString
+            sExec = sExec & " and GoalCode = '" & GoalCode & "'"
             DC.Execute(sExec, DBTran)
-        Next
-        DBTran.Commit()
+            For iCount = 0 To LBTests.Items.Count - 1
+                ' This rewinds the recordset so each lookup starts from the first row.
+                DsTests.MoveFirst()
+                ' Each test is matched back to its TestId and TestCode by Description. This depends on
+                ' DsTests still holding the active goal's tests and on descriptions being distinct
+                ' within that goal.
+                DsTests.FindandMove("Description = '" & Replace(CStr(LBTests.Items.Item(iCount)), "'", "''") & "'")
+                sExec = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) "
+                sExec = sExec & "Values (" & GoalId.ToString & ", '" & GoalCode
+                sExec = sExec & "', " & DsTests.Fields("TestId").Value
+                sExec = sExec & ", '" & DsTests.Fields("TestCode").Value
+                sExec = sExec & "', " & iCount & ")"
+                DC.Execute(sExec, DBTran)
+            Next
+            DBTran.Commit()
         Catch
             DBTran.Rollback()
             Throw

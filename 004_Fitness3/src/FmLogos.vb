@@ -44,79 +44,79 @@ Public Class FmLogos
         Dim SQL As String
 
         Try
-        With dlg
-            .Multiselect = False
-            .Title = "Please select your logo"
-            .InitialDirectory = PicPath
-            .ShowMultipage = False
-            .ShowProgressive = False
-            .ShowPreview = True
-            .ShowDeletePage = False
-            .CheckFileExists = True
-            .CheckPathExists = True
-            .Filter = New RasterOpenDialogLoadFormat() _
-             {New RasterOpenDialogLoadFormat("All Files", "*.*"), _
-              New RasterOpenDialogLoadFormat("JPEG", "*.jpg"), _
-              New RasterOpenDialogLoadFormat("Windows BMP", "*.bmp"), _
-              New RasterOpenDialogLoadFormat("LEAD", "*.cmp") _
-             }
-            If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Try
-                    ' Loads the image before asking for a name, so an unreadable file stops here
-                    ' before anything is written.
-                    image = codecs.Load(.FileName)
-                Catch exc As Exception
-                    MsgBox("Unable to load logo.", , Security.Title)
-                    Exit Sub
-                End Try
+            With dlg
+                .Multiselect = False
+                .Title = "Please select your logo"
+                .InitialDirectory = PicPath
+                .ShowMultipage = False
+                .ShowProgressive = False
+                .ShowPreview = True
+                .ShowDeletePage = False
+                .CheckFileExists = True
+                .CheckPathExists = True
+                .Filter = New RasterOpenDialogLoadFormat() _
+                 {New RasterOpenDialogLoadFormat("All Files", "*.*"), _
+                  New RasterOpenDialogLoadFormat("JPEG", "*.jpg"), _
+                  New RasterOpenDialogLoadFormat("Windows BMP", "*.bmp"), _
+                  New RasterOpenDialogLoadFormat("LEAD", "*.cmp") _
+                 }
+                If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    Try
+                        ' Loads the image before asking for a name, so an unreadable file stops here
+                        ' before anything is written.
+                        image = codecs.Load(.FileName)
+                    Catch exc As Exception
+                        MsgBox("Unable to load logo.", , Security.Title)
+                        Exit Sub
+                    End Try
 
-                LName = InputBox("Enter logo name.", Security.Title)
-                ' An empty name, or Cancel on the InputBox, stops before the database insert.
-                If LName = "" Then Exit Sub
+                    LName = InputBox("Enter logo name.", Security.Title)
+                    ' An empty name, or Cancel on the InputBox, stops before the database insert.
+                    If LName = "" Then Exit Sub
 
-                'Remove leading path from selecetd file name for the logo
-                ipos = Len(.FileName) - 1
-                ' Walks back from the last character to the last "\" or "/" to get the file name, e.g.
-                ' "C:\Pics\club.jpg" gives "club.jpg". It stops at index 0 without reading that
-                ' character.
-                Do Until .FileName.Substring(ipos, 1) = "\" Or .FileName.Substring(ipos, 1) = "/"
-                    Stz = .FileName.Substring(ipos, 1) + Stz
-                    ipos = ipos - 1
-                    If ipos = 0 Then Exit Do
-                Loop
-                ' Cuts at the first dot, so "club.jpg" becomes "club". The stored stem therefore
-                ' never holds a dot, and the preview adds ".cmp".
-                If InStr(Stz, ".") > 0 Then Stz = Stz.Substring(0, InStr(Stz, ".") - 1)
+                    'Remove leading path from selecetd file name for the logo
+                    ipos = Len(.FileName) - 1
+                    ' Walks back from the last character to the last "\" or "/" to get the file name, e.g.
+                    ' "C:\Pics\club.jpg" gives "club.jpg". It stops at index 0 without reading that
+                    ' character.
+                    Do Until .FileName.Substring(ipos, 1) = "\" Or .FileName.Substring(ipos, 1) = "/"
+                        Stz = .FileName.Substring(ipos, 1) + Stz
+                        ipos = ipos - 1
+                        If ipos = 0 Then Exit Do
+                    Loop
+                    ' Cuts at the first dot, so "club.jpg" becomes "club". The stored stem therefore
+                    ' never holds a dot, and the preview adds ".cmp".
+                    If InStr(Stz, ".") > 0 Then Stz = Stz.Substring(0, InStr(Stz, ".") - 1)
 
-                'Get next Code number
-                SQL = "Select Max(Code) from ListCode where ListCode = 30"
-                DsLogoAdd = New CADORecordset
-                DsLogoAdd.Open(SQL, DB)
-                If IsDBNull(DsLogoAdd.Fields(0).Value) Then
-                    MaxCode = 0
-                Else
-                    ' The next code is the highest existing code plus 1. An empty list starts at
-                    ' 0.
-                    MaxCode = DsLogoAdd.Fields(0).Value + 1
+                    'Get next Code number
+                    SQL = "Select Max(Code) from ListCode where ListCode = 30"
+                    DsLogoAdd = New CADORecordset
+                    DsLogoAdd.Open(SQL, DB)
+                    If IsDBNull(DsLogoAdd.Fields(0).Value) Then
+                        MaxCode = 0
+                    Else
+                        ' The next code is the highest existing code plus 1. An empty list starts at
+                        ' 0.
+                        MaxCode = DsLogoAdd.Fields(0).Value + 1
+                    End If
+                    DsLogoAdd.Close()
+
+                    'Add new logo entry to the database
+                    SQL = "Insert into ListCode (ListCode, Code, LanguageCode, Description, [Default], Locked) values ("
+                    ' Single quotes are doubled for the SQL literal. The first logo added becomes the
+                    ' default.
+                    SQL = SQL + ("30, " & MaxCode & ", 0, '" & LName.Replace("'", "''") & "|" & Stz.Replace("'", "''") & "'," & vb.IIf(LBLogos.Items.Count = 0, "True", "False") & ", False)")
+                    DC.Execute(SQL)
+
+                    'Save selected file as Central Data Logo file
+                    Try
+                        codecs.Save(image, PicPath + Stz + ".cmp", Leadtools.RasterImageFormat.Cmp, 24)
+                    Catch exc As Exception
+                        MsgBox("Unable to save logo. Error: " + exc.Message, , Security.Title)
+                    End Try
+                    RefreshLB()
                 End If
-                DsLogoAdd.Close()
-
-                'Add new logo entry to the database
-                SQL = "Insert into ListCode (ListCode, Code, LanguageCode, Description, [Default], Locked) values ("
-                ' Single quotes are doubled for the SQL literal. The first logo added becomes the
-                ' default.
-                SQL = SQL + ("30, " & MaxCode & ", 0, '" & LName.Replace("'", "''") & "|" & Stz.Replace("'", "''") & "'," & vb.IIf(LBLogos.Items.Count = 0, "True", "False") & ", False)")
-                DC.Execute(SQL)
-
-                'Save selected file as Central Data Logo file
-                Try
-                    codecs.Save(image, PicPath + Stz + ".cmp", Leadtools.RasterImageFormat.Cmp, 24)
-                Catch exc As Exception
-                    MsgBox("Unable to save logo. Error: " + exc.Message, , Security.Title)
-                End Try
-                RefreshLB()
-            End If
-        End With
+            End With
         Finally
             If image IsNot Nothing Then image.Dispose()
             dlg.Dispose()

@@ -431,44 +431,44 @@ Friend Class FmTests
         Dim Trans As OleDb.OleDbTransaction
         Trans = DB.BeginTransaction()
         Try
-        Dim SQL As String
-        Dim Ndx As Short
-        Dim Id As Short
-        If GoalId > 0 Then
-            SQL = "Update Goals Set Description = '"
-            SQL = SQL & Trim(DeQuote(EnGoal.Text)) & "' where GoalId = "
-            SQL = SQL & GoalId & " and GoalCode = '" & GoalCode & "'"
-            DC.Execute(SQL, Trans)
-            SQL = "Delete from GoalTests where GoalId = " & GoalId & " and GoalCode = '"
-            SQL = SQL & GoalCode & "'"
-            DC.Execute(SQL, Trans)
-        Else
-            SQL = "Select Max(GoalId) from Goals where GoalCode = '" & GoalCode & "'"
-            Dim Ds As New CADORecordset
-            Ds.Open(SQL, DB, Trans)
-            If IsDBNull(Ds.Fields(0).Value) Then
-                Id = 1
+            Dim SQL As String
+            Dim Ndx As Short
+            Dim Id As Short
+            If GoalId > 0 Then
+                SQL = "Update Goals Set Description = '"
+                SQL = SQL & Trim(DeQuote(EnGoal.Text)) & "' where GoalId = "
+                SQL = SQL & GoalId & " and GoalCode = '" & GoalCode & "'"
+                DC.Execute(SQL, Trans)
+                SQL = "Delete from GoalTests where GoalId = " & GoalId & " and GoalCode = '"
+                SQL = SQL & GoalCode & "'"
+                DC.Execute(SQL, Trans)
             Else
-                Id = Ds.Fields(0).Value + 1
+                SQL = "Select Max(GoalId) from Goals where GoalCode = '" & GoalCode & "'"
+                Dim Ds As New CADORecordset
+                Ds.Open(SQL, DB, Trans)
+                If IsDBNull(Ds.Fields(0).Value) Then
+                    Id = 1
+                Else
+                    Id = Ds.Fields(0).Value + 1
+                End If
+                Ds.Close()
+                SQL = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
+                SQL = SQL & "Values (" & Id & ",'" & GoalCode & "',0,#" & Format(Now(), "MM\/dd\/yyyy HH:mm:ss") & "#,'"
+                SQL = SQL & Trim(DeQuote(EnGoal.Text)) & "', 0)"
+                DC.Execute(SQL, Trans)
+                GoalId = Id
             End If
-            Ds.Close()
-            SQL = "Insert into Goals (GoalId, GoalCode, Deleted, CreateDate, Description, [Module]) "
-            SQL = SQL & "Values (" & Id & ",'" & GoalCode & "',0,#" & Format(Now(), "MM\/dd\/yyyy HH:mm:ss") & "#,'"
-            SQL = SQL & Trim(DeQuote(EnGoal.Text)) & "', 0)"
-            DC.Execute(SQL, Trans)
-            GoalId = Id
-        End If
-        For Ndx = 0 To LBSelected.Items.Count - 1
-            DsTests.MoveFirst()
-            DsTests.FindandMove("Description = '" & Replace(CStr(LBSelected.Items(Ndx)), "'", "''") & "'")
-            SQL = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values ("
-            SQL = SQL & IIf(GoalId = 0, Id, GoalId) & ",'"
-            SQL = SQL & GoalCode & "',"
-            SQL = SQL & DsTests.Fields("TestId").Value
-            SQL = SQL & ",'" & DsTests.Fields("TestCode").Value & "', " & Ndx & ")"
-            DC.Execute(SQL, Trans)
-        Next
-        Trans.Commit()
+            For Ndx = 0 To LBSelected.Items.Count - 1
+                DsTests.MoveFirst()
+                DsTests.FindandMove("Description = '" & Replace(CStr(LBSelected.Items(Ndx)), "'", "''") & "'")
+                SQL = "Insert into GoalTests (GoalId, GoalCode, TestId, TestCode, TestOrder) Values ("
+                SQL = SQL & IIf(GoalId = 0, Id, GoalId) & ",'"
+                SQL = SQL & GoalCode & "',"
+                SQL = SQL & DsTests.Fields("TestId").Value
+                SQL = SQL & ",'" & DsTests.Fields("TestCode").Value & "', " & Ndx & ")"
+                DC.Execute(SQL, Trans)
+            Next
+            Trans.Commit()
         Catch
             Trans.Rollback()
             Throw
