@@ -508,7 +508,6 @@ False_Entry:
         Dim webClient As New System.Net.WebClient
         Dim UpgVer As String
         Dim sr As IO.StreamReader
-        Dim CurVer As String
         Dim Frm As FmDownloadProgress
         Try
 
