@@ -14,7 +14,7 @@ Partial Public Class FmMain
 
         Dim strCmClientHeight As String
         Dim strCmClientGender As String
-        Dim intIdealWeight As Double
+        Dim dblIdealWeight As Double
         Dim sinClientHeight As Double
 
         ' With Option Strict Off, the text is converted implicitly, so non-numeric input throws
@@ -26,14 +26,14 @@ Partial Public Class FmMain
         CmClientGender.SelectedItem = strCmClientGender
         CmClientHeight.SelectedItem = strCmClientHeight
 
-        intIdealWeight = intCalcWeight
+        dblIdealWeight = intCalcWeight
         If GetReg("Metric", "False") = "True" Then
-            intIdealWeight = intIdealWeight * 0.453592
-            intIdealWeight = Math.Round(intIdealWeight, 1)
-            LIdealWeight.Text = "Ideal Body Weight: " & intIdealWeight & " kilos" & " plus or minus 10% (" & intIdealWeight - (intIdealWeight * 0.1) & " kilos - " & intIdealWeight + (intIdealWeight * 0.1) & " kilos)"
+            dblIdealWeight = dblIdealWeight * 0.453592
+            dblIdealWeight = Math.Round(dblIdealWeight, 1)
+            LIdealWeight.Text = "Ideal Body Weight: " & dblIdealWeight & " kilos" & " plus or minus 10% (" & dblIdealWeight - (dblIdealWeight * 0.1) & " kilos - " & dblIdealWeight + (dblIdealWeight * 0.1) & " kilos)"
         Else
             ' For example, 150 shows a range of 135 to 165.
-            LIdealWeight.Text = "Ideal Body Weight: " & intIdealWeight & " lbs" & " plus or minus 10% (" & intIdealWeight - (intIdealWeight * 0.1) & " lbs - " & intIdealWeight + (intIdealWeight * 0.1) & " lbs)"
+            LIdealWeight.Text = "Ideal Body Weight: " & dblIdealWeight & " lbs" & " plus or minus 10% (" & dblIdealWeight - (dblIdealWeight * 0.1) & " lbs - " & dblIdealWeight + (dblIdealWeight * 0.1) & " lbs)"
         End If
 
         Return True
