@@ -986,7 +986,7 @@ Public Class CReport
     End Sub
     ''' <summary>
     ''' Sets each report margin to the larger of the printer's unprintable strip and the user margin
-    ''' from the registry, all in inches. If the printer cannot be queried, all four hardware values
+    ''' from the registry, all in inches. If the printer cannot be queried, all four hardware margins
     ''' fall back to 0.25. If any registry value fails, all four user values fall back to 0.25.
     ''' </summary>
     Public Sub GetMargins(ByRef P As System.Drawing.Printing.PrinterSettings, ByRef PS As DataDynamics.ActiveReports.PageSettings)

@@ -258,8 +258,8 @@ Friend Class FmMETCalc
 		If CBActivity6.Checked Then TestTime = 6
 		For	Each Ctl In Me.Controls
 			If Not Ctl.Tag Is Nothing Then
-				' The numeric check must come first. With Option Strict Off, the next line
-				' compares a string Tag to a Short, and a non-numeric Tag would fail to convert.
+				' The numeric check must come first. The next line converts the Tag with CDbl,
+				' and a non-numeric Tag would fail to convert.
 				If Common.IsNumber(CStr(Ctl.Tag)) Then
 					If RowChecked(CDbl(Ctl.Tag)) Then
 						TestTime = CShort(Ctl.Tag)
