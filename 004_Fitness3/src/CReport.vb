@@ -946,8 +946,9 @@ Public Class CReport
     End Sub
     ''' <summary>
     ''' Returns the printable area in inches, measured from the paper's top-left corner.
-    ''' GetDeviceCaps indices 112 and 113 give the physical offsets in device pixels. Indices 8 and
-    ''' 10 give the printable width and height in pixels, and 4 and 6 the same in millimetres.
+    ''' GetDeviceCaps indices PHYSICALOFFSETX and PHYSICALOFFSETY give the physical offsets in device
+    ''' pixels. HORZRES and VERTRES give the printable width and height in pixels, and HORZSIZE and
+    ''' VERTSIZE the same in millimetres.
     ''' </summary>
     Public Sub GetHardMargins(ByVal hDC As IntPtr, ByRef Left As Single, ByRef Top As Single, ByRef Right As Single, ByRef Bottom As Single)
         ' gets the non-printable areas of the selected page.
@@ -956,19 +957,19 @@ Public Class CReport
         Dim PrintableWidth As Single
         Dim PrintableHeight As Single
 
-        PhysOffsetX = GetDeviceCaps(hDC, 112)
-        PhysOffsetY = GetDeviceCaps(hDC, 113)
+        PhysOffsetX = GetDeviceCaps(hDC, PHYSICALOFFSETX)
+        PhysOffsetY = GetDeviceCaps(hDC, PHYSICALOFFSETY)
 
-        PrintableWidth = GetDeviceCaps(hDC, 8)
-        PrintableHeight = GetDeviceCaps(hDC, 10)
+        PrintableWidth = GetDeviceCaps(hDC, HORZRES)
+        PrintableHeight = GetDeviceCaps(hDC, VERTRES)
 
         Dim X As Single
         Dim Y As Single
 
         ' Millimetres to inches. Example: 203.2 mm gives X = 8 inches. With 4800 pixels that is
         ' 600 pixels per inch, and an offset of 150 pixels gives Left = 0.25 and Right = 8.25.
-        X = GetDeviceCaps(hDC, 4) / 25.4
-        Y = GetDeviceCaps(hDC, 6) / 25.4
+        X = GetDeviceCaps(hDC, HORZSIZE) / 25.4
+        Y = GetDeviceCaps(hDC, VERTSIZE) / 25.4
 
         Dim DotsPerInchWidth As Single
         Dim DotsPerInchHeight As Single
