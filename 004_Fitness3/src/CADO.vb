@@ -13,18 +13,24 @@ Public Class CADOCommand
     ''' Replace compares case-sensitively here, so only these exact spellings are rewritten.
     ''' </summary>
     Public Function ConvertToSQL(ByVal S As String) As String
+        ' Only text outside single-quoted literals is converted.
+        Dim Parts() As String = Split(S, "'")
+        For I As Integer = 0 To UBound(Parts) Step 2
+            S = Parts(I)
 
-        S = Replace(S, "#", "'")
-        ' The "= True" forms must be replaced before bare True. Otherwise "Active = True" would
-        ' become "Active = -1" instead of "Active <> 0".
-        S = Replace(S, "= True", "<> 0")
-        S = Replace(S, "=True", "<> 0")
-        S = Replace(S, "=False", "= 0")
-        S = Replace(S, "= False", "= 0")
-        S = Replace(S, "True", "-1")
-        S = Replace(S, "False", "0")
+            S = Replace(S, "#", "'")
+            ' The "= True" forms must be replaced before bare True. Otherwise "Active = True" would
+            ' become "Active = -1" instead of "Active <> 0".
+            S = Replace(S, "= True", "<> 0")
+            S = Replace(S, "=True", "<> 0")
+            S = Replace(S, "=False", "= 0")
+            S = Replace(S, "= False", "= 0")
+            S = Replace(S, "True", "-1")
+            S = Replace(S, "False", "0")
 
-        Return S
+            Parts(I) = S
+        Next
+        Return Join(Parts, "'")
 
     End Function
 
@@ -188,26 +194,32 @@ Public Class CADORecordset
     ''' duplicate rows.
     ''' </summary>
     Public Function ConvertToSQL(ByVal S As String) As String
+        ' Only text outside single-quoted literals is converted.
+        Dim Parts() As String = Split(S, "'")
+        For I As Integer = 0 To UBound(Parts) Step 2
+            S = Parts(I)
 
-        S = Replace(S, "#", "'")
-        S = Replace(S, "= True", "<> 0")
-        S = Replace(S, "= true", "<> 0")
-        S = Replace(S, "=True", "<> 0")
-        S = Replace(S, "=true", "<> 0")
-        S = Replace(S, "=False", "= 0")
-        S = Replace(S, "=false", "= 0")
-        S = Replace(S, "= False", "= 0")
-        S = Replace(S, "= false", "= 0")
-        S = Replace(S, "True", "-1")
-        S = Replace(S, "true", "-1")
-        S = Replace(S, "False", "0")
-        S = Replace(S, "false", "0")
-        S = Replace(S, "Default ", "[Default] ")
-        S = Replace(S, "Default,", "[Default],")
-        S = Replace(S, "Union S", "Union All S")
-        S = Replace(S, "UCase", "Upper")
-        S = Replace(S, "Ucase", "Upper")
-        Return S
+            S = Replace(S, "#", "'")
+            S = Replace(S, "= True", "<> 0")
+            S = Replace(S, "= true", "<> 0")
+            S = Replace(S, "=True", "<> 0")
+            S = Replace(S, "=true", "<> 0")
+            S = Replace(S, "=False", "= 0")
+            S = Replace(S, "=false", "= 0")
+            S = Replace(S, "= False", "= 0")
+            S = Replace(S, "= false", "= 0")
+            S = Replace(S, "True", "-1")
+            S = Replace(S, "true", "-1")
+            S = Replace(S, "False", "0")
+            S = Replace(S, "false", "0")
+            S = Replace(S, "Default ", "[Default] ")
+            S = Replace(S, "Default,", "[Default],")
+            S = Replace(S, "Union S", "Union All S")
+            S = Replace(S, "UCase", "Upper")
+            S = Replace(S, "Ucase", "Upper")
+            Parts(I) = S
+        Next
+        Return Join(Parts, "'")
 
     End Function
 
