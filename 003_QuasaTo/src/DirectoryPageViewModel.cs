@@ -151,94 +151,94 @@ namespace QuasaTo
             }
             set
             {
-                // The setter walks the same order as the getter except for the leading TPTFCDApps
-                // test. For a TPTFCDApps install that also has a single-product flag, the getter
-                // shows the root while the setter writes to that product's folder.
-                if (_wizardModel.Pro6)
+                // The setter walks the same order as the getter. As the getter tests TPTFCDApps
+                // first, each product test here is skipped for that bundle, so an edit always sets
+                // the shown root and its subfolders, even when a product is already picked.
+                if (_wizardModel.Pro6 && !_wizardModel.TPTFCDApps)
                 {
                     _wizardModel.ProInstallFolder = value;
                 }
                 else
                 {
-                    if (_wizardModel.Expert6)
+                    if (_wizardModel.Expert6 && !_wizardModel.TPTFCDApps)
                     {
                         _wizardModel.ExpertInstallFolder = value;
                     }
                     else
                     {
-                        if (_wizardModel.OBVETRAExercise6)
+                        if (_wizardModel.OBVETRAExercise6 && !_wizardModel.TPTFCDApps)
                         {
                             _wizardModel.OBVETRAExerciseInstallFolder = value;
                         }
                         else
                         {
-                            if (_wizardModel.MakerPlus3)
+                            if (_wizardModel.MakerPlus3 && !_wizardModel.TPTFCDApps)
                             {
                                 _wizardModel.MakerPlusInstallFolder = value;
                             }
                             else
                             {
-                                if (_wizardModel.MakerFocus3)
+                                if (_wizardModel.MakerFocus3 && !_wizardModel.TPTFCDApps)
                                 {
                                     _wizardModel.MakerFocusInstallFolder = value;
                                 }
                                 else
                                 {
-                                    if (_wizardModel.MakerPro3)
+                                    if (_wizardModel.MakerPro3 && !_wizardModel.TPTFCDApps)
                                     {
                                         _wizardModel.MakerProInstallFolder = value;
                                     }
                                     else
                                     {
-                                        if (_wizardModel.MakerNM3)
+                                        if (_wizardModel.MakerNM3 && !_wizardModel.TPTFCDApps)
                                         {
                                             _wizardModel.MakerNMInstallFolder = value;
                                         }
                                         else
                                         {
-                                            if (_wizardModel.MakerFM3)
+                                            if (_wizardModel.MakerFM3 && !_wizardModel.TPTFCDApps)
                                             {
                                                 _wizardModel.MakerFMInstallFolder = value;
                                             }
                                             else
                                             {
-                                                if (_wizardModel.MakerDesktop)
+                                                if (_wizardModel.MakerDesktop && !_wizardModel.TPTFCDApps)
                                                 {
                                                     _wizardModel.MakerDesktopInstallFolder = value;
                                                 }
                                                 else
                                                 {
-                                                    if (_wizardModel.OBVETRAAssessment3)
+                                                    if (_wizardModel.OBVETRAAssessment3 && !_wizardModel.TPTFCDApps)
                                                     {
                                                         _wizardModel.OBVETRAAssessmentInstallFolder = value;
                                                     }
                                                     else
                                                     {
-                                                        if (_wizardModel.OBVETRANutrition3)
+                                                        if (_wizardModel.OBVETRANutrition3 && !_wizardModel.TPTFCDApps)
                                                         {
                                                             _wizardModel.OBVETRANutritionInstallFolder = value;
                                                         }
                                                         else
                                                         {
-                                                            if (_wizardModel.OBVETRABoth3)
+                                                            if (_wizardModel.OBVETRABoth3 && !_wizardModel.TPTFCDApps)
                                                             {
                                                                 _wizardModel.OBVETRABothInstallFolder = value;
                                                             }
                                                             else
                                                             {
-                                                                if (_wizardModel.OBVETRAOffice1)
+                                                                if (_wizardModel.OBVETRAOffice1 && !_wizardModel.TPTFCDApps)
                                                                 {
                                                                     _wizardModel.OBVETRAOfficeInstallFolder = value;
                                                                 }
                                                                 else
                                                                 {
-                                                                    if (_wizardModel.Manage1)
+                                                                    if (_wizardModel.Manage1 && !_wizardModel.TPTFCDApps)
                                                                     {
                                                                         _wizardModel.ManageInstallFolder = value;
                                                                     }
                                                                     else
                                                                     {
-                                                                        if (_wizardModel.ErgoPro1)
+                                                                        if (_wizardModel.ErgoPro1 && !_wizardModel.TPTFCDApps)
                                                                         {
                                                                             _wizardModel.ErgoProInstallFolder = value;
                                                                         }
