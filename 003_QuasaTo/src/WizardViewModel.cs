@@ -167,6 +167,12 @@ namespace QuasaTo
             else
             {
                 _wizardModel.State = InstallationState.Failed;
+                // Nothing will be planned, so an unattended run ends here with this failure.
+                if (Display.Full != _wizardModel.Command.Display)
+                {
+                    _wizardModel.Result = e.Status;
+                    QuasaTo.BootstrapperDispatcher.InvokeShutdown();
+                }
             }
         }
 
