@@ -202,11 +202,11 @@ Partial Public Class FmMain
             dt.Reset()
             DA.Fill(dt)
             dt.TableName = "Owners"
-            ' If the fill throws, the table is never added and the error only reaches the console.
+            ' If the fill throws, the table is never added and the error is shown to the user.
             ' Binding to "Owners" later then has no table to find.
             DsSchedule.Tables.Add(dt)
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MsgBox(ex.Message, , Security.Title)
         End Try
 
         dt = New DataTable

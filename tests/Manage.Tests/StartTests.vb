@@ -45,6 +45,15 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheMainWindowSaysWhenItCannotReadTheStaffForTheSchedule()
+        Using M As New ManageEnv
+            M.Exec("Alter Table Practitioner Rename Column AllProperties To OldProperties")
+            Assert.True(M.LoggedIn().OpenMain())
+            Assert.Contains(M.Messages, Function(T) T.Contains("AllProperties"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartUpAppliesAPendingRestoreAndWritesThePathsTheOtherProgramsRead()
         Using M As New ManageEnv
             Dim Backup = M.Env.Folder & "backup/"
