@@ -226,7 +226,7 @@ Partial Public Class FmMain
             dt.TableName = "Appointments"
             DsSchedule.Tables.Add(dt)
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MsgBox(ex.Message, , Security.Title)
         End Try
 
 

@@ -45,11 +45,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub TheMainWindowSaysWhenItCannotReadTheStaffForTheSchedule()
+    Public Sub TheMainWindowSaysWhenItCannotReadTheSchedule()
         Using M As New ManageEnv
             M.Exec("Alter Table Practitioner Rename Column AllProperties To OldProperties")
+            M.Exec("Alter Table Appointments Rename Column ReminderUnits To OldUnits")
             Assert.True(M.LoggedIn().OpenMain())
             Assert.Contains(M.Messages, Function(T) T.Contains("AllProperties"))
+            Assert.Contains(M.Messages, Function(T) T.Contains("ReminderUnits"))
         End Using
     End Sub
 
