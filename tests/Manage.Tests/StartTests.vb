@@ -45,6 +45,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheMainWindowSaysWhenItCannotReadTheSchedule()
+        Using M As New ManageEnv
+            M.Exec("Alter Table Practitioner Rename Column AllProperties To OldProperties")
+            M.Exec("Alter Table Appointments Rename Column ReminderUnits To OldUnits")
+            Assert.True(M.LoggedIn().OpenMain())
+            Assert.Contains(M.Messages, Function(T) T.Contains("AllProperties"))
+            Assert.Contains(M.Messages, Function(T) T.Contains("ReminderUnits"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartUpAppliesAPendingRestoreAndWritesThePathsTheOtherProgramsRead()
         Using M As New ManageEnv
             Dim Backup = M.Env.Folder & "backup/"
