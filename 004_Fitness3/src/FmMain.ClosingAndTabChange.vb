@@ -211,7 +211,7 @@ Partial Public Class FmMain
                 If Changed Then
                     ' Yes saves only when the results validate; invalid results keep the user on
                     ' the tab. No discards them.
-                    MsgResult = MsgBox("Are you sure you wish to leave this screen without saving the Exercise Results? Selected Exercise Results will not be saved.", MsgBoxStyle.YesNoCancel, Security.Title)
+                    MsgResult = MsgBox("Do you wish to save the Exercise Results before leaving this screen?", MsgBoxStyle.YesNoCancel, Security.Title)
                     If MsgResult = vbYes Then
                         If ValidExerciseResults() Then
                             SaveExerciseResults(TRRExercise.ActiveNode)

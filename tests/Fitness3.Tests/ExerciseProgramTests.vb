@@ -199,6 +199,20 @@ Public Class ExerciseProgramTests
         Assert.Equal("90", FMain.EnUse.Text)
     End Sub
 
+    ' Leaving the tab with results typed asks whether to save them, and Yes saves them.
+    <Fact>
+    Public Sub LeavingExerciseResultsAsksToSaveThem()
+        BenchGivenBefore()
+        FMain.PBTasksRecordExercise.PerformClick()
+        Dim N = FMain.TRRExercise.Nodes(0).Nodes(0).Nodes(0)
+        FMain.TRRExercise.ActiveNode = N
+        N.Selected = True
+        FMain.EnUse.Text = "90"
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(12)
+        Assert.Equal({"Do you wish to save the Exercise Results before leaving this screen?"}, D.Said)
+        Assert.Equal("90", CStr(DBTable("Select AWeight from History_Detail where History_Key = 1").Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub StandardProtocolEdited()
         Dim F As New FmAddProtocol With {.ProtocolId = 1}
