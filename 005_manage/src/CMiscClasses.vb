@@ -165,7 +165,7 @@ Public Class CDocument
             If InStr(ToAddress, ",") = 0 Then
                 GoTo Out
             End If
-            ToAddress = ToAddress.Substring(InStr(ToAddress, ",") + 1)
+            ToAddress = ToAddress.Substring(InStr(ToAddress, ",")).TrimStart()
         Loop
 Out:
         If Mail.IsConnected Then

@@ -64,6 +64,14 @@ Public Class MailTests
         Next
     End Sub
 
+    ''' <summary>A client's two addresses kept with only a comma between them each get the e-mail.</summary>
+    <Fact>
+    Public Sub AddressesSplitByACommaWithoutASpaceAreEachSent()
+        M.Exec("Update ClientLists Set Value1 = 'dana@example.com,dan@example.com' where ClientId = 3")
+        FMain.PBSendPrint.PerformClick()
+        Assert.Equal({"<carl@example.com>", "<dana@example.com>", "<dan@example.com>"}, Smtp.Messages.Select(Function(Msg) Msg.To.Single()))
+    End Sub
+
     ''' <summary>A refused recipient stops the sending there: the ones before it got the e-mail,
     ''' the user is told to check the settings, and no success is reported.</summary>
     <Fact>
