@@ -79,7 +79,7 @@ Public Class FmAddStaff
         Sql += Code & ",'" & Trim(EnName.Text) & "', " _
         & "'" & IIf(RBAdministrator.Checked, "A", "U")
         Sql = Sql & "', '" & UCase(Trim(EnUserId.Text)) & "', " _
-        & "'" & UCase(Trim(EnPassword.Text)) & "', '"
+        & "'" & Replace(UCase(Trim(EnPassword.Text)), "'", "''") & "', '"
         Sql = Sql & Trim(EnReminder.Text) & "', " & Colors.GetNextColor.ToArgb & ", " & _
         Format(EnStart.Value.Date, "\#MM\/dd\/yyyy\#")
         Sql += ", " & IIf(CBFrontOffice.Checked, "True", "False") & ") "

@@ -102,6 +102,21 @@ Public Class StartTests
         End Using
     End Sub
 
+    ''' <summary>An administrator's password with an apostrophe is saved, and logs in.</summary>
+    <Fact>
+    Public Sub AnAdministratorPasswordWithAnApostropheIsSaved()
+        Using M As New ManageEnv
+            M.Exec("Delete from Practitioner where Practitioner_Code = 2")
+            M.OnForm("FmAddStaff") = Sub(F)
+                                          Dim S = CType(F, FmAddStaff)
+                                          S.EnName.Text = "Olga Owner" : S.EnUserId.Text = "olga"
+                                          S.EnPassword.Text = "o'pw" : S.EnPassword2.Text = "o'pw" : S.EnReminder.Text = "pet"
+                                          S.PBOk.PerformClick()
+                                      End Sub
+            M.LoggedIn("olga", "o'pw")
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheMainWindowIsRefusedWhenEveryNetworkCopyIsInUse()
         Using M As New ManageEnv
