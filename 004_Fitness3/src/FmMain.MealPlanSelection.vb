@@ -203,6 +203,7 @@ Partial Public Class FmMain
             Sql = "Delete from PlanFood where PlanId = " & Plan.PlanId & " and PlanCode = 'C' and "
             Sql = Sql & "ClientId = " & Client.ClientId
             DC.Execute(Sql)
+            DBExecute("Delete from PlanNotes where PlanId = ? and PlanCode = 'C' and ClientId = ?", Plan.PlanId, Client.ClientId)
             Audit.Add(Client.ClientId, "A client Meal Plan has been removed for " & Client.Name)
             GRPlan.DataSource = Nothing
             Plan = Nothing

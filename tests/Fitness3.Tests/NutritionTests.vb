@@ -294,4 +294,23 @@ Public Class NutritionTests
         Assert.Equal(1, Left.Rows.Count)
         Assert.NotEqual(Chosen, CStr(Left.Rows(0)(0)))
     End Sub
+
+    ' A client plan removed from the Meal Plan tab takes its notes with it, so the next plan,
+    ' which gets the same PlanId, starts without them.
+    <Fact>
+    Public Sub RemovedClientPlanLeavesNoNotes()
+        Foods()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, ModuleCode) Values (1, 'U', 0, 'Milk Day', 0)")
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (1, 'U', 0, 1, 'B', 0, '', 2, 'U', 1, 1, 0)")
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'U', 0, 1, 'B', 'Drink it cold')")
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+        Application.DoEvents()
+        FMain.LBPlans.SelectedItem = "Milk Day"
+        D.Drive.Enqueue(Sub(I As Form) I.AcceptButton.PerformClick())
+        FMain.PBSelectPlan.PerformClick()
+        Assert.Equal(1, DBTable("Select * from PlanNotes where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows.Count)
+        FMain.PBRemovePlan.PerformClick()
+        Assert.Equal({"Are you sure you want to remove the plan?"}, D.Said)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows)
+    End Sub
 End Class
