@@ -352,6 +352,7 @@ Partial Public Class FmMain
 			SQL += " and PlanCode = '" & Replace(Convert.ToString(GRHistoryList.ActiveRow.Cells.Item("PlanCode").Value), "'", "''")
 			SQL += "' and ClientId = " & Client.ClientId.ToString
 			DC.Execute(SQL)
+			DBExecute("Delete from PlanNotes where PlanId = ? and PlanCode = ? and ClientId = ?", GRHistoryList.ActiveRow.Cells.Item("PlanId").Value, GRHistoryList.ActiveRow.Cells.Item("PlanCode").Value, Client.ClientId)
 			
 			Audit.Add(Client.ClientId, "Client Diet History has been removed for " & Client.Name)
 			GetClientDietHistory()

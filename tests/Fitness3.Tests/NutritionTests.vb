@@ -313,4 +313,17 @@ Public Class NutritionTests
         Assert.Equal({"Are you sure you want to remove the plan?"}, D.Said)
         Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows)
     End Sub
+
+    ' A deleted diet history takes its notes with it.
+    <Fact>
+    Public Sub DeletedDietHistoryLeavesNoNotes()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, StartDate, ModuleCode) Values (1, 'H', ?, 'Monday', ?, 0)", FMain.Client.ClientId, Date.Today)
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (1, 'H', ?, 1, 'B', 0, '', 1, 'U', 1, 1, 0)", FMain.Client.ClientId)
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'H', ?, 1, 'B', 'Skipped lunch')", FMain.Client.ClientId)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
+        Application.DoEvents()
+        FMain.PBHisDeletePlan.PerformClick()
+        Assert.Equal({"Are you sure you want to delete the history?"}, D.Said)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'H'").Rows)
+    End Sub
 End Class
