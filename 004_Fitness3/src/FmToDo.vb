@@ -8,9 +8,9 @@ Friend Class FmToDo
 	
 	Private Sub FmToDo_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		Dim sql As String = "Select ListId, Description, ListOrder from ToDoList order "
+		Dim sql As String = "Select ListId, Description, ListOrder from ToDoList where Practitioner_Code = "
 		
-		sql = sql & "by ListOrder"
+		sql = sql & Security.PractitionerCode & " order by ListOrder"
 		
 		DsToDo.Open(sql, DB)
 		

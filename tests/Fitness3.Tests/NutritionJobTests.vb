@@ -18,4 +18,19 @@ Public Class NutritionJobTests
         If D.Failed IsNot Nothing Then Throw D.Failed
         Assert.Equal("Buy food", DBTable("Select Description from ToDoList").Rows.Cast(Of DataRow).Single()(0))
     End Sub
+
+    ' The To Do List shows only the tasks of the practitioner logged in.
+    <Fact>
+    Public Sub ToDoListsOnlyOwnTasks()
+        DBExecute("Insert into ToDoList (ListId, Practitioner_Code, Description, ListOrder) Values (1, ?, 'Buy food', 0), (1, ?, 'Not mine', 0)", Security.PractitionerCode, Security.PractitionerCode + 1)
+        Dim Shown As String() = Nothing
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim T As FmToDo = X
+                                 Shown = T.LBToDo.Items.Cast(Of String).ToArray
+                                 T.PBDone.PerformClick()
+                             End Sub))
+        Call New FmToDo().ShowDialog(FMain)
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.Equal({"Buy food"}, Shown)
+    End Sub
 End Class
