@@ -273,7 +273,7 @@ Public Class CExercise
         ' The subquery picks the newest History_Key that has this exercise for this client, so
         ' only the latest workout containing it is read back.
         sSQL = sSQL & "(Select Max(History.History_Key) from History, History_Detail "
-        sSQL = sSQL & "where Exercise_Counter = " & ExerciseCounter.ToString & " and "
+        sSQL = sSQL & "where History.History_Key = History_Detail.History_Key and Exercise_Counter = " & ExerciseCounter.ToString & " and "
         ' Doubling each single quote keeps the code inside its SQL string literal. Every query
         ' here and the insert in Save do the same for text values.
         sSQL = sSQL & "Exercise_Code = '" & Replace(ExerciseCode, "'", "''") & "' and ClientId = " & ClientId.ToString & ""

@@ -123,6 +123,16 @@ Public Class ExerciseProgramTests
         DBExecute("Insert into History_Detail (History_Key, Program, ProgramOrder, Exercise_Counter, Exercise_Code, Sets, Repetitions, Repetition_Units, Times_Units, Weight, Weight_Units, Hold, Hold_Units, Rest, Rest_Units, Rate, Rate2, Rate_Units) Values (1, 'M', 1, 12, 'E', 3, 10, 'repetitions', 'times a day', '100', 'lbs', 0, '', 30, 'seconds', 0, 0, '')")
     End Sub
 
+    ' A later workout without Bench Press leaves the settings it was last given in use.
+    <Fact>
+    Public Sub LastGivenSettingsOutliveALaterWorkoutWithoutTheExercise()
+        BenchGivenBefore()
+        DBExecute("Update History_Detail set Sets = 4 where History_Key = 1")
+        DBExecute("Insert into History (History_Key, ClientId, [Date]) Values (2, ?, ?)", FMain.Client.ClientId, New Date(2024, 3, 11))
+        DBExecute("Insert into History_Detail (History_Key, Program, ProgramOrder, Exercise_Counter, Exercise_Code, Sets, Repetitions) Values (2, 'M', 1, 13, 'E', 2, 8)")
+        Assert.Equal(4, CInt(New CExercise(12, "E", "M", FMain.Client.ClientId, False).Sets))
+    End Sub
+
     <Fact>
     Public Sub SecondProgramSaved()
         BenchFromPreviousProgram()
