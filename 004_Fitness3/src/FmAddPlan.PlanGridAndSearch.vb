@@ -298,7 +298,11 @@ Partial Friend Class FmAddPlan
             MoveDish(DsDishes.Fields("MealId").value, DsDishes.Fields("MealCode").value, MealTimeCode)
         Else ' Move drop the food...
             DsFoods.MoveFirst()
-            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem
+            ' Like-named foods stand together in the sorted list: the n-th of them is the n-th
+            ' record of that description.
+            Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
+                If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
                 DsFoods.MoveNext()
             Loop
             MoveFood(DsFoods.Fields("FoodId").value, DsFoods.Fields("FoodCode").value, MealTimeCode)

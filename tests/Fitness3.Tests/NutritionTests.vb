@@ -326,4 +326,38 @@ Public Class NutritionTests
         Assert.Equal({"Are you sure you want to delete the history?"}, D.Said)
         Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'H'").Rows)
     End Sub
+
+    ' Of two foods of one name from different databases, each line of the food list dragged onto
+    ' a meal adds its own food.
+    <Fact>
+    Public Sub EachOfTwoLikeNamedFoodsIsDropped()
+        Assert.Equal({"E", "U"}, TwoApplesAdded(Sub(P As FmAddPlan)
+                                                     Dim G As DataGridView = P.GRPlan
+                                                     Dim R As Rectangle = G.GetCellDisplayRectangle(0, 0, False)
+                                                     Dim Pt As Point = G.PointToScreen(New Point(R.X + R.Width \ 2, R.Y + R.Height \ 2))
+                                                     Dim Args() As Object = {New DragEventArgs(New DataObject(DataFormats.Text, "F"), 0, Pt.X, Pt.Y, DragDropEffects.Copy, DragDropEffects.Copy)}
+                                                     GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, Args)
+                                                 End Sub))
+    End Sub
+
+    ' Foods 'Apple' of the ElteTo and the User database; each line of the food search is selected
+    ' and added by Add, and the codes of the diet history's foods are returned.
+    Private Function TwoApplesAdded(ByVal Add As Action(Of FmAddPlan)) As String()
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'E', 100, 'Apple', '', 'Apple', 1, 1, False), (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False)")
+        DBExecute("Insert into FoodWeight (FoodId, FoodCode, WeightId, Amount, Description, Grams) Values (1, 'E', 1, 1, 'medium', 200), (1, 'U', 1, 1, 'medium', 200)")
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim P As FmAddPlan = X
+                                 P.PBSearch.PerformClick()
+                                 For I As Integer = 0 To 1
+                                     P.LBFoods.SelectedIndex = I
+                                     Add(P)
+                                 Next
+                                 P.PBOk.PerformClick()
+                             End Sub))
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
+        Application.DoEvents()
+        FMain.PBHisAddPlan.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Return DBTable("Select FoodCode from PlanFood where PlanCode = 'H' order by FoodCode").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).ToArray()
+    End Function
 End Class
