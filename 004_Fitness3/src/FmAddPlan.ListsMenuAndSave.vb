@@ -47,9 +47,11 @@ Partial Friend Class FmAddPlan
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
 			DsFoods.MoveFirst()
-			' Same lookup by description as for recipes. The first record with a matching
-			' Food.Description is used.
-			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem 
+			' Same lookup by description as for recipes. Of several foods with one description,
+			' the n-th in the sorted list is the n-th record with it.
+			Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
+				If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
 				DsFoods.MoveNext()
 			Loop 
 			Nutrition.FoodId = DsFoods.Fields("FoodId").value
@@ -119,7 +121,9 @@ Partial Friend Class FmAddPlan
 				Exit Sub
 			End If
 			DsFoods.MoveFirst()
-			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem 
+			Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
+				If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
 				DsFoods.MoveNext()
 			Loop 
 			AddFood.FoodId = DsFoods.Fields("FoodId").Value
@@ -163,7 +167,9 @@ Partial Friend Class FmAddPlan
 				' check runs first.
 				If MsgBox("If you delete this food it will be permanently deleted from the database. " & "If you are trying to remove a food from the meal plan right mouse click on the food and choose remove. " & "Are you sure you want to delete the food?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
 					DsFoods.MoveFirst()
-					Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem 
+					Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+					Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
+						If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
 						DsFoods.MoveNext()
 					Loop 
 					' Foods are keyed by FoodId together with FoodCode. Any PlanFood row using the

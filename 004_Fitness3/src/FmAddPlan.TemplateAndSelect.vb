@@ -45,10 +45,12 @@ Partial Friend Class FmAddPlan
 
             DsFoods.MoveFirst()
 
-            ' This finds the record whose description matches the selected item. If two foods
-            ' share a description, the first one wins.
-            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem
+            ' This finds the record whose description matches the selected item. If several foods
+            ' share a description, the n-th of them in the sorted list is the n-th such record.
+            Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
 
+                If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
                 DsFoods.MoveNext()
 
             Loop

@@ -340,6 +340,12 @@ Public Class NutritionTests
                                                  End Sub))
     End Sub
 
+    <Fact>
+    Public Sub EachOfTwoLikeNamedFoodsIsSelected()
+        Assert.Equal({"E", "U"}, TwoApplesAdded(Sub(P As FmAddPlan) P.PBSelect.PerformClick()))
+        Assert.Empty(D.Said)
+    End Sub
+
     ' Foods 'Apple' of the ElteTo and the User database; each line of the food search is selected
     ' and added by Add, and the codes of the diet history's foods are returned.
     Private Function TwoApplesAdded(ByVal Add As Action(Of FmAddPlan)) As String()
