@@ -294,4 +294,76 @@ Public Class NutritionTests
         Assert.Equal(1, Left.Rows.Count)
         Assert.NotEqual(Chosen, CStr(Left.Rows(0)(0)))
     End Sub
+
+    ' A client plan removed from the Meal Plan tab takes its notes with it, so the next plan,
+    ' which gets the same PlanId, starts without them.
+    <Fact>
+    Public Sub RemovedClientPlanLeavesNoNotes()
+        Foods()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, ModuleCode) Values (1, 'U', 0, 'Milk Day', 0)")
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (1, 'U', 0, 1, 'B', 0, '', 2, 'U', 1, 1, 0)")
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'U', 0, 1, 'B', 'Drink it cold')")
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+        Application.DoEvents()
+        FMain.LBPlans.SelectedItem = "Milk Day"
+        D.Drive.Enqueue(Sub(I As Form) I.AcceptButton.PerformClick())
+        FMain.PBSelectPlan.PerformClick()
+        Assert.Equal(1, DBTable("Select * from PlanNotes where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows.Count)
+        FMain.PBRemovePlan.PerformClick()
+        Assert.Equal({"Are you sure you want to remove the plan?"}, D.Said)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'C' and ClientId = ?", FMain.Client.ClientId).Rows)
+    End Sub
+
+    ' A deleted diet history takes its notes with it.
+    <Fact>
+    Public Sub DeletedDietHistoryLeavesNoNotes()
+        DBExecute("Insert into Plan (PlanId, PlanCode, ClientId, Description, StartDate, ModuleCode) Values (1, 'H', ?, 'Monday', ?, 0)", FMain.Client.ClientId, Date.Today)
+        DBExecute("Insert into PlanFood (PlanId, PlanCode, ClientId, [Day], MealTimeCode, MealId, MealCode, FoodId, FoodCode, WeightId, Amount, MealAmt) Values (1, 'H', ?, 1, 'B', 0, '', 1, 'U', 1, 1, 0)", FMain.Client.ClientId)
+        DBExecute("Insert into PlanNotes (PlanId, PlanCode, ClientId, [Day], MealTimeCode, Description) Values (1, 'H', ?, 1, 'B', 'Skipped lunch')", FMain.Client.ClientId)
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
+        Application.DoEvents()
+        FMain.PBHisDeletePlan.PerformClick()
+        Assert.Equal({"Are you sure you want to delete the history?"}, D.Said)
+        Assert.Empty(DBTable("Select * from PlanNotes where PlanCode = 'H'").Rows)
+    End Sub
+
+    ' Of two foods of one name from different databases, each line of the food list dragged onto
+    ' a meal adds its own food.
+    <Fact>
+    Public Sub EachOfTwoLikeNamedFoodsIsDropped()
+        Assert.Equal({"E", "U"}, TwoApplesAdded(Sub(P As FmAddPlan)
+                                                     Dim G As DataGridView = P.GRPlan
+                                                     Dim R As Rectangle = G.GetCellDisplayRectangle(0, 0, False)
+                                                     Dim Pt As Point = G.PointToScreen(New Point(R.X + R.Width \ 2, R.Y + R.Height \ 2))
+                                                     Dim Args() As Object = {New DragEventArgs(New DataObject(DataFormats.Text, "F"), 0, Pt.X, Pt.Y, DragDropEffects.Copy, DragDropEffects.Copy)}
+                                                     GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, Args)
+                                                 End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub EachOfTwoLikeNamedFoodsIsSelected()
+        Assert.Equal({"E", "U"}, TwoApplesAdded(Sub(P As FmAddPlan) P.PBSelect.PerformClick()))
+        Assert.Empty(D.Said)
+    End Sub
+
+    ' Foods 'Apple' of the ElteTo and the User database; each line of the food search is selected
+    ' and added by Add, and the codes of the diet history's foods are returned.
+    Private Function TwoApplesAdded(ByVal Add As Action(Of FmAddPlan)) As String()
+        DBExecute("Insert into Food (FoodId, FoodCode, GroupId, Description, Common, Original, DefaultWeightId, DefaultWeightAmt, Favorite) Values (1, 'E', 100, 'Apple', '', 'Apple', 1, 1, False), (1, 'U', 100, 'Apple', '', 'Apple', 1, 1, False)")
+        DBExecute("Insert into FoodWeight (FoodId, FoodCode, WeightId, Amount, Description, Grams) Values (1, 'E', 1, 1, 'medium', 200), (1, 'U', 1, 1, 'medium', 200)")
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim P As FmAddPlan = X
+                                 P.PBSearch.PerformClick()
+                                 For I As Integer = 0 To 1
+                                     P.LBFoods.SelectedIndex = I
+                                     Add(P)
+                                 Next
+                                 P.PBOk.PerformClick()
+                             End Sub))
+        FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(5)
+        Application.DoEvents()
+        FMain.PBHisAddPlan.PerformClick()
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Return DBTable("Select FoodCode from PlanFood where PlanCode = 'H' order by FoodCode").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).ToArray()
+    End Function
 End Class
