@@ -46,14 +46,8 @@ Partial Friend Class FmAddPlan
 		If LBFoods.SelectedIndex = -1 Then Exit Sub
 		
 		If eventArgs.Button = System.Windows.Forms.MouseButtons.Right Then
-			DsFoods.MoveFirst()
-			' Same lookup by description as for recipes. Of several foods with one description,
-			' the n-th in the sorted list is the n-th record with it.
-			Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
-			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
-				If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
-				DsFoods.MoveNext()
-			Loop 
+			' Same lookup by description as for recipes.
+			MoveToSelectedFood()
 			Nutrition.FoodId = DsFoods.Fields("FoodId").value
 			Nutrition.FoodCode = DsFoods.Fields("FoodCode").value
 			Nutrition.Description = DsFoods.Fields("Food.Description").value
@@ -120,12 +114,7 @@ Partial Friend Class FmAddPlan
 				MsgBox("A food must be selected to edit it.", MsgBoxStyle.OKOnly, Security.Title)
 				Exit Sub
 			End If
-			DsFoods.MoveFirst()
-			Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
-			Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
-				If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
-				DsFoods.MoveNext()
-			Loop 
+			MoveToSelectedFood()
 			AddFood.FoodId = DsFoods.Fields("FoodId").Value
 			AddFood.FoodCode = DsFoods.Fields("FoodCode").Value
 			AddFood.ShowDialog(Me)
@@ -166,12 +155,7 @@ Partial Friend Class FmAddPlan
 				' For foods, the user confirms before the usage check. For recipes, the usage
 				' check runs first.
 				If MsgBox("If you delete this food it will be permanently deleted from the database. " & "If you are trying to remove a food from the meal plan right mouse click on the food and choose remove. " & "Are you sure you want to delete the food?", MsgBoxStyle.YesNo, Security.Title) = MsgBoxResult.Yes Then
-					DsFoods.MoveFirst()
-					Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
-					Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
-						If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
-						DsFoods.MoveNext()
-					Loop 
+					MoveToSelectedFood()
 					' Foods are keyed by FoodId together with FoodCode. Any PlanFood row using the
 					' pair blocks the delete.
 					Sql = "Select PlanId from PlanFood where FoodId = " & DsFoods.Fields("FoodId").Value

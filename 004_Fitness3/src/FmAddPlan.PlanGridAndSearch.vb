@@ -297,16 +297,20 @@ Partial Friend Class FmAddPlan
             Loop
             MoveDish(DsDishes.Fields("MealId").value, DsDishes.Fields("MealCode").value, MealTimeCode)
         Else ' Move drop the food...
-            DsFoods.MoveFirst()
-            ' Like-named foods stand together in the sorted list: the n-th of them is the n-th
-            ' record of that description.
-            Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
-            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
-                If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
-                DsFoods.MoveNext()
-            Loop
+            MoveToSelectedFood()
             MoveFood(DsFoods.Fields("FoodId").value, DsFoods.Fields("FoodCode").value, MealTimeCode)
         End If
+    End Sub
+    ' Moves DsFoods to the food on LBFoods' selected line, found by its description. Like-named
+    ' foods stand together in the sorted list: the n-th of them is the n-th record of that
+    ' description.
+    Private Sub MoveToSelectedFood()
+        Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
+        DsFoods.MoveFirst()
+        Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
+            If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
+            DsFoods.MoveNext()
+        Loop
     End Sub
     Private Sub GRPlan_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles GRPlan.DragEnter
         If e.Data Is Nothing Then Exit Sub

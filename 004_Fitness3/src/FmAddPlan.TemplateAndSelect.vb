@@ -43,17 +43,8 @@ Partial Friend Class FmAddPlan
                 Exit Sub
             End If
 
-            DsFoods.MoveFirst()
-
-            ' This finds the record whose description matches the selected item. If several foods
-            ' share a description, the n-th of them in the sorted list is the n-th such record.
-            Dim Skip As Integer = LBFoods.SelectedIndex - LBFoods.Items.IndexOf(LBFoods.SelectedItem)
-            Do While DsFoods.Fields("Food.Description").Value <> LBFoods.SelectedItem OrElse Skip > 0
-
-                If DsFoods.Fields("Food.Description").Value = LBFoods.SelectedItem Then Skip -= 1
-                DsFoods.MoveNext()
-
-            Loop
+            ' This finds the record whose description matches the selected item.
+            MoveToSelectedFood()
             ' A False result is reported as a duplicate, and the user is told to change the
             ' quantity instead.
             If MoveFood(DsFoods.Fields("FoodId").value, DsFoods.Fields("FoodCode").value) = False Then
