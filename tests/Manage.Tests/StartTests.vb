@@ -100,30 +100,29 @@ Public Class StartTests
     <Fact>
     Public Sub ALicensedCopyWithoutStaffAsksForItsAdministrator()
         Using M As New ManageEnv
-            M.Exec("Delete from Practitioner where Practitioner_Code = 2")
-            M.OnForm("FmAddStaff") = Sub(F)
-                                          Dim S = CType(F, FmAddStaff)
-                                          S.EnName.Text = "Olga Owner" : S.EnUserId.Text = "olga"
-                                          S.EnPassword.Text = "pw" : S.EnPassword2.Text = "pw" : S.EnReminder.Text = "pet"
-                                          S.PBOk.PerformClick()
-                                      End Sub
+            OlgaIsAdded(M, "pw")
             Dim Start = M.LoggedIn("OLGA", "pw")
             Assert.True(GlobalAdmin)
             Assert.Equal("Olga Owner", GlobalPractitioner)
         End Using
     End Sub
 
+    ' A licensed copy without staff: the administrator FmAddStaff asks for is typed in as Olga.
+    Private Shared Sub OlgaIsAdded(ByVal M As ManageEnv, ByVal Password As String)
+        M.Exec("Delete from Practitioner where Practitioner_Code = 2")
+        M.OnForm("FmAddStaff") = Sub(F)
+                                      Dim S = CType(F, FmAddStaff)
+                                      S.EnName.Text = "Olga Owner" : S.EnUserId.Text = "olga"
+                                      S.EnPassword.Text = Password : S.EnPassword2.Text = Password : S.EnReminder.Text = "pet"
+                                      S.PBOk.PerformClick()
+                                  End Sub
+    End Sub
+
     ''' <summary>An administrator's password with an apostrophe is saved, and logs in.</summary>
     <Fact>
     Public Sub AnAdministratorPasswordWithAnApostropheIsSaved()
         Using M As New ManageEnv
-            M.Exec("Delete from Practitioner where Practitioner_Code = 2")
-            M.OnForm("FmAddStaff") = Sub(F)
-                                          Dim S = CType(F, FmAddStaff)
-                                          S.EnName.Text = "Olga Owner" : S.EnUserId.Text = "olga"
-                                          S.EnPassword.Text = "o'pw" : S.EnPassword2.Text = "o'pw" : S.EnReminder.Text = "pet"
-                                          S.PBOk.PerformClick()
-                                      End Sub
+            OlgaIsAdded(M, "o'pw")
             M.LoggedIn("olga", "o'pw")
         End Using
     End Sub
