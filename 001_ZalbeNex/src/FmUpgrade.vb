@@ -273,9 +273,10 @@ Public Class FmUpgrade
                 Try
                     TCmd = "Select ClientId from Client where ClientId = " & RS.Fields("ClientId").Value.ToString()
                     ' Quotes in the name are doubled so the SQL literal stays intact. A null name
-                    ' becomes an empty string through the concatenation with "".
+                    ' becomes an empty string through the concatenation with "", a null height Null,
+                    ' which matches no row.
                     TCmd += " and Name = '" & Replace(RS.Fields("Name").Value & "", "'", "''") & "' and Height = "
-                    TCmd = TCmd + RS.Fields("Height").Value.ToString()
+                    TCmd = TCmd + RS.Fields("Height").ValueType
                     RSDup.Open(TCmd, DBTarget, Trans)
                 Catch ex As Exception
                     MsgBox("Unable to get Duplicate Clients. Error: " & ex.Message)

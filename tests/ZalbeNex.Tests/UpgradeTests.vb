@@ -149,6 +149,18 @@ Public Class UpgradeTests
     End Sub
 
     <Fact>
+    Public Sub AnOfficeClientWithoutAHeightIsMergedWithoutAMessage()
+        ' The duplicate-client check reads the target with the client's height, here none.
+        Exec(Office, "Update Practitioner Set DeleteFlag = True where Practitioner_Code = 2",
+             "Insert into Client (ClientId, Name, Practitioner_Code) Values (4, 'Gus', 3)")
+        Using M As New Modals, F As FmUpgrade = Upgrade()
+            GetType(FmUpgrade).GetMethod("UpdateDB", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {Office, Maker, "N"})
+            Assert.Empty(M.Said)
+        End Using
+        Assert.Equal("6|Gus|2", Rows(Maker, "Select ClientId, Name, Practitioner_Code from Client where Height is Null"))
+    End Sub
+
+    <Fact>
     Public Sub AnInvalidUserLicenceCodeIsRefused()
         Exec(Maker, "Insert into Practitioner (Practitioner_Code, Practitioner_Name, PractitionerType, PractitionerLogin, DeleteFlag) Values (4, 'Bob Jones', 'U', 'BOB', False)")
         Using M As New Modals, DB As DbConnection = Env.Connect(GetType(FmUpgrade), Maker), U As New FmUsers
