@@ -87,8 +87,8 @@ Public Class CADORecordset
     Sub Open(ByVal SQL As String, ByRef DC As OleDbConnection)
         SQLQ = SQL
         Connection = DC
-        ' Failures only reach the console; the table then keeps no rows and Row is still reset to
-        ' 0.
+        ' A missing table only reaches the console and reads as no rows (a product's database may
+        ' lack a table another product's has); any other failure also reaches the caller.
         Try
             If GetReg("SQLServer", "False") = "True" Then SQLQ = ConvertToSQL(SQLQ)
 
@@ -96,8 +96,11 @@ Public Class CADORecordset
             ' Reset drops both rows and columns from an earlier fill.
             Ds.Reset()
             DA.Fill(Ds)
+        Catch ex As OleDbException When ex.ErrorCode = -2147217865
+            Console.WriteLine(ex.Message)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
         Row = 0
     End Sub
@@ -115,8 +118,11 @@ Public Class CADORecordset
             DA.SelectCommand.Transaction = Trans
             Ds.Reset()
             DA.Fill(Ds)
+        Catch ex As OleDbException When ex.ErrorCode = -2147217865
+            Console.WriteLine(ex.Message)
         Catch ex As Exception
             Console.WriteLine(ex.Message)
+            Throw
         End Try
         Row = 0
     End Sub

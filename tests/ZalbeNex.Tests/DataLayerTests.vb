@@ -212,6 +212,17 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub AFailedQueryReachesTheCallerButAMissingTableReadsAsNoRows()
+        ' AppendTable ends the merge on a failed read rather than append nothing and report success.
+        Assert.ThrowsAny(Of DbException)(Sub() Open("Select * from Client where ClientId > "))
+        Dim rs As New CADORecordset, tr = DB.BeginTransaction()
+        Assert.ThrowsAny(Of DbException)(Sub() rs.Open("Select Max(ClientId from Client", DB, tr))
+        tr.Rollback()
+        ' A table a product's database lacks reads as no rows, as the merge has always taken it.
+        Assert.True(Open("Select * from Missing where Id > 1").EOF)
+    End Sub
+
+    <Fact>
     Public Sub ACommittedTransactionHandedToACommandIsNotUsed()
         Dim tr = DB.BeginTransaction()
         Dim cmd As New CADOCommand(DB)
