@@ -201,7 +201,7 @@ Partial Public Class FmMain
             ' An empty GivenDate is stored as the 1/1/1900 placeholder, because the insert always
             ' writes a date literal. GRTopics_InitializeRow turns that placeholder back into an
             ' empty cell.
-            Sql += Replace(row.Cells("FormCode").Value & "", "'", "''") & "', True, #" & IIf(IsDBNull(row.Cells("GivenDate").Value), "1/1/1900", row.Cells("GivenDate").Value) & "#, "
+            Sql += Replace(row.Cells("FormCode").Value & "", "'", "''") & "', True, #" & If(IsDBNull(row.Cells("GivenDate").Value), "1/1/1900", CDate(row.Cells("GivenDate").Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat)) & "#, "
             ' Complete is written as the SQL boolean literal: False unless its cell says True (a
             ' topic never given has no Complete).
             Sql = Sql & (row.Cells("Complete").Text = "True").ToString & ")"
