@@ -373,8 +373,8 @@ Partial Public Class FmMain
                 SQL += Client.ClientId.ToString & ", " & .Cells("FormId").Value.ToString & ", '"
                 ' A null GivenDate is stored as 1/1/1900 and turned back into a blank when the row
                 ' is initialized.
-                SQL += Replace(Convert.ToString(.Cells("FormCode").Value), "'", "''") & "', True, #" & IIf(IsDBNull(.Cells("GivenDate").Value), "1/1/1900", _
-                .Cells("GivenDate").Value) & "#, "
+                SQL += Replace(Convert.ToString(.Cells("FormCode").Value), "'", "''") & "', True, #" & If(IsDBNull(.Cells("GivenDate").Value), "1/1/1900", _
+                CDate(.Cells("GivenDate").Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat)) & "#, "
                 ' Complete goes into the statement as a boolean literal: False unless its cell
                 ' says True (a form never given has no Complete yet).
                 SQL = SQL & (.Cells("Complete").Text = "True").ToString & ")"
