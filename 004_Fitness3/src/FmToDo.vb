@@ -62,7 +62,7 @@ Friend Class FmToDo
 		sql = sql & "ListOrder) Values (" & intListId & ", " & Security.PractitionerCode 
 
 		' Doubling single quotes keeps the task text inside the SQL literal.
-		sql = sql & ", '" & Replace(strToDoTask, "'", "''") & "', #" & Format(Now, "MM\/dd\/yyyy hh:mm:ss") & "#, "
+		sql = sql & ", '" & Replace(strToDoTask, "'", "''") & "', #" & Format(Now, "MM\/dd\/yyyy HH:mm:ss") & "#, "
 		
 		sql = sql & intListOrder & ")"
 		

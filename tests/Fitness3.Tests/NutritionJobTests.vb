@@ -19,6 +19,23 @@ Public Class NutritionJobTests
         Assert.Equal("Buy food", DBTable("Select Description from ToDoList").Rows.Cast(Of DataRow).Single()(0))
     End Sub
 
+    ' Add stores a task with the time it was added, an afternoon one too (not twelve hours early).
+    <Fact>
+    Public Sub ToDoAddStoresTheTimeAdded()
+        D.Drive.Enqueue(D.Safe(Sub(X As Form)
+                                 Dim T As FmToDo = X
+                                 D.Drive.Enqueue(Sub(B As Form)
+                                                     B.Controls.OfType(Of TextBox).Single().Text = "Call Ann"
+                                                     CType(B.AcceptButton, Button).PerformClick()
+                                                 End Sub)
+                                 T.PBAdd.PerformClick()
+                                 T.PBDone.PerformClick()
+                             End Sub))
+        Call New FmToDo().ShowDialog(FMain)
+        If D.Failed IsNot Nothing Then Throw D.Failed
+        Assert.InRange(CDate(DBTable("Select CreateDate from ToDoList").Rows(0)(0)), Now.AddMinutes(-1), Now)
+    End Sub
+
     ' The To Do List shows only the tasks of the practitioner logged in.
     <Fact>
     Public Sub ToDoListsOnlyOwnTasks()
