@@ -80,9 +80,9 @@ Partial Public Class FmMain
         SQL = "Select Key from ClientTests where TestId = " & TestId.ToString & " and TestCode = '"
         SQL = SQL & TestCode.Replace("'", "''") & "' and "
         SQL = SQL & "ClientId = " & Client.ClientId.ToString & " and ClientTests.CreateDate >= #"
-        SQL = SQL & EnTestStartDate.Value & "# and ClientTests.CreateDate < #"
+        SQL = SQL & CDate(EnTestStartDate.Value).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# and ClientTests.CreateDate < #"
         ' The end date plus one day, compared with <, keeps every record from the end day.
-        SQL = SQL & EnTestEndDate.Value.AddDays(1) & "# "
+        SQL = SQL & CDate(EnTestEndDate.Value.AddDays(1)).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.GetCultureInfo("en-US").DateTimeFormat) & "# "
         Ds.Open(SQL, DB)
         Do While Not Ds.EOF
             T = New CTest(TestId, TestCode, Client.ClientId, Ds.Fields("Key").value)

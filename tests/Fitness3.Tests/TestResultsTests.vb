@@ -53,6 +53,24 @@ Public Class TestResultsTests
         Assert.Equal(1, FMain.GRTests.Rows(0).ChildBands(0).Rows.Count)
     End Sub
 
+    ' On a day-first machine, a chart's view button opens the results of the chosen dates: a
+    ' weight taken on 10 March with the dates 5 to 20 March.
+    <Fact>
+    Public Sub ChartViewOnADayFirstMachineOpensTheResultsOfTheDates()
+        DBExecute("Insert into TestNorms (TestId, TestCode, StartAge, EndAge, Percent, MaleValue, FemaleValue) Values (2, 'E', 0, 99, 50, 180, 140), (2, 'E', 0, 99, 90, 160, 120)")
+        DBExecute("Insert into ClientTests (ClientId, TestId, TestCode, [Key], CreateDate, [Value], TestDirectionUp, TestUnitsCode) Values (?, 2, 'E', 3, ?, 170, False, 0)", FMain.Client.ClientId, New Date(2024, 3, 10))
+        FMain.TBTests.SelectedTab = FMain.TBTests.Tabs(0)
+        FMain.EnTestEndDate.Value = New Date(2024, 3, 20)
+        FMain.EnTestStartDate.Value = New Date(2024, 3, 5)
+        Dim Shown As Integer = -1
+        D.Drive.Enqueue(Sub(F As Form)
+                            Shown = CType(F, FmTest).Tests.Count
+                            F.Close()
+                        End Sub)
+        DayFirst(Sub() FMain.CHNorms.Controls.OfType(Of Button).First(Function(B) "E2".Equals(B.Tag)).PerformClick())
+        Assert.Equal(1, Shown)
+    End Sub
+
     <Fact>
     Public Sub DeletesTheSelectedResult()
         FMain.PBDeleteTest.PerformClick()
