@@ -56,7 +56,8 @@ Public Class CCalSync
         Dim S As String
 
         DBT = New DataTable
-        ' Any exception outside the event handlers ends the thread, and no further passes run.
+        ' An exception outside the event handlers ends only the pass; the next one runs after the timer.
+tag0:
         Try
 tag:
             S = "Select [Key], Subject, Description, StartDateTime, EndDateTime, AllDayEvent, "
@@ -74,7 +75,8 @@ tag:
                 Flag = False
                 For Q = 0 To DT.Rows.Count - 1
                     If Q >= DT.Rows.Count Then Exit For
-                    If DT.Rows(CInt(Q)).RowState = DataRowState.Deleted Then GoTo tag3
+                    ' A DT row not saved yet has a null Key and matches no database row.
+                    If DT.Rows(CInt(Q)).RowState = DataRowState.Deleted OrElse IsDBNull(DT.Rows(CInt(Q))("Key")) Then GoTo tag3
                     ' Rows are matched by Key; the first differing column raises one "U" event and
                     ' ends the column check.
                     If DBT.Rows(CInt(J))("Key") = DT.Rows(CInt(Q))("Key") Then
@@ -163,8 +165,12 @@ tag2:
             ' The event stays set after WaitOne, so it is reset here to make the next wait block.
             Paused.Reset()
             GoTo tag
-        Catch ex As Exception
-
+        Catch ex As Exception When Not TypeOf ex Is Threading.ThreadAbortException
+            ' A failed pass, such as on a database error, waits for the timer like any other.
+            TTimer.Start()
+            Paused.WaitOne()
+            Paused.Reset()
+            GoTo tag0
         End Try
     End Sub
 End Class

@@ -1,7 +1,8 @@
 Imports Xunit
 
 ' The schedule: a session booked through the appointment dialog (FmSchedule) is saved with its
-' item, staff and client, and counted by status.
+' item, staff and client, and counted by status; what another workstation books reaches it through
+' the sync (CCalSync).
 Public Class ScheduleTests
 
     <Fact>
@@ -38,6 +39,58 @@ Public Class ScheduleTests
             Assert.Contains("Carl Client" & vbLf & "1" & vbLf & "0", Text)
             Assert.Empty(M.Messages)
             Assert.Empty(M.Errors)
+        End Using
+    End Sub
+
+    ''' <summary>The sync as FmMain makes it, on a connection of its own to the test's database, over a
+    ''' table filled like the schedule's; what it reports lands in Seen as "A Subject".</summary>
+    Private Shared Function Sync(ByVal M As ManageEnv, ByVal DT As DataTable, ByVal Seen As Concurrent.ConcurrentQueue(Of String)) As CCalSync
+        Dim C = Activator.CreateInstance(DB.GetType())
+        C.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & M.Env.Folder & "expro4.mdb;"
+        CType(Activator.CreateInstance(DB.GetType().Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), "Select * from Appointments", C), Common.DbDataAdapter).Fill(DT)
+        Dim S As New CCalSync(C, DT)
+        AddHandler S.RemoteModify, Sub(R, Action) Seen.Enqueue(Action & " " & CStr(R("Subject")))
+        Return S
+    End Function
+
+    Private Shared Sub WaitFor(ByVal Seen As Concurrent.ConcurrentQueue(Of String))
+        For I = 1 To 100
+            If Not Seen.IsEmpty Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AnAppointmentMadeElsewhereIsReportedWhileOneMadeHereIsNotSavedYet()
+        Using M As New ManageEnv
+            Dim DT As New DataTable, Seen As New Concurrent.ConcurrentQueue(Of String)
+            Dim S = Sync(M, DT, Seen)
+            ' An appointment made on this schedule and not saved yet: its Key is still null.
+            DT.Rows.Add(DT.NewRow())
+            M.Exec("Insert into Appointments (Subject, OwnerKey, DataKey) Values ('Booked elsewhere', '2', '7')")
+            S.SpinUp()
+            WaitFor(Seen)
+            S.SpinDown()
+            Assert.Equal({"A Booked elsewhere"}, Seen.ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheSyncGoesOnAfterAPassThatFailed()
+        Using M As New ManageEnv
+            Dim DT As New DataTable, Seen As New Concurrent.ConcurrentQueue(Of String)
+            Dim S = Sync(M, DT, Seen)
+            ' The next pass 0.2 s after one ends, instead of 60 s.
+            CType(GetType(CCalSync).GetField("_TTimer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(S), Timers.Timer).Interval = 200
+            ' The first pass finds no database, as when its share is out of reach for a moment.
+            IO.File.Move(M.Env.Folder & "expro4.mdb", M.Env.Folder & "away.mdb")
+            S.SpinUp()
+            Threading.Thread.Sleep(500)
+            IO.File.Move(M.Env.Folder & "away.mdb", M.Env.Folder & "expro4.mdb")
+            M.Exec("Insert into Appointments (Subject, OwnerKey, DataKey) Values ('Booked elsewhere', '2', '7')")
+            WaitFor(Seen)
+            S.SpinDown()
+            Assert.Contains("A Booked elsewhere", Seen)
         End Using
     End Sub
 
