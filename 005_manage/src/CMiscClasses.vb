@@ -188,13 +188,12 @@ EndSendDOc:
     End Sub
     Public Sub PrintDocument(ByVal Count As Integer)
         Dim Rpt As New CReport
-        Dim Ts As New TXTextControl.LoadSettings
-        'get printer info
+        'get the postcard size chosen on Admin > Client Communications
 
         Rpt.FileName = FileName
 
-        ' A page width above 500 picks the rptPostcard46 layout, anything else rptPostcard35.
-        If Ts.PageSize.Width > 500 Then
+        ' The 4 x 6 size picks the rptPostcard46 layout, 3 x 5 (the default) rptPostcard35.
+        If GetReg("Postcard35", "True") = "False" Then
             Rpt.rptPostcard46 = True
         Else
             Rpt.rptPostcard35 = True

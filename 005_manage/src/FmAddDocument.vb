@@ -20,8 +20,8 @@ Public Class FmAddDocument
 
     Private Sub FmAddDocument_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = IIf(DocType = "E", "Email", "Postcard") & " - " & Security.Title
-        ' Page size in hundredths of an inch: CDocument.PrintDocument picks the 4 x 6 layout for a
-        ' width above 500.
+        ' Page size in hundredths of an inch, of the postcard size chosen in the settings (the one
+        ' CDocument.PrintDocument prints in).
         If DocType = "P" Then TX.PageSize = IIf(Postcard35, New Size(500, 350), New Size(600, 400))
 
         If FileName <> "" Then

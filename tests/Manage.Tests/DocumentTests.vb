@@ -1,7 +1,7 @@
 Imports Xunit
 
-' Client communications: the documents FmAddDocument keeps and the e-mail CDocument sends through
-' the server the E-mail Settings page saves.
+' Client communications: the documents FmAddDocument keeps, the e-mail CDocument sends through
+' the server the E-mail Settings page saves, and the postcards it prints.
 Public Class DocumentTests
 
     Private Shared Function AddDocument(ByVal DocType As String, ByVal Name As String, ByVal Text As String, Optional ByVal FileName As String = "") As FmAddDocument
@@ -57,6 +57,36 @@ Public Class DocumentTests
             AddDocument("E", "", "Text")
             Assert.Contains("A Name must be entered.", M.Messages)
             Assert.Equal(1, CInt(M.Value("Select Count(*) from Documents")))
+        End Using
+    End Sub
+
+    ' The postcard text lands where the layout of the size chosen in the settings puts it: 3 x 5 (the
+    ' default) lower on the card than 4 x 6.
+    <Fact>
+    Public Sub APostcardPrintsInTheLayoutOfTheSizeChosenInTheSettings()
+        Using M As New ManageEnv
+            M.LoggedIn()
+            AddDocument("P", "Welcome", "Welcome to the studio")
+            Dim Doc As New CDocument(1, "Welcome", CStr(M.Value("Select FileName from Documents")), "P")
+            Dim Top = Function()
+                           Dim Since = Date.Now
+                           Doc.PrintDocument(1)
+                           ' Other tests print into the same folder: the file is read until it holds the card.
+                           For I = 1 To 20
+                               Dim P As New ProcessStartInfo("pdftotext", "-bbox """ & PrintedFile(Since) & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                               Using Pr = Process.Start(P)
+                                   Dim Y = Text.RegularExpressions.Regex.Match(Pr.StandardOutput.ReadToEnd(), "yMin=""([0-9.]+)""[^>]*>Welcome<")
+                                   If Y.Success Then Return CDbl(Y.Groups(1).Value)
+                               End Using
+                               Threading.Thread.Sleep(500)
+                           Next
+                           Throw New TimeoutException("the postcard was not printed")
+                       End Function
+            Dim Top35 = Top()
+            SetReg("Postcard35", "False")
+            Dim Top46 = Top()
+            Assert.True(Top35 > Top46, Top35 & " <= " & Top46)
+            Assert.Empty(M.Messages)
         End Using
     End Sub
 
