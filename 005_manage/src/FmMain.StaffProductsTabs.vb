@@ -262,7 +262,7 @@ Partial Public Class FmMain
                     End If
                     ' Provided we get a valid date back from the staff we will always have a staff startdate. But we have to make sure
                     ' to add the staff only on the right date.
-                    If Staffs.GetStaff(CmStaff.SelectedItem.id).StartDate > DInfo.ActiveDay.Date Then
+                    If Not CmStaff.SelectedItem.FrontOfficeFlag AndAlso Staffs.GetStaff(CmStaff.SelectedItem.id).StartDate > DInfo.ActiveDay.Date Then
                         DInfo.Owners(CmStaff.SelectedItem.id.ToString()).Visible = False
                     End If
 

@@ -1,7 +1,8 @@
 Imports Infragistics.Win.UltraWinEditors
 Imports Xunit
 
-' The date and time editors of Add/Edit Appointment and Class Schedule as a user works them.
+' The date and time editors of Add/Edit Appointment and Class Schedule as a user works them; a
+' staff member added on Admin › Staff.
 Public Class ClassStaffJobTests
 
     <Fact>
@@ -42,6 +43,31 @@ Public Class ClassStaffJobTests
             Next
             Assert.Equal("6:30 PM", P.Text)
             Assert.Equal(Date.Today.Add(New TimeSpan(18, 30, 0)), CDate(E.Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFrontOfficeMemberStartingNextWeekIsAddedWithoutACalendar()
+        Using M As New ManageEnv, D As New Dialogs
+            M.LoggedIn().OpenMain()
+            FMain.TBMain.SelectedTab = FMain.TBMain.Tabs(6)
+            FMain.TBAdmin.SelectedTab = FMain.TBAdmin.Tabs(0)
+            D.On(Of FmAddStaff)(Sub(F)
+                                    F.EnName.Text = "Fran Desk" : F.EnUserId.Text = "fran" : F.EnPassword.Text = "pw" : F.EnPassword2.Text = "pw" : F.EnReminder.Text = "pet"
+                                    F.CBFrontOffice.Checked = True
+                                    F.EnStart.Value = Date.Today.AddDays(7)
+                                    F.PBOk.PerformClick()
+                                End Sub)
+            Try
+                FMain.PBAddStaff.PerformClick()
+                Assert.Equal("Fran Desk", FMain.CmStaff.SelectedItem.Name)
+                Assert.DoesNotContain("Fran Desk", FMain.DInfo.Owners.Cast(Of Infragistics.Win.UltraWinSchedule.Owner).Select(Function(O) O.Name))
+                Assert.Empty(M.Messages)
+            Finally
+                ' <None> before closing: saving her on close would meet this database's staff
+                ' licence count (none bought) in a message box.
+                FMain.CmStaff.SelectedIndex = 0
+            End Try
         End Using
     End Sub
 
