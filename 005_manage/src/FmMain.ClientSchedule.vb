@@ -213,10 +213,9 @@ DONE:
                             End If
                             
 						Catch ex As Exception
-							' Any error while adding rows shows a message, and End then terminates
-							' the application.
+							' An error while adding a row shows a message, and the walk goes on
+							' with the next occurrence.
 							MsgBox("Err in DataSourceChanged - " & ex.Message, MsgBoxStyle.OkOnly, Security.Title)
-							End
 						End Try
 					End If
 					If App1.IsSingleAppointment Or App1.IsVariance Or (Var And App1.IsRemoved) Then
