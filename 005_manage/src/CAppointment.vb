@@ -302,9 +302,9 @@ Public Class CAppointment
         ' bound row from showing as edited.
         If A.IsVariance Then
             S = "Select DataKey from Appointments where RecurrenceId = '" & A.RecurrenceId.ToString & "' "
-            ' Jet date literal with a 12-hour clock, so the tt marker is required to tell AM from
-            ' PM.
-            S = S & "and StartDateTime = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+            ' Jet date literal with a 24-hour clock, so no regional AM/PM marker is needed to
+            ' tell AM from PM.
+            S = S & "and StartDateTime = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
             RS.Open(S, DB)
             If Not RS.EOF Then
                 If IsDBNull(RS.Fields("DataKey").value) Then GoTo Done
@@ -378,8 +378,8 @@ Done:
         S = "Select distinct Client.ClientId from AppointmentClients, Client where DataKey = '" & A.DataKey
         S = S & "' and Client.ClientId = " & ClientId.ToString
         S = S & " and AppointmentClients.ClientId = Client.ClientId "
-        S = S & "and AppointmentClients.StartDate <= " & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & " and "
-        S = S & "AppointmentClients.EndDate >= " & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+        S = S & "and AppointmentClients.StartDate <= " & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & " and "
+        S = S & "AppointmentClients.EndDate >= " & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
         RS.Open(S, DB)
         If RS.EOF Then
             RS.Close()
@@ -594,7 +594,7 @@ Done:
                     DC.Execute(S)
                     If C.AppStatusId <> 0 Then
                         S = "Insert into AppointmentStatus (StartDateTime, DataKey, ClientId, StatusId) "
-                        S = S & "Values (" & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '"
+                        S = S & "Values (" & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '"
                         S = S & A.DataKey & "', " & C.ClientId.ToString
                         S = S & ", " & C.AppStatusId.ToString & ")"
                         DC.Execute(S)
@@ -676,13 +676,13 @@ Done:
             End If
             S = "Insert Into AppointmentClients (DataKey, ClientId, StartDate, EndDate) Values ('"
             S = S & A.DataKey & "', " & C.ClientId.ToString & ", "
-            S = S & Format(IIf(SD < C.AppStartDate, SD, C.AppStartDate), "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
-            S = S & ", " & Format(C.AppEndDate, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ") "
+            S = S & Format(IIf(SD < C.AppStartDate, SD, C.AppStartDate), "\#MM\/dd\/yyyy HH\:mm\:ss\#")
+            S = S & ", " & Format(C.AppEndDate, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ") "
             DC.Execute(S)
             ' Status 0 is never stored, so no row means status 0.
             If C.AppStatusId <> 0 Then
                 S = "Insert into AppointmentStatus (StartDateTime, DataKey, ClientId, StatusId) "
-                S = S & "Values (" & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '"
+                S = S & "Values (" & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '"
                 S = S & A.DataKey & "', " & C.ClientId.ToString
                 S = S & ", " & C.AppStatusId.ToString & ")"
                 DC.Execute(S)
@@ -1872,8 +1872,8 @@ Done:
         Do Until Q.EOF
             S = "Insert into AppointmentClients (ClientId, DataKey, StartDate, EndDate) Values ("
             S = S & Q.Fields("ClientId").Value.ToString & ", '" & NK.ToString & "', "
-            S = S & Format(Q.Fields("StartDate").Value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
-            S = S & ", " & Format(Q.Fields("EndDate").Value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+            S = S & Format(Q.Fields("StartDate").Value, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
+            S = S & ", " & Format(Q.Fields("EndDate").Value, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
             S = S & ")"
             DC.Execute(S)
             Q.MoveNext()
@@ -1921,7 +1921,7 @@ Done:
             Appts = FMain.DInfo.GetAppointmentsInRange(RS.Fields(0).Value, RS.Fields(0).Value)
             If Appts.Count = 0 Then
                 S = "Delete from AppointmentStatus where StartDateTime = "
-                S = S & Format(RS.Fields(0).Value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & " and DataKey = '" & DataKey.ToString
+                S = S & Format(RS.Fields(0).Value, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & " and DataKey = '" & DataKey.ToString
                 S = S & "' and ClientId = " & ClientId.ToString & " and StatusId = "
                 S = S & StatusId.ToString
                 DC.Execute(S)

@@ -21,10 +21,10 @@ Public Class CAudit
             ' Single quotes are doubled so text containing apostrophes stays inside the SQL string
             ' literal.
             S1 = "Insert into ClientHistory (Id, CreateDate, Description) Values (" & Id & _
-                ", " & Format(Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(S, "'", "''") & "')"
+                ", " & Format(Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(S, "'", "''") & "')"
         Else
             S1 = "Insert into ClientHistory (CreateDate, Description, UserId) Values (" & _
-                Format(Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(S, "'", "''") & "', '" & Replace(UserId, "'", "''") + "')"
+                Format(Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(S, "'", "''") & "', '" & Replace(UserId, "'", "''") + "')"
         End If
         DC.Execute(S1)
     End Sub

@@ -28,7 +28,7 @@ Public Class FmCustomPurchase
         End If
         SQL = "Insert into Purchases (PurchaseId, ClientId, ItemId, PriceId, InvoiceId, [DateTime], "
         SQL += "Description, Price, Quantity, Tax) Values (" & PurchaseId.ToString & ", "
-        SQL += ClientId.ToString & ", -1, -1, null, " & Format(Date.Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+        SQL += ClientId.ToString & ", -1, -1, null, " & Format(Date.Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
         SQL += ", '" & EnDescription.Text & "', " & Price.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", 1, 0)"
         DC.Execute(SQL)
         Me.Close()

@@ -61,21 +61,21 @@ Partial Public Class FmMain
                     SQL = "Select StartDate from AppointmentClients where DataKey = '"
                     SQL = SQL & RS.Fields("DataKey").value & "' and ClientId = "
                     SQL = SQL & RS.Fields("ClientId").value & " and StartDate = "
-                    ' Builds a # delimited date literal with the month first and a 12-hour clock
-                    ' with AM/PM. Both the match and the update depend on this exact form.
-                    SQL = SQL & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+                    ' Builds a # delimited date literal with the month first and a 24-hour clock.
+                    ' Both the match and the update depend on this exact form.
+                    SQL = SQL & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
                     RS2.Open(SQL, DB)
                     If RS2.EOF Then
-                        SQL = "Update AppointmentClients Set StartDate = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+                        SQL = "Update AppointmentClients Set StartDate = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
                         SQL = SQL & " where ClientId = " & RS.Fields("ClientId").value & " and "
                         SQL = SQL & " Datakey = '" & RS.Fields("DataKey").value & "' and StartDate = "
-                        SQL = SQL & Format(RS.Fields("StartDate").value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+                        SQL = SQL & Format(RS.Fields("StartDate").value, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
                         DC.Execute(SQL)
                     Else
                         SQL = "Delete from AppointmentClients "
                         SQL = SQL & " where ClientId = " & RS.Fields("ClientId").value & " and "
                         SQL = SQL & " Datakey = '" & RS.Fields("DataKey").value & "' and StartDate = "
-                        SQL = SQL & Format(RS.Fields("StartDate").value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+                        SQL = SQL & Format(RS.Fields("StartDate").value, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
                         DC.Execute(SQL)
                     End If
                     ' RS2 is reopened for every matching appointment, so it must be closed before

@@ -491,10 +491,10 @@ Partial Public Class FmMain
 
         ' Deletes only this client's uninvoiced purchases dated after the time held in the tag of
         ' tab 5, so purchases made during this register visit are discarded and earlier pending
-        ' ones stay. The format yields a literal such as #03/07/2024 02:05:09 PM#.
+        ' ones stay. The format yields a literal such as #03/07/2024 14:05:09#.
         sSql = "Delete from Purchases where InvoiceId is null and ClientId = "
         sSql = sSql & ClientReg.ClientId.ToString & " and DateTime > "
-        sSql = sSql & Format(TBMain.Tabs(5).Tag, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+        sSql = sSql & Format(TBMain.Tabs(5).Tag, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
         DC.Execute(sSql)
         ClearRegister()
 

@@ -158,7 +158,7 @@ Partial Public Class FmMain
                 ' Access date literals are written month first inside # signs. The slashes and
                 ' colons are escaped so the current culture's separators are not put in, which
                 ' keeps the lookup working on non-US systems.
-                SQL = SQL & "and StartDateTime = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#")
+                SQL = SQL & "and StartDateTime = " & Format(A.StartDateTime, "\#MM\/dd\/yyyy HH\:mm\:ss\#")
                 RS.Open(SQL, DB)
 
                 ' An empty DataKey from the database leaves the appointment's key as it is.

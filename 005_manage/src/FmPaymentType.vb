@@ -148,7 +148,7 @@ Public Class FmPaymentType
         S &= "CheckNumber) Values (" & Id.ToString & ", " & ClientId.ToString & ", "
         S &= Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", '" & PaymentCode & "', "
         ' Quotes in the check number are doubled so the text literal stays intact.
-        S &= Microsoft.VisualBasic.Format(CmDate.Value, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(CheckNumber, "'", "''") & "')"
+        S &= Microsoft.VisualBasic.Format(CmDate.Value, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(CheckNumber, "'", "''") & "')"
         DC.Execute(S)
         ' CancelFlag stays True unless the payment was saved, so closing by Cancel or the window
         ' leaves it set.

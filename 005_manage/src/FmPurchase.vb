@@ -99,7 +99,7 @@ Public Class FmPurchase
             C = C & ClientId.ToString & ", " & O.ItemId.ToString & ", " & O.PriceId.ToString
             ' The date is wrapped in # marks to form a date literal in month/day/year order, and
             ' apostrophes in the name are doubled so it stays inside its quoted string.
-            C = C & ", null, " & Format(Date.Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(O.Name, "'", "''") & "', "
+            C = C & ", null, " & Format(Date.Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(O.Name, "'", "''") & "', "
             C = C & CDbl(EnPrice.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & EnQuantity.Value.ToString & ", " & O.Tax.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
             DC.Execute(C)
             Me.Close()

@@ -315,4 +315,18 @@ Public Class ScheduleJobTests
         Assert.Equal(5, FMain.DInfo.GetAppointmentsInRange(Monday, Monday.AddMonths(2)).Count)
     End Sub
 
+    ''' <summary>On a machine set to German (day first, its own afternoon marker) a session booked
+    ''' for the afternoon is kept with the client at its own time.</summary>
+    <Fact>
+    Public Sub AnAfternoonSessionBookedUnderGermanSettingsKeepsItsTime()
+        Dim Was = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("de-DE")
+        Try
+            Book(TimeSpan.FromHours(15), "Personal Session")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Was
+        End Try
+        Assert.Equal(Monday.AddHours(15), CDate(M.Value("Select StartDate from AppointmentClients")))
+    End Sub
+
 End Class
