@@ -33,7 +33,7 @@ Public Class CAudit
         Dim R As New CADORecordset
         LB.Items.Clear()
         ' Rows come newest first.
-        Dim S1 As String = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= " & Format(StartDate, "\#MM\/dd\/yyyy\#") & _
+        Dim S1 As String = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= " & Format(CDate(StartDate), "\#MM\/dd\/yyyy\#") & _
             " and CreateDate < " & Format(CDate(EndDate).AddDays(1), "\#MM\/dd\/yyyy\#") & " order by CreateDate DESC "
         R.Open(S1, DB)
         While Not R.EOF

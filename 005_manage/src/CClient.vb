@@ -234,7 +234,7 @@ Public Class CClient
 
         ' HasFee is true when any membership's date range covers the current moment.
         SQL = "Select MembershipId from Membership where ClientId = " & ClientId.ToString & " and StartDate <= #"
-        SQL = SQL & Now() & "# and EndDate >= #" & Now() & "# "
+        SQL = SQL & Format(Now(), "MM\/dd\/yyyy HH\:mm\:ss") & "# and EndDate >= #" & Format(Now(), "MM\/dd\/yyyy HH\:mm\:ss") & "# "
         rs.Open(SQL, DB)
         If rs.EOF Then
             HasFee = False

@@ -251,7 +251,7 @@ Public Class CFields
                 If IsDBNull(Value) Then
                     Return ("Null")
                 Else
-                    Return ("#" & Value & "#")
+                    Return ("#" & Format(Value, "MM\/dd\/yyyy HH\:mm\:ss") & "#")
                 End If
             Case Else
                 If IsDBNull(Value) And Not AllowDBNull Then

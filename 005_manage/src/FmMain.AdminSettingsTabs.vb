@@ -332,7 +332,7 @@ Partial Public Class FmMain
 					S = S & RS1.Fields("DataKey").value & "', " & ItemId.ToString & ", #"
 					' The link starts at the appointment time and is left open with a far-off end
 					' date.
-					S = S & RS1.Fields("StartDateTime").value & "#, #1/1/2099#)"
+					S = S & Format(RS1.Fields("StartDateTime").value, "MM\/dd\/yyyy HH\:mm\:ss") & "#, #1/1/2099#)"
 					DC.Execute(S)
 				End If
 			End If

@@ -77,7 +77,7 @@ Partial Public Class FmMain
 				' start time, so the DataKey comparison matches the database row.
 				If Appoints(0).IsVariance Then
 					SQL = "Select DataKey from Appointments where RecurrenceId = '" & Appoints(0).RecurrenceId.ToString & "' "
-					SQL = SQL & "and StartDateTime = #" & Appoints(0).StartDateTime & "# "
+					SQL = SQL & "and StartDateTime = #" & Format(Appoints(0).StartDateTime, "MM\/dd\/yyyy HH\:mm\:ss") & "# "
 					RS2.Open(SQL, DB)
                     
 					If Not RS2.EOF Then
@@ -102,7 +102,7 @@ ERROUT:
                 
 				If Appoints(Index).IsVariance Then
 					SQL = "Select DataKey from Appointments where RecurrenceId = '" & Appoints(Index).RecurrenceId.ToString & "' "
-					SQL = SQL & "and StartDateTime = #" & Appoints(Index).StartDateTime & "# "
+					SQL = SQL & "and StartDateTime = #" & Format(Appoints(Index).StartDateTime, "MM\/dd\/yyyy HH\:mm\:ss") & "# "
                     
 					RS2.Open(SQL, DB)
                     

@@ -200,7 +200,7 @@ Partial Public Class FmMain
     Private Sub PopulateMembership()
         Dim MS As New CADORecordset
         Dim sql As String
-        sql = "Select Count(MembershipId) from Membership where ClientId = " & Client.ClientId.ToString & " and StartDate <= #" & Now.ToString & "# and EndDate >= #" & Now.ToString & "# "
+        sql = "Select Count(MembershipId) from Membership where ClientId = " & Client.ClientId.ToString & " and StartDate <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# and EndDate >= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# "
         MS.Open(sql, DB)
         ' A count of zero, or no row at all, means no membership covers the current moment.
         If MS.EOF = True OrElse MS.Fields(0).Value = 0 Then
