@@ -21,10 +21,10 @@ Public Class CAudit
             ' Single quotes are doubled so text containing apostrophes stays inside the SQL string
             ' literal.
             S1 = "Insert into ClientHistory (Id, CreateDate, Description) Values (" & Id & _
-                ", " & Format(Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(S, "'", "''") & "')"
+                ", " & Format(Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(S, "'", "''") & "')"
         Else
             S1 = "Insert into ClientHistory (CreateDate, Description, UserId) Values (" & _
-                Format(Now, "\#MM\/dd\/yyyy hh\:mm\:ss tt\#") & ", '" & Replace(S, "'", "''") & "', '" & Replace(UserId, "'", "''") + "')"
+                Format(Now, "\#MM\/dd\/yyyy HH\:mm\:ss\#") & ", '" & Replace(S, "'", "''") & "', '" & Replace(UserId, "'", "''") + "')"
         End If
         DC.Execute(S1)
     End Sub
@@ -33,7 +33,7 @@ Public Class CAudit
         Dim R As New CADORecordset
         LB.Items.Clear()
         ' Rows come newest first.
-        Dim S1 As String = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= " & Format(StartDate, "\#MM\/dd\/yyyy\#") & _
+        Dim S1 As String = "Select UserId, CreateDate, Description from ClientHistory where CreateDate >= " & Format(CDate(StartDate), "\#MM\/dd\/yyyy\#") & _
             " and CreateDate < " & Format(CDate(EndDate).AddDays(1), "\#MM\/dd\/yyyy\#") & " order by CreateDate DESC "
         R.Open(S1, DB)
         While Not R.EOF
