@@ -67,6 +67,18 @@ Public NotInheritable Class TestEnv
         Return c
     End Function
 
+    ''' <summary>Runs act with the named culture on this thread, as on a machine with those regional
+    ''' settings (en-GB: day first; de-DE: day first and its own AM/PM marker).</summary>
+    Public Shared Sub InCulture(ByVal name As String, ByVal act As Action)
+        Dim was = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo(name)
+        Try
+            act()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Registry(Nothing)
         Try

@@ -53,18 +53,6 @@ Friend Module Behind
         Assert.True(Done(), "timed out; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(F) F.GetType.Name & "(" & F.Text & ")")))
     End Sub
 
-    ''' <summary>Runs Act with a day-first culture (en-GB) on this thread, as on a machine whose
-    ''' regional settings put the day first.</summary>
-    Sub DayFirst(ByVal Act As Action)
-        Dim Was As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("en-GB")
-        Try
-            Act()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Was
-        End Try
-    End Sub
-
     ''' <summary>Fills FmNewPract (the first user, an administrator) and saves it.</summary>
     Function NewUser(ByVal Name As String, ByVal UserId As String, ByVal Password As String) As Action(Of Form)
         Return Sub(F As Form)

@@ -49,14 +49,14 @@ Public Class FormsTopicsTests
     ' A form completed on 4 February on a day-first machine is saved as given on 4 February.
     <Fact>
     Public Sub AFormGivenOnADayFirstMachineKeepsItsDate()
-        DayFirst(Sub()
-                     With FMain.GRForms.Rows(0)
-                         .Cells("Given").Value = True
-                         .Cells("Complete").Value = True
-                         .Cells("GivenDate").Value = New Date(2024, 2, 4)
-                         .Update()
-                     End With
-                 End Sub)
+        TestEnv.InCulture("en-GB", Sub()
+            With FMain.GRForms.Rows(0)
+                .Cells("Given").Value = True
+                .Cells("Complete").Value = True
+                .Cells("GivenDate").Value = New Date(2024, 2, 4)
+                .Update()
+            End With
+        End Sub)
         Assert.Equal(New Date(2024, 2, 4), DBTable("Select GivenDate from ClientForms").Rows(0)(0))
     End Sub
 

@@ -95,13 +95,13 @@ Public Class HandoutTests
     ' A handout given on 5 March on a day-first machine is saved as given on 5 March.
     <Fact>
     Public Sub AHandoutGivenOnADayFirstMachineKeepsItsDate()
-        DayFirst(Sub()
-                     With FMain.GRTopics.Rows(0)
-                         .Cells("Given").Value = True
-                         .Cells("GivenDate").Value = New Date(2024, 3, 5)
-                         .Update()
-                     End With
-                 End Sub)
+        TestEnv.InCulture("en-GB", Sub()
+            With FMain.GRTopics.Rows(0)
+                .Cells("Given").Value = True
+                .Cells("GivenDate").Value = New Date(2024, 3, 5)
+                .Update()
+            End With
+        End Sub)
         Assert.Equal(New Date(2024, 3, 5), DBTable("Select GivenDate from ClientForms").Rows(0)(0))
     End Sub
 

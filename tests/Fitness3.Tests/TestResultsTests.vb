@@ -67,7 +67,7 @@ Public Class TestResultsTests
                             Shown = CType(F, FmTest).Tests.Count
                             F.Close()
                         End Sub)
-        DayFirst(Sub() FMain.CHNorms.Controls.OfType(Of Button).First(Function(B) "E2".Equals(B.Tag)).PerformClick())
+        TestEnv.InCulture("en-GB", Sub() FMain.CHNorms.Controls.OfType(Of Button).First(Function(B) "E2".Equals(B.Tag)).PerformClick())
         Assert.Equal(1, Shown)
     End Sub
 

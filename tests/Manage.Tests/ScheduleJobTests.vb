@@ -319,13 +319,7 @@ Public Class ScheduleJobTests
     ''' for the afternoon is kept with the client at its own time.</summary>
     <Fact>
     Public Sub AnAfternoonSessionBookedUnderGermanSettingsKeepsItsTime()
-        Dim Was = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.GetCultureInfo("de-DE")
-        Try
-            Book(TimeSpan.FromHours(15), "Personal Session")
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = Was
-        End Try
+        TestEnv.InCulture("de-DE", Sub() Book(TimeSpan.FromHours(15), "Personal Session"))
         Assert.Equal(Monday.AddHours(15), CDate(M.Value("Select StartDate from AppointmentClients")))
     End Sub
 
